@@ -1,0 +1,599 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CEvent1
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CEvent1))
+        Me.PictureBox5 = New System.Windows.Forms.PictureBox
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx
+        Me.IS_SMS_ALERT = New DevComponents.DotNetBar.Controls.CheckBoxX
+        Me.ALERT_MOBILE = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.CONTENT = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TITLE = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.ButtonX4 = New DevComponents.DotNetBar.ButtonX
+        Me.ButtonX3 = New DevComponents.DotNetBar.ButtonX
+        Me.ButtonX2 = New DevComponents.DotNetBar.ButtonX
+        Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX
+        Me.ALERT_DATE = New DevComponents.Editors.DateTimeAdv.DateTimeInput
+        Me.ALERT_DATE1 = New DevComponents.Editors.DateTimeAdv.DateTimeInput
+        Me.EVENT_STATUS = New DevComponents.DotNetBar.Controls.ComboBoxEx
+        Me.ComboItem4 = New DevComponents.Editors.ComboItem
+        Me.ComboItem5 = New DevComponents.Editors.ComboItem
+        Me.EVENT_STATUS1 = New DevComponents.DotNetBar.Controls.ComboBoxEx
+        Me.ComboItem3 = New DevComponents.Editors.ComboItem
+        Me.ComboItem1 = New DevComponents.Editors.ComboItem
+        Me.ComboItem2 = New DevComponents.Editors.ComboItem
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.ListViewEx1 = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelEx1.SuspendLayout()
+        CType(Me.ALERT_DATE, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ALERT_DATE1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PictureBox5
+        '
+        Me.PictureBox5.BackColor = System.Drawing.Color.Transparent
+        Me.PictureBox5.BackgroundImage = My.Resources.Resources._6副本
+        Me.PictureBox5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox5.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox5.Location = New System.Drawing.Point(952, 7)
+        Me.PictureBox5.Name = "PictureBox5"
+        Me.PictureBox5.Size = New System.Drawing.Size(22, 22)
+        Me.PictureBox5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.PictureBox5.TabIndex = 137
+        Me.PictureBox5.TabStop = False
+        Me.PictureBox5.Visible = False
+        '
+        'PictureBox4
+        '
+        Me.PictureBox4.BackColor = System.Drawing.Color.Transparent
+        Me.PictureBox4.BackgroundImage = My.Resources.Resources._4副本
+        Me.PictureBox4.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox4.Location = New System.Drawing.Point(952, 7)
+        Me.PictureBox4.Name = "PictureBox4"
+        Me.PictureBox4.Size = New System.Drawing.Size(22, 22)
+        Me.PictureBox4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.PictureBox4.TabIndex = 136
+        Me.PictureBox4.TabStop = False
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.BackgroundImage = My.Resources.Resources.背景2
+        Me.PictureBox3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.PictureBox3.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.PictureBox3.Location = New System.Drawing.Point(0, 537)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(985, 10)
+        Me.PictureBox3.TabIndex = 135
+        Me.PictureBox3.TabStop = False
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.BackgroundImage = My.Resources.Resources.背景0
+        Me.PictureBox2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.PictureBox2.Location = New System.Drawing.Point(0, 35)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(985, 510)
+        Me.PictureBox2.TabIndex = 134
+        Me.PictureBox2.TabStop = False
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.BackgroundImage = My.Resources.Resources.shijiantixing
+        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox1.Location = New System.Drawing.Point(0, -1)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(985, 38)
+        Me.PictureBox1.TabIndex = 133
+        Me.PictureBox1.TabStop = False
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.Controls.Add(Me.IS_SMS_ALERT)
+        Me.PanelEx1.Controls.Add(Me.ALERT_MOBILE)
+        Me.PanelEx1.Controls.Add(Me.CONTENT)
+        Me.PanelEx1.Controls.Add(Me.TITLE)
+        Me.PanelEx1.Controls.Add(Me.ButtonX4)
+        Me.PanelEx1.Controls.Add(Me.ButtonX3)
+        Me.PanelEx1.Controls.Add(Me.ButtonX2)
+        Me.PanelEx1.Controls.Add(Me.ButtonX1)
+        Me.PanelEx1.Controls.Add(Me.ALERT_DATE)
+        Me.PanelEx1.Controls.Add(Me.ALERT_DATE1)
+        Me.PanelEx1.Controls.Add(Me.EVENT_STATUS)
+        Me.PanelEx1.Controls.Add(Me.EVENT_STATUS1)
+        Me.PanelEx1.Controls.Add(Me.Label2)
+        Me.PanelEx1.Controls.Add(Me.Label13)
+        Me.PanelEx1.Controls.Add(Me.Label12)
+        Me.PanelEx1.Controls.Add(Me.Label11)
+        Me.PanelEx1.Controls.Add(Me.Label10)
+        Me.PanelEx1.Controls.Add(Me.Label9)
+        Me.PanelEx1.Controls.Add(Me.Label8)
+        Me.PanelEx1.Controls.Add(Me.Label7)
+        Me.PanelEx1.Controls.Add(Me.Label6)
+        Me.PanelEx1.Controls.Add(Me.Label5)
+        Me.PanelEx1.Controls.Add(Me.Label4)
+        Me.PanelEx1.Controls.Add(Me.Label1)
+        Me.PanelEx1.Controls.Add(Me.ListViewEx1)
+        Me.PanelEx1.Location = New System.Drawing.Point(12, 48)
+        Me.PanelEx1.Name = "PanelEx1"
+        Me.PanelEx1.Size = New System.Drawing.Size(960, 487)
+        Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.LightGray
+        Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.WhiteSmoke
+        Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx1.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx1.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx1.Style.GradientAngle = 90
+        Me.PanelEx1.TabIndex = 138
+        '
+        'IS_SMS_ALERT
+        '
+        Me.IS_SMS_ALERT.Location = New System.Drawing.Point(452, 279)
+        Me.IS_SMS_ALERT.Name = "IS_SMS_ALERT"
+        Me.IS_SMS_ALERT.Size = New System.Drawing.Size(212, 23)
+        Me.IS_SMS_ALERT.TabIndex = 9
+        Me.IS_SMS_ALERT.Text = "到达提醒日期时，发送短信通知。"
+        '
+        'ALERT_MOBILE
+        '
+        Me.ALERT_MOBILE.Border.Class = "TextBoxBorder"
+        Me.ALERT_MOBILE.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.ALERT_MOBILE.Location = New System.Drawing.Point(451, 313)
+        Me.ALERT_MOBILE.Multiline = True
+        Me.ALERT_MOBILE.Name = "ALERT_MOBILE"
+        Me.ALERT_MOBILE.Size = New System.Drawing.Size(432, 52)
+        Me.ALERT_MOBILE.TabIndex = 10
+        '
+        'CONTENT
+        '
+        Me.CONTENT.Border.Class = "TextBoxBorder"
+        Me.CONTENT.Location = New System.Drawing.Point(452, 59)
+        Me.CONTENT.Multiline = True
+        Me.CONTENT.Name = "CONTENT"
+        Me.CONTENT.Size = New System.Drawing.Size(431, 137)
+        Me.CONTENT.TabIndex = 6
+        '
+        'TITLE
+        '
+        Me.TITLE.Border.Class = "TextBoxBorder"
+        Me.TITLE.Location = New System.Drawing.Point(452, 23)
+        Me.TITLE.Name = "TITLE"
+        Me.TITLE.Size = New System.Drawing.Size(431, 21)
+        Me.TITLE.TabIndex = 5
+        '
+        'ButtonX4
+        '
+        Me.ButtonX4.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX4.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX4.Location = New System.Drawing.Point(750, 430)
+        Me.ButtonX4.Name = "ButtonX4"
+        Me.ButtonX4.Size = New System.Drawing.Size(133, 35)
+        Me.ButtonX4.TabIndex = 13
+        Me.ButtonX4.Text = "删除事件提醒"
+        '
+        'ButtonX3
+        '
+        Me.ButtonX3.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX3.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX3.Location = New System.Drawing.Point(597, 430)
+        Me.ButtonX3.Name = "ButtonX3"
+        Me.ButtonX3.Size = New System.Drawing.Size(133, 35)
+        Me.ButtonX3.TabIndex = 12
+        Me.ButtonX3.Text = "修改事件提醒"
+        '
+        'ButtonX2
+        '
+        Me.ButtonX2.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX2.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX2.Location = New System.Drawing.Point(451, 430)
+        Me.ButtonX2.Name = "ButtonX2"
+        Me.ButtonX2.Size = New System.Drawing.Size(133, 35)
+        Me.ButtonX2.TabIndex = 11
+        Me.ButtonX2.Text = "新建事件提醒"
+        '
+        'ButtonX1
+        '
+        Me.ButtonX1.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX1.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX1.Location = New System.Drawing.Point(234, 26)
+        Me.ButtonX1.Name = "ButtonX1"
+        Me.ButtonX1.Size = New System.Drawing.Size(84, 45)
+        Me.ButtonX1.TabIndex = 3
+        Me.ButtonX1.Text = "查询"
+        '
+        'ALERT_DATE
+        '
+        '
+        '
+        '
+        Me.ALERT_DATE.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.ALERT_DATE.ButtonDropDown.Visible = True
+        Me.ALERT_DATE.CustomFormat = "yyyy-MM-dd HH:mm:ss"
+        Me.ALERT_DATE.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
+        Me.ALERT_DATE.Location = New System.Drawing.Point(451, 210)
+        '
+        '
+        '
+        Me.ALERT_DATE.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.ALERT_DATE.MonthCalendar.BackgroundStyle.BackColor = System.Drawing.SystemColors.Window
+        Me.ALERT_DATE.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground2
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedBorder
+        Me.ALERT_DATE.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.ALERT_DATE.MonthCalendar.DisplayMonth = New Date(2010, 10, 1, 0, 0, 0, 0)
+        Me.ALERT_DATE.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.ALERT_DATE.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.ALERT_DATE.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.ALERT_DATE.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.ALERT_DATE.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.ALERT_DATE.MonthCalendar.TodayButtonVisible = True
+        Me.ALERT_DATE.Name = "ALERT_DATE"
+        Me.ALERT_DATE.Size = New System.Drawing.Size(193, 21)
+        Me.ALERT_DATE.TabIndex = 7
+        '
+        'ALERT_DATE1
+        '
+        '
+        '
+        '
+        Me.ALERT_DATE1.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.ALERT_DATE1.ButtonDropDown.Visible = True
+        Me.ALERT_DATE1.Location = New System.Drawing.Point(94, 49)
+        '
+        '
+        '
+        Me.ALERT_DATE1.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.ALERT_DATE1.MonthCalendar.BackgroundStyle.BackColor = System.Drawing.SystemColors.Window
+        Me.ALERT_DATE1.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground2
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarBackground
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedBorder
+        Me.ALERT_DATE1.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.ALERT_DATE1.MonthCalendar.DisplayMonth = New Date(2010, 10, 1, 0, 0, 0, 0)
+        Me.ALERT_DATE1.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.ALERT_DATE1.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.ALERT_DATE1.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.ALERT_DATE1.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.ALERT_DATE1.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.ALERT_DATE1.MonthCalendar.TodayButtonVisible = True
+        Me.ALERT_DATE1.Name = "ALERT_DATE1"
+        Me.ALERT_DATE1.Size = New System.Drawing.Size(133, 21)
+        Me.ALERT_DATE1.TabIndex = 2
+        '
+        'EVENT_STATUS
+        '
+        Me.EVENT_STATUS.DisplayMember = "Text"
+        Me.EVENT_STATUS.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.EVENT_STATUS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.EVENT_STATUS.FormattingEnabled = True
+        Me.EVENT_STATUS.ItemHeight = 15
+        Me.EVENT_STATUS.Items.AddRange(New Object() {Me.ComboItem4, Me.ComboItem5})
+        Me.EVENT_STATUS.Location = New System.Drawing.Point(451, 241)
+        Me.EVENT_STATUS.Name = "EVENT_STATUS"
+        Me.EVENT_STATUS.Size = New System.Drawing.Size(133, 21)
+        Me.EVENT_STATUS.TabIndex = 8
+        '
+        'ComboItem4
+        '
+        Me.ComboItem4.Text = "未完成"
+        '
+        'ComboItem5
+        '
+        Me.ComboItem5.Text = "已完成"
+        '
+        'EVENT_STATUS1
+        '
+        Me.EVENT_STATUS1.DisplayMember = "Text"
+        Me.EVENT_STATUS1.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.EVENT_STATUS1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.EVENT_STATUS1.FormattingEnabled = True
+        Me.EVENT_STATUS1.ItemHeight = 15
+        Me.EVENT_STATUS1.Items.AddRange(New Object() {Me.ComboItem3, Me.ComboItem1, Me.ComboItem2})
+        Me.EVENT_STATUS1.Location = New System.Drawing.Point(94, 23)
+        Me.EVENT_STATUS1.Name = "EVENT_STATUS1"
+        Me.EVENT_STATUS1.Size = New System.Drawing.Size(133, 21)
+        Me.EVENT_STATUS1.TabIndex = 1
+        '
+        'ComboItem3
+        '
+        '
+        'ComboItem1
+        '
+        Me.ComboItem1.Text = "未完成"
+        '
+        'ComboItem2
+        '
+        Me.ComboItem2.Text = "已完成"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(30, 51)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(65, 12)
+        Me.Label2.TabIndex = 24
+        Me.Label2.Text = "提醒时间："
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.ForeColor = System.Drawing.Color.Red
+        Me.Label13.Location = New System.Drawing.Point(665, 279)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(209, 12)
+        Me.Label13.TabIndex = 24
+        Me.Label13.Text = "注：事件提醒标题作为短信内容发送。"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.ForeColor = System.Drawing.Color.Red
+        Me.Label12.Location = New System.Drawing.Point(590, 249)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(293, 12)
+        Me.Label12.TabIndex = 24
+        Me.Label12.Text = "提示：事件状态为[已完成]，系统启动时不会再提醒。"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.ForeColor = System.Drawing.Color.Red
+        Me.Label11.Location = New System.Drawing.Point(450, 403)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(263, 12)
+        Me.Label11.TabIndex = 24
+        Me.Label11.Text = "比如：13000000001，13000000002，13000000003"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.ForeColor = System.Drawing.Color.Red
+        Me.Label10.Location = New System.Drawing.Point(450, 379)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(329, 12)
+        Me.Label10.TabIndex = 24
+        Me.Label10.Text = "注：可以同时写入多个手机号，多个手机号之间用逗号隔开。"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(344, 320)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(101, 12)
+        Me.Label9.TabIndex = 24
+        Me.Label9.Text = "短信提醒手机号："
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(356, 285)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(89, 12)
+        Me.Label8.TabIndex = 24
+        Me.Label8.Text = "是否短信提醒："
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(356, 249)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(89, 12)
+        Me.Label7.TabIndex = 24
+        Me.Label7.Text = "事件提醒状态："
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(356, 219)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(89, 12)
+        Me.Label6.TabIndex = 24
+        Me.Label6.Text = "事件提醒日期："
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(356, 59)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(89, 12)
+        Me.Label5.TabIndex = 24
+        Me.Label5.Text = "事件提醒内容："
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(356, 27)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(89, 12)
+        Me.Label4.TabIndex = 24
+        Me.Label4.Text = "事件提醒标题："
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(30, 26)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(65, 12)
+        Me.Label1.TabIndex = 24
+        Me.Label1.Text = "事件状态："
+        '
+        'ListViewEx1
+        '
+        Me.ListViewEx1.Border.Class = "ListViewBorder"
+        Me.ListViewEx1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6})
+        Me.ListViewEx1.FullRowSelect = True
+        Me.ListViewEx1.GridLines = True
+        Me.ListViewEx1.Location = New System.Drawing.Point(32, 77)
+        Me.ListViewEx1.Name = "ListViewEx1"
+        Me.ListViewEx1.Size = New System.Drawing.Size(286, 388)
+        Me.ListViewEx1.TabIndex = 4
+        Me.ListViewEx1.UseCompatibleStateImageBehavior = False
+        Me.ListViewEx1.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "事件标题"
+        Me.ColumnHeader1.Width = 125
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "事件提醒内容"
+        Me.ColumnHeader2.Width = 90
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "提醒日期"
+        Me.ColumnHeader3.Width = 68
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "事件状态"
+        Me.ColumnHeader4.Width = 80
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "是否短信提醒"
+        Me.ColumnHeader5.Width = 89
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "短信提醒手机号"
+        Me.ColumnHeader6.Width = 138
+        '
+        'CEvent1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(985, 547)
+        Me.Controls.Add(Me.PanelEx1)
+        Me.Controls.Add(Me.PictureBox5)
+        Me.Controls.Add(Me.PictureBox4)
+        Me.Controls.Add(Me.PictureBox3)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "CEvent1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "事件提醒"
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelEx1.ResumeLayout(False)
+        Me.PanelEx1.PerformLayout()
+        CType(Me.ALERT_DATE, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ALERT_DATE1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents IS_SMS_ALERT As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ALERT_MOBILE As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents CONTENT As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TITLE As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ButtonX4 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ALERT_DATE As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents ALERT_DATE1 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents EVENT_STATUS As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ComboItem4 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem5 As DevComponents.Editors.ComboItem
+    Friend WithEvents EVENT_STATUS1 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ComboItem3 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem1 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem2 As DevComponents.Editors.ComboItem
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ListViewEx1 As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+End Class

@@ -1,0 +1,170 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ServiceSelectForm
+        Inherits DevComponents.DotNetBar.Office2007Form
+
+        'Form 重写 Dispose，以清理组件列表。
+        <System.Diagnostics.DebuggerNonUserCode()> _
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        'Windows 窗体设计器所必需的
+        Private components As System.ComponentModel.IContainer
+
+        '注意:  以下过程是 Windows 窗体设计器所必需的
+        '可以使用 Windows 窗体设计器修改它。  
+        '不要使用代码编辑器修改它。
+        <System.Diagnostics.DebuggerStepThrough()> _
+        Private Sub InitializeComponent()
+            Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
+            Me.ColumnHeader11 = New System.Windows.Forms.ColumnHeader()
+            Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader()
+            Me.PRODUCT_NO = New DevComponents.DotNetBar.Controls.TextBoxX()
+            Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader()
+            Me.Label1 = New System.Windows.Forms.Label()
+            Me.ButtonX2 = New DevComponents.DotNetBar.ButtonX()
+            Me.Label2 = New System.Windows.Forms.Label()
+            Me.ColumnHeader12 = New System.Windows.Forms.ColumnHeader()
+            Me.ButtonX3 = New DevComponents.DotNetBar.ButtonX()
+            Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX()
+            Me.ListViewEx1 = New DevComponents.DotNetBar.Controls.ListViewEx()
+            Me.SuspendLayout()
+            '
+            'ColumnHeader8
+            '
+            Me.ColumnHeader8.Text = "服务编号"
+            Me.ColumnHeader8.Width = 80
+            '
+            'ColumnHeader11
+            '
+            Me.ColumnHeader11.Text = "扣减次数"
+            Me.ColumnHeader11.Width = 70
+            '
+            'ColumnHeader9
+            '
+            Me.ColumnHeader9.Text = "服务名称"
+            Me.ColumnHeader9.Width = 70
+            '
+            'PRODUCT_NO
+            '
+            '
+            '
+            '
+            Me.PRODUCT_NO.Border.Class = "TextBoxBorder"
+            Me.PRODUCT_NO.Location = New System.Drawing.Point(122, 10)
+            Me.PRODUCT_NO.Name = "PRODUCT_NO"
+            Me.PRODUCT_NO.Size = New System.Drawing.Size(202, 21)
+            Me.PRODUCT_NO.TabIndex = 91
+            '
+            'ColumnHeader10
+            '
+            Me.ColumnHeader10.Text = "服务分类"
+            Me.ColumnHeader10.Width = 70
+            '
+            'Label1
+            '
+            Me.Label1.AutoSize = True
+            Me.Label1.Location = New System.Drawing.Point(14, 16)
+            Me.Label1.Name = "Label1"
+            Me.Label1.Size = New System.Drawing.Size(101, 12)
+            Me.Label1.TabIndex = 96
+            Me.Label1.Text = "服务编号或名称："
+            '
+            'ButtonX2
+            '
+            Me.ButtonX2.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+            Me.ButtonX2.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+            Me.ButtonX2.Location = New System.Drawing.Point(228, 244)
+            Me.ButtonX2.Name = "ButtonX2"
+            Me.ButtonX2.Size = New System.Drawing.Size(96, 33)
+            Me.ButtonX2.TabIndex = 95
+            Me.ButtonX2.Text = "取消"
+            '
+            'Label2
+            '
+            Me.Label2.AutoSize = True
+            Me.Label2.ForeColor = System.Drawing.Color.Red
+            Me.Label2.Location = New System.Drawing.Point(17, 223)
+            Me.Label2.Name = "Label2"
+            Me.Label2.Size = New System.Drawing.Size(353, 12)
+            Me.Label2.TabIndex = 97
+            Me.Label2.Text = "操作说明：选中服务，点击确定即可；或者选中服务，直接双击。"
+            '
+            'ColumnHeader12
+            '
+            Me.ColumnHeader12.Text = "消费积分"
+            Me.ColumnHeader12.Width = 70
+            '
+            'ButtonX3
+            '
+            Me.ButtonX3.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+            Me.ButtonX3.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+            Me.ButtonX3.Location = New System.Drawing.Point(334, 10)
+            Me.ButtonX3.Name = "ButtonX3"
+            Me.ButtonX3.Size = New System.Drawing.Size(96, 21)
+            Me.ButtonX3.TabIndex = 92
+            Me.ButtonX3.Text = "搜 索"
+            '
+            'ButtonX1
+            '
+            Me.ButtonX1.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+            Me.ButtonX1.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+            Me.ButtonX1.Location = New System.Drawing.Point(126, 244)
+            Me.ButtonX1.Name = "ButtonX1"
+            Me.ButtonX1.Size = New System.Drawing.Size(96, 33)
+            Me.ButtonX1.TabIndex = 94
+            Me.ButtonX1.Text = "确定"
+            '
+            'ListViewEx1
+            '
+            '
+            '
+            '
+            Me.ListViewEx1.Border.Class = "ListViewBorder"
+            Me.ListViewEx1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12})
+            Me.ListViewEx1.FullRowSelect = True
+            Me.ListViewEx1.GridLines = True
+            Me.ListViewEx1.Location = New System.Drawing.Point(12, 37)
+            Me.ListViewEx1.Name = "ListViewEx1"
+            Me.ListViewEx1.Size = New System.Drawing.Size(423, 170)
+            Me.ListViewEx1.TabIndex = 93
+            Me.ListViewEx1.UseCompatibleStateImageBehavior = False
+            Me.ListViewEx1.View = System.Windows.Forms.View.Details
+            '
+            'ServiceSelectForm
+            '
+            Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+            Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+            Me.ClientSize = New System.Drawing.Size(447, 289)
+            Me.Controls.Add(Me.PRODUCT_NO)
+            Me.Controls.Add(Me.Label1)
+            Me.Controls.Add(Me.ButtonX2)
+            Me.Controls.Add(Me.Label2)
+            Me.Controls.Add(Me.ButtonX3)
+            Me.Controls.Add(Me.ButtonX1)
+            Me.Controls.Add(Me.ListViewEx1)
+            Me.DoubleBuffered = True
+            Me.Name = "ServiceSelectForm"
+            Me.ShowIcon = False
+            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+            Me.Text = "服务项目选择"
+            Me.ResumeLayout(False)
+            Me.PerformLayout()
+
+        End Sub
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PRODUCT_NO As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ListViewEx1 As DevComponents.DotNetBar.Controls.ListViewEx
+End Class

@@ -1,0 +1,41 @@
+Imports System.Data.OleDb
+Public Class COled
+    Private _Conn As New OleDbConnection
+    Private _Cmd As New OleDbCommand
+    '初始化数据连接
+    Public Sub New(ByVal conn As OleDbConnection)
+        _Conn = conn
+    End Sub
+    '添加记录
+    Public Function Add(ByVal Sql As String) As Integer
+        If _Conn.State = ConnectionState.Closed Then _Conn.Open()
+        _Cmd.Connection = _Conn
+        _Cmd.CommandText = Sql
+        Return _Cmd.ExecuteNonQuery
+    End Function
+    '更新数据
+    Public Function Update(ByVal Sql As String) As Integer
+        If _Conn.State = ConnectionState.Closed Then _Conn.Open()
+        _Cmd.Connection = _Conn
+        _Cmd.CommandText = Sql
+        Return _Cmd.ExecuteNonQuery
+    End Function
+    '删除数据
+    Public Function Delete(ByVal Sql As String) As Integer
+        If _Conn.State = ConnectionState.Closed Then _Conn.Open()
+        _Cmd.Connection = _Conn
+        _Cmd.CommandText = Sql
+        Return _Cmd.ExecuteNonQuery
+    End Function
+    '查询数据
+    Public Function Find(ByVal Sql As String) As DataTable
+        Dim _DataTable As New DataTable
+        Dim _DataAdapter As New OleDbDataAdapter
+        If _Conn.State = ConnectionState.Closed Then _Conn.Open()
+        _Cmd.Connection = _Conn
+        _Cmd.CommandText = Sql
+        _DataAdapter.SelectCommand = _Cmd
+        _DataAdapter.Fill(_DataTable)
+        Return _DataTable
+    End Function
+End Class

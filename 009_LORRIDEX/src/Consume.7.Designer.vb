@@ -1,0 +1,56 @@
+Partial Class Consume
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents TextBoxX18 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TextBoxX19 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TextBoxX20 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Delete_Enter As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Returned_Enter As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Choose_returned As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx16 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PRODUCT_INFO As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ButtonX16 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PrintDocument2 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents tichen_total As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents MEMBER_NO As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents MEMBER_NAME As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX17 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX18 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents MEMBER_ID1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ButtonX24 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents MEMBER_NAME1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX25 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents MEMBER_ID2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents MEMBER_NO1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents jisu_huanhuo As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PrintDocument3 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DoubleInput3 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput2 As DevComponents.Editors.DoubleInput
+    Friend WithEvents yinghangka As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents daijingjuan As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DoubleInput5 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput4 As DevComponents.Editors.DoubleInput
+    Friend WithEvents jifen As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents zhipiao As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DoubleInput1 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput11 As DevComponents.Editors.DoubleInput
+    Friend WithEvents dingjing As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents miandan As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ButtonX26 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents DoubleInput12 As DevComponents.Editors.DoubleInput
+    Friend WithEvents qita As DevComponents.DotNetBar.Controls.CheckBoxX
+End Class

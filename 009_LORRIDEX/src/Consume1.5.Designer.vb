@@ -1,0 +1,52 @@
+Partial Class Consume1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX27 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Service_No As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents zhifu_jine As System.Windows.Forms.Label
+    Friend WithEvents yinfu_jifen As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonX26 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents DoubleInput12 As DevComponents.Editors.DoubleInput
+    Friend WithEvents qita As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents huiyuanka As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DoubleInput1 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput11 As DevComponents.Editors.DoubleInput
+    Friend WithEvents dingjing As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents miandan As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DoubleInput5 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput4 As DevComponents.Editors.DoubleInput
+    Friend WithEvents jifen As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents zhipiao As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DoubleInput3 As DevComponents.Editors.DoubleInput
+    Friend WithEvents DoubleInput2 As DevComponents.Editors.DoubleInput
+    Friend WithEvents yinghangka As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents daijingjuan As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents MEMBER_ID2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents MEMBER_NO1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ButtonX25 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX24 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents MEMBER_NAME1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents ConsumePWD As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GET_BONUS As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents KOUCHU_CARD_BALANCE As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents SHISHOU_MONEY As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ZheKou As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents SHISHOU_CASH As DevComponents.Editors.DoubleInput
+    Friend WithEvents YINGSHOU_MONEY As DevComponents.Editors.DoubleInput
+End Class

@@ -1,0 +1,56 @@
+Partial Class HYFunds
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX5 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents zengsongchaxun As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX7 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx8 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents taocanchaxun As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX11 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX12 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX13 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx9 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents yuangong As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX14 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX15 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX16 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents taocaancishu As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents zengsongjinge As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TextBoxX1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx7 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX8 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX9 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX10 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents shishoutaocan As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents danqiankuan As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents taocanqiaokuan As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents taocanlei As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewX6 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents PanelEx10 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents zengsonglei As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX17 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX18 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX19 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents DataGridViewX5 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,237 @@
+Partial Public Class HYFunds1
+    Inherits System.Windows.Forms.Form
+
+    Public Sub tianjia(ByVal ygID As Integer)
+        ' Count is read before Add, so it is the new row's index while the grid shows no new-row
+        ' placeholder.
+        Dim xuyaotiancha As Integer = DataGridViewX1.Rows.Count
+        Dim dtx As New DataTable
+        dtx = mytg.Find("", "GUIDE_ID=" & ygID, "")
+        DataGridViewX1.Rows.Add()
+        Dim drx As DataGridViewRow = DataGridViewX1.Rows(xuyaotiancha)
+        ' When no staff matches, the added row stays blank. Unlike ButtonX16, no duplicate check
+        ' is made here.
+        If dtx.Rows.Count > 0 Then
+            drx.Cells(0).Value = dtx.Rows(0).Item("GUIDE_NO").ToString
+            drx.Cells(1).Value = dtx.Rows(0).Item("GUIDE_NAME").ToString
+            drx.Cells(2).Value = dtx.Rows(0).Item("DUTIES_FIELD").ToString
+            ' The columns are: 0 number, 1 name, 2 duties, 3 plan text, 4 rate or note, 5 comment,
+            ' 6 GUIDE_ID. dvId reads them by these indexes.
+            If dtx.Rows(0).Item("Commission_type").ToString = "0" Then
+                drx.Cells(3).Value = "按比例"
+                drx.Cells(4).Value = dtx.Rows(0).Item("Amount").ToString
+            ElseIf dtx.Rows(0).Item("Commission_type").ToString = "1" Then
+                drx.Cells(3).Value = "按金额"
+                drx.Cells(4).Value = dtx.Rows(0).Item("Amount").ToString
+            ElseIf dtx.Rows(0).Item("Commission_type").ToString = "2" Then
+                drx.Cells(3).Value = "分阶段提成"
+                drx.Cells(4).Value = "以收款金额为标准"
+            ElseIf dtx.Rows(0).Item("Commission_type").ToString = "3" Then
+                drx.Cells(3).Value = "固定提成+超出部分按阶段提成"
+                If Not dtx.Rows(0).Item("Amount").ToString = "" Then
+                    drx.Cells(4).Value = "以收款金额为标准"
+                Else
+                    drx.Cells(4).Value = "未设置提成标准"
+                End If
+            Else
+                drx.Cells(3).Value = "未设置提成"
+                drx.Cells(4).Value = 0
+            End If
+            drx.Cells(5).Value = ""
+            drx.Cells(6).Value = dtx.Rows(0).Item("GUIDE_ID").ToString
+        End If
+    End Sub
+
+    Private Sub ButtonX14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX14.Click
+        If DataGridViewX1.SelectedRows.Count > 0 Then
+            ' Only the first selected row is removed.
+            DataGridViewX1.Rows.Remove(Me.DataGridViewX1.SelectedRows(0))
+        Else
+            zhuangtailan.Text = "未选择提成员工，请选择后再重试！"
+            zhuangtailan.ForeColor = Color.Red
+        End If
+    End Sub
+
+    Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
+        Dim xuyaotiancha As Integer = DataGridViewX1.Rows.Count
+        Dim dtx As New DataTable
+        ' Quotes are doubled so the typed number stays inside the filter literal.
+        dtx = mytg.Find("", "GUIDE_NO='" & yuangong.Text.Trim.Replace("'", "''") & "'", "")
+        If dtx.Rows.Count > 0 Then
+            ' This sets yungongCF, which is read on the next line.
+            chongfu(yuangong.Text.Trim)
+            If yungongCF = False Then
+                DataGridViewX1.Rows.Add()
+                Dim drx As DataGridViewRow = DataGridViewX1.Rows(xuyaotiancha)
+                drx.Cells(0).Value = dtx.Rows(0).Item("GUIDE_NO").ToString
+                drx.Cells(1).Value = dtx.Rows(0).Item("GUIDE_NAME").ToString
+                drx.Cells(2).Value = dtx.Rows(0).Item("DUTIES_FIELD").ToString
+                If dtx.Rows(0).Item("Commission_type").ToString = "0" Then
+                    drx.Cells(3).Value = "按比例"
+                    drx.Cells(4).Value = dtx.Rows(0).Item("Amount").ToString
+                ElseIf dtx.Rows(0).Item("Commission_type").ToString = "1" Then
+                    drx.Cells(3).Value = "按金额"
+                    drx.Cells(4).Value = dtx.Rows(0).Item("Amount").ToString
+                ElseIf dtx.Rows(0).Item("Commission_type").ToString = "2" Then
+                    drx.Cells(3).Value = "分阶段提成"
+                    drx.Cells(4).Value = "以收款金额为标准"
+                ElseIf dtx.Rows(0).Item("Commission_type").ToString = "3" Then
+                    drx.Cells(3).Value = "固定提成+超出部分按阶段提成"
+                    If Not dtx.Rows(0).Item("Amount").ToString = "" Then
+                        drx.Cells(4).Value = "以收款金额为标准"
+                    Else
+                        drx.Cells(4).Value = "未设置提成标准"
+                    End If
+                Else
+                    drx.Cells(3).Value = "未设置提成"
+                    drx.Cells(4).Value = 0
+                End If
+                drx.Cells(5).Value = ""
+                drx.Cells(6).Value = dtx.Rows(0).Item("GUIDE_ID").ToString
+            Else
+                zhuangtailan.Text = "员工已经存在，请重新选择！"
+                zhuangtailan.ForeColor = Color.Red
+            End If
+        Else
+            zhuangtailan.Text = "没有该员工信息，请重新输入！"
+            zhuangtailan.ForeColor = Color.Red
+            yuangong.Focus()
+        End If
+    End Sub
+
+    Public Sub chongfu(ByVal huiyan As String)
+        ' This is cleared first so an earlier match does not carry over.
+        yungongCF = False
+        If DataGridViewX1.Rows.Count > 0 Then
+            For i As Integer = 0 To DataGridViewX1.Rows.Count - 1
+                ' The typed number and its full-width form are both checked, so a full-width
+                ' stored number is found from half-width input.
+                If huiyan = DataGridViewX1.Item(0, i).Value Or StrConv(huiyan, VbStrConv.Wide) = DataGridViewX1.Item(0, i).Value Then
+                    yungongCF = True
+                End If
+            Next
+        End If
+    End Sub
+
+    Private Sub yuangong_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles yuangong.KeyPress
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
+            ButtonX16_Click(sender, New System.EventArgs())
+        End If
+    End Sub
+    Public Sub dvId()
+        Dim mydv As New CallaFen.CallaFen(CALNELIA.OleConn, "Deduct_a_percentage")
+        For i As Integer = 0 To DataGridViewX1.Rows.Count - 1
+            ' This must run before the record is built, because it sets the amount fields stored
+            ' below.
+            yuangongticheng(DataGridViewX1.Item(6, i).Value)
+            Dim uphash As New Hashtable
+            '===持有者
+            uphash.Add("Staff_ID", DataGridViewX1.Item(6, i).Value)
+            '(项目开单流水号)
+            uphash.Add("CHARGE_HISTORY_NO", FormNo)
+            '(员工名称)
+            uphash.Add("Staff_name", DataGridViewX1.Item(1, i).Value)
+            '(员工编号)
+            uphash.Add("GUIDE_NO", DataGridViewX1.Item(0, i).Value)
+            '(提取日期) 
+            uphash.Add("Staff_DATETIME", RegDate.ToString)
+            '(输入金额
+            uphash.Add("Input_Amount", zongjia)
+            '(提成比列
+            uphash.Add("Staff_Ratio", tichebilie)
+            '(提成方式)
+            uphash.Add("Way_Commission", DataGridViewX1.Item(3, i).Value)
+
+            '(结算金额)
+            uphash.Add("Staff_Settlement", tichejine)
+            '(备注)
+            uphash.Add("COMMENT", DataGridViewX1.Item(5, i).Value)
+            '(操作员)
+            uphash.Add("OPERATOR_ID", caozuoyuan1)
+            mydv.Add(uphash)
+            uphash = Nothing
+            ' These are reset so the next staff member's total does not accumulate onto this one
+            ' and an unmatched tier or plan saves 0.
+            zongjia = 0
+            tichebilie = 0
+            tichejine = 0
+        Next
+        mydv = Nothing
+    End Sub
+    ''' <summary>
+    ''' Fills zongjia, tichebilie and tichejine for one staff member. zongjia is added to, not
+    ''' assigned, so the caller must zero it between staff. If several plan rows match, the last one
+    ''' sets the result.
+    ''' </summary>
+    Public Sub yuangongticheng(ByVal yuangongID As Integer)
+        Dim czxsdt As DataTable = mycz.Find("", "", "")
+        If czxsdt.Rows.Count > 0 Then
+            ' Only the first settings row decides which amounts count toward the total. Val yields
+            ' 0 for blank or non-numeric text.
+            If czxsdt.Rows(0).Item("Recharge_amount") = "Y" Then
+                zongjia = zongjia + Val(BALANCE.Text.Trim)
+            End If
+            If czxsdt.Rows(0).Item("Arrears_to_select") = "1" Then
+                zongjia = zongjia + Val(Owe_Money.Text.Trim)
+            ElseIf czxsdt.Rows(0).Item("Arrears_to_select") = "2" Then
+                zongjia = zongjia + qiankuanshe
+            End If
+            If czxsdt.Rows(0).Item("Points_commission") = "Y" Then
+                zongjia = zongjia + BONUS_Money1.Value
+            End If
+            If czxsdt.Rows(0).Item("Project_commission") = "Y" Then
+                zongjia = zongjia + Val(DEAL_TIMES_Money.Text.Trim) + Val(shishoutaocan.Text.Trim)
+            End If
+        End If
+        Dim dtd As DataTable = mytgt.Find("", "GUIDE_ID=" & yuangongID, "")
+        If dtd.Rows.Count > 0 Then
+            For ii As Integer = 0 To dtd.Rows.Count - 1
+                ' Type 1 stores the fixed amount in tichebilie too, so Staff_Ratio holds money
+                ' rather than a percentage for these rows.
+                If dtd.Rows(ii).Item("Commission_type").ToString = "0" Then
+                    tichebilie = dtd.Rows(ii).Item("Amount")
+                    tichejine = zongjia * (tichebilie / 100)
+                ElseIf dtd.Rows(ii).Item("Commission_type").ToString = "1" Then
+                    tichebilie = dtd.Rows(ii).Item("Amount")
+                    tichejine = tichebilie
+                ElseIf dtd.Rows(ii).Item("Commission_type").ToString = "2" Then
+                    ' The whole total is paid at a single tier rate. For example, a total of 3000
+                    ' in an 8% tier gives 240.
+                    fenjieduan(zongjia)
+                    tichejine = (tichebilie / 100) * zongjia
+                ElseIf dtd.Rows(ii).Item("Commission_type").ToString = "3" Then
+                    If Not dtd.Rows(0).Item("Amount").ToString = "" And Not dtd.Rows(0).Item("A_fixed_amount").ToString = "" Then
+                        ' The base is paid at Amount%, and only the excess is tiered. The tier is
+                        ' chosen by the excess, not the total. For example, a base of 1000 at 10%
+                        ' and a total of 3000 with 2000 in a 5% tier gives 100 + 100 = 200.
+                        If dtd.Rows(0).Item("A_fixed_amount") < zongjia Then
+                            fenjieduan(zongjia - dtd.Rows(0).Item("A_fixed_amount"))
+                            tichejine = dtd.Rows(0).Item("A_fixed_amount") * (dtd.Rows(0).Item("Amount") / 100) + (tichebilie / 100) * (zongjia - dtd.Rows(0).Item("A_fixed_amount"))
+                        Else
+                            tichejine = zongjia * (dtd.Rows(0).Item("Amount") / 100)
+                        End If
+                    End If
+                Else
+                    tichebilie = 0
+                    tichejine = 0
+                End If
+            Next
+        End If
+    End Sub
+    ''' <summary>
+    ''' Tiers run from above Starting_Vlue up to and including Maximum. With 0–1000 and 1000–5000,
+    ''' an amount of 1000 falls in the first tier. If ranges overlap, the last matching row wins. If
+    ''' no tier matches, tichebilie is left unchanged.
+    ''' </summary>
+    Public Sub fenjieduan(ByVal guding As Double)
+        Dim dangqian As New DataTable
+        dangqian = mysc.Find("", "", "")
+        If dangqian.Rows.Count > 0 Then
+            For iii As Integer = 0 To dangqian.Rows.Count - 1
+                If dangqian.Rows(iii).Item("Starting_Vlue") < guding And guding <= dangqian.Rows(iii).Item("Maximum") Then
+                    tichebilie = dangqian.Rows(iii).Item("Commission_Percentage")
+                End If
+            Next
+        End If
+    End Sub
+End Class

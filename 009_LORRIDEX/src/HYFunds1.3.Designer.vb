@@ -1,0 +1,55 @@
+Partial Class HYFunds1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents taocanlei As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX8 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX9 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX10 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx8 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents taocanchaxun As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX11 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX12 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX13 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TabItem2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents DataGridViewX5 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PRODUCT_INFO1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PRODUCT_GROUP1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewX6 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanelEx10 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents zengsonglei As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX17 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX18 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX19 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents zengsongchaxun As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX7 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents qiankuan_1 As DevComponents.Editors.DoubleInput
+    Friend WithEvents BALANCE1 As DevComponents.Editors.DoubleInput
+    Friend WithEvents Check As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents BONUS1 As DevComponents.Editors.IntegerInput
+    Friend WithEvents kazhuanfuwu_1 As DevComponents.Editors.DoubleInput
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,64 @@
+Partial Class PruductSet1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ListViewEx1 As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents SGROUP_NAME As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents RGROUP_NAME As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents NGROUP_NAME As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GROUP_NAME As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabItem1 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents PanelEx11 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents xiaoshoujiage As DevComponents.Editors.IntegerInput
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents PRODUCT_INFO_ID2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PRODUCT_GROUP_ID2 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ButtonX10 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX11 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX12 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents STOCK_NUM2 As DevComponents.Editors.IntegerInput
+    Friend WithEvents SALE_PRICE2 As DevComponents.Editors.IntegerInput
+    Friend WithEvents PRODUCT_NAME2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PRODUCT_NO2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents ListViewEx4 As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TabItem4 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents PanelEx7 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ListViewEx3 As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PanelEx8 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX7 As DevComponents.DotNetBar.ButtonX
+
+End Class

@@ -1,0 +1,518 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class StorageDetails
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.PanelEx6 = New DevComponents.DotNetBar.PanelEx()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.SULIANG_MONEY = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.DataGridViewX1 = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品编号 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品名称 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品分类 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品单位 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品数量 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.进货价格 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.销售价格 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.商品单位来源 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.入库方式 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.验收仓库 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.入库时间 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.操作员 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.备注 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
+        Me.shangping_text = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.DateTime_track1 = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.DateTime_track = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.ButtonX2 = New DevComponents.DotNetBar.ButtonX()
+        Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.jinghuo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.xiaoshuo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.PanelEx6.SuspendLayout()
+        CType(Me.DataGridViewX1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelEx2.SuspendLayout()
+        CType(Me.DateTime_track1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DateTime_track, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelEx6
+        '
+        Me.PanelEx6.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.PanelEx6.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx6.Controls.Add(Me.Label4)
+        Me.PanelEx6.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelEx6.Location = New System.Drawing.Point(0, 0)
+        Me.PanelEx6.Name = "PanelEx6"
+        Me.PanelEx6.Size = New System.Drawing.Size(1020, 30)
+        Me.PanelEx6.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx6.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx6.Style.BackColor2.Color = System.Drawing.Color.LightGray
+        Me.PanelEx6.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx6.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx6.Style.GradientAngle = 90
+        Me.PanelEx6.TabIndex = 128
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("宋体", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label4.ForeColor = System.Drawing.SystemColors.Desktop
+        Me.Label4.Location = New System.Drawing.Point(28, 8)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(255, 14)
+        Me.Label4.TabIndex = 1
+        Me.Label4.Text = "当前操作：商品管理>商品入库明细表"
+        '
+        'SULIANG_MONEY
+        '
+        '
+        '
+        '
+        Me.SULIANG_MONEY.Border.Class = "TextBoxBorder"
+        Me.SULIANG_MONEY.Location = New System.Drawing.Point(106, 526)
+        Me.SULIANG_MONEY.Name = "SULIANG_MONEY"
+        Me.SULIANG_MONEY.ReadOnly = True
+        Me.SULIANG_MONEY.Size = New System.Drawing.Size(105, 21)
+        Me.SULIANG_MONEY.TabIndex = 148
+        Me.SULIANG_MONEY.Text = "0"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(23, 533)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(77, 12)
+        Me.Label14.TabIndex = 147
+        Me.Label14.Text = "入库总数量："
+        '
+        'DataGridViewX1
+        '
+        Me.DataGridViewX1.AllowUserToAddRows = False
+        Me.DataGridViewX1.AllowUserToDeleteRows = False
+        Me.DataGridViewX1.AllowUserToOrderColumns = True
+        Me.DataGridViewX1.AllowUserToResizeRows = False
+        DataGridViewCellStyle13.SelectionBackColor = System.Drawing.Color.Sienna
+        DataGridViewCellStyle13.SelectionForeColor = System.Drawing.Color.White
+        Me.DataGridViewX1.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle13
+        Me.DataGridViewX1.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.DataGridViewX1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridViewX1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.商品编号, Me.商品名称, Me.商品分类, Me.商品单位, Me.商品数量, Me.进货价格, Me.销售价格, Me.商品单位来源, Me.入库方式, Me.验收仓库, Me.入库时间, Me.操作员, Me.备注})
+        DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle14.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle14.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        DataGridViewCellStyle14.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle14.SelectionBackColor = System.Drawing.Color.Sienna
+        DataGridViewCellStyle14.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle14.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewX1.DefaultCellStyle = DataGridViewCellStyle14
+        Me.DataGridViewX1.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
+        Me.DataGridViewX1.Location = New System.Drawing.Point(15, 118)
+        Me.DataGridViewX1.MultiSelect = False
+        Me.DataGridViewX1.Name = "DataGridViewX1"
+        Me.DataGridViewX1.PaintEnhancedSelection = False
+        Me.DataGridViewX1.ReadOnly = True
+        Me.DataGridViewX1.RowHeadersVisible = False
+        Me.DataGridViewX1.RowTemplate.Height = 23
+        Me.DataGridViewX1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewX1.Size = New System.Drawing.Size(991, 390)
+        Me.DataGridViewX1.TabIndex = 144
+        '
+        'Column1
+        '
+        Me.Column1.HeaderText = "入库单号"
+        Me.Column1.Name = "Column1"
+        Me.Column1.ReadOnly = True
+        Me.Column1.Width = 150
+        '
+        '商品编号
+        '
+        Me.商品编号.HeaderText = "商品编号"
+        Me.商品编号.Name = "商品编号"
+        Me.商品编号.ReadOnly = True
+        '
+        '商品名称
+        '
+        Me.商品名称.HeaderText = "商品名称"
+        Me.商品名称.Name = "商品名称"
+        Me.商品名称.ReadOnly = True
+        '
+        '商品分类
+        '
+        Me.商品分类.HeaderText = "商品分类"
+        Me.商品分类.Name = "商品分类"
+        Me.商品分类.ReadOnly = True
+        '
+        '商品单位
+        '
+        Me.商品单位.HeaderText = "商品单位"
+        Me.商品单位.Name = "商品单位"
+        Me.商品单位.ReadOnly = True
+        '
+        '商品数量
+        '
+        Me.商品数量.HeaderText = "商品数量"
+        Me.商品数量.Name = "商品数量"
+        Me.商品数量.ReadOnly = True
+        '
+        '进货价格
+        '
+        Me.进货价格.HeaderText = "进货价格"
+        Me.进货价格.Name = "进货价格"
+        Me.进货价格.ReadOnly = True
+        '
+        '销售价格
+        '
+        Me.销售价格.HeaderText = "销售价格"
+        Me.销售价格.Name = "销售价格"
+        Me.销售价格.ReadOnly = True
+        '
+        '商品单位来源
+        '
+        Me.商品单位来源.HeaderText = "商品单位来源"
+        Me.商品单位来源.Name = "商品单位来源"
+        Me.商品单位来源.ReadOnly = True
+        '
+        '入库方式
+        '
+        Me.入库方式.HeaderText = "入库方式"
+        Me.入库方式.Name = "入库方式"
+        Me.入库方式.ReadOnly = True
+        '
+        '验收仓库
+        '
+        Me.验收仓库.HeaderText = "验收仓库"
+        Me.验收仓库.Name = "验收仓库"
+        Me.验收仓库.ReadOnly = True
+        '
+        '入库时间
+        '
+        Me.入库时间.HeaderText = "入库时间"
+        Me.入库时间.Name = "入库时间"
+        Me.入库时间.ReadOnly = True
+        Me.入库时间.Width = 130
+        '
+        '操作员
+        '
+        Me.操作员.HeaderText = "操作员"
+        Me.操作员.Name = "操作员"
+        Me.操作员.ReadOnly = True
+        '
+        '备注
+        '
+        Me.备注.HeaderText = "备注"
+        Me.备注.Name = "备注"
+        Me.备注.ReadOnly = True
+        '
+        'PanelEx2
+        '
+        Me.PanelEx2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx2.Controls.Add(Me.shangping_text)
+        Me.PanelEx2.Controls.Add(Me.DateTime_track1)
+        Me.PanelEx2.Controls.Add(Me.DateTime_track)
+        Me.PanelEx2.Controls.Add(Me.ButtonX2)
+        Me.PanelEx2.Controls.Add(Me.ButtonX1)
+        Me.PanelEx2.Controls.Add(Me.Label16)
+        Me.PanelEx2.Controls.Add(Me.Label17)
+        Me.PanelEx2.Controls.Add(Me.Label20)
+        Me.PanelEx2.Controls.Add(Me.Label22)
+        Me.PanelEx2.Location = New System.Drawing.Point(15, 43)
+        Me.PanelEx2.Name = "PanelEx2"
+        Me.PanelEx2.Size = New System.Drawing.Size(991, 69)
+        Me.PanelEx2.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.WhiteSmoke
+        Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.Gainsboro
+        Me.PanelEx2.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx2.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedBorder
+        Me.PanelEx2.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.BarDockedText
+        Me.PanelEx2.Style.GradientAngle = 90
+        Me.PanelEx2.TabIndex = 143
+        '
+        'shangping_text
+        '
+        '
+        '
+        '
+        Me.shangping_text.Border.Class = "TextBoxBorder"
+        Me.shangping_text.Location = New System.Drawing.Point(469, 25)
+        Me.shangping_text.Name = "shangping_text"
+        Me.shangping_text.Size = New System.Drawing.Size(163, 21)
+        Me.shangping_text.TabIndex = 4
+        '
+        'DateTime_track1
+        '
+        '
+        '
+        '
+        Me.DateTime_track1.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.DateTime_track1.ButtonDropDown.Visible = True
+        Me.DateTime_track1.Location = New System.Drawing.Point(244, 25)
+        '
+        '
+        '
+        Me.DateTime_track1.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.DateTime_track1.MonthCalendar.BackgroundStyle.BackColor = System.Drawing.SystemColors.Window
+        Me.DateTime_track1.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.DateTime_track1.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.DateTime_track1.MonthCalendar.DisplayMonth = New Date(2010, 10, 1, 0, 0, 0, 0)
+        Me.DateTime_track1.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.DateTime_track1.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.DateTime_track1.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemPressedBackground2
+        Me.DateTime_track1.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.DateTime_track1.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemPressedBackground
+        Me.DateTime_track1.MonthCalendar.TodayButtonVisible = True
+        Me.DateTime_track1.Name = "DateTime_track1"
+        Me.DateTime_track1.Size = New System.Drawing.Size(113, 21)
+        Me.DateTime_track1.TabIndex = 2
+        Me.DateTime_track1.Value = New Date(2010, 10, 20, 0, 0, 0, 0)
+        '
+        'DateTime_track
+        '
+        '
+        '
+        '
+        Me.DateTime_track.BackgroundStyle.Class = "DateTimeInputBackground"
+        Me.DateTime_track.ButtonDropDown.Visible = True
+        Me.DateTime_track.Location = New System.Drawing.Point(110, 25)
+        '
+        '
+        '
+        Me.DateTime_track.MonthCalendar.AnnuallyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.DateTime_track.MonthCalendar.BackgroundStyle.BackColor = System.Drawing.SystemColors.Window
+        Me.DateTime_track.MonthCalendar.ClearButtonVisible = True
+        '
+        '
+        '
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BackColorGradientAngle = 90
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.[Solid]
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BorderTopColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.DateTime_track.MonthCalendar.CommandsBackgroundStyle.BorderTopWidth = 1
+        Me.DateTime_track.MonthCalendar.DisplayMonth = New Date(2010, 10, 1, 0, 0, 0, 0)
+        Me.DateTime_track.MonthCalendar.MarkedDates = New Date(-1) {}
+        Me.DateTime_track.MonthCalendar.MonthlyMarkedDates = New Date(-1) {}
+        '
+        '
+        '
+        Me.DateTime_track.MonthCalendar.NavigationBackgroundStyle.BackColor2SchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemPressedBackground2
+        Me.DateTime_track.MonthCalendar.NavigationBackgroundStyle.BackColorGradientAngle = 90
+        Me.DateTime_track.MonthCalendar.NavigationBackgroundStyle.BackColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.ItemPressedBackground
+        Me.DateTime_track.MonthCalendar.TodayButtonVisible = True
+        Me.DateTime_track.Name = "DateTime_track"
+        Me.DateTime_track.Size = New System.Drawing.Size(108, 21)
+        Me.DateTime_track.TabIndex = 1
+        Me.DateTime_track.Value = New Date(2010, 10, 20, 0, 0, 0, 0)
+        '
+        'ButtonX2
+        '
+        Me.ButtonX2.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX2.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX2.Location = New System.Drawing.Point(804, 23)
+        Me.ButtonX2.Name = "ButtonX2"
+        Me.ButtonX2.Size = New System.Drawing.Size(152, 23)
+        Me.ButtonX2.TabIndex = 7
+        Me.ButtonX2.Text = "导出查询结果Excel"
+        '
+        'ButtonX1
+        '
+        Me.ButtonX1.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ButtonX1.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.ButtonX1.Location = New System.Drawing.Point(643, 23)
+        Me.ButtonX1.Name = "ButtonX1"
+        Me.ButtonX1.Size = New System.Drawing.Size(152, 23)
+        Me.ButtonX1.TabIndex = 6
+        Me.ButtonX1.Text = "查询"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(87, 29)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(17, 12)
+        Me.Label16.TabIndex = 0
+        Me.Label16.Text = "从"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(224, 29)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(17, 12)
+        Me.Label17.TabIndex = 0
+        Me.Label17.Text = "到"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(372, 29)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(101, 12)
+        Me.Label20.TabIndex = 0
+        Me.Label20.Text = "商品编号或名称："
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(26, 29)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(65, 12)
+        Me.Label22.TabIndex = 0
+        Me.Label22.Text = "日期范围："
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(233, 533)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(101, 12)
+        Me.Label1.TabIndex = 147
+        Me.Label1.Text = "合计总进货价格："
+        '
+        'jinghuo
+        '
+        '
+        '
+        '
+        Me.jinghuo.Border.Class = "TextBoxBorder"
+        Me.jinghuo.Location = New System.Drawing.Point(340, 526)
+        Me.jinghuo.Name = "jinghuo"
+        Me.jinghuo.ReadOnly = True
+        Me.jinghuo.Size = New System.Drawing.Size(105, 21)
+        Me.jinghuo.TabIndex = 148
+        Me.jinghuo.Text = "0"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(473, 533)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(101, 12)
+        Me.Label13.TabIndex = 147
+        Me.Label13.Text = "合计总销售价格："
+        '
+        'xiaoshuo
+        '
+        '
+        '
+        '
+        Me.xiaoshuo.Border.Class = "TextBoxBorder"
+        Me.xiaoshuo.Location = New System.Drawing.Point(580, 526)
+        Me.xiaoshuo.Name = "xiaoshuo"
+        Me.xiaoshuo.ReadOnly = True
+        Me.xiaoshuo.Size = New System.Drawing.Size(105, 21)
+        Me.xiaoshuo.TabIndex = 148
+        Me.xiaoshuo.Text = "0"
+        '
+        'SaveFileDialog1
+        '
+        Me.SaveFileDialog1.Filter = "Excel文件|*.xls"
+        Me.SaveFileDialog1.Title = "保存为"
+        '
+        'StorageDetails
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.AutoSize = True
+        Me.Controls.Add(Me.xiaoshuo)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.jinghuo)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.SULIANG_MONEY)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.DataGridViewX1)
+        Me.Controls.Add(Me.PanelEx2)
+        Me.Controls.Add(Me.PanelEx6)
+        Me.Name = "StorageDetails"
+        Me.Size = New System.Drawing.Size(1020, 600)
+        Me.PanelEx6.ResumeLayout(False)
+        Me.PanelEx6.PerformLayout()
+        CType(Me.DataGridViewX1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelEx2.ResumeLayout(False)
+        Me.PanelEx2.PerformLayout()
+        CType(Me.DateTime_track1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DateTime_track, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents PanelEx6 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents SULIANG_MONEY As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewX1 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents shangping_text As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DateTime_track1 As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents DateTime_track As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents jinghuo As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents xiaoshuo As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品编号 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品名称 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品分类 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品单位 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品数量 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 进货价格 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 销售价格 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 商品单位来源 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 入库方式 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 验收仓库 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 入库时间 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 操作员 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 备注 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

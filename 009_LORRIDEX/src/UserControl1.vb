@@ -1,0 +1,6 @@
+''' <summary>
+''' Pairs with the designer partial, whose InitializeComponent builds every control.
+''' </summary>
+Public Class UserControl1
+
+End Class

@@ -1,0 +1,182 @@
+Imports System.Xml
+Imports System.Web
+
+Public Class bayouduanxing
+    Private _Tel1 As String
+    Private _Context1 As String
+    Private _SMS_TYPE1 As String
+    Private _OPERATOR_ID1 As String
+    Private outstr1 As String = ""
+    Public Sub duanxinglr(ByVal Tel As String, ByVal Context As String, ByVal SMS_TYPE As String, ByVal OPERATOR_ID As String)
+        _Tel1 = Tel
+        _Context1 = Context
+        _OPERATOR_ID1 = OPERATOR_ID
+        _SMS_TYPE1 = SMS_TYPE
+
+    End Sub
+
+    Public Sub bayoudx(ByVal yonghuming As String, ByVal mima As String, ByVal leirong As String, ByVal haoma As String, ByVal panduan As String)
+        Dim httpd As String
+        Dim content As String
+        Dim encoding As System.Text.Encoding
+
+        Dim md5 As MD5HashmMod
+        md5 = New MD5HashmMod()
+        Dim Net As NetUtilityMod
+        Net = New NetUtilityMod()
+
+        '获取特服号
+        httpd = "func=login&username=" + yonghuming + "&password=" + md5.HashString(mima)
+        encoding = System.Text.Encoding.GetEncoding("GB2312")
+
+        content = ""
+
+        Dim status As Integer
+        status = Net.httpPost("http://sms.c8686.com/Api/BayouSmsApiEx.aspx", httpd, encoding, content)
+
+        If (status = 200) Then
+
+            Dim xmlDoc As XmlDocument
+            xmlDoc = New XmlDocument()
+            Try
+                xmlDoc.LoadXml(content)
+            Catch e As Exception
+            End Try
+
+        End If
+
+        '发送短信
+        httpd = leirong
+
+        ' UrlEncode 2 times
+        httpd = HttpUtility.UrlEncode( _
+            HttpUtility.UrlEncode(httpd, encoding), encoding)
+
+        '【注意】 第二步
+        httpd = "func=sendsms&username=" + yonghuming _
+            + "&password=" + md5.HashString(mima) _
+            + "&smstype=0&timerflag=0&mobiles=" + haoma + "&message=" + _
+            httpd
+
+        status = Net.httpPost("http://sms.c8686.com/Api/BayouSmsApiEx.aspx", httpd, encoding, content)
+        If (status = 200) Then
+            Dim xmlDoc As XmlDocument
+            xmlDoc = New XmlDocument()
+            Try
+                outstr1 = content
+                xmlDoc.LoadXml(content)
+                duanxingTongji(_Tel1, _Context1, _SMS_TYPE1, _OPERATOR_ID1, zhuangtai(content))
+                If panduan = "Y" Then
+                    MsgBox("    短信" + fansongzhuangtai(content) + vbCrLf + "    剩余短信条数为：" + duanxingtiaosu(content) + " 条！", MsgBoxStyle.Information, "发送短信")
+                End If
+            Catch e As Exception
+            End Try
+
+        End If
+
+    End Sub
+    Public Function fansongzhuangtai(ByVal fasong As String) As String
+        Dim jieguo As String = ""
+        If InStr(fasong, "<errorcode>0</errorcode>") > 0 Then
+            jieguo = "发送成功"
+        Else
+            jieguo = "发送失败"
+        End If
+        Return jieguo
+    End Function
+
+
+    Public Function tiaosu(ByVal yonghuming As String, ByVal mima As String) As String
+        Dim httpd As String
+        Dim content As String
+        Dim encoding As System.Text.Encoding
+        Dim md5 As MD5HashmMod
+        Dim status As Integer
+        Dim netd As String = "0"
+        md5 = New MD5HashmMod()
+        Dim Net As NetUtilityMod
+        Net = New NetUtilityMod()
+
+        '获取特服号
+        httpd = "func=login&username=" + yonghuming + "&password=" + md5.HashString(mima)
+        encoding = System.Text.Encoding.GetEncoding("GB2312")
+
+        content = ""
+        status = Net.httpPost("http://sms.c8686.com/Api/BayouSmsApiEx.aspx", httpd, encoding, content)
+        If (status = 200) Then
+
+            Dim xmlDoc As XmlDocument
+            xmlDoc = New XmlDocument()
+            Try
+                xmlDoc.LoadXml(content)
+            Catch e As Exception
+            End Try
+        End If
+
+
+        '获取短信条数，如果你需要检查是否需要再充值这个就可以用到了。
+        httpd = "func=getreply&username=" + yonghuming + "&password=" + md5.HashString(mima) + "&msgcount=20"
+        status = Net.httpPost("http://sms.c8686.com/Api/BayouSmsApiEx.aspx", httpd, encoding, content)
+
+        If (status = 200) Then
+
+            Dim xmlDoc As XmlDocument
+            xmlDoc = New XmlDocument()
+            Try
+                xmlDoc.LoadXml(content)
+                netd = duanxingtiaosu(content)
+            Catch e As Exception
+            End Try
+        End If
+        Return netd
+    End Function
+    Public Function duanxingtiaosu(ByVal outstr As String) As String
+        Dim netd As String = ""
+        netd = Mid(outstr, InStr(outstr, "<msgcount>") + Len("<msgcount>"), InStr(outstr, "</msgcount>") - InStr(outstr, "<msgcount>") - Len("<msgcount>"))
+        Return netd
+    End Function
+    Public Function zhuangtai(ByVal outstr As String) As String
+        Dim jieguo As String = ""
+        If InStr(outstr, "<errordescription>成功</errordescription>") > 0 Or InStr(outstr, "<errordescription>0</errordescription>") > 0 Then
+            jieguo = "成功"
+        Else
+            Try
+                jieguo = Mid(outstr, InStr(outstr, "<errordescription>") + Len("<errordescription>"), InStr(outstr, "</errordescription>") - InStr(outstr, "<errordescription>") - Len("<errordescription>"))
+                If Len(jieguo.Trim) <= 0 Then jieguo = "失败"
+            Catch ex As Exception
+
+            End Try
+        End If
+
+        Return jieguo
+    End Function
+
+    Public Sub duanxingTongji(ByVal RECEIVE_MOBILE_NO As String, ByVal SMS_CONTENT As String, ByVal SMS_TYPE As String, ByVal OPERATOR_ID As String, ByVal zhuangtai As String)
+        Dim xx6 As CallaFen.CallaFen, Data6 As Hashtable
+        xx6 = New CallaFen.CallaFen(MK.OleConn, "SMS_SEND_HISTORY")
+        Data6 = New Hashtable
+        Data6.Add("RECEIVE_MOBILE_NO", RECEIVE_MOBILE_NO)
+        Data6.Add("SEND_DATETIME", Now.ToString)
+        If RECEIVE_MOBILE_NO.Split(",").Length > 1 Then
+            Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+        Else
+            If RECEIVE_MOBILE_NO.Split("，").Length > 1 Then
+                Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split("，").Length)
+            Else
+                Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+            End If
+        End If
+        Data6.Add("SEND_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+        Data6.Add("SMS_CONTENT", SMS_CONTENT)
+        Data6.Add("SMS_CONTENT_LENGTH", SMS_CONTENT.Length)
+        Data6.Add("SMS_TYPE", SMS_TYPE)
+        Data6.Add("OPERATOR_ID", OPERATOR_ID)
+        Data6.Add("Platform_Classification", "通过平台2(8)发送")
+        Data6.Add("Send_Status", zhuangtai)
+        xx6.Add(Data6)
+        MK.AddSQL("SMS_SEND_HISTORY", Data6, "")
+        Data6 = Nothing
+        xx6 = Nothing
+    End Sub
+
+End Class
