@@ -9,7 +9,7 @@ Public Class CEvent1
     ''' <summary>
     ''' One connection is shared by every TableDatabase created in this form.
     ''' </summary>
-    Private OleConn As New OleDb.OleDbConnection(Connstr)
+    Private OleConn As New OleDbConnection(Connstr)
     ''' <summary>
     ''' -1 means no row is selected; Update and Delete refuse to run while it is negative.
     ''' </summary>
@@ -253,6 +253,10 @@ Public Class CEvent1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

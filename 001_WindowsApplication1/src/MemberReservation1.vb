@@ -5,19 +5,26 @@ Public Class MemberReservation1
     ''' </summary>
     Dim ku As String = Application.StartupPath + "\MkData.mdb"
     Dim Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + ku
-    Dim OleConn As New System.Data.OleDb.OleDbConnection(Connstr)
+    Dim OleConn As New OleDbConnection(Connstr)
     Dim Membername As DataRow
     ''' <summary>
     ''' All table wrappers share OleConn, so closing it affects every query on this form.
     ''' </summary>
     Dim mytd As New TableDatabase(OleConn, "View_Deal_Detail")
     Dim mytt As New TableDatabase(OleConn, "Member_Reservation")
+    ''' <summary>
+    ''' The pop-up window (TANCHUANG) never sets it; LORRIDEX's MemberManagement passes the admin id.
+    ''' </summary>
+    Private caozuoyuan1 As String = "Tixingtanchuang"
 
     Public Sub New()
         InitializeComponent()
         ' MouseDown is wired here, while MouseMove and MouseUp use Handles. Together they drive
         ' dragging the borderless form by its title picture.
         AddHandler PictureBox1.MouseDown, AddressOf PictureBox1_MouseDown
+    End Sub
+    Public Sub caozuoyuan(ByVal czy As String)
+        caozuoyuan1 = czy
     End Sub
 
     Private Sub MemberReservation_CursorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.CursorChanged
@@ -212,7 +219,7 @@ Public Class MemberReservation1
         Else
             NewFile.Add("EVENT_STATUS", "预约")
         End If
-        NewFile.Add("OPERATOR_ID", "Tixingtanchuang")
+        NewFile.Add("OPERATOR_ID", caozuoyuan1)
         NewFile.Add("COMMENT", CONTENT.Text.ToString)
         mytt.Add(NewFile)
         ' The id is read back by member number after the insert so the table passed to AddSQL
@@ -247,7 +254,7 @@ Public Class MemberReservation1
         Else
             NewFile.Add("EVENT_STATUS", "预约")
         End If
-        NewFile.Add("OPERATOR_ID", "Tixingtanchuang")
+        NewFile.Add("OPERATOR_ID", caozuoyuan1)
         NewFile.Add("COMMENT", CONTENT.Text.ToString)
         Dim reservationId As Long
         ' Member_Reservation_ID is filled only by picking a row in the list. Only a value that
@@ -422,6 +429,10 @@ Public Class MemberReservation1
     End Sub
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
         ' PictureBox5 sits exactly over PictureBox4 at (980, 7). It appears on hover and hides

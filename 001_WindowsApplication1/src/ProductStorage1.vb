@@ -8,7 +8,7 @@ Public Class ProductStorage1
     Dim StrSQL As String = ""
     Dim ku As String = Application.StartupPath + "\MkData.mdb"
     Dim Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ku
-    Dim OleConn As New OleDb.OleDbConnection(Connstr)
+    Dim OleConn As New OleDbConnection(Connstr)
     Dim mydb As New TableDatabase(OleConn, "View_Product_Info")
     Dim mybf As New TableDatabase(OleConn, "RecordStorage")
     Dim myff As New TableDatabase(OleConn, "StorageList")
@@ -318,6 +318,10 @@ Public Class ProductStorage1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

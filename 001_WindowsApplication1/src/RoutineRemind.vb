@@ -4,8 +4,8 @@ Public Class RoutineRemind
 
   Dim ku As String = System.Windows.Forms.Application.StartupPath & "\MkData.mdb"
   Dim Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ku
-  Dim OleConn As New System.Data.OleDb.OleDbConnection(Connstr)
-  Dim bc As New System.Data.OleDb.OleDbCommand
+  Dim OleConn As New OleDbConnection(Connstr)
+  Dim bc As New OleDbCommand
   Dim mydb As New TableDatabase(OleConn, "MEMBER")
   Dim mysj As New TableDatabase(OleConn, "EVENT_ALERT")
   Dim myyy As New TableDatabase(OleConn, "Member_Reservation")

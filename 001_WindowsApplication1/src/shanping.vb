@@ -9,7 +9,7 @@ Public Class shanping
 
     Private Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ku '' 连接字符串
 
-    Private OleConn As New OleDb.OleDbConnection(Connstr)
+    Private OleConn As New OleDbConnection(Connstr)
 
     Private mydb As New TableDatabase(OleConn, "View_Product_Info")
     Private ProductClass As New DataTable

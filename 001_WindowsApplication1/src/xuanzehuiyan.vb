@@ -2,7 +2,7 @@ Public Class xuanzehuiyan
     Inherits DevComponents.DotNetBar.Office2007Form
     Dim ku As String = Application.StartupPath & "\MkData.mdb" '数据库文件位置
     Dim Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ku
-    Dim OleConn As New OleDb.OleDbConnection(Connstr)
+    Dim OleConn As New OleDbConnection(Connstr)
     Dim mydb As New TableDatabase(OleConn, "View_Member")
     Dim ProductClass As New DataTable
     Dim CurrProductClass As DataRow

@@ -13,7 +13,10 @@ Partial Public Class LoginForm
             If Not LoginInfo Is Nothing Then
                 Me.Hide()
 
-                Shell("CRMUpdate.exe", AppWinStyle.NormalFocus) '首次运行筛选更新记录条数， 之后运行全部更新 
+                Try
+                    Shell("CRMUpdate.exe", AppWinStyle.NormalFocus) '首次运行筛选更新记录条数， 之后运行全部更新 
+                Catch ex As Exception
+                End Try
                 If InStr(Me.Text, "试用版") Then
                     '判断是否是第一次使用
 
@@ -161,18 +164,18 @@ Partial Public Class LoginForm
                 ht.Add("DATE1", Now.ToString)
                 myif.Update(ht, "")
             Else
-                If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
+                If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
                     If CInt(dt.Rows(0).Item("DAYS").ToString()) = 7 Then
-                        If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= 7 Then
-                            trackdate = 7 - DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now)
+                        If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= 7 Then
+                            trackdate = 7 - DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now)
                         End If
                     ElseIf CInt(dt.Rows(0).Item("DAYS").ToString()) = 15 Then
-                        If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= 15 Then
-                            trackdate = 15 - DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now)
+                        If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= 15 Then
+                            trackdate = 15 - DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now)
                         End If
                     ElseIf CInt(dt.Rows(0).Item("DAYS").ToString()) = 30 Then
-                        If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= 30 Then
-                            trackdate = 30 - DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now)
+                        If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= 30 Then
+                            trackdate = 30 - DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now)
                         End If
                     Else
                         MsgBox("   试用期已过！请与软件服务商联系！    ", MsgBoxStyle.Information, "试用期已过")
@@ -206,8 +209,8 @@ Partial Public Class LoginForm
                 ht.Add("DATE1", Now.ToString)
                 myif.Update(ht, "")
             Else
-                If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
-                    trackdate = CInt(dt.Rows(0).Item("DAYS").ToString()) - DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now)
+                If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
+                    trackdate = CInt(dt.Rows(0).Item("DAYS").ToString()) - DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now)
                 Else
                     MsgBox("   试用期已过！请与软件服务商联系！" & vbCr & _
                         "   全国统一服务热线:400-000-0000 或登陆网址:www.vendor.example    ", MsgBoxStyle.Information, "试用期已过")
@@ -231,8 +234,8 @@ Partial Public Class LoginForm
                 ht.Add("DATE1", Now.ToString)
                 myif.Update(ht, "")
             Else
-                If DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
-                    trackdate = CInt(dt.Rows(0).Item("DAYS").ToString()) - DateDiff(DateInterval.Day, dt.Rows(0).Item("DATE1").ToString.Trim(), Now)
+                If DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now) <= CInt(dt.Rows(0).Item("DAYS").ToString()) Then
+                    trackdate = CInt(dt.Rows(0).Item("DAYS").ToString()) - DateDiff(DateInterval.Day, CDate(dt.Rows(0).Item("DATE1").ToString.Trim()), Now)
                 Else
                     MsgBox("   试用期已过！请与软件服务商联系！    ", MsgBoxStyle.Information, "试用期已过")
                     Me.Close()

@@ -14,7 +14,7 @@ Public Class Cini
         Dim sRet As String = ""
         sRet = LSet(sRet, 256)
         iRet = GetPrivateProfileString(Section, AppName, lpDefault, sRet, Len(sRet), FileName)
-        Return Left$(sRet, InStr(sRet, Chr$(0)) - 1)
+        Return Left$(sRet, InStr(sRet, Chr(0)) - 1)
     End Function
 
     Public Function WriteINI(ByVal Section As String, ByVal AppName As String, ByVal WriteString As String, ByVal FileName As String) As Long

@@ -5,11 +5,11 @@ Public Class CreceiveDate
     Private _mydb As CallaFen.CallaFen
     Private _mySQldb As CallaFen.LanlaLinMySQlDb
     Private _conn As MySql.Data.MySqlClient.MySqlConnection
-    Private _OleConn As System.Data.OleDb.OleDbConnection
+    Private _OleConn As OleDbConnection
     Private _Head_Office As String
     Private _Branch_Office As String
     Public isStop As Boolean = False
-    Public Sub New(ByVal OleConn As System.Data.OleDb.OleDbConnection, _
+    Public Sub New(ByVal OleConn As OleDbConnection, _
                    ByVal conn As MySql.Data.MySqlClient.MySqlConnection, _
                    ByVal Head_Office As String, ByVal Branch_Office As String)
         _OleConn = OleConn
@@ -22,7 +22,7 @@ Public Class CreceiveDate
         Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(value)
     End Function
     Public Sub Receive()
-        Dim OleDb As New System.Data.OleDb.OleDbCommand
+        Dim OleDb As New OleDbCommand
         OleDb.Connection = _OleConn
         _mydb = New CallaFen.CallaFen(_OleConn, "Sys_SendData")
         _mySQldb = New CallaFen.LanlaLinMySQlDb(_conn, "sys_senddata")

@@ -5,9 +5,9 @@ Public Class CsendDate
     Private _mydb As CallaFen.CallaFen
     Private _mySQldb As CallaFen.LanlaLinMySQlDb
     Private _conn As MySql.Data.MySqlClient.MySqlConnection
-    Private _OleConn As System.Data.OleDb.OleDbConnection
+    Private _OleConn As OleDbConnection
     Public isStop As Boolean = False
-    Public Sub New(ByVal OleConn As System.Data.OleDb.OleDbConnection, ByVal conn As MySql.Data.MySqlClient.MySqlConnection)
+    Public Sub New(ByVal OleConn As OleDbConnection, ByVal conn As MySql.Data.MySqlClient.MySqlConnection)
         _OleConn = OleConn
         _conn = conn
     End Sub

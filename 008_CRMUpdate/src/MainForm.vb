@@ -94,6 +94,24 @@ Public Class MainForm
     Private Sub ShuJuGengXin_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuJuGengXin.CheckedChanged
         SJGX()
     End Sub
+    Public Sub SJGX() '数据更新
+        If ShuJuGengXin.Checked Then
+            conn.ConnectionString = connStr
+            connR.ConnectionString = connStr
+            mySend = New CsendDate(OleConn, conn)
+            Dim mySendThread As New Threading.Thread(AddressOf mySend.Send) With {.IsBackground = True}
+            mySendThread.Start()
+            mysn = LORRIDEX.MK.Sn(myloadSysInfo("Reg_No").ToString)
+            If mysn IsNot Nothing Then
+                myReceive = New CreceiveDate(OleConnR, connR, mysn("Head_Office"), mysn("Branch_Office"))
+                Dim myReceiveThread As New Threading.Thread(AddressOf myReceive.Receive) With {.IsBackground = True}
+                myReceiveThread.Start()
+            End If
+        Else
+            If mySend IsNot Nothing Then mySend.isStop = True
+            If myReceive IsNot Nothing Then myReceive.isStop = True
+        End If
+    End Sub
 
     Private Sub LaiDianTanPin_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaiDianTanPin.CheckedChanged
         zdtp()

@@ -254,7 +254,7 @@ Partial Public Class AddFondsStat
             fileName = ""
             ' The default name uses today's year, month and day without zero-padding, so month 3
             ' appears as 3.
-            SaveFileDialog1.FileName = "会员服务充值明细_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "会员服务充值明细_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 fileName = Me.SaveFileDialog1.FileName
                 CALNELIA.DataToExecl(DataGridViewX1, fileName)

@@ -21,7 +21,7 @@ Partial Public Class AddFondsStat
     End Sub
 
     '选择会员的窗体
-    Private WithEvents jizhanhuiyuan As jizhanhuiyuan
+    Private WithEvents jizhanhuiyuan As New jizhanhuiyuan
     Private Sub huiyuan_xuanze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles huiyuan_xuanze.Click
         jizhanhuiyuan.ShowDialog()
     End Sub

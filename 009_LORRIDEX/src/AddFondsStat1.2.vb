@@ -240,7 +240,7 @@ Partial Public Class AddFondsStat1
         CardTypeFileName = ""
         ' Year, Month and Day are not zero-padded, so month 3 and day 5 give 3月5日 in the default
         ' name.
-        SaveFileDialog1.FileName = "会员服务充值明细_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+        SaveFileDialog1.FileName = "会员服务充值明细_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             CardTypeFileName = SaveFileDialog1.FileName

@@ -241,6 +241,10 @@ Public Class AddMember01
     Private Sub AddMember1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         bFormDragging = False
     End Sub
+    Private Sub AddMember1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
 
     Private Sub AddMember1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If bFormDragging Then

@@ -176,7 +176,7 @@ Public Class Birthday
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         Dim fileName As String = ""
-        Me.SaveFileDialog1.FileName = "会员生日_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+        Me.SaveFileDialog1.FileName = "会员生日_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             fileName = SaveFileDialog1.FileName
             DataToExecl(Me.DataGridViewX1, fileName)

@@ -259,7 +259,7 @@ Partial Public Class Consume
         End If
         mydb = Nothing
     End Function
-    Private Sub myFormReturnChoice_ReturnChoice(ByVal Product As System.Data.DataRow) Handles myFormReturnChoice.ReturnChoice
+    Private Sub myFormReturnChoice_ReturnChoice(ByVal Product As System.Data.DataRow) Handles myFormReturnChoice.ReturnChoiceEvent
         Dim mydt As New DataTable
         LoadReturnChoice(Product)
         ' Must be set before loadtuihuan runs, since that function reads TextBoxX20.

@@ -213,7 +213,7 @@ Partial Public Class Consume
         If myMemberType = "跨店会员" Then
             AddSQL("Return_Of_Goods", h, CurrMember("Branch_Office"))
         Else
-            AddSQL("Return_Of_Goods", h)
+            AddSQL("Return_Of_Goods", h, "")
         End If
         h = Nothing
     End Sub
@@ -278,7 +278,7 @@ Partial Public Class Consume
         If myMemberType = "跨店会员" Then
             AddSQL("DEAL_DETAIL", h, CurrMember("Branch_Office"))
         Else
-            AddSQL("DEAL_DETAIL", h)
+            AddSQL("DEAL_DETAIL", h, "")
         End If
 
         h = Nothing

@@ -20,7 +20,7 @@ Imports LORRIDEX.Module1
 Partial Public Class Consume
     Inherits UserControl
 
-    Private Sub tuihuanzhifu_tuihuanzhifu(ByVal tuihuosum As Double, ByVal huanhuosum As Double, ByVal chajia_money As Double, ByVal SHISHOU_MONEY_1 As Double, ByVal KOUCHU_CARD_BALANCE3 As Double, ByVal CheckBoxX3 As Boolean, ByVal SHISHOU_CASH_1 As Double, ByVal ZhaoLing_1 As Double, ByVal ConsumePWD_1 As String, ByVal CheckPrint_1 As Boolean) Handles tuihuanzhifu.k  '接收交易信息
+    Private Sub tuihuanzhifu_tuihuanzhifu(ByVal tuihuosum As Double, ByVal huanhuosum As Double, ByVal chajia_money As Double, ByVal SHISHOU_MONEY_1 As Double, ByVal KOUCHU_CARD_BALANCE3 As Double, ByVal CheckBoxX3 As Boolean, ByVal SHISHOU_CASH_1 As Double, ByVal ZhaoLing_1 As Double, ByVal ConsumePWD_1 As String, ByVal CheckPrint_1 As Boolean) Handles tuihuanzhifu.tuihuanzhifu  '接收交易信息
 
         tuihuosumxianjing = tuihuosum
         ZhaoLing_th = ZhaoLing_1

@@ -273,7 +273,7 @@ Partial Public Class Consume1
     End Function
 
 
-    Private Sub myFormReturnChoice_ReturnChoice(ByVal Product As System.Data.DataRow) Handles myFormReturnChoice.ReturnChoice
+    Private Sub myFormReturnChoice_ReturnChoice(ByVal Product As System.Data.DataRow) Handles myFormReturnChoice.ReturnChoiceEvent
         Dim Datapro As DataTable = New DataTable
         LoadReturnChoice(Product)
         TextBoxX20.Text = Product("PRODUCT_NO")

@@ -1,9 +1,9 @@
 Partial Public Class Consume1
     Inherits System.Windows.Forms.Form
 
-    Private Property Replacementshop() As Replacement
+    'DUP Private Property Replacementshop() As Replacement
     '换货
-    Private Property tuihuanzhifu() As tuihuanzhifu
+    'DUP Private Property tuihuanzhifu() As tuihuanzhifu
 
     ''' <summary>
     ''' 保存客户相关信息

@@ -5,7 +5,7 @@ Partial Public Class Consume1
     Inherits System.Windows.Forms.Form
 
     '会员退换货完成
-    Private Sub tuihuanzhifu_tuihuanzhifu(ByVal tuihuosum As Double, ByVal huanhuosum As Double, ByVal chajia_money As Double, ByVal SHISHOU_MONEY_1 As Double, ByVal KOUCHU_CARD_BALANCE3 As Double, ByVal CheckBoxX3 As Boolean, ByVal SHISHOU_CASH_1 As Double, ByVal ZhaoLing_1 As Double, ByVal ConsumePWD_1 As String, ByVal CheckPrint_1 As Boolean) Handles tuihuanzhifu.k
+    Private Sub tuihuanzhifu_tuihuanzhifu(ByVal tuihuosum As Double, ByVal huanhuosum As Double, ByVal chajia_money As Double, ByVal SHISHOU_MONEY_1 As Double, ByVal KOUCHU_CARD_BALANCE3 As Double, ByVal CheckBoxX3 As Boolean, ByVal SHISHOU_CASH_1 As Double, ByVal ZhaoLing_1 As Double, ByVal ConsumePWD_1 As String, ByVal CheckPrint_1 As Boolean) Handles tuihuanzhifu.tuihuanzhifu
         ' These fields are set before the password check, so a rejected password still leaves them
         ' holding this call's amounts.
         tuihuosumxianjing = tuihuosum

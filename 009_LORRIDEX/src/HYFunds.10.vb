@@ -344,7 +344,7 @@ Partial Public Class HYFunds
         BALANCE.Text = BALANCE1.Value
         ' Each of the four boxes must hold a number, or the conversion for Round throws. For
         ' example, 100 + 0 + 50.5 + 20 gives 170.5.
-        SHISHOU_MONEY.Text = Round(BALANCE.Text, 2) + Round(DEAL_TIMES_Money.Text, 2) + Round(shishoutaocan.Text, 2) + Round(BONUS_Money.Text, 2)
+        SHISHOU_MONEY.Text = Round(Val(BALANCE.Text), 2) + Round(Val(DEAL_TIMES_Money.Text), 2) + Round(Val(shishoutaocan.Text), 2) + Round(Val(BONUS_Money.Text), 2)
 
 
     End Sub
@@ -356,7 +356,7 @@ Partial Public Class HYFunds
     Private Sub BONUS_Money1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BONUS_Money1.ValueChanged
         BONUS_Money.Text = 0
         BONUS_Money.Text = Round(BONUS_Money1.Value, 2)
-        SHISHOU_MONEY.Text = Round(BALANCE.Text, 2) + Round(DEAL_TIMES_Money.Text, 2) + Round(shishoutaocan.Text, 2) + Round(BONUS_Money.Text, 2)
+        SHISHOU_MONEY.Text = Round(Val(BALANCE.Text), 2) + Round(Val(DEAL_TIMES_Money.Text), 2) + Round(Val(shishoutaocan.Text), 2) + Round(Val(BONUS_Money.Text), 2)
     End Sub
 
     Private Sub BONUS1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BONUS1.ValueChanged
@@ -369,7 +369,7 @@ Partial Public Class HYFunds
             TextBoxX1.Text = 0
             ' TextBoxX1 was just set to 0, so this leaves only the rounded transfer amount, for
             ' example 12.345 becomes 12.35.
-            TextBoxX1.Text = Round(TextBoxX1.Text, 2) + Round(kazhuanfuwu_1.Value, 2)
+            TextBoxX1.Text = Round(Val(TextBoxX1.Text), 2) + Round(kazhuanfuwu_1.Value, 2)
         Else
             TextBoxX1.Text = 0
 

@@ -2,7 +2,7 @@ Partial Public Class HYFunds
     Inherits System.Windows.Forms.UserControl
 
 
-    Private Sub myselectserver_SelectServer(ByVal Product As System.Data.DataRow) Handles myselectserver.j
+    Private Sub myselectserver_SelectServer(ByVal Product As System.Data.DataRow) Handles myselectserver.SelectServer
 
         ' The row count is read before Rows.Add so that it indexes the row being appended.
         Dim a As Integer = DataGridViewX4.Rows.Count

@@ -210,7 +210,7 @@ Partial Public Class HYFunds
                 Me.SHISHOU_MONEY.Text = 0
                 ' Math.Round converts the text directly, so these four boxes must hold numeric
                 ' text. Unlike Val, empty text throws here.
-                Me.SHISHOU_MONEY.Text = Math.Round(Me.BALANCE.Text, 2) + Math.Round(Me.DEAL_TIMES_Money.Text, 2) + Math.Round(Me.shishoutaocan.Text, 2) + Math.Round(Me.BONUS_Money.Text, 2)
+                Me.SHISHOU_MONEY.Text = Math.Round(Val(Me.BALANCE.Text), 2) + Math.Round(Val(Me.DEAL_TIMES_Money.Text), 2) + Math.Round(Val(Me.shishoutaocan.Text), 2) + Math.Round(Val(Me.BONUS_Money.Text), 2)
                 '应收
             ElseIf danlie = 5 Then '-----购买套餐次数
                 qudiaobuguifan1(5, hang)

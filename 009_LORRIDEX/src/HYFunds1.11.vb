@@ -302,13 +302,13 @@ Partial Public Class HYFunds1
         BALANCE.Text = BALANCE1.Value
         ' Each box must hold a number; empty or non-numeric text throws when it is converted for
         ' Math.Round. Each part is rounded to 2 places before adding.
-        SHISHOU_MONEY.Text = Math.Round(BALANCE.Text, 2) + Math.Round(DEAL_TIMES_Money.Text, 2) + Math.Round(shishoutaocan.Text, 2) + Math.Round(BONUS_Money.Text, 2)
+        SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
     End Sub
     Private Sub qiankuan_1_ValueChanged(sender As Object, e As EventArgs) Handles qiankuan_1.ValueChanged
     End Sub
     Private Sub BONUS_Money1_ValueChanged(sender As Object, e As EventArgs) Handles BONUS_Money1.ValueChanged
         BONUS_Money.Text = Math.Round(BONUS_Money1.Value, 2)
-        SHISHOU_MONEY.Text = Math.Round(BALANCE.Text, 2) + Math.Round(DEAL_TIMES_Money.Text, 2) + Math.Round(shishoutaocan.Text, 2) + Math.Round(BONUS_Money.Text, 2)
+        SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
     End Sub
     Private Sub BONUS1_ValueChanged(sender As Object, e As EventArgs) Handles BONUS1.ValueChanged
         BONUS.Text = Math.Round(BONUS1.Value, 2)
@@ -318,7 +318,7 @@ Partial Public Class HYFunds1
             ' Resetting to 0 first makes the sum equal the card-transfer value alone. Example:
             ' 12.346 gives 12.35.
             TextBoxX1.Text = 0
-            TextBoxX1.Text = Math.Round(TextBoxX1.Text, 2) + Math.Round(kazhuanfuwu_1.Value, 2)
+            TextBoxX1.Text = Math.Round(Val(TextBoxX1.Text), 2) + Math.Round(kazhuanfuwu_1.Value, 2)
         Else
             TextBoxX1.Text = 0
         End If

@@ -129,7 +129,7 @@ Partial Public Class HYFunds1
 
                 ' Math.Round takes each Text through VB's string-to-Double conversion, so BALANCE,
                 ' DEAL_TIMES_Money, shishoutaocan and BONUS_Money must hold numeric text here.
-                SHISHOU_MONEY.Text = Math.Round(BALANCE.Text, 2) + Math.Round(DEAL_TIMES_Money.Text, 2) + Math.Round(shishoutaocan.Text, 2) + Math.Round(BONUS_Money.Text, 2)
+                SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             ElseIf anliu = 5 Then
                 qudiaobuguifan(5, anliubb)
                 Owe_Money.Text = 0

@@ -196,7 +196,7 @@ Partial Public Class HYFunds1
                 ' Math.Round on a TextBox string uses implicit conversion, so an empty or
                 ' non-numeric box throws here. Balance 100, times money 50, packages 30 and bonus
                 ' 20 give 200.
-                SHISHOU_MONEY.Text = Math.Round(BALANCE.Text, 2) + Math.Round(DEAL_TIMES_Money.Text, 2) + Math.Round(shishoutaocan.Text, 2) + Math.Round(BONUS_Money.Text, 2)
+                SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             ElseIf danlie = 5 Then
                 qudiaobuguifan1(5, hang)
 

@@ -55,7 +55,7 @@ Public Class IntegralSearch
         If gongnenquanxian("SUJUDAOCHU") = True Then
             Dim FilePath1 As String = ""
             ' Month and day are not zero-padded; the dialog's filter supplies the .xls extension.
-            SaveFileDialog1.FileName = "积分兑换记录_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "积分兑换记录_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 FilePath1 = SaveFileDialog1.FileName
                 MK.DataToExecl(DataGridViewX1, FilePath1)

@@ -76,7 +76,7 @@ Public Class IntegralSearch1
         If gongnenquanxian("SUJUDAOCHU") Then
             Dim this_file As String = ""
             ' Month and day are not zero-padded.
-            SaveFileDialog1.FileName = "积分兑换记录_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "积分兑换记录_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 this_file = SaveFileDialog1.FileName
                 DataToExecl(DataGridViewX1, this_file)
@@ -107,6 +107,10 @@ Public Class IntegralSearch1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

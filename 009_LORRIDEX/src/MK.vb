@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Text
 Imports MySql.Data.MySqlClient
 
-Module MK
+Public Module MK
 
 #Region "校验注册码"
 
@@ -118,7 +118,7 @@ Module MK
     Private yhflag As Object = 0
     Public DbName As String = Application.StartupPath & "\MkData.mdb"
     Public Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DbName
-    Public OleConn As New System.Data.OleDb.OleDbConnection(Connstr)
+    Public OleConn As New OleDbConnection(Connstr)
     Public ICO As New CallaFen.Cini
     Private myAcc As CallaFen.CallaFen
     Private mySQL As CallaFen.LanlaLinMySQlDb
@@ -1352,4 +1352,11 @@ Module MK
         Return str
     End Function
 
+    ''' <summary>
+    ''' The clock's enrol number is the staff number (frmSetUserInfoToK28 writes GUIDE_NO to the
+    ''' clock), so the name comes from SHOPPING_GUIDE. Unknown numbers give "".
+    ''' </summary>
+    Public Function GetUserNameByID(ByVal UserID As String) As String
+        Return Convert.ToString(AccessHandle.GetObject("select GUIDE_NAME from SHOPPING_GUIDE where GUIDE_NO=?", New Object() {UserID}))
+    End Function
 End Module

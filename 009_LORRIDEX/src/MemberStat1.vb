@@ -217,7 +217,7 @@ Public Class MemberStat1
         If gongnenquanxian("SUJUDAOCHU") Then
             Dim savePath As String = "" '把下面选择的路径装入一个变量。
             ' The default file name uses the date as year年month月day日, without zero padding.
-            SaveFileDialog1.FileName = "会员统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日" '文件名自动设置 
+            SaveFileDialog1.FileName = "会员统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日" '文件名自动设置 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then '选择文件保存的路径选择完毕后，代入变量。
                 savePath = SaveFileDialog1.FileName '绝对路径完整
                 DataToExecl(Me.DataGridViewX1, savePath)
@@ -283,6 +283,10 @@ Public Class MemberStat1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

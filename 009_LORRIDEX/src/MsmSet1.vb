@@ -188,6 +188,10 @@ Partial Public Class MsmSet1
     Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
     End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
 
     ''' <summary>
     ''' PictureBox5 sits over PictureBox4 and starts hidden. Showing it on hover and hiding it on

@@ -71,7 +71,7 @@ Public Class MsmStat
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         If gongnenquanxian("SUJUDAOCHU") = True Then
             Dim mypath As String = ""
-            SaveFileDialog1.FileName = "短信统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "短信统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 mypath = SaveFileDialog1.FileName
                 DataToExecl(DataGridViewX1, mypath)

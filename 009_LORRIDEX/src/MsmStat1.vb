@@ -110,7 +110,7 @@ Public Class MsmStat1
         End If
 
         Dim strINI As String = ""
-        SaveFileDialog1.FileName = "短信统计_" & Year(Now()) & "年" & Month(Now()) & "月" & Day(Now()) & "日"
+        SaveFileDialog1.FileName = "短信统计_" & Year(Now()) & "年" & Month(Now()) & "月" & DateAndTime.Day(Now()) & "日"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             strINI = SaveFileDialog1.FileName
             MK.DataToExecl(DataGridViewX1, strINI)
@@ -146,6 +146,10 @@ Public Class MsmStat1
 
         bFormDragging = False
 
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

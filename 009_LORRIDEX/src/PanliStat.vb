@@ -64,7 +64,7 @@ Public Class PanliStat
 
         If CALNELIA.gongnenquanxian("SUJUDAOCHU") = True Then
             Dim strInfilename As String = ""
-            SaveFileDialog1.FileName = "导购销售统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "导购销售统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                 strInfilename = SaveFileDialog1.FileName
                 CALNELIA.DataToExecl(DataGridViewX1, strInfilename)

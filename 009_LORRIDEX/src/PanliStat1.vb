@@ -99,7 +99,7 @@ Public Class PanliStat1
         Dim stt As String = ""
         ' Export needs its own permission, on top of the one checked in jieduanxuanxian.
         If gongnenquanxian("SUJUDAOCHU") Then
-            SaveFileDialog1.FileName = "导购销售统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "导购销售统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
 
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 stt = SaveFileDialog1.FileName
@@ -129,6 +129,10 @@ Public Class PanliStat1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
        

@@ -260,6 +260,10 @@ Partial Public Class ProfitAnalysis1
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
     End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
 
     ''' <summary>
     ''' PictureBox5 sits on top of PictureBox4 at the same spot. Hovering shows it and leaving hides

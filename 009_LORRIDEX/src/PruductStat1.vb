@@ -214,7 +214,7 @@ Public Class PruductStat1
         ' is shown.
         If MK.gongnenquanxian("SUJUDAOCHU") Then
             Dim ReportFileName As String = ""
-            SaveFileDialog1.FileName = "商品销售统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "商品销售统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReportFileName = SaveFileDialog1.FileName
                 DataToExecl(DataGridViewX1, ReportFileName)
@@ -310,6 +310,10 @@ Public Class PruductStat1
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         ' == Mouse up then stop moving the form as the button isn't clicked anymore==
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     ''' <summary>

@@ -140,6 +140,10 @@ Public Class RechargeCommission1
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
     End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
     ''' <summary>
     ''' PictureBox5 sits over PictureBox4 at the same spot. Hovering shows it and leaving hides it,
     ''' and either one closes the form.

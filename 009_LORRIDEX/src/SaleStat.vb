@@ -71,7 +71,7 @@ Public Class SaleStat
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         If gongnenquanxian("SUJUDAOCHU") = True Then
             Dim savepath As String = ""
-            SaveFileDialog1.FileName = "销售统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            SaveFileDialog1.FileName = "销售统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 savepath = SaveFileDialog1.FileName

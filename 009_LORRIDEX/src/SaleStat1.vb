@@ -89,7 +89,7 @@ Public Class SaleStat1
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         If gongnenquanxian("SUJUDAOCHU") = True Then
             Dim fns As String = ""
-            Me.SaveFileDialog1.FileName = "销售统计_" & Year(Now) & "年" & Month(Now) & "月" & Day(Now) & "日"
+            Me.SaveFileDialog1.FileName = "销售统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If Me.SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                 fns = Me.SaveFileDialog1.FileName
                 DataToExecl(Me.DataGridViewX1, fns)
@@ -114,6 +114,10 @@ Public Class SaleStat1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         Me.bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Me.bFormDragging = True
+        Me.oPointClicked = New Point(e.X, e.Y)
     End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove

@@ -22,6 +22,49 @@ Partial Public Class frmCheckStatistics1
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents tssl_MoneryTotal As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btn_speedyQuery As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_TJTJ As System.Windows.Forms.Button
+    Friend WithEvents btn_OutExcel As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btn_TJ As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CH_Stats As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_Date As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_SixCheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_FourCheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_FiveCheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_Monery As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents CH_ThreeCheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_TwoCheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_Onecheck As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_ID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_UserName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CH_Type As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btn_UP As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+
+    Public Shared frmMain2 As New frmMain
+    Private mypz As New CallaFen.CallaFen(MK.OleConn, "check_configuration")
+    Public Declare Auto Function AnimateWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' Running sum of the deductions for the rows currently listed. It is reset on each query and
@@ -32,7 +75,7 @@ Partial Public Class frmCheckStatistics1
     ''' Column layout used throughout: 0 user id, 1 name, 2 check type, 3-8 the six punch times, 9
     ''' status, 10 date, 11 deduction.
     ''' </summary>
-    Private Sub lstView_Info_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lstView_Info_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstView_Info.Click
         If lstView_Info.SelectedItems IsNot Nothing Then
             ' Copies the row's status into the edit combo so an update starts from the current
             ' value.
@@ -40,7 +83,7 @@ Partial Public Class frmCheckStatistics1
         End If
       
     End Sub
-    Private Sub btn_UP_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_UP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_UP.Click
         If lstView_Info.Items.Count > 0 Then
             If lstView_Info.SelectedItems.Count = 0 Then
                 MsgBox("  请选择要更新的项目。", MsgBoxStyle.Information, "错误提醒")
@@ -99,7 +142,7 @@ Partial Public Class frmCheckStatistics1
         End If
     End Sub
 
-    Private Sub btn_speedyQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_speedyQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_speedyQuery.Click
         ' The total restarts at zero on every query.
         total_monery = 0.00
         Dim endDate As Date
@@ -502,14 +545,14 @@ Partial Public Class frmCheckStatistics1
         StatusStrip1.Refresh()
 
     End Sub
-    Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         ' Fade out and hide the form
         AnimateWindow(Me.Handle, 100, &H90000)
         Close()
     End Sub
     Dim bFormDragging As Boolean
     Dim oPointClicked As Point
-    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
         ' The form moves only between mouse-down and mouse-up on PictureBox1.
         If bFormDragging Then
             Dim oPointMoveTo As Point
@@ -522,20 +565,24 @@ Partial Public Class frmCheckStatistics1
             Me.Location = oPointMoveTo
         End If
     End Sub
-    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
+    End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
     End Sub
     ''' <summary>
     ''' PictureBox5 is shown while the pointer is over PictureBox4 or PictureBox5, and hidden when
     ''' it leaves PictureBox5.
     ''' </summary>
-    Private Sub PictureBox5_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox5_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
         PictureBox5.Visible = True
     End Sub
-    Private Sub PictureBox5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox5.MouseLeave
         PictureBox5.Visible = False
     End Sub
-    Private Sub PictureBox4_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox4_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
         PictureBox5.Visible = True
     End Sub
 

@@ -1,0 +1,3 @@
+Public Class frmMSG
+    Inherits System.Windows.Forms.Form
+End Class

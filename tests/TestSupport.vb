@@ -1,0 +1,61 @@
+Imports System.IO
+Imports Xunit
+
+' The tests share one MkData.mdb, the WinForms message loop and the program's module fields:
+' they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Helpers for the tests: a fresh MkData.mdb where the program looks for it, and an answerer for
+' the message boxes the program's code shows.
+Public Module TestSupport
+
+    ' The test host runs as "mono <sdk>/TestHostNetFramework/testhost.net48.exe", so
+    ' Application.StartupPath (the folder of the command line's first argument under Mono) is the
+    ' SDK's folder. Mono's own runtime call points the first argument into out/, where the tests
+    ' and the program's files are, before any code reads the path.
+    Private Declare Function mono_runtime_set_main_args Lib "__Internal" (ByVal argc As Integer, ByVal argv() As String) As Integer
+
+    Public Sub UseOutAsStartupPath()
+        Dim outDir As String = Path.GetDirectoryName(New Uri(Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
+        If Application.StartupPath <> outDir Then
+            Dim args() As String = Environment.GetCommandLineArgs()
+            args(0) = Path.Combine(outDir, Path.GetFileName(args(0)))
+            mono_runtime_set_main_args(args.Length, args)
+        End If
+    End Sub
+
+    ' Makes a fresh out/MkData.mdb from out/MkData.sql (both in Application.StartupPath, where
+    ' the program opens it) and returns the connection string the program builds (MK.Connstr).
+    Public Function FreshDb() As String
+        UseOutAsStartupPath()
+        Dim dir As String = Application.StartupPath
+        Dim db As String = Path.Combine(dir, "MkData.mdb")
+        File.Delete(db)
+        Dim psi As New ProcessStartInfo("sqlite3", """" & db & """ "".read '" & Path.Combine(dir, "MkData.sql") & "'""") With {.UseShellExecute = False}
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New InvalidOperationException("sqlite3 failed to make " & db)
+        End Using
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dir & "\MkData.mdb"
+    End Function
+
+    ' Runs action on this thread and answers every modal dialog it opens (MessageBox.Show under
+    ' Mono is a modal Form) with the given result. Returns the texts of the message boxes.
+    Public Function AnswerDialogs(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If Not f.Modal Then Continue For
+                        Dim msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                        texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
+                        f.DialogResult = answer
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+End Module
