@@ -31,6 +31,7 @@ Public Module TestSupport
         Dim dir As String = Application.StartupPath
         Dim db As String = Path.Combine(dir, "MkData.mdb")
         File.Delete(db)
+        File.Delete(db & "-journal")
         Dim psi As New ProcessStartInfo("sqlite3", """" & db & """ "".read '" & Path.Combine(dir, "MkData.sql") & "'""") With {.UseShellExecute = False}
         Using p As Process = Process.Start(psi)
             p.WaitForExit()
@@ -47,7 +48,7 @@ Public Module TestSupport
             AddHandler timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If Not f.Modal Then Continue For
+                        If Not f.Modal OrElse f.DialogResult <> DialogResult.None Then Continue For
                         Dim msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                         texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                         f.DialogResult = answer

@@ -219,7 +219,9 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Overrides Property Text As String
             Get
-                Return If(_empty, "", MyBase.Text)
+                If _empty Then Return ""
+                If _format = eDateTimePickerFormat.Custom AndAlso _custom <> "" Then Return MyBase.Value.ToString(_custom)
+                Return MyBase.Value.ToShortDateString()
             End Get
             Set(value As String)
                 If value = "" Then

@@ -119,7 +119,8 @@ Namespace DevComponents.DotNetBar
             Dim x = 2
             For Each item In Buttons(Items)
                 Dim it = item
-                Dim b As New Button With {.Text = it.Text, .Image = it.Image, .Tag = it, .FlatStyle = FlatStyle.Flat,
+                ' Item texts may carry markup such as <b>...</b>; the button shows the plain text.
+                Dim b As New Button With {.Text = System.Text.RegularExpressions.Regex.Replace(it.Text, "<[^>]*>", ""), .Image = it.Image, .Tag = it, .FlatStyle = FlatStyle.Flat,
                     .TextImageRelation = TextImageRelation.ImageAboveText, .Location = New Point(x, 2),
                     .Size = New Size(Math.Max(56, TextRenderer.MeasureText(it.Text, Font).Width + 12), Height - CaptionHeight - 4)}
                 b.FlatAppearance.BorderSize = 0

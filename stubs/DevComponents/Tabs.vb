@@ -56,6 +56,7 @@ Namespace DevComponents.DotNetBar
         Private _wanted As Integer = -1
         Private _initializing As Boolean
         Private _syncing As Boolean
+        Private _synced As Boolean
         Public Property CanReorderTabs As Boolean
         Public Property SelectedTabFont As Font
         Public Property Style As eTabStripStyle
@@ -108,7 +109,9 @@ Namespace DevComponents.DotNetBar
 
         Private Sub SyncTabs()
             If _initializing OrElse _syncing Then Return
-            If MyBase.SelectedTab IsNot Nothing Then _wanted = SelectedTabIndex
+            ' Before the first sync the selected page is just the first one added, not a choice.
+            If _synced AndAlso MyBase.SelectedTab IsNot Nothing Then _wanted = SelectedTabIndex
+            _synced = True
             _syncing = True
             Try
                 Dim pages As New List(Of TabPage)

@@ -184,9 +184,9 @@ Friend Module JetSql
         Return sb.ToString
     End Function
 
-    ' A CCreateSQl Date value concatenated unquoted (Now.Date gives 2026/12/14): Jet divides it;
-    ' here it is taken as the date it was meant to be.
-    Private ReadOnly UnquotedDate As New Regex("\G\d{4}/\d{1,2}/\d{1,2}(?![\d/])")
+    ' A CCreateSQl Date value concatenated unquoted (Now.Date gives 2026/12/14 in zh-CN,
+    ' 12/14/2026 in en-US): Jet divides it; here it is taken as the date it was meant to be.
+    Private ReadOnly UnquotedDate As New Regex("\G\d{1,4}/\d{1,2}/\d{1,4}(?![\d/])")
 
     Private Function Tokenize(ByVal sql As String) As List(Of Tok)
         Dim t As New List(Of Tok)
@@ -309,6 +309,7 @@ Friend Module JetSql
     ' column "T.col", or the plain col when the view has only that one. In a select list it keeps
     ' the name col ("MEMBER.MEMBER_NO" AS MEMBER_NO), as Jet names it.
     Private Sub RewriteViewColumns(ByVal t As List(Of Tok), ByVal conn As OleDbConnection)
+        ' Every saved query's name starts with V (View_..., Veiw_...): other statements skip the lookup.
         If Not t.Exists(Function(x) x.Kind = TokKind.Word AndAlso x.Text.StartsWith("V", StringComparison.OrdinalIgnoreCase)) Then Return
         Dim views As Dictionary(Of String, HashSet(Of String)) = conn.Views()
         Dim used As New List(Of HashSet(Of String)), standalone As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
@@ -347,6 +348,7 @@ Friend Module JetSql
         For i As Integer = 0 To t.Count - 1
             If t(i).Kind = TokKind.Str AndAlso Regex.IsMatch(t(i).Text, "^'\s*\d+\s*'$") AndAlso ComparedCall(t, i, "year", "month", "day") >= 0 Then
                 t(i).Text = t(i).Text.Trim("'"c).Trim
+                t(i).Kind = TokKind.Num
             End If
         Next
     End Sub

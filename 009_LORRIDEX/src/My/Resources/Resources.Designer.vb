@@ -159,6 +159,16 @@ Namespace My.Resources
         '''<summary>
         '''  查找 System.Drawing.Bitmap 类型的本地化资源。
         '''</summary>
+        Friend ReadOnly Property _6副本() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("6副本", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  查找 System.Drawing.Bitmap 类型的本地化资源。
+        '''</summary>
         Friend ReadOnly Property banciguanli() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("banciguanli", resourceCulture)
