@@ -1,0 +1,110 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue 10: the checkout screen (LORRIDEX.Consume) built as MenuClick builds it, on a fresh
+' MkData.mdb holding one guide, one product (stock 10, 10% commission), one service and a
+' member (balance 500, password 123) with 5 recharged visits of that service.
+Public Class CheckoutTests
+    Private conn As OleDbConnection
+
+    Private Function Db(ByVal table As String) As CallaFen.CallaFen
+        Return New CallaFen.CallaFen(conn, table)
+    End Function
+
+    Private Function Screen() As LORRIDEX.Consume
+        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
+        conn = New OleDbConnection(FreshDb())
+        Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
+        Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P01"}, {"PRODUCT_NAME", "面霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 10},
+                                                   {"Purchase_PRICE", 60.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}})
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
+        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 5}, {"Owe_Money", 0},
+                                             {"MEMBER_PASSWORD", "123"}, {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}})
+        Db("CHARGE_COUNT").Add(New Hashtable From {{"MEMBER_ID", 1}, {"PRODUCT_INFO_ID", 2}, {"PRODUCT_NO", "S01"}, {"LEAVING_DEAL_TIMES", 5}, {"Recharge_classification", "按单项"}})
+        Dim c As New LORRIDEX.Consume
+        c.Tag = Db("sys_admin").Find("", "", "").Rows(0)
+        Dim f As New Form With {.Size = New Size(1040, 660)}
+        c.Dock = DockStyle.Fill
+        f.Controls.Add(c)
+        f.Show()
+        Application.DoEvents()
+        Return c
+    End Function
+
+    ' A control or WithEvents field of the screen (they are Friend/Private).
+    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
+        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+    ' Opens a tab and picks the member M001 in that tab's member search.
+    Private Sub PickMember(ByVal c As Object, ByVal tab As String, ByVal search As String)
+        F(c, "TabControl1").SelectedTab = F(c, tab)
+        F(F(c, search), "MemberNoOrName").Text = "M001"
+        F(F(c, search), "ButtonX1").PerformClick()
+    End Sub
+
+    ' When the payment dialog opens, enter the password and press its confirm button.
+    Private Sub PayOnShow(ByVal dialog As Form, ByVal password As String)
+        AddHandler dialog.Shown, Sub()
+                                     F(dialog, "ConsumePWD").Text = password
+                                     F(dialog, "ButtonX1").PerformClick()
+                                 End Sub
+    End Sub
+
+    Private Function Value(ByVal sql As String) As Object
+        Return Db("MEMBER").Find(sql).Rows(0)(0)
+    End Function
+
+    <Fact>
+    Public Sub ProductOrderPaidFromCardLowersBalanceAndStockAndPaysCommission()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem2", "Consume_Search4")
+        Dim msgs As List(Of String) = AnswerDialogs(Sub() F(c, "ButtonX11").PerformClick())
+        Assert.Contains("请选中商品后，再加入购买列表！", String.Join("", msgs))
+        F(c, "PRODUCT_NO").Text = "P01"
+        F(c, "ButtonX9").PerformClick()
+        F(c, "BUY_COUNT").Value = 2
+        F(c, "ButtonX11").PerformClick()
+        PayOnShow(F(c, "myZhiFu"), "123")
+        msgs = AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes)
+        Assert.Contains("支付成功", String.Join("", msgs))
+        Assert.Equal(300.0, CDbl(Value("select BALANCE from MEMBER")))
+        Assert.Equal(8L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
+        Assert.Equal(200.0, CDbl(Value("select KOUCHU_CARD_BALANCE from DEAL_HISTORY where PAY_TYPE='订单结算'")))
+        Assert.Equal(20.0, CDbl(Value("select COMMISSION_MONEY from DEAL_DETAIL where SHOPPING_GUIDE_ID=1 and BUY_COUNT=2")))
+    End Sub
+
+    <Fact>
+    Public Sub PayByVisitCountDeductsTheRechargedServiceAndRecordsCommission()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem3", "Consume_Search3")
+        F(c, "PRODUCT_NO1").Text = "S01"
+        F(c, "ButtonX13").PerformClick()
+        F(c, "ButtonX6").PerformClick()
+        F(c, "DataGridViewX1").Rows(0).Cells(13).Value = "1" ' the staff picked on the line
+        PayOnShow(F(c, "myCSZhiFu"), "000")
+        Assert.Contains("密码错误", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
+        PayOnShow(F(c, "myCSZhiFu"), "123")
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
+        Assert.Equal(4L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT")))
+        Assert.Equal(4L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER")))
+        Assert.Equal(1L, CLng(Value("select KOUCHU_DEALTIME from DEAL_DETAIL where PRODUCT_Type='服务'")))
+        Assert.Equal(8.0, CDbl(Value("select Service_Amount from Service_Commission where GUIDE_NAME='小张'")))
+    End Sub
+
+    <Fact>
+    Public Sub ManualSettlementInCashKeepsTheCardBalance()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem1", "Consume_Search1")
+        F(c, "huiyuanka").Checked = False
+        F(c, "YINGSHOU_MONEY").Value = 50
+        F(c, "SHISHOU_CASH").Value = 50
+        F(c, "ConsumePWD").Text = "123"
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        Assert.Equal(500.0, CDbl(Value("select BALANCE from MEMBER")))
+        Assert.Equal(50.0, CDbl(Value("select SHISHOU_CASH from DEAL_HISTORY where PAY_TYPE='手工结算'")))
+    End Sub
+End Class
