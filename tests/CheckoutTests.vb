@@ -11,8 +11,17 @@ Public Class CheckoutTests
         Return New CallaFen.CallaFen(conn, table)
     End Function
 
-    Private Function Screen() As LORRIDEX.Consume
+    Public Sub New()
+        UseOutAsStartupPath() ' before MK (the program's module) first reads MkData.mdb
+    End Sub
+
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Sub CloseProgramDb()
         If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
+    End Sub
+
+    Private Function Screen() As LORRIDEX.Consume
+        CloseProgramDb()
         conn = New OleDbConnection(FreshDb())
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
@@ -20,7 +29,7 @@ Public Class CheckoutTests
                                                    {"Purchase_PRICE", 60.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
         Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 5}, {"Owe_Money", 0},
-                                             {"MEMBER_PASSWORD", "123"}, {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}})
+                                             {"MEMBER_PASSWORD", "123"}, {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}, {"SEX", 0}})
         Db("CHARGE_COUNT").Add(New Hashtable From {{"MEMBER_ID", 1}, {"PRODUCT_INFO_ID", 2}, {"PRODUCT_NO", "S01"}, {"LEAVING_DEAL_TIMES", 5}, {"Recharge_classification", "按单项"}})
         Dim c As New LORRIDEX.Consume
         c.Tag = Db("sys_admin").Find("", "", "").Rows(0)

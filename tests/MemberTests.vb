@@ -8,6 +8,11 @@ Imports Xunit
 Public Class MemberTests
     Private conn As OleDbConnection
 
+    ' Before any method that touches MK is compiled: MK opens MkData.mdb in Application.StartupPath.
+    Public Sub New()
+        UseOutAsStartupPath()
+    End Sub
+
     Private Function Db(ByVal table As String) As CallaFen.CallaFen
         Return New CallaFen.CallaFen(conn, table)
     End Function
@@ -26,30 +31,28 @@ Public Class MemberTests
                                                  {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"REG_DATE", Now.ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}})
         Next
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护理"}, {"GROUP_Type", "服务"}})
-        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"STOCK_NUM", 0}, {"Purchase_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}})
         Return Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)
     End Function
 
-    ' The UserControl as MenuClick docks it.
-    Private Function Open(ByVal uc As UserControl) As Object
-        uc.Tag = Admin()
-        Dim host As New Form With {.Size = New Size(1040, 700)}
-        uc.Dock = DockStyle.Fill
-        host.Controls.Add(uc)
-        host.Show()
+    ' On a fresh MkData.mdb, the UserControl as MenuClick docks it (the operator's row as Tag), or the
+    ' Form twin as a section panel opens it (caozuoyuan set; shown, not modal, so the test goes on).
+    Private Function Open(Of T As {Control, New})() As Object
+        Dim row As DataRow = Admin()
+        Dim o As Object = New T
+        If TypeOf o Is Form Then
+            If o.GetType.GetMethod("caozuoyuan") IsNot Nothing Then o.caozuoyuan("admin")
+            o.Show()
+        Else
+            o.Tag = row
+            Dim host As New Form With {.Size = New Size(1040, 700)}
+            o.Dock = DockStyle.Fill
+            host.Controls.Add(o)
+            host.Show()
+        End If
         Application.DoEvents()
-        Return uc
-    End Function
-
-    ' The Form twin as a section panel opens it (shown, not modal, so the test goes on).
-    Private Function Open(ByVal f As Form) As Object
-        Admin()
-        Dim o As Object = f
-        If f.GetType.GetMethod("caozuoyuan") IsNot Nothing Then o.caozuoyuan("admin")
-        f.Show()
-        Application.DoEvents()
-        Return f
+        Return o
     End Function
 
     ' A control or WithEvents field of a screen (they are Friend/Private).
@@ -65,7 +68,7 @@ Public Class MemberTests
 
     <Fact>
     Public Sub AddMemberSavesTwoMembersAndRefusesADuplicateCardNo()
-        Dim a As Object = Open(New LORRIDEX.AddMember1)
+        Dim a As Object = Open(Of LORRIDEX.AddMember1)()
         Assert.Contains("会员卡号不能为空", Click(a, "ButtonX1"))
         For Each m In {"M003", "M004"}
             F(a, "MEMBER_NO").Text = m
@@ -78,5 +81,76 @@ Public Class MemberTests
         Assert.Contains("会员卡号重复", Click(a, "ButtonX1"))
         Assert.Equal(4L, CLng(Value("select count(*) from MEMBER")))
         Assert.Equal("张M004", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M004' and MEMBER_STATE='Y' and MEMBER_GRADE_ID=1"))
+    End Sub
+    <Fact>
+    Public Sub ImportMembersReadsTheSheetAndSkipsACardNoAlreadyThere()
+        Dim i As Object = Open(Of LORRIDEX.ImportsMember)()
+        Dim file As String = Path.Combine(Path.GetTempPath, "members.xls")
+        ' Excel gives Nothing for an empty cell, which the import cannot add: every cell holds a value.
+        Dim cols As String = "卡号,等级,姓名,性别,电话,手机,邮箱,证件,证件号,QQ,生日,地址,单位,有效期,备注,"
+        IO.File.WriteAllLines(file, {cols.Replace(",", vbTab),
+            "M010,普通会员,赵敏,女,-,13900000010,-,身份证,-,-,1990/1/2,-,-,2030/1/1,-,".Replace(",", vbTab),
+            "M011,金卡,钱多,男,-,13900000011,-,护照,-,-,1991/3/4,-,-,2030/1/1,-,x".Replace(",", vbTab),
+            "M001,普通会员,重复,男,-,-,-,身份证,-,-,1992/1/1,-,-,2030/1/1,-,".Replace(",", vbTab)})
+        i.FileName = file
+        Assert.Contains("导入成功：2条  导入失败：1 条", Click(i, "Button1"))
+        Assert.Equal(4L, CLng(Value("select count(*) from MEMBER")))
+        Assert.Equal("钱多", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M011' and SEX='0' and IDENTITY_TYPE='5' and MEMBER_GRADE_ID=2"))
+        Assert.Equal("金卡", Value("select GRADE_NAME from MEMBER_GRADE where MEMBER_GRADE_ID=2"))
+    End Sub
+    ' Picks a member in a screen's embedded member search (Consume_Search).
+    Private Shared Sub PickMember(ByVal screen As Object, ByVal search As String, ByVal no As String)
+        F(F(screen, search), "MemberNoOrName").Text = no
+        F(F(screen, search), "ButtonX1").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub RechargeAddsCashToTheCardAndRecordsTheRecharge()
+        Dim h As Object = Open(Of LORRIDEX.HYFunds)()
+        Assert.Contains("请选择会员", Click(h, "ButtonX4"))
+        PickMember(h, "Consume_Search1", "M001")
+        Assert.Contains("没有填写任何充值信息", Click(h, "ButtonX4"))
+        F(h, "BALANCE1").Value = 200
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal(700.0, CDbl(Value("select BALANCE from MEMBER where MEMBER_NO='M001'")))
+        Assert.Equal(200.0, CDbl(Value("select CHARGE_NUM from CHARGE_HISTORY where MEMBER_NO='1' and OPERATOR_ID='admin'")))
+    End Sub
+    ' When a picker dialog opens, selects its first list row and presses its confirm button.
+    Private Shared Sub ConfirmOnShow(ByVal dialog As Form, ByVal list As String, ByVal confirm As String)
+        AddHandler dialog.Shown, Sub()
+                                     IO.File.AppendAllText("/tmp/dbg.txt", dialog.Name & " " & F(dialog, list).Items.Count & vbLf)
+                                     F(dialog, list).Items(0).Selected = True
+                                     F(dialog, confirm).PerformClick()
+                                 End Sub
+    End Sub
+
+    <Fact>
+    Public Sub SellingAServiceItemToACardAddsItsVisits()
+        Dim h As Object = Open(Of LORRIDEX.HYFunds)()
+        F(h, "ButtonX2").PerformClick()
+        Assert.Equal("未选择会员不能操作，请先选择会员！", F(h, "zhuangtailan").Text)
+        PickMember(h, "Consume_Search1", "M002")
+        ConfirmOnShow(F(h, "myselectserver"), "ListViewEx1", "ButtonX1")
+        F(h, "ButtonX2").PerformClick()
+        Dim row As DataGridViewRow = F(h, "DataGridViewX4").Rows(0)
+        row.Cells(4).Value = "160"
+        row.Cells(6).Value = "2"
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='按单项'")))
+        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER where MEMBER_ID=2")))
+        Assert.Equal(160.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='2'")))
+    End Sub
+
+    <Fact>
+    Public Sub RechargeWithAStaffPaysItsCommission()
+        Dim h As Object = Open(Of LORRIDEX.HYFunds)()
+        Db("SHOPPING_GUIDE").Update(New Hashtable From {{"Commission_type", 0}, {"Amount", 10}}, "GUIDE_ID=1")
+        PickMember(h, "Consume_Search1", "M001")
+        F(h, "BALANCE1").Value = 300
+        ConfirmOnShow(F(h, "yuangongxuanze1"), "ListViewEx1", "ButtonX4")
+        F(h, "ButtonX15").PerformClick()
+        Assert.Equal("小张", F(h, "DataGridViewX1").Rows(0).Cells(1).Value)
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal(30.0, CDbl(Value("select Staff_Settlement from Deduct_a_percentage where Staff_ID=1 and Input_Amount=300")))
     End Sub
 End Class

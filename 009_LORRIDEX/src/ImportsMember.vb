@@ -121,8 +121,9 @@ Public Class ImportsMember
                             g.Add("GRADE_NAME", JobTitle)
                             g.Add("DISCOUNT_PERCENT", 1)
                             conn1.Add(g)
-                            GradeName = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GROUP_NAME='" & Replace(CStr(JobTitle), "'", "''") & "'")
+                            GradeName = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GRADE_NAME='" & Replace(CStr(JobTitle), "'", "''") & "'")
                             g.Add("MEMBER_GRADE_ID", CLng(GradeName))
+                            Grade = GradeName
                             CALNELIA.AddSQL("MEMBER_GRADE", g, "")
                         End If
                     End If

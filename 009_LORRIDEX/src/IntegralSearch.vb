@@ -41,7 +41,7 @@ Public Class IntegralSearch
             row.Cells(4).Value = dt.Rows(i)("OPERATOR_ID").ToString()
             ' With a numeric column, late-bound + adds rather than concatenates: "0" + 120 gives
             ' 120, then 120 + 80 gives 200.
-            BONUS_NUM.Text = BONUS_NUM.Text + dt.Rows(i)("BONUS_NUM")
+            BONUS_NUM.Text = BONUS_NUM.Text + CDbl(dt.Rows(i)("BONUS_NUM"))
             MONEY_NUM.Text = MONEY_NUM.Text + dt.Rows(i)("MONEY_NUM")
         Next
         '置空对象

@@ -65,7 +65,7 @@ Public Class IntegralSearch1
                 ' The text box holds the running total. Because the field comes back as a number,
                 ' + makes VB parse the text as Double and add, so "120" plus 30 gives "150". Row
                 ' fields that are not numeric would concatenate instead.
-                BONUS_NUM.Text += dt.Rows(i)("BONUS_NUM")
+                BONUS_NUM.Text += CDbl(dt.Rows(i)("BONUS_NUM"))
                 MONEY_NUM.Text += dt.Rows(i)("MONEY_NUM")
             End With
         Next

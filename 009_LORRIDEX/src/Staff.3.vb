@@ -212,6 +212,41 @@ Partial Public Class Staff
     End Sub
 #End Region
 
+    Private Sub ListViewEx1_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ListViewEx1.ItemSelectionChanged
+        ' Also fires on deselection; then the fields keep the last staff shown.
+        If Not e.IsSelected Then Exit Sub
+        Dim row As DataRow = CType(e.Item.Tag, DataRow)
+        GUIDE_ID = row("GUIDE_ID")
+        EMPLOYEE.Text = row("GUIDE_NO").ToString
+        xingming.Text = row("GUIDE_NAME").ToString
+        For Each item As DevComponents.Editors.ComboItem In zhiwu_GRADE_ID.Items
+            If item.Text = row("DUTIES_FIELD").ToString Then zhiwu_GRADE_ID.SelectedItem = item
+        Next
+        xingbie.SelectedIndex = Val(row("GENDER_FIELD").ToString)
+        tel_FIELD.Text = row("TEL_FIELD").ToString
+        gongzi.Value = Val(row("STAFF_WAGE").ToString)
+        tongxin.Text = row("INSTANT_COMMUNICATIONS").ToString
+        id_1.Text = row("ID_FIELD").ToString
+        If IsDate(row("STAFF_DATE")) Then Date_of_birth.Value = row("STAFF_DATE")
+        If IsDate(row("INTO_THE_STORE")) Then jingdian.Value = row("INTO_THE_STORE")
+        E_mail.Text = row("E_MAIL").ToString
+        Contact_Address.Text = row("ADDRESS_FIELD").ToString
+        REMARKS_FIELD.Text = row("REMARKS_FIELD").ToString
+        ' The codes and boxes as the save buttons write them.
+        Select Case row("Commission_type").ToString
+            Case "0" : RadioButton1.Checked = True : Amount_1.Value = Val(row("Amount").ToString)
+            Case "1" : RadioButton2.Checked = True : Amount_1.Value = Val(row("Amount").ToString)
+            Case "2" : RadioButton3.Checked = True : Amount_1.Value = Val(row("Amount").ToString)
+            Case "3" : RadioButton7.Checked = True : DoubleInput4.Value = Val(row("Amount").ToString) : DoubleInput5.Value = Val(row("A_fixed_amount").ToString)
+        End Select
+        Select Case row("Consumption_Category").ToString
+            Case "0" : RadioButton6.Checked = True : DoubleInput1.Value = Val(row("Consumer_Commission").ToString)
+            Case "1" : RadioButton5.Checked = True : DoubleInput1.Value = Val(row("Consumer_Commission").ToString)
+            Case "2" : RadioButton8.Checked = True : DoubleInput1.Value = Val(row("Consumer_Commission").ToString)
+            Case "3" : RadioButton4.Checked = True : DoubleInput3.Value = Val(row("Consumer_Commission").ToString) : DoubleInput2.Value = Val(row("A_fixed_amount").ToString)
+        End Select
+    End Sub
+
 #Region "新建"
     ''' <summary>
     ''' Only the number and name are cleared. Every other field keeps the last values shown, so a

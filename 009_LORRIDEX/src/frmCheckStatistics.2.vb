@@ -93,4 +93,34 @@ Partial Public Class frmCheckStatistics
         End If
     End Sub
 
+    ''' <summary>
+    ''' Opens on this month, counted by month; the date pickers start on this month up to today.
+    ''' </summary>
+    Private Sub frmCheckStatistics_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        cbo_Months.Text = Now.Month.ToString
+        dtp_StartDate.Value = Now.Date.AddDays(1 - Now.Day)
+        dtp_EndDate.Value = Now.Date
+        rdo_Month.Checked = True
+    End Sub
+
+    ''' <summary>联机统计: reads the machine's punches, then counts them.</summary>
+    Private Sub btn_TJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_TJ.Click
+        ShowInfo()
+    End Sub
+
+    ''' <summary>脱机统计: counts the punches read before (check_tempLog).</summary>
+    Private Sub btn_TJTJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_TJTJ.Click
+        GetDateInfo()
+    End Sub
+
+    Private Sub btn_OutExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OutExcel.Click
+        If lstView_Info.Items.Count = 0 Then
+            MsgBox("  对不起!没有统计的项目。", MsgBoxStyle.Information, "错误提醒")
+            Exit Sub
+        End If
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then
+            HelperClass.SaveDataToExcel(lstView_Info, SaveFileDialog.FileName)
+        End If
+    End Sub
+
 End Class

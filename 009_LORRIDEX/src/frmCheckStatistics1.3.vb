@@ -545,6 +545,63 @@ Partial Public Class frmCheckStatistics1
         StatusStrip1.Refresh()
 
     End Sub
+    ''' <summary>
+    ''' As its twin frmCheckStatistics: opens on this month, counted by month.
+    ''' </summary>
+    Private Sub frmCheckStatistics1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        cbo_Months.Text = Now.Month.ToString
+        dtp_StartDate.Value = Now.Date.AddDays(1 - Now.Day)
+        dtp_EndDate.Value = Now.Date
+        rdo_Month.Checked = True
+    End Sub
+
+    Private Sub btn_TJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_TJ.Click
+        ShowInfo()
+    End Sub
+
+    Private Sub btn_TJTJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_TJTJ.Click
+        GetDateInfo()
+    End Sub
+
+    Private Sub btn_OutExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_OutExcel.Click
+        If lstView_Info.Items.Count = 0 Then
+            MsgBox("  对不起!没有统计的项目。", MsgBoxStyle.Information, "错误提醒")
+            Exit Sub
+        End If
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then
+            HelperClass.SaveDataToExcel(lstView_Info, SaveFileDialog.FileName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The name and status filters and the month/range choice, as in frmCheckStatistics.
+    ''' </summary>
+    Private Sub chbox_Name_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbox_Name.CheckedChanged
+        If chbox_Name.Checked Then GetAllUserNames()
+        Panel1.Visible = chbox_Name.Checked
+    End Sub
+
+    Private Sub GetAllUserNames()
+        Dim table As System.Data.DataTable = AccessHandle.GetDataTable("select GUIDE_NAME from SHOPPING_GUIDE")
+        If Not table Is Nothing Then
+            cbo_Names.Items.Clear()
+            cbo_Names.Items.Add("全部用户")
+            For i2 As Integer = 0 To table.Rows.Count - 1
+                cbo_Names.Items.Add(table.Rows(i2)(0).ToString)
+            Next
+        End If
+    End Sub
+
+    Private Sub chbox_checkStats_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbox_checkStats.CheckedChanged
+        Panel2.Visible = chbox_checkStats.Checked
+    End Sub
+
+    Private Sub rdo_Month_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo_Month.CheckedChanged, rdo_SEndDate.CheckedChanged
+        cbo_Months.Enabled = rdo_Month.Checked
+        dtp_StartDate.Enabled = rdo_SEndDate.Checked
+        dtp_EndDate.Enabled = rdo_SEndDate.Checked
+    End Sub
+
     Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         ' Fade out and hide the form
         AnimateWindow(Me.Handle, 100, &H90000)

@@ -229,7 +229,7 @@ Namespace DevComponents.Editors.DateTimeAdv
                     ShowFormat()
                 Else
                     Fill()
-                    MyBase.Text = value
+                    MyBase.Value = Date.Parse(value) ' as WinForms' own DateTimePicker reads it (Mono's wants the display format)
                 End If
             End Set
         End Property
