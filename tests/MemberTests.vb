@@ -118,7 +118,6 @@ Public Class MemberTests
     ' When a picker dialog opens, selects its first list row and presses its confirm button.
     Private Shared Sub ConfirmOnShow(ByVal dialog As Form, ByVal list As String, ByVal confirm As String)
         AddHandler dialog.Shown, Sub()
-                                     IO.File.AppendAllText("/tmp/dbg.txt", dialog.Name & " " & F(dialog, list).Items.Count & vbLf)
                                      F(dialog, list).Items(0).Selected = True
                                      F(dialog, confirm).PerformClick()
                                  End Sub
@@ -147,6 +146,7 @@ Public Class MemberTests
         Db("SHOPPING_GUIDE").Update(New Hashtable From {{"Commission_type", 0}, {"Amount", 10}}, "GUIDE_ID=1")
         PickMember(h, "Consume_Search1", "M001")
         F(h, "BALANCE1").Value = 300
+        F(h, "TabControl1").SelectedTab = F(h, "TabItem4")
         ConfirmOnShow(F(h, "yuangongxuanze1"), "ListViewEx1", "ButtonX4")
         F(h, "ButtonX15").PerformClick()
         Assert.Equal("小张", F(h, "DataGridViewX1").Rows(0).Cells(1).Value)
