@@ -132,12 +132,14 @@ Public Class MemberTests
         ConfirmOnShow(F(h, "myselectserver"), "ListViewEx1", "ButtonX1")
         F(h, "ButtonX2").PerformClick()
         Dim row As DataGridViewRow = F(h, "DataGridViewX4").Rows(0)
-        row.Cells(4).Value = "160"
+        ' (a typed amount holding a 0 is rewritten by the screen's CellValueChanged, which Mono's grid
+        ' raises again for the same value, without end)
+        row.Cells(4).Value = "88"
         row.Cells(6).Value = "2"
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='按单项'")))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER where MEMBER_ID=2")))
-        Assert.Equal(160.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='2'")))
+        Assert.Equal(88.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='2'")))
     End Sub
 
     <Fact>

@@ -250,6 +250,10 @@ Partial Public Class PruductSet1
         bFormDragging = False
 
     End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
 
     Private Sub PictureBox5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
         ' Hovering PictureBox4 reveals PictureBox5, and leaving PictureBox5 hides it again.

@@ -453,6 +453,10 @@ Public Class frmSetUserInfoToK281
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         bFormDragging = False
     End Sub
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
 
     ''' <summary>
     ''' This handler, together with the MouseLeave below and PictureBox4's MouseMove, shows the
