@@ -55,12 +55,19 @@ Public Class CheckoutTests
         F(F(c, search), "ButtonX1").PerformClick()
     End Sub
 
-    ' When the payment dialog opens, enter the password and press its confirm button.
+    ' Each time a payment dialog opens, enter the password and press its confirm button.
+    Private passwords As New Dictionary(Of Form, String)
     Private Sub PayOnShow(ByVal dialog As Form, ByVal password As String)
-        AddHandler dialog.Shown, Sub()
-                                     F(dialog, "ConsumePWD").Text = password
-                                     F(dialog, "ButtonX1").PerformClick()
-                                 End Sub
+        If Not passwords.ContainsKey(dialog) Then
+            AddHandler dialog.VisibleChanged, Sub()
+                                                  If dialog.Visible Then dialog.BeginInvoke(Sub()
+                                                                                                F(dialog, "ConsumePWD").Text = passwords(dialog)
+                                                                                                F(dialog, "CheckPrint").Checked = False
+                                                                                                F(dialog, "ButtonX1").PerformClick()
+                                                                                            End Sub)
+                                              End Sub
+        End If
+        passwords(dialog) = password
     End Sub
 
     Private Function Value(ByVal sql As String) As Object
@@ -115,5 +122,14 @@ Public Class CheckoutTests
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
         Assert.Equal(500.0, CDbl(Value("select BALANCE from MEMBER")))
         Assert.Equal(50.0, CDbl(Value("select SHISHOU_CASH from DEAL_HISTORY where PAY_TYPE='手工结算'")))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnsAndExchangesStayBehindThePaidFeatureCheck()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem4", "Consume_Search5")
+        Assert.False(F(c, "ButtonX22").Enabled) ' 手工选择商品 (return)
+        Assert.False(F(c, "Returned_Enter").Enabled)
+        Assert.True(F(c, "tishi").Visible)
     End Sub
 End Class

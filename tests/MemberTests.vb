@@ -132,14 +132,12 @@ Public Class MemberTests
         ConfirmOnShow(F(h, "myselectserver"), "ListViewEx1", "ButtonX1")
         F(h, "ButtonX2").PerformClick()
         Dim row As DataGridViewRow = F(h, "DataGridViewX4").Rows(0)
-        ' (a typed amount holding a 0 is rewritten by the screen's CellValueChanged, which Mono's grid
-        ' raises again for the same value, without end)
-        row.Cells(4).Value = "88"
+        row.Cells(4).Value = "160"
         row.Cells(6).Value = "2"
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='按单项'")))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER where MEMBER_ID=2")))
-        Assert.Equal(88.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='2'")))
+        Assert.Equal(160.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='2'")))
     End Sub
 
     <Fact>
@@ -154,5 +152,55 @@ Public Class MemberTests
         Assert.Equal("小张", F(h, "DataGridViewX1").Rows(0).Cells(1).Value)
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
         Assert.Equal(30.0, CDbl(Value("select Staff_Settlement from Deduct_a_percentage where Staff_ID=1 and Input_Amount=300")))
+    End Sub
+    ' A screen's own (private) handler, for a menu item the stand-in cannot click.
+    Private Shared Function Handler(ByVal o As Object, ByVal name As String, ByVal answer As DialogResult) As String
+        Dim m As MethodInfo = o.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return String.Join("|", AnswerDialogs(Sub() m.Invoke(o, {Nothing, EventArgs.Empty}), answer))
+    End Function
+
+    <Fact>
+    Public Sub MaintainMembersEditsOneAndDeletesAnother()
+        Dim m As Object = Open(Of LORRIDEX.Member)()
+        PickMember(m, "Consume_Search1", "M001")
+        Assert.Equal("王丽", F(m, "MEMBER_NAME").Text)
+        F(m, "MEMBER_NAME").Text = ""
+        Assert.Contains("会员名称不能为空", Click(m, "ButtonX1"))
+        F(m, "MEMBER_NAME").Text = "王丽丽"
+        F(m, "MOBILE_NO").Text = "13911112222"
+        Assert.Contains("修改成功", Click(m, "ButtonX1"))
+        PickMember(m, "Consume_Search1", "M002")
+        Assert.Contains("删除成功", Click(m, "ButtonX2", DialogResult.Yes))
+        Assert.Equal("王丽丽13911112222", Value("select MEMBER_NAME || MOBILE_NO from MEMBER where MEMBER_NO='M001'"))
+        Assert.Equal(1L, CLng(Value("select count(*) from MEMBER")))
+    End Sub
+
+    <Fact>
+    Public Sub ReportingACardLostLocksItAndCancellingUnlocksIt()
+        Dim m As Object = Open(Of LORRIDEX.Member)()
+        PickMember(m, "Consume_Search1", "M001")
+        Assert.Contains("挂失成功", Click(m, "ButtonX3", DialogResult.Yes))
+        Assert.Equal("L", Value("select MEMBER_STATE from MEMBER where MEMBER_NO='M001'"))
+        PickMember(m, "Consume_Search1", "M001")
+        Assert.Equal("挂失，卡锁定", F(m, "MEMBER_STATE").Text)
+        Assert.Contains("取消挂失成功", Handler(m, "ButtonItem1_Click", DialogResult.Yes))
+        Assert.Equal("Y", Value("select MEMBER_STATE from MEMBER where MEMBER_NO='M001'"))
+    End Sub
+
+    <Fact>
+    Public Sub ChangingTheCardNumberRefusesATakenOne()
+        Dim m As Object = Open(Of LORRIDEX.Member)()
+        PickMember(m, "Consume_Search1", "M001")
+        Dim dialog As Form = F(m, "myChangeNo"), msgs As String = ""
+        AddHandler dialog.Shown, Sub()
+                                     F(dialog, "New_MEMBER_NO").Text = "M002"
+                                     msgs = Click(dialog, "ButtonX1")
+                                     F(dialog, "New_MEMBER_NO").Text = "M009"
+                                     msgs &= Click(dialog, "ButtonX1")
+                                 End Sub
+        F(m, "ButtonX4").PerformClick()
+        Assert.Contains("会员卡号重复", msgs)
+        Assert.Contains("新会员卡号为：M009", msgs)
+        Assert.Equal("王丽", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M009'"))
     End Sub
 End Class

@@ -64,17 +64,27 @@ Public Class ProductTests
         Next
     End Sub
 
+    ' Runs action once the dialog is on screen (a Form's Shown comes only at its first showing).
+    Private Shared Sub WhenShown(ByVal dialog As Form, ByVal action As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If Not dialog.Visible Then Return
+                               t.Dispose()
+                               action()
+                           End Sub
+        t.Start()
+    End Sub
+
     ' Stock in on ProductStorage or ProductStorage1: each product picked in shanping (商品选择),
     ' given a quantity and a purchase price and added to the list, then the list saved.
     Private Function StockIn(ByVal screen As Object, ByVal ParamArray items() As Object) As String
-        Dim picker As Form = F(screen, "myform"), pick As String = ""
-        AddHandler picker.Shown, Sub()
-                                     SelectItem(picker, "ListViewEx2", pick)
-                                     F(picker, "ButtonX4").PerformClick()
-                                 End Sub
-        Dim msgs As String = ""
+        Dim picker As Form = F(screen, "myform"), msgs As String = ""
         For i As Integer = 0 To items.Length - 1 Step 3
-            pick = items(i)
+            Dim pick As String = items(i)
+            WhenShown(picker, Sub()
+                                  SelectItem(picker, "ListViewEx2", pick)
+                                  F(picker, "ButtonX4").PerformClick()
+                              End Sub)
             F(screen, "Button1").PerformClick()
             F(screen, "STOCK_NUM").Value = items(i + 1)
             F(screen, "IntegerInput2").Value = items(i + 2)
@@ -210,12 +220,8 @@ Public Class ProductTests
     Public Sub StockInFromTheSectionPanelFormTwin() ' job 58, ProductStorage1 (001's form, as CommodityManagement shows it)
         Dim s As New LORRIDEX.ProductStorage1
         F(s, "PictureBox5").Visible = False
-        Dim msgs As String = ""
-        AddHandler s.Shown, Sub()
-                                msgs = StockIn(s, "P02", 6, 150.0)
-                                s.Close()
-                            End Sub
-        s.ShowDialog()
+        s.Show()    ' CommodityManagement uses ShowDialog; shown modeless here so that the answerer leaves it open
+        Dim msgs As String = StockIn(s, "P02", 6, 150.0)
         Assert.Contains("入库成功", msgs)
         Assert.Equal(6L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P02' and Purchase_PRICE=150")))
         Assert.Equal(6L, CLng(Value("select GOODS_QUANTITY from View_storagelist_Record where STORAGE_NO='P02'")))

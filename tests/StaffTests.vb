@@ -212,4 +212,208 @@ Public Class StaffTests
         Dim list As ListView = F(c, "lstView_Info")
         Assert.Equal({"+迟到+早退", "+正常+正常"}, list.Items.Cast(Of ListViewItem).Select(Function(it) it.SubItems(9).Text))
     End Sub
+    ' Sales today of 张敏 (GUIDE_ID 1) and 刘芳 (2), and one of 张敏 two months ago, outside the range.
+    Private Sub AddDeals()
+        For Each d As Object() In {New Object() {"D1", 1, Now.ToString, 100.0, 90.0, 9.0}, New Object() {"D2", 2, Now.ToString, 200.0, 180.0, 14.4}, New Object() {"D3", 1, Now.AddMonths(-2).ToString, 50.0, 50.0, 5.0}}
+            Add("DEAL_HISTORY", "DEAL_HISTORY_ID", d(0), "SHOPPING_GUIDE_ID", d(1), "DEAL_DATETIME", d(2), "DEAL_DATE", d(2), "YINGSHOU_MONEY", d(3), "KOUCHU_DEALTIME", d(1), "PAY_TYPE", "现金")
+            Add("DEAL_DETAIL", "DEAL_HISTORY_ID", d(0), "SHOPPING_GUIDE_ID", d(1), "DEAL_DATE", d(2), "PRODUCT_NAME", "洗发水", "BUY_COUNT", 1, "ORIGINAL_PRICE", d(3), "TOTAL_PRICE", d(4), "COMMISSION_MONEY", d(5), "OPERATOR_ID", "admin")
+        Next
+    End Sub
+
+    Private Shared Function Column(ByVal grid As DataGridView, ByVal c As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(c).Value)).ToArray
+    End Function
+
+    ' Runs a handler while act answers the dialog titled title that it opens (a picker, a save
+    ' dialog); returns the message boxes shown.
+    Private Shared Function WithDialog(ByVal o As Object, ByVal handler As String, ByVal title As String, ByVal act As Action(Of Form)) As List(Of String)
+        Using timer As New Timer With {.Interval = 10}
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If d.Modal AndAlso d.Visible AndAlso d.Text = title Then act(d)
+                                       Next
+                                   End Sub
+            timer.Start()
+            Return Click(o, handler)
+        End Using
+    End Function
+
+    Private Shared Function SaveAs(ByVal o As Object, ByVal handler As String, ByVal dialog As SaveFileDialog, ByVal file As String) As List(Of String)
+        IO.File.Delete(file)
+        dialog.FileName = file
+        Return WithDialog(o, handler, dialog.Title, Sub(d) d.AcceptButton.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub TrackRecordListsTheCommissionsOfTheRange()
+        Dim t As LORRIDEX.TrackRecord1 = Screen(Of LORRIDEX.TrackRecord1)()
+        AddDeals()
+        Click(t, "ButtonX1_Click")
+        Assert.Equal({"D1", "D2"}, Column(F(t, "DataGridViewX1"), 0))
+        Assert.Equal({"300", "270", "23.4"}, {F(t, "YINGSHOU_MONEY").Text, F(t, "SHISHOU_CASH2").Text, F(t, "TICHENG_CASH").Text})
+        F(t, "yuangong_text").Text = "02"
+        Click(t, "ButtonX1_Click")
+        Assert.Equal({"刘芳"}, Column(F(t, "DataGridViewX1"), 3))
+        Assert.Contains("付费用户", Click(t, "ButtonX2_Click")(0))
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationRegistersTheWagesOfTheChosenStaff()
+        Dim r As LORRIDEX.REGISTRATION1 = Screen(Of LORRIDEX.REGISTRATION1)()
+        r.caozuoyuan("admin")
+        Assert.Contains("请选择员工姓名", Click(r, "ButtonX1_Click")(0))
+        For i As Integer = 0 To 1
+            WithDialog(r, "Button1_Click", "员工选择", Sub(d)
+                                                       F(d, "ListViewEx1").Items(i).Selected = True
+                                                       F(d, "ButtonX4").PerformClick()
+                                                   End Sub)
+            F(r, "jinge").Value = 3000 + i * 100
+            Assert.Contains("工资登记成功", Click(r, "ButtonX1_Click")(0))
+        Next
+        Dim list As ListView = F(r, "ListViewEx2")
+        list.Items(1).Selected = True
+        Assert.Contains("未对<发生金额>进行修改", Click(r, "ButtonX2_Click")(0))
+        F(r, "jinge").Value = 3500
+        Assert.Contains("修改成功", Click(r, "ButtonX2_Click")(0))
+        Dim dt As DataTable = Rows("select GUIDE_NAME, AMOUNT_WAGE, OPERATOR from WAGE_REGISTRATION order by WAGE__ID")
+        Assert.Equal({"张敏|3000|admin", "刘芳|3500|admin"}, dt.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
+    End Sub
+
+    <Fact>
+    Public Sub PanliStatSumsTheSalesOfEachStaff()
+        Dim p As LORRIDEX.PanliStat1 = Screen(Of LORRIDEX.PanliStat1)()
+        AddDeals()
+        Click(p, "ButtonX4_Click")
+        Assert.Equal({"张敏", "刘芳"}, Column(F(p, "DataGridViewX1"), 0))
+        Assert.Equal({"3", "300"}, {F(p, "KOUCHU_DEALTIME").Text, F(p, "YINGSHOU_MONEY").Text})
+        F(p, "SHOPGUIDE").Text = "刘芳"
+        Click(p, "ButtonX4_Click")
+        Assert.Equal({"D2"}, Column(F(p, "DataGridViewX1"), 1))
+        Assert.Contains("付费用户", Click(p, "ButtonX3_Click")(0))
+    End Sub
+
+    <Fact>
+    Public Sub RechargeCommissionListsTheRechargesOfTheRange()
+        Dim c As LORRIDEX.RechargeCommission1 = Screen(Of LORRIDEX.RechargeCommission1)()
+        For Each d As Object() In {New Object() {"C1", "张敏", "01", Now.ToString, 500.0, 25.0}, New Object() {"C2", "刘芳", "02", Now.ToString, 1000.0, 80.0}, New Object() {"C3", "张敏", "01", Now.AddMonths(-3).ToString, 300.0, 15.0}}
+            Add("Deduct_a_percentage", "CHARGE_HISTORY_NO", d(0), "Staff_name", d(1), "GUIDE_NO", d(2), "Staff_DATETIME", d(3), "Input_Amount", d(4), "Staff_Settlement", d(5))
+        Next
+        Click(c, "ButtonX1_Click")
+        Assert.Equal({"2", "1500", "105"}, {F(c, "SULIANG_MONEY").Text, F(c, "jinghuo1").Text, F(c, "xiaoshuo1").Text})
+        F(c, "yuangong_text").Text = "张敏"
+        Click(c, "ButtonX1_Click")
+        Assert.Equal({"C1"}, Column(F(c, "DataGridViewX1"), 0))
+    End Sub
+
+    <Fact>
+    Public Sub ServiceCommissionListsTheServicesOfTheRange()
+        Dim c As LORRIDEX.ServiceCommission1 = Screen(Of LORRIDEX.ServiceCommission1)()
+        For Each d As Object() In {New Object() {"S1", "张敏", "01", Now.ToString, 168.0, 16.8}, New Object() {"S2", "刘芳", "02", Now.ToString, 298.0, 29.8}, New Object() {"S3", "刘芳", "02", Now.AddDays(-40).ToString, 98.0, 9.8}}
+            Add("Service_Commission", "CHARGE_HISTORY_NO", d(0), "GUIDE_NAME", d(1), "GUIDE_NO", d(2), "Service_DATETIME", d(3), "PRODUCT_NAME", "面部护理", "SALE_PRICE", d(4), "BUY_COUNT", 1, "Service_Amount", d(5))
+        Next
+        Click(c, "ButtonX1_Click")
+        Assert.Equal({"2", "466", "46.6"}, {F(c, "SULIANG_MONEY1").Text, F(c, "jinghuo1").Text, F(c, "xiaoshuo1").Text})
+        F(c, "yuangong_text").Text = "02"
+        Click(c, "ButtonX1_Click")
+        Assert.Equal({"S2"}, Column(F(c, "DataGridViewX1"), 0))
+    End Sub
+
+    <Fact>
+    Public Sub MsmStatCountsTheSentMessages()
+        Dim m As LORRIDEX.MsmStat1 = Screen(Of LORRIDEX.MsmStat1)()
+        For Each d As Object() In {New Object() {"13800000001", Now.ToString, 1, "生日祝福短信", "生日快乐"}, New Object() {"13800000001,13800000002", Now.ToString, 2, "群发手机短信", New String("优"c, 70)}, New Object() {"13800000002", Now.AddDays(-1).ToString, 1, "群发手机短信", "昨天"}}
+            Add("SMS_SEND_HISTORY", "RECEIVE_MOBILE_NO", d(0), "SEND_DATETIME", d(1), "MOBILE_NUM", d(2), "SMS_TYPE", d(3), "SMS_CONTENT", d(4), "OPERATOR_ID", "admin")
+        Next
+        Click(m, "ButtonX4_Click")
+        Console.WriteLine("SMS " & String.Join(";", Column(F(m, "DataGridViewX1"), 0)) & " " & String.Join(";", Column(F(m, "DataGridViewX1"), 3)))
+        Assert.Equal("5", F(m, "SmsCount").Text)
+        F(m, "SMS_TYPE").SelectedIndex = 2
+        Click(m, "ButtonX4_Click")
+        Assert.Equal({"13800000001"}, Column(F(m, "DataGridViewX1"), 1))
+        Assert.Equal("1", F(m, "SmsCount").Text)
+    End Sub
+
+    <Fact>
+    Public Sub PayrollAccountingExportsItsSheet()
+        Dim p As LORRIDEX.PayrollAccounting = Screen(Of LORRIDEX.PayrollAccounting)()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "staff-payroll.xls")
+        Assert.Empty(WithDialog(p, "ButtonX2_Click", "保存为", Sub(d) d.CancelButton.PerformClick()))
+        Console.WriteLine("PAY " & String.Join(";", SaveAs(p, "ButtonX2_Click", F(p, "SaveFileDialog1"), file)))
+        Assert.True(IO.File.Exists(file))
+    End Sub
+
+    <Fact>
+    Public Sub PanliSetAddsRenamesAndDeletesGuides()
+        Dim p As LORRIDEX.PanliSet = Screen(Of LORRIDEX.PanliSet)()
+        AddDeals()
+        F(p, "GUIDE_NO").Text = "01"
+        F(p, "GUIDE_NAME").Text = "王静"
+        Assert.Contains("已经有该导购编号", Click(p, "ButtonX1_Click")(0))
+        F(p, "GUIDE_NO").Text = "03"
+        Assert.Contains("导购信息添加成功", Click(p, "ButtonX1_Click")(0))
+        Dim list As ListView = F(p, "ListViewEx1")
+        list.Items(1).Selected = True
+        F(p, "NGUIDE_NAME").Text = "刘芳芳"
+        Assert.Contains("修改成功", Click(p, "ButtonX2_Click")(0))
+        Assert.Contains("已有业绩", Click(p, "ButtonX3_Click")(0))
+        list.Items(2).Selected = True
+        Assert.Contains("删除成功", Click(p, "ButtonX3_Click").Last)
+        Assert.Equal({"张敏", "刘芳芳"}, Rows("select GUIDE_NAME from SHOPPING_GUIDE order by GUIDE_ID").Rows.Cast(Of DataRow).Select(Function(x) CStr(x(0))))
+    End Sub
+
+    <Fact>
+    Public Sub FrmMainConnectsAndSavesTheMachineSettings()
+        Dim m As LORRIDEX.frmMain1 = Screen(Of LORRIDEX.frmMain1)(False)
+        F(m, "cbo_PortNumber").Text = ""
+        Assert.Equal({"串口号不能为空!"}, Click(m, "btn_Connection_Click"))
+        F(m, "cbo_PortNumber").Text = "COM2"
+        F(m, "cbo_MachineNumber").Text = "1"
+        F(m, "cbo_Baud").Text = "115200"
+        Assert.Equal({"考勤机连接成功！"}, Click(m, "btn_Connection_Click"))
+        Assert.Equal({"保存配置成功!"}, Click(m, "btn_SaveConfig_Click"))
+        F(m, "cbo_PortNumber").Text = "USB"
+        F(m, "cbo_MachineNumber").Text = "2"
+        Assert.Equal({"保存成功！"}, Click(m, "btn_SaveConfig_Click"))
+        Assert.Equal("USB|2|115200", String.Join("|", Rows("select * from check_configuration").Rows.Cast(Of DataRow).Single.ItemArray))
+        Click(m, "btn_Disconnection_Click")
+    End Sub
+
+    <Fact>
+    Public Sub FrmCheckSavesTheRules()
+        Dim c As LORRIDEX.frmCheck1 = Screen(Of LORRIDEX.frmCheck1)(False)
+        Assert.Equal({"请选择每周从周几开始考勤！"}, Click(c, "btn_baseOk_Click"))
+        F(c, "cbo_baseBeginWeekday").SelectedItem = "星期一"
+        F(c, "cbo_baseBeginDay").SelectedItem = "1"
+        F(c, "cbo_baseCountTime").SelectedItem = "60"
+        Assert.Equal({"设置成功！"}, Click(c, "btn_baseOk_Click"))
+        For Each n As String In {"belateTime", "earlyTime", "noWorkLog", "noOffdutyLog", "belateByNelectWorkTime", "earlyByNeglectWorkTime", "offdutyByPushWorkTime"}
+            F(c, "cbo_" & n).SelectedIndex = 1
+        Next
+        Assert.Equal({"设置成功！"}, Click(c, "btn_calcOk_Click"))
+        F(c, "cbo_belateMonery").Text = "10"
+        F(c, "cbo_earlyMonery").Text = "5"
+        F(c, "cbo_noWorkMonery").Text = "50"
+        Assert.Equal({"保存信息成功！"}, Click(c, "btn_Sure_Click"))
+        F(c, "cbo_belateMonery").Text = "20"
+        Assert.Equal({"修改信息成功！"}, Click(c, "btn_Sure_Click"))
+        Assert.Equal("20|5|50", String.Join("|", Rows("select * from check_calcMonery").Rows.Cast(Of DataRow).Single.ItemArray))
+        Assert.Equal("2|2|旷工|旷工|40|40|40", String.Join("|", Rows("select * from check_calc").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub SetUserInfoPutsTheStaffOnTheMachine()
+        Dim s As LORRIDEX.frmSetUserInfoToK281 = Screen(Of LORRIDEX.frmSetUserInfoToK281)()
+        zkemkeeper.CZKEM.Users.Clear()
+        F(s, "txt_UserNO").Text = "A1"
+        Assert.Equal({"请确保输入的员工编号为数字型！"}, Click(s, "btn_Query_Click"))
+        Click(s, "btn_Query_Click")
+        Dim list As ListView = F(s, "lsv_UserInfo")
+        list.Items(0).Selected = True
+        Assert.Equal({"请先在'考勤管理'中保存连接配置！"}, Click(s, "tsmi_UPUserInfo_Click"))
+        Add("check_configuration", "Serial_Number", "USB", "Machine_Number", "1")
+        Click(s, "tsmi_UpAllUserInfo_Click")
+        Assert.Equal({"01|张敏", "02|刘芳"}, zkemkeeper.CZKEM.Users.Values.Select(Function(u) u.EnrollNumber & "|" & u.Name))
+        Assert.Equal({"删除张敏数据成功！"}, Click(s, "tsml_delUser_Click"))
+        Assert.Equal({"02"}, zkemkeeper.CZKEM.Users.Keys)
+    End Sub
 End Class

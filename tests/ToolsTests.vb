@@ -136,6 +136,18 @@ Public Class ToolsTests
         Assert.Equal(2L, CLng(Value("select MOBILE_NUM from SMS_SEND_HISTORY where SMS_TYPE='群发手机短信' and OPERATOR_ID='admin'")))
     End Sub
 
+    ' 002's LanlaLin.exe, loaded as MenuClick's caller: its LoginForm gives admin its rights
+    ' (adminquanxian) and returns the operator's row (login), as the user's login does.
+    Private Shared Function LanlaLin() As Assembly
+        Return Assembly.LoadFrom(Path.Combine(Application.StartupPath, "LanlaLin.exe"))
+    End Function
+
+    Private Shared Function Login(ByVal user As String, ByVal password As String) As DataRow
+        Dim form As Object = LanlaLin.CreateInstance("LanlaLin.LoginForm")
+        form.adminquanxian()
+        Return form.login(user, password)
+    End Function
+
     ' Selects a row of a screen's list view as the user's click does.
     Private Shared Sub Choose(ByVal o As Object, ByVal list As String, ByVal index As Integer)
         Dim lv As ListView = F(o, list)
@@ -244,6 +256,12 @@ Public Class ToolsTests
             Assert.Contains("操作员添加成功", Click(c, "ButtonX1"))
         Next
         Assert.Equal(2L, Count("sys_admin", "ADMIN_ID in ('xiaoli','xiaowang') and ADMIN_PASSWORD='1' and ADMIN_RIGHT like '%;Birthday;%' and ADMIN_RIGHT not like '%MsmSet%'"))
+        ' The new operator logs in (002's LoginForm.login) and MenuClick's rights check
+        ' (Module1.isAuthorities) lets through only the screen granted.
+        Dim row As DataRow = Login("xiaoli", "1")
+        Dim allowed = Function(screen As String) CBool(LanlaLin.GetType("LanlaLin.Module1").GetMethod("isAuthorities", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(Nothing, {row, screen}))
+        Assert.True(allowed("Birthday"))
+        Assert.False(allowed("MsmSet"))
     End Sub
 
     <Fact>
@@ -314,6 +332,24 @@ Public Class ToolsTests
         LORRIDEX.MK.OleConn.Close()
         Assert.Contains("数据库恢复成功", Click(d, "ButtonX3", DialogResult.Yes))
         Assert.Equal(2L, Count("MEMBER"))
+    End Sub
+
+    ' 会员数据上传, from the flow panel SystemSettings (its Form twin): admin only.
+    <Fact>
+    Public Sub DataBackSetUploadsTheMembersForAdminOnly()
+        Admin()
+        Db("sys_admin").Add(New Hashtable From {{"ADMIN_ID", "xiaoli"}, {"ADMIN_PASSWORD", "1"}, {"ADMIN_RIGHT", ";DataBackSet;"}})
+        Dim settings As New LORRIDEX.SystemSettings
+        Dim host As New Form With {.Size = New Size(1040, 700)}
+        host.Controls.Add(settings)
+        host.Show()
+        Dim texts As String = ""
+        For Each op In {"xiaoli", "admin"}
+            settings.Tag = Login(op, If(op = "admin", "admin", "1"))
+            Pick(Of LORRIDEX.DataBackSet1)(settings, "shujubeifen_1", Sub(d) texts &= Click(d, "ButtonX5"))
+        Next
+        Assert.Contains("您不是[admin]帐户不能使用该功能", texts)
+        Assert.Contains("您目前上传的数据为：2 条", texts)
     End Sub
 
     <Fact>

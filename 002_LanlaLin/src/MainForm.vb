@@ -81,4 +81,23 @@ Partial Public Class MainForm
     Private Declare Sub fx_CloseKey Lib "NuDisk21.dll" ()
     ' USBKey加密狗 增加  End ==============================
 
+    ' Every ribbon button and the home button shouye_1 open their screens through MenuClick, with
+    ' the button as sender (its Name and Tag are what MenuClick reads).
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        For Each bar As RibbonBar In RibbonControl1.Controls.OfType(Of RibbonPanel).SelectMany(Function(p) p.Controls.OfType(Of RibbonBar))
+            For Each item As BaseItem In bar.Items
+                AddHandler item.Click, AddressOf MenuClick
+            Next
+        Next
+        AddHandler shouye_1.Click, AddressOf MenuClick
+        KeyPreview = True
+    End Sub
+
+    ' F1-F6 as Label1 lists them: new member, recharge, checkout, members, consumption records,
+    ' recharge records.
+    Private Sub MainForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+        Dim fkeys() As BaseItem = {AddMember, HYFunds, Consume, Member, New ButtonItem With {.Name = "ConsumeSearch"}, New ButtonItem With {.Name = "AddFundsSearch"}}
+        If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F6 Then MenuClick(fkeys(e.KeyCode - Keys.F1), e)
+    End Sub
+
 End Class

@@ -36,7 +36,7 @@ Module Module1
 
         '打开网站
 
-        If InStr(";MeiLiSheQu;XueXiGuanLi;WangZhiDaQuan;XinWenZiXun;QiuZhiZaoPin;ChanPinChaXun;ZhuanJiaDaY;", Modulename) > 0 Then
+        If InStr(";MeiLiSheQu;XueXiGuanLi;WangZhiDaQuan;XinWenZiXun;QiuZhiZaoPin;ChanPinChaXun;ZhuanJiaDaYi;", Modulename) > 0 Then
             ' The link comes from the URL section of config.ini, keyed by the button name, with a
             ' default when it is absent.
             System.Diagnostics.Process.Start(ICO.GetINI("URL", Modulename, "http://www.vendor.example", ".\config.ini"), "iexplorer.exe")

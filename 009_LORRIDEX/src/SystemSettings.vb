@@ -140,6 +140,7 @@ Public Class SystemSettings
     Private Sub shujubeifen_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles shujubeifen_1.Click, shujubeifen_2.Click
         If quanxian(";DataBackSet;") Then
             DataBackSet1.PictureBox5.Visible = False
+            DataBackSet1.Tag = Me.Tag ' 会员数据上传 reads the operator from Tag
             DataBackSet1.ShowDialog()
         Else
             tishikuang1.ShowDialog()

@@ -97,6 +97,22 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class DataGridViewX
         Inherits DataGridView
         Public Property PaintEnhancedSelection As Boolean
+
+        ' .NET's DataGridView raises CellValueChanged only when a set changes the cell's value; Mono's
+        ' raises it on every set, so a screen that sets the cell again in that event (HYFunds'
+        ' qudiaobuguifan) would never stop. Each cell keeps the value it last raised the event with.
+        Private ReadOnly Raised As New Runtime.CompilerServices.ConditionalWeakTable(Of DataGridViewCell, Object)
+
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                Dim cell As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+                Dim last As Object = Nothing
+                If Raised.TryGetValue(cell, last) AndAlso Object.Equals(last, cell.Value) Then Return
+                Raised.Remove(cell)
+                Raised.Add(cell, cell.Value)
+            End If
+            MyBase.OnCellValueChanged(e)
+        End Sub
     End Class
 
     Public Class ListViewEx
