@@ -7,6 +7,11 @@ cd "$(dirname "$0")/.."
 for host in sms.c8686.com update.example; do
   grep -qE "[[:space:]]$host([[:space:]]|\$)" /etc/hosts || echo "127.0.0.1 $host" >> /etc/hosts
 done
+# The update server's new MkData.mdb (listed in ServerVer.dll): the schema file plus one column the shop's lacks,
+# made here (not kept in git) in the Access stand-in's format, an SQLite file.
+files=stubs/UpdateServer/huangjingbanUpdate/Files
+t="$files/MkData.mdb.$$"
+sqlite3 -bail "$t" ".read 002_LanlaLin/src/MkData.sql" "ALTER TABLE MEMBER ADD COLUMN WEIXIN_NO TEXT;" && mv -f "$t" "$files/MkData.mdb"
 answers() { curl -s -o /dev/null -f http://update.example/huangjingbanUpdate/ServerVer.dll; }
 if ! answers; then
   (cd out && MONO_IOMAP=all nohup setsid mono SmsGateway.exe "$PWD/../stubs/UpdateServer" >SmsGateway.log 2>&1 &)

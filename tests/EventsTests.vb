@@ -16,8 +16,8 @@ Public Class EventsTests
     End Function
 
     Private Function Open(Of T As {Control, New})() As Object
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
         conn = New OleDbConnection(FreshDb())
+        CloseProgramConnection()
         Dim members As New CallaFen.CallaFen(conn, "MEMBER")
         For Each m In {New With {.No = "M001", .Name = "王丽", .Mobile = "13800000001"}, New With {.No = "M002", .Name = "李娜", .Mobile = "13800000002"}}
             members.Add(New Hashtable From {{"MEMBER_NO", m.No}, {"MEMBER_NAME", m.Name}, {"MOBILE_NO", m.Mobile}, {"BALANCE", 500.0},
@@ -38,6 +38,12 @@ Public Class EventsTests
         Application.DoEvents()
         Return o
     End Function
+
+    ' MK.OleConn, on the file FreshDb replaces (MK's initializer reads MkData.mdb: not before FreshDb).
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Shared Sub CloseProgramConnection()
+        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
+    End Sub
 
     Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
         Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)

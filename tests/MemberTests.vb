@@ -27,7 +27,7 @@ Public Class MemberTests
         conn = New OleDbConnection(FreshDb())
         For Each m In {New With {.No = "M001", .Name = "王丽", .Mobile = "13800000001"}, New With {.No = "M002", .Name = "李娜", .Mobile = "13800000002"}}
             Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", m.No}, {"MEMBER_NAME", m.Name}, {"MOBILE_NO", m.Mobile}, {"BALANCE", If(m.No = "M001", 500.0, 0.0)},
-                                                 {"BONUS", If(m.No = "M001", 100, 0)}, {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 0}, {"MEMBER_PASSWORD", "123"}, {"SEX", 1},
+                                                 {"BONUS", If(m.No = "M001", 100, 0)}, {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 0}, {"MEMBER_PASSWORD", "123"}, {"SEX", 1}, {"IDENTITY_TYPE", 0}, {"BIRTHDAY_YEAR", "1990/5/6"},
                                                  {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"REG_DATE", Now.ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}})
         Next
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护理"}, {"GROUP_Type", "服务"}})
@@ -202,5 +202,15 @@ Public Class MemberTests
         Assert.Contains("会员卡号重复", msgs)
         Assert.Contains("新会员卡号为：M009", msgs)
         Assert.Equal("王丽", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M009'"))
+    End Sub
+    <Fact>
+    Public Sub RedeemingPointsMovesThemToTheCardBalance()
+        Dim i As Object = Open(Of LORRIDEX.Integral)()
+        PickMember(i, "Consume_Search1", "M002")
+        Assert.Contains("该会员没有可用积分", Click(i, "ButtonX1"))
+        PickMember(i, "Consume_Search1", "M001")
+        Assert.Contains("积分兑换成功", Click(i, "ButtonX1", DialogResult.Yes))
+        Assert.Equal(600.0, Value("select BALANCE + BONUS from MEMBER where MEMBER_NO='M001'"))
+        Assert.Equal(100.0, CDbl(Value("select MONEY_NUM from BONUS_EXCHANGE_HISTORY where MEMBER_NO='1' and BONUS_NUM=100")))
     End Sub
 End Class

@@ -96,20 +96,20 @@ Public Class ProductTests
     ' Sells at checkout (Consume, 订单结算, cash): P01 × count to a walk-in, as the cashier does it.
     Private Sub SellAtCheckout(ByVal count As Integer)
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
-        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 0},
+        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"SEX", 1}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 0},
                                              {"MEMBER_PASSWORD", "123"}, {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}})
         Dim c As LORRIDEX.Consume = Dock(New LORRIDEX.Consume)
         F(c, "TabControl1").SelectedTab = F(c, "TabItem2")
         F(F(c, "Consume_Search4"), "MemberNoOrName").Text = "M001"
-        F(F(c, "Consume_Search4"), "ButtonX1").PerformClick()
+        CType(F(F(c, "Consume_Search4"), "ButtonX1"), Button).PerformClick()
         F(c, "PRODUCT_NO").Text = "P01"
-        F(c, "ButtonX9").PerformClick()
+        CType(F(c, "ButtonX9"), Button).PerformClick()
         F(c, "BUY_COUNT").Value = count
-        F(c, "ButtonX11").PerformClick()
+        CType(F(c, "ButtonX11"), Button).PerformClick()
         Dim pay As Form = F(c, "myZhiFu")
         AddHandler pay.Shown, Sub()
                                   F(pay, "ConsumePWD").Text = "123"
-                                  F(pay, "ButtonX1").PerformClick()
+                                  CType(F(pay, "ButtonX1"), Button).PerformClick()
                               End Sub
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes)))
     End Sub
@@ -287,10 +287,11 @@ Public Class ProductTests
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0)
         SellAtCheckout(2)
         Dim s As LORRIDEX.SaleStat = Dock(New LORRIDEX.SaleStat)
-        F(s, "OPERATOR_ID").Text = "nobody"
+        F(s, "StarData").Value = Today.AddDays(-7)
+        F(s, "EndData").Value = Today.AddDays(-1)
         Click(s, "ButtonX4")
         Assert.Equal(0, F(s, "DataGridViewX1").Rows.Count)
-        F(s, "OPERATOR_ID").Text = ""
+        F(s, "EndData").Value = Today
         Click(s, "ButtonX4")
         Assert.Equal(1, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("200", F(s, "YINGSHOU_MONEY1").Text)

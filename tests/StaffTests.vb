@@ -144,7 +144,7 @@ Public Class StaffTests
     Private Sub AddAttendanceRules()
         Add("check_configuration", "Serial_Number", "1", "Machine_Number", "1", "Baud_Rate", 115200)
         Add("check_calcMonery", "belateMonery", 10.0, "earlyMonery", 5.0, "noWorkMonery", 50.0)
-        Add("check_calc", "belateTime", 5, "earlyTime", 5, "noWorkLog", 1, "noOffdutyLog", 1, "belateByNeglectWorkTime", 120, "earlyByNeglectWorkTime", 120, "offdutyByPushWorkTime", 0)
+        Add("check_calc", "belateTime", 5, "earlyTime", 5, "noWorkLog", "迟到", "noOffdutyLog", "早退", "belateByNeglectWorkTime", 120, "earlyByNeglectWorkTime", 120, "offdutyByPushWorkTime", 0)
         Add("check_baseSet", "baseCountTime", "5", "baseBeginWeekDay", "1", "baseBeginDay", "1")
         Add("check_classManger", "checkCount", 2, "monringStartWorkTime", Today.AddHours(9).ToString, "afternoonOffdutyTime", Today.AddHours(18).ToString)
         Add("check_timeScope", "mStartTime", Today.AddHours(7).ToString, "mEndTime", Today.AddHours(11).ToString, "afOffStartTime", Today.AddHours(16).ToString, "afOffEndTime", Today.AddHours(21).ToString)
@@ -172,20 +172,8 @@ Public Class StaffTests
         Assert.Equal({"张敏", "刘芳"}, list.Items.Cast(Of ListViewItem).Select(Function(it) it.SubItems(1).Text))
         Assert.Equal({"+迟到+正常", "10"}, {list.Items(1).SubItems(9).Text, list.Items(1).SubItems(11).Text})
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "staff-check.xls")
-        IO.File.Delete(file)
-        F(c, "SaveFileDialog").FileName = file
-        Dim t2 As List(Of String) = Nothing
-        Using timer As New Timer With {.Interval = 10}
-            ' The save dialog (Mono's file dialog form) is accepted with its own button.
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If d.Modal AndAlso d.AcceptButton IsNot Nothing AndAlso d.Text = "导出为Excel" Then d.AcceptButton.PerformClick()
-                                       Next
-                                   End Sub
-            timer.Start()
-            t2 = Click(c, "btn_OutExcel_Click")
-        End Using
-        Assert.Equal({"保存成功!"}, t2)
+        Dim save As SaveFileDialog = F(c, "SaveFileDialog")
+        Assert.Equal({"保存成功!"}, SaveAs(c, "btn_OutExcel_Click", save, file))
         Assert.Contains("刘芳", IO.File.ReadAllText(file))
         ' The name filter lists the staff; one chosen counts that staff only.
         F(c, "chbox_Name").Checked = True
@@ -325,7 +313,6 @@ Public Class StaffTests
             Add("SMS_SEND_HISTORY", "RECEIVE_MOBILE_NO", d(0), "SEND_DATETIME", d(1), "MOBILE_NUM", d(2), "SMS_TYPE", d(3), "SMS_CONTENT", d(4), "OPERATOR_ID", "admin")
         Next
         Click(m, "ButtonX4_Click")
-        Console.WriteLine("SMS " & String.Join(";", Column(F(m, "DataGridViewX1"), 0)) & " " & String.Join(";", Column(F(m, "DataGridViewX1"), 3)))
         Assert.Equal("5", F(m, "SmsCount").Text)
         F(m, "SMS_TYPE").SelectedIndex = 2
         Click(m, "ButtonX4_Click")
@@ -336,10 +323,13 @@ Public Class StaffTests
     <Fact>
     Public Sub PayrollAccountingExportsItsSheet()
         Dim p As LORRIDEX.PayrollAccounting = Screen(Of LORRIDEX.PayrollAccounting)()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "staff-payroll.xls")
         Assert.Empty(WithDialog(p, "ButtonX2_Click", "保存为", Sub(d) d.CancelButton.PerformClick()))
-        Console.WriteLine("PAY " & String.Join(";", SaveAs(p, "ButtonX2_Click", F(p, "SaveFileDialog1"), file)))
-        Assert.True(IO.File.Exists(file))
+        ' The handler names the file itself (员工工资表_<date>.xls); the dialog's own name is accepted.
+        Dim save As SaveFileDialog = F(p, "SaveFileDialog1")
+        Assert.Contains("数据导出成功", WithDialog(p, "ButtonX2_Click", save.Title, Sub(d) d.AcceptButton.PerformClick()).Last)
+        Assert.Contains("员工工资表_", save.FileName)
+        Assert.True(IO.File.Exists(save.FileName))
+        IO.File.Delete(save.FileName)
     End Sub
 
     <Fact>
@@ -381,10 +371,9 @@ Public Class StaffTests
     <Fact>
     Public Sub FrmCheckSavesTheRules()
         Dim c As LORRIDEX.frmCheck1 = Screen(Of LORRIDEX.frmCheck1)(False)
+        F(c, "cbo_baseBeginWeekday").Text = ""
         Assert.Equal({"请选择每周从周几开始考勤！"}, Click(c, "btn_baseOk_Click"))
-        F(c, "cbo_baseBeginWeekday").SelectedItem = "星期一"
-        F(c, "cbo_baseBeginDay").SelectedItem = "1"
-        F(c, "cbo_baseCountTime").SelectedItem = "60"
+        F(c, "cbo_baseBeginWeekday").Text = "星期一"
         Assert.Equal({"设置成功！"}, Click(c, "btn_baseOk_Click"))
         For Each n As String In {"belateTime", "earlyTime", "noWorkLog", "noOffdutyLog", "belateByNelectWorkTime", "earlyByNeglectWorkTime", "offdutyByPushWorkTime"}
             F(c, "cbo_" & n).SelectedIndex = 1

@@ -98,8 +98,8 @@ CREATE TABLE check_baseSet (
 CREATE TABLE check_calc (
   belateTime              INT,
   earlyTime               INT,
-  noWorkLog               INT,
-  noOffdutyLog            INT,
+  noWorkLog               TEXT,
+  noOffdutyLog            TEXT,
   belateByNeglectWorkTime INT,
   earlyByNeglectWorkTime  INT,
   offdutyByPushWorkTime   INT

@@ -126,7 +126,7 @@ Public Class ProfitAnalysis
             ' the boxes were reset to 0 first, as ButtonX1_Click does.
             TextBoxX_zong.Text += dt.Rows(i)("COMMISSION_MONEY")  '提成
             xiaoshuo_1.Text += dt.Rows(i)("TOTAL_PRICE")  '销售总额
-            jinghuo_1.Text += dt.Rows(i)("Purchase_PRICE")   '进货总额
+            jinghuo_1.Text += dt.Rows(i)("Purchase_PRICE") * dt.Rows(i)("BUY_COUNT")   '进货总额
             ' The totals are recomputed from the running sums on every row, so after the last row
             ' they reflect the whole result set.
             MAO_MONEY.Text = xiaoshuo_1.Text - jinghuo_1.Text

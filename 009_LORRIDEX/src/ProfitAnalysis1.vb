@@ -132,7 +132,7 @@ Partial Public Class ProfitAnalysis1
             ' they cover all rows.
             TextBoxX_zong.Text = TextBoxX_zong.Text + rs.Rows(i).Item("COMMISSION_MONEY") ''提成总金额
             xiaoshuo_1.Text = xiaoshuo_1.Text + rs.Rows(i).Item("TOTAL_PRICE")           ''小计
-            jinghuo_1.Text = jinghuo_1.Text + rs.Rows(i).Item("Purchase_PRICE")           '进货价格
+            jinghuo_1.Text = jinghuo_1.Text + rs.Rows(i).Item("Purchase_PRICE") * rs.Rows(i).Item("BUY_COUNT") '进货价格
             MAO_MONEY.Text = xiaoshuo_1.Text - jinghuo_1.Text                          ''总毛利润
             zonglirun.Text = xiaoshuo_1.Text - jinghuo_1.Text - TextBoxX_zong.Text     ''总纯利润
         Next

@@ -81,7 +81,7 @@ Public Class SystemHome
         Try
             ' The relative name is resolved against the working directory and search path. Any
             ' failure to start is ignored, so a missing program gives no message.
-            System.Diagnostics.Process.Start("TANCHUANG.exe ")
+            System.Diagnostics.Process.Start("TANCHUANG.exe")
         Catch ex As Exception
 
         End Try

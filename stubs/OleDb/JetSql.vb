@@ -84,6 +84,9 @@ Friend Module JetSql
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             Dim a As DateTime? = AsDate(args(1)), b As DateTime? = AsDate(args(2))
             If a Is Nothing OrElse b Is Nothing Then Return Nothing
+            ' Access counts the midnights between the two (23:00 to 01:00 next day is 1 day); VB's
+            ' "d" counts whole 24 hours, so days are compared by their dates.
+            If String.Equals(CStr(args(0)), "d", StringComparison.OrdinalIgnoreCase) Then Return DateAndTime.DateDiff("d", a.Value.Date, b.Value.Date)
             Return DateAndTime.DateDiff(CStr(args(0)), a.Value, b.Value)
         End Function
     End Class
