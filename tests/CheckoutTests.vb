@@ -26,8 +26,10 @@ Public Class CheckoutTests
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P01"}, {"PRODUCT_NAME", "面霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 10},
-                                                   {"Purchase_PRICE", 60.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}})
+                                                   {"Purchase_PRICE", 60.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}, {"Bar_Code", "6901"}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P02"}, {"PRODUCT_NAME", "眼霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 150.0}, {"STOCK_NUM", 5},
+                                                   {"Purchase_PRICE", 90.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 0.0}, {"Way_ID", 0}, {"Bar_Code", "6902"}})
         Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 5}, {"Owe_Money", 0},
                                              {"MEMBER_PASSWORD", "123"}, {"VALIDITY_DATE", Now.AddYears(1).ToString}, {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}, {"SEX", 0}})
         Db("CHARGE_COUNT").Add(New Hashtable From {{"MEMBER_ID", 1}, {"PRODUCT_INFO_ID", 2}, {"PRODUCT_NO", "S01"}, {"LEAVING_DEAL_TIMES", 5}, {"Recharge_classification", "按单项"}})
@@ -55,19 +57,24 @@ Public Class CheckoutTests
         F(F(c, search), "ButtonX1").PerformClick()
     End Sub
 
-    ' Each time a payment dialog opens, enter the password and press its confirm button.
-    Private passwords As New Dictionary(Of Form, String)
-    Private Sub PayOnShow(ByVal dialog As Form, ByVal password As String)
-        If Not passwords.ContainsKey(dialog) Then
+    ' Each time the dialog opens, act on it (fill it in and press its confirm button).
+    Private onShown As New Dictionary(Of Form, Action(Of Object))
+    Private Sub OnShow(ByVal dialog As Form, ByVal act As Action(Of Object))
+        If Not onShown.ContainsKey(dialog) Then
             AddHandler dialog.VisibleChanged, Sub()
-                                                  If dialog.Visible Then dialog.BeginInvoke(Sub()
-                                                                                                F(dialog, "ConsumePWD").Text = passwords(dialog)
-                                                                                                F(dialog, "CheckPrint").Checked = False
-                                                                                                F(dialog, "ButtonX1").PerformClick()
-                                                                                            End Sub)
+                                                  If dialog.Visible Then dialog.BeginInvoke(Sub() onShown(dialog)(dialog))
                                               End Sub
         End If
-        passwords(dialog) = password
+        onShown(dialog) = act
+    End Sub
+
+    ' A payment dialog: the password, no receipt, confirm.
+    Private Sub PayOnShow(ByVal dialog As Form, ByVal password As String)
+        OnShow(dialog, Sub(d)
+                           F(d, "ConsumePWD").Text = password
+                           F(d, "CheckPrint").Checked = False
+                           F(d, "ButtonX1").PerformClick()
+                       End Sub)
     End Sub
 
     Private Function Value(ByVal sql As String) As Object
@@ -131,5 +138,130 @@ Public Class CheckoutTests
         Assert.False(F(c, "ButtonX22").Enabled) ' 手工选择商品 (return)
         Assert.False(F(c, "Returned_Enter").Enabled)
         Assert.True(F(c, "tishi").Visible)
+    End Sub
+
+    ' Returns and exchanges sit behind the paid-feature check TUIHUANHUO: their buttons are used
+    ' as if it had passed. Puts count of 面霜 (bought at 90 yesterday) on the return list of c
+    ' (Consume or Consume1).
+    Private Sub ReturnList(ByVal c As Object, ByVal count As Integer)
+        Db("DEAL_HISTORY").Add(New Hashtable From {{"DEAL_HISTORY_ID", "D1"}, {"MEMBER_NO", 1}, {"DEAL_DATETIME", Now.AddDays(-1).ToString}})
+        Db("DEAL_DETAIL").Add(New Hashtable From {{"DEAL_HISTORY_ID", "D1"}, {"MEMBER_NO", 1}, {"PRODUCT_INFO_ID", "P01"}, {"ORIGINAL_PRICE", 100.0}, {"DEAR_PRICE", 90.0}, {"BUY_COUNT", 2}})
+        PickMember(c, "TabItem4", "Consume_Search5")
+        For Each b As String In {"ButtonX22", "ButtonX21", "Returned_Enter", "Choose_returned"}
+            F(c, b).Enabled = True
+        Next
+        Assert.Contains("请选中商品后，再加入购买列表！", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX21").PerformClick())))
+        OnShow(F(c, "myFormReturnChoice"), Sub(d) F(d, "ButtonX1").PerformClick()) ' the first product, 面霜
+        F(c, "ButtonX22").PerformClick()
+        F(c, "IntegerInput1").Value = count
+        F(c, "ButtonX21").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ReturnedProductGoesBackToStockAndIsRefundedToTheCard()
+        Dim c As LORRIDEX.Consume = Screen()
+        ReturnList(c, 2)
+        OnShow(F(c, "tuihuozhifu"), Sub(d)
+                                        F(d, "CheckBoxX1").Checked = True ' refund onto the card
+                                        F(d, "XIAOFEIConsumePWD").Text = "123"
+                                        F(d, "CheckPrint1").Checked = False
+                                        F(d, "ButtonX1").PerformClick()
+                                    End Sub)
+        Assert.Contains("退货成功", String.Join("", AnswerDialogs(Sub() F(c, "Returned_Enter").PerformClick(), DialogResult.Yes)))
+        Assert.Equal(12L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
+        Assert.Equal(680.0, CDbl(Value("select BALANCE from MEMBER")))
+        Assert.Equal(2L, CLng(Value("select Returns_Quantity from Return_Of_Goods where Returns_number='P01'")))
+        Assert.Equal(180.0, CDbl(Value("select Prepaid_Card from Return_Summary where Returns_classification='退货'")))
+        Assert.Equal(-18.0, CDbl(Value("select COMMISSION_MONEY from DEAL_DETAIL where Classification='已退货'")))
+    End Sub
+
+    ' One 面霜 back, one 眼霜 (150) out; the difference is taken from the card. Returns the messages.
+    Private Function ExchangeOne(ByVal c As Object) As String
+        ReturnList(c, 1)
+        OnShow(F(c, "Replacementshop"), Sub(d)
+                                            F(d, "PRODUCT_NO").Text = "P02"
+                                            F(d, "ButtonX9").PerformClick()
+                                            F(d, "ButtonX11").PerformClick()
+                                            F(d, "ButtonX2").PerformClick()
+                                        End Sub)
+        F(c, "Choose_returned").PerformClick()
+        OnShow(F(c, "tuihuanzhifu"), Sub(d)
+                                         F(d, "ConsumePWD_1").Text = "123"
+                                         F(d, "CheckPrint_1").Checked = False
+                                         F(d, "ButtonX1").PerformClick()
+                                     End Sub)
+        Return String.Join("", AnswerDialogs(Sub() F(c, "Returned_Enter").PerformClick(), DialogResult.Yes))
+    End Function
+
+    <Fact>
+    Public Sub ExchangedProductMovesBothStocksAndTakesTheDifferenceFromTheCard()
+        Assert.Contains("换货成功", ExchangeOne(Screen()))
+        Assert.Equal(11L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
+        Assert.Equal(4L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P02'")))
+        Assert.Equal(440.0, CDbl(Value("select BALANCE from MEMBER")))
+        Assert.Equal(1L, CLng(Value("select Replacement_Quantity from Replacement_Of_Goods where Replacement_Number='P02'")))
+    End Sub
+
+    <Fact>
+    Public Sub ProductOrderBeyondTheBalanceWarnsAndTakesTheRestInCash()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem2", "Consume_Search4")
+        F(c, "PRODUCT_NO").Text = "6901" ' by bar code
+        F(c, "ButtonX9").PerformClick()
+        F(c, "BUY_COUNT").Value = 6
+        F(c, "ButtonX11").PerformClick()
+        OnShow(F(c, "myZhiFu"), Sub(d)
+                                    F(d, "SHISHOU_CASH").Value = 100 ' the card pays its 500
+                                    F(d, "ConsumePWD").Text = "123"
+                                    F(d, "CheckPrint").Checked = False
+                                    F(d, "ButtonX1").PerformClick()
+                                End Sub)
+        Dim msgs As String = String.Join("", AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes))
+        Assert.Contains("卡内金额不足", msgs)
+        Assert.Contains("支付成功", msgs)
+        Assert.Equal(0.0, CDbl(Value("select BALANCE from MEMBER")))
+        Assert.Equal(4L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
+        Assert.Equal(100.0, CDbl(Value("select SHISHOU_CASH from DEAL_HISTORY where KOUCHU_CARD_BALANCE=500")))
+    End Sub
+
+    ' Records_Check, opened by the returns tab's 查询消费记录 (behind TUIHUANHUO too).
+    <Fact>
+    Public Sub ReturnRecordCheckListsTheMembersPurchases()
+        Dim c As LORRIDEX.Consume = Screen()
+        For Each d In {New With {.No = "D1", .P = "P01", .Price = 90.0}, New With {.No = "D2", .P = "P02", .Price = 150.0}}
+            Db("DEAL_HISTORY").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.No}, {"MEMBER_NO", 1}, {"DEAL_DATETIME", Now.AddDays(-1).ToString}})
+            Db("DEAL_DETAIL").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.No}, {"MEMBER_NO", 1}, {"PRODUCT_INFO_ID", d.P}, {"DEAR_PRICE", d.Price}, {"BUY_COUNT", 1}})
+        Next
+        PickMember(c, "TabItem4", "Consume_Search5")
+        F(c, "ButtonX16").Enabled = True
+        Dim list As ListView = F(F(c, "RecordsCheck"), "ListViewEx1")
+        OnShow(F(c, "RecordsCheck"), Sub(d) F(d, "ButtonX2").PerformClick()) ' 关闭
+        F(c, "TextBoxX20").Text = "S01"
+        Assert.Contains("没有找到该会员的消费记录", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX16").PerformClick())))
+        F(c, "TextBoxX20").Text = "6902" ' 眼霜's bar code
+        AnswerDialogs(Sub() F(c, "ButtonX16").PerformClick())
+        Assert.Equal("P02", list.Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        F(c, "TextBoxX20").Text = ""
+        Assert.Contains("所有消费记录", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX16").PerformClick(), DialogResult.Yes)))
+        Assert.Equal(2, list.Items.Count)
+    End Sub
+
+    ' Consume1, the Form twin the section panels open, names its operator by caozuoyuan (its Tag
+    ' stays empty): with deal messages on platform 2, its exchange still finishes.
+    <Fact>
+    Public Sub Consume1ExchangeWithDealMessagesOnFinishes()
+        Screen().FindForm.Close()
+        Db("SYS_INFO").Update(New Hashtable From {{"IS_SEND_DEAL_SMS", "Y"}, {"SMS_Platform", "2"}}, "1=1")
+        Dim w As New LORRIDEX.Consume1
+        F(w, "PictureBox5").Visible = False
+        w.caozuoyuan("admin")
+        Dim msgs As String = ""
+        OnShow(w, Sub(c)
+                      msgs = ExchangeOne(c)
+                      w.Close()
+                  End Sub)
+        w.ShowDialog()
+        Assert.Contains("换货成功", msgs)
+        Assert.Equal("admin", Value("select OPERATOR_ID from Replacement_Of_Goods"))
     End Sub
 End Class

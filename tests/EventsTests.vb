@@ -3,7 +3,8 @@ Imports Xunit
 
 ' Issue 11: events that no code handled. Each screen is built as MenuClick (the UserControl with
 ' the operator's row as Tag, docked in a shown Form) or a section panel (the Form twin, caozuoyuan
-' set, shown) builds it, on a fresh MkData.mdb with two members.
+' set, shown) builds it, on a fresh MkData.mdb with two members. The skin test is a paid feature
+' (PIFUCESHI) that the trial refuses: its member button is run through its handler.
 Public Class EventsTests
     Private conn As OleDbConnection
 
@@ -66,16 +67,19 @@ Public Class EventsTests
         For Each t As Type In {GetType(LORRIDEX.CRM), GetType(LORRIDEX.CRM1), GetType(LORRIDEX.SkinTest), GetType(LORRIDEX.SkinTest1)}
             Dim s As Object = GetType(EventsTests).GetMethod("Open", BindingFlags.Instance Or BindingFlags.NonPublic).MakeGenericMethod(t).Invoke(Me, Nothing)
             Dim picker As Form = F(s, "xuanzehuiyuan1"), query As String = ""
-            AddHandler picker.Shown, Sub()
-                                         F(picker, "huiyuan_text1").Text = query
-                                         F(picker, "ButtonX2").PerformClick()
-                                         F(picker, "ButtonX12").PerformClick()
-                                     End Sub
+            Dim pick As New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler pick.Tick, Sub()
+                                      If Not picker.Visible Then Exit Sub
+                                      F(picker, "huiyuan_text1").Text = query
+                                      F(picker, "ButtonX2").PerformClick()
+                                      F(picker, "ButtonX12").PerformClick()
+                                  End Sub
             For Each query In {"无此会员", "M002"}
-                F(s, "ButtonX4").PerformClick()
+                t.GetMethod("ButtonX4_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {s, EventArgs.Empty})
                 If query <> "M002" Then Assert.Equal("", F(s, "MEMBER_NO").Text)
             Next
-            Assert.Equal({"M002", "李娜", "13800000002", "女", "2"}, {F(s, "MEMBER_NO").Text, F(s, "MEMBER_NAME").Text, F(s, "MOBILE_NO1").Text, F(s, "TextBoxX5").Text, F(s, "ID").Text})
+            Assert.Equal(t.Name & " M002 李娜 13800000002 女 2", String.Join(" ", t.Name, F(s, "MEMBER_NO").Text, F(s, "MEMBER_NAME").Text, F(s, "MOBILE_NO1").Text, F(s, "TextBoxX5").Text, F(s, "ID").Text))
+            pick.Dispose()
             CType(If(TypeOf s Is Form, s, s.Parent), Form).Close()
         Next
     End Sub
@@ -99,15 +103,15 @@ Public Class EventsTests
             PickMember(m, "M001")
             Dim changer As Form = F(m, "myChangeNo"), texts As New List(Of String)
             AddHandler changer.Shown, Sub()
-                                          For Each no As String In {"M002", "M000"}
+                                          For Each no As String In {"M002", "M009"}
                                               F(changer, "New_MEMBER_NO").Text = no
                                               texts.AddRange(AnswerDialogs(Sub() F(changer, "ButtonX1").PerformClick()))
                                           Next
                                       End Sub
             F(m, "ButtonX4").PerformClick()
-            Assert.Equal({"会员卡号重复", "会员换卡成功"}, texts.Select(Function(x) x.Trim.Substring(0, 6)))
-            Assert.Equal("M000", F(m, "MEMBER_NO").Text)
-            Assert.Equal(1L, CLng(Value("select count(*) from MEMBER where MEMBER_NO='M000' and MEMBER_NAME='王丽'")))
+            Assert.Matches("会员卡号重复.*\|.*会员换卡成功！新会员卡号为：M009", String.Join("|", texts))
+            Assert.Equal("M009", F(m, "MEMBER_NO").Text)
+            Assert.Equal(1L, CLng(Value("select count(*) from MEMBER where MEMBER_NO='M009' and MEMBER_NAME='王丽'")))
             CType(If(TypeOf m Is Form, m, m.Parent), Form).Close()
         Next
     End Sub

@@ -117,10 +117,20 @@ Public Class MemberTests
     End Sub
     ' When a picker dialog opens, selects its first list row and presses its confirm button.
     Private Shared Sub ConfirmOnShow(ByVal dialog As Form, ByVal list As String, ByVal confirm As String)
-        AddHandler dialog.Shown, Sub()
-                                     F(dialog, list).Items(0).Selected = True
-                                     F(dialog, confirm).PerformClick()
-                                 End Sub
+        OnShow(dialog, Sub()
+                           F(dialog, list).Items(0).Selected = True
+                           F(dialog, confirm).PerformClick()
+                       End Sub)
+    End Sub
+    ' Runs action once, inside the dialog's modal loop, the next time it is shown (Shown fires only the first time).
+    Private Shared Sub OnShow(ByVal dialog As Form, ByVal action As Action)
+        Dim once As EventHandler = Nothing
+        once = Sub()
+                   If Not dialog.Visible Then Return
+                   RemoveHandler dialog.VisibleChanged, once
+                   dialog.BeginInvoke(action)
+               End Sub
+        AddHandler dialog.VisibleChanged, once
     End Sub
 
     <Fact>
@@ -212,5 +222,214 @@ Public Class MemberTests
         Assert.Contains("积分兑换成功", Click(i, "ButtonX1", DialogResult.Yes))
         Assert.Equal(600.0, Value("select BALANCE + BONUS from MEMBER where MEMBER_NO='M001'"))
         Assert.Equal(100.0, CDbl(Value("select MONEY_NUM from BONUS_EXCHANGE_HISTORY where MEMBER_NO='1' and BONUS_NUM=100")))
+    End Sub
+    <Fact>
+    Public Sub GiftCatalogueAddsGiftsRefusesADuplicateAndEditsOne()
+        Dim g As Object = Open(Of LORRIDEX.IntegralGifts)()
+        Assert.Contains("请输入礼品编号", Click(g, "ButtonX1"))
+        For Each n In {1, 2}
+            F(g, "GIFTS_NO1").Text = "L0" & n
+            F(g, "GIFTS_NAME1").Text = "面膜" & n
+            F(g, "Exchange_Integral1").Value = 100 * n
+            Assert.Contains("礼品信息添加成功", Click(g, "ButtonX1"))
+        Next
+        Assert.Contains("已经有该礼品编号", Click(g, "ButtonX1"))
+        F(g, "ListViewEx1").Items(0).Selected = True
+        F(g, "Exchange_Integral1").Value = 150
+        Assert.Contains("礼品信息修改成功", Click(g, "ButtonX2"))
+        Assert.Equal("L01面膜1150.0|L02面膜2200.0", Value("select group_concat(GIFTS_NO || GIFTS_NAME || Exchange_Integral, '|') from (select * from Gifts_INFO order by GIFTS_NO)"))
+    End Sub
+    ' Answers the member picker (xuanzehuiyuan) when it opens: the row of card no, then its OK button.
+    Private Shared Sub PickOnShow(ByVal picker As Form, ByVal no As String)
+        OnShow(picker, Sub()
+                           For Each r As DataGridViewRow In F(picker, "DataGridViewX1").Rows
+                               r.Selected = (CStr(r.Cells(0).Value) = no)
+                           Next
+                           F(picker, "ButtonX12").PerformClick()
+                       End Sub)
+    End Sub
+    ' Two skin test categories with their items.
+    Private Sub AddSkinTests()
+        For Each p In {New With {.Part = "面部", .Items = {"干性", "毛孔粗大"}}, New With {.Part = "眼部", .Items = {"黑眼圈"}}}
+            Db("Skin_Test_Table").Add(New Hashtable From {{"Skin_Part", p.Part}})
+            For Each c In p.Items
+                Db("Test_Content").Add(New Hashtable From {{"ID", CLng(Value("select max(ID) from Skin_Test_Table"))}, {"Skin_Content", c}})
+            Next
+        Next
+    End Sub
+
+    ' The save sits behind the paid feature PIFUCESHI (its buttons stay disabled): their handlers run directly.
+    <Fact>
+    Public Sub SkinTestSavesEachCategoryOnceForTheChosenMember()
+        Dim s As Object = Open(Of LORRIDEX.SkinTest)()
+        AddSkinTests()
+        s.LoadVwList()
+        Assert.Contains("没有选择会员", Handler(s, "baocun_Click", DialogResult.OK))
+        PickOnShow(F(s, "xuanzehuiyuan1"), "M001")
+        Handler(s, "ButtonX4_Click", DialogResult.OK)
+        Assert.Equal("王丽", F(s, "MEMBER_NAME").Text)
+        For Each i In {0, 1}
+            F(s, "ListViewEx1").SelectedItems.Clear()
+            F(s, "ListViewEx1").Items(i).Selected = True
+            Handler(s, "ButtonX8_Click", DialogResult.OK)
+            Handler(s, "tianjia_Click", DialogResult.OK)
+            Assert.Contains("测试添加成功", Handler(s, "baocun_Click", DialogResult.OK))
+        Next
+        Assert.Contains("已经添加了该会员测试记录", Handler(s, "baocun_Click", DialogResult.OK))
+        Assert.Equal("面部干性;毛孔粗大;|眼部黑眼圈;", Value("select group_concat(Skin_Part || Skin_Content, '|') from Skin_test_records where MEMBER_NO='M001' and Testers='小张' and OPERATOR_ID='admin'"))
+        Assert.Equal(1L, CLng(Value("select count(distinct Identifier) from Skin_test_records")))
+    End Sub
+
+    ' TestResults as SkinTest's 所有测试结果 opens it, and TestView as its double-click does.
+    <Fact>
+    Public Sub SkinTestResultsListATestEditItAndDeleteIt()
+        Admin()
+        AddSkinTests()
+        For Each r In {New With {.Id = "1", .Part = "面部", .Content = "干性;毛孔粗大;"}, New With {.Id = "2", .Part = "眼部", .Content = "黑眼圈;"}}
+            Db("Skin_test_records").Add(New Hashtable From {{"Identifier", "T1"}, {"ID", r.Id}, {"MEMBER_ID", "1"}, {"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"},
+                                                            {"Skin_Part", r.Part}, {"Skin_Content", r.Content}, {"Summarize_the_contents", "补水"}, {"Test_Date", Now.ToString}, {"Testers", "小张"}, {"OPERATOR_ID", "admin"}})
+        Next
+        Dim t As New LORRIDEX.TestResults
+        t.Memeber_ID("1", "王丽", "admin")
+        t.Show()
+        Assert.Equal("1、面部[干性;毛孔粗大]" & vbCrLf & "2、眼部[黑眼圈]", F(t, "ListViewEx1").Items(0).SubItems(7).Text)
+        Assert.Contains("请选择您要删除的记录", Click(t, "ButtonX4"))
+        Dim v As New LORRIDEX.TestView
+        v.ceshi("T1")
+        v.Show()
+        F(v, "ListViewEx1").Items(0).Selected = True
+        F(v, "cheshilr").SetItemChecked(1, False)
+        F(v, "tianjia").PerformClick()
+        Assert.Contains("测试修改成功", Click(v, "ButtonX10"))
+        Assert.Equal("干性;", Value("select Skin_Content from Skin_test_records where ID='1'"))
+        F(t, "ListViewEx1").Items(0).Selected = True
+        Assert.Contains("测试内容,全部清除成功", Click(t, "ButtonX4"))
+        Assert.Equal(0L, CLng(Value("select count(*) from Skin_test_records")))
+    End Sub
+
+    ' The save sits behind the paid feature KEHUHUIFANG (its button stays disabled): its handler runs directly.
+    <Fact>
+    Public Sub FollowUpVisitIsRegisteredForEachChosenMember()
+        Dim c As Object = Open(Of LORRIDEX.CRM)()
+        Assert.Contains("没有选择会员", Handler(c, "ButtonX1_Click", DialogResult.OK))
+        For Each m In {"M001", "M002"}
+            PickOnShow(F(c, "xuanzehuiyuan1"), m)
+            F(c, "ButtonX4").PerformClick()
+            F(c, "huifang").Text = "回访" & m
+            F(c, "jieguo").Text = "满意"
+            Assert.Contains("客户回访登记成功", Handler(c, "ButtonX1_Click", DialogResult.OK))
+        Next
+        Assert.Equal("1回访M001王丽|2回访M002李娜", Value("select group_concat(Member_ID || Theme || Member_NAME, '|') from Customers_New where Staff=1 and Return_Visit_Results='满意'"))
+    End Sub
+
+    ' CRMDetails as CRM's 所有回访记录 opens it, ClientModify as its double-click does.
+    <Fact>
+    Public Sub FollowUpHistoryListsAMembersVisitsModifiesOneAndDeletesOne()
+        Admin()
+        For Each t In {"初访", "复访"}
+            Db("Customers_New").Add(New Hashtable From {{"Theme", t}, {"Member_ID", 1}, {"Member_NAME", "王丽"}, {"Type_Of_Task", "回访"}, {"Staff", 1},
+                                                        {"Revisiting_Time", Now.ToString}, {"Status", "进行中"}, {"OPERATOR_ID", "admin"}})
+        Next
+        Dim d As New LORRIDEX.CRMDetails
+        d.Memeber_ID("1", "王丽", "admin")
+        d.Show()
+        Assert.Equal(2, F(d, "ListViewEx2").Items.Count)
+        Assert.Contains("请选择您要删除的记录", Click(d, "ButtonX4"))
+        Dim m As New LORRIDEX.ClientModify
+        m.ceshi(1)
+        m.Show()
+        Assert.Equal("初访", F(m, "huifang").Text)
+        F(m, "huifang").Text = "初访改"
+        Assert.Contains("客户回访修改成功", Click(m, "ButtonX1"))
+        F(d, "ListViewEx2").Items(1).Selected = True
+        Assert.Contains("除成功", Click(d, "ButtonX4"))
+        Assert.Equal("初访改回访进行中", Value("select group_concat(Theme || Type_Of_Task || Status) from Customers_New"))
+    End Sub
+
+    ' MemberDetails as CRM's 会员详细资料 opens it.
+    <Fact>
+    Public Sub MemberDetailsShowsTheCardAndSavesAnEdit()
+        Admin()
+        Db("Charge_Count").Add(New Hashtable From {{"MEMBER_ID", 1}, {"PRODUCT_NO", "S01"}, {"LEAVING_DEAL_TIMES", 3}})
+        Dim d As New LORRIDEX.MemberDetails
+        d.ShowMemeber("1")
+        d.Show()
+        Assert.Equal("M001王丽500有效", F(d, "MEMBER_NO").Text & F(d, "MEMBER_NAME").Text & F(d, "BALANCE").Text & F(d, "MEMBER_STATE").Text)
+        Assert.Equal("总次数：3", F(d, "LEAVING_DEAL_TIMES").Text)
+        F(d, "RMEMBER_PASSWORD").Text = "999"
+        Assert.Contains("密码输入不一致", Click(d, "ButtonX1"))
+        F(d, "RMEMBER_PASSWORD").Text = "123"
+        F(d, "MOBILE_NO").Text = "13977778888"
+        Assert.Contains("会员信息修改成功", Click(d, "ButtonX1"))
+        Assert.Equal("王丽13977778888", Value("select MEMBER_NAME || MOBILE_NO from MEMBER where MEMBER_ID=1"))
+    End Sub
+
+    ' The appointments of the caller pop-up: TanPing as 008's loadTP builds it, with its MemberEvent.
+    <Fact>
+    Public Sub AppointmentsAreAddedChangedAndDeletedInTheCallerPopUp()
+        Admin()
+        Db("MEMBER").Update(New Hashtable From {{"TEL", "0731-1"}}, "MEMBER_ID=1")
+        Dim t As New LORRIDEX.TanPing
+        t.LoadData(Db("MEMBER").Find("", "MEMBER_ID=1", "").Rows(0))
+        t.Show()
+        Dim e As Object = F(t, "MemberEvent1")
+        Assert.Contains("没有设置[事件提醒标题]", Click(e, "ButtonX2"))
+        For Each title In {"护理预约", "复诊预约"}
+            F(e, "TITLE").Text = title
+            Assert.Contains("事件保存成功", Click(e, "ButtonX2"))
+        Next
+        F(e, "ListViewEx1").Items(0).Selected = True
+        F(e, "TITLE").Text = "护理改期"
+        Assert.Contains("事件修改成功", Click(e, "ButtonX3"))
+        F(e, "ListViewEx1").SelectedItems.Clear()
+        F(e, "ListViewEx1").Items(1).Selected = True
+        Assert.Contains("事件删除成功", Click(e, "ButtonX4"))
+        Assert.Equal("护理改期", Value("select group_concat(TITLE) from EVENT_ALERT where MEMBER_ID=1"))
+    End Sub
+
+    ' A service package (group T01 with two services) for HYFunds' package and gift tabs.
+    Private Sub AddPackage()
+        Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "美白套餐"}, {"GROUP_Type", "服务"}, {"FW_Number", "T01"}})
+        For Each s In {"S02", "S03"}
+            Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", s}, {"PRODUCT_NAME", "美白" & s}, {"PRODUCT_GROUP_ID", 2}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 0}, {"Purchase_PRICE", 100.0}, {"PRODUCT_Type", "服务"}})
+        Next
+    End Sub
+
+    ' The package and gift buttons sit behind the paid feature TAOCANCHONGZHI: their handlers run directly.
+    <Fact>
+    Public Sub SellingAPackageAddsItsServicesToTheCard()
+        Dim h As Object = Open(Of LORRIDEX.HYFunds)()
+        AddPackage()
+        PickMember(h, "Consume_Search1", "M001")
+        F(h, "TabControl1").SelectedTab = F(h, "TabItem2")
+        ConfirmOnShow(F(h, "myselectserver"), "ListViewEx2", "ButtonX6")
+        Handler(h, "ButtonX12_Click", DialogResult.OK)
+        ConfirmOnShow(F(h, "taocanxuanze1"), "ListViewEx1", "ButtonX1")
+        Handler(h, "ButtonX9_Click", DialogResult.OK)
+        Dim pack As DataGridViewRow = F(h, "DataGridViewX2").Rows(0), item As DataGridViewRow = F(h, "DataGridViewX3").Rows(0)
+        Assert.Contains("输入次数超过套餐(美白套餐)购买次数", String.Join("", AnswerDialogs(Sub() item.Cells(4).Value = "5")))
+        pack.Cells(2).Value = "300"
+        pack.Cells(5).Value = "5"
+        item.Cells(4).Value = "5"
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal("T01美白套餐300.0", Value("select FW_Number || GROUP_NAME || Paid_in_money from Package_table where Member_ID='1' and Recharge_classification='充套餐'"))
+        Assert.Equal(5L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=1 and PRODUCT_NO='S02' and Recharge_classification='按套餐'")))
+    End Sub
+
+    <Fact>
+    Public Sub GivingAPackageAddsItsServicesAsGifts()
+        Dim h As Object = Open(Of LORRIDEX.HYFunds)()
+        AddPackage()
+        F(h, "TabControl1").SelectedTab = F(h, "TabItem5")
+        Handler(h, "ButtonX6_Click", DialogResult.OK)
+        Assert.Equal("未选择会员不能操作，请先选择会员！", F(h, "zhuangtailan").Text)
+        PickMember(h, "Consume_Search1", "M002")
+        ConfirmOnShow(F(h, "Selectfuwu1"), "ListViewEx2", "ButtonX6")
+        Handler(h, "ButtonX6_Click", DialogResult.OK)
+        ConfirmOnShow(F(h, "taocanxuanze2"), "ListViewEx1", "ButtonX1")
+        Handler(h, "ButtonX18_Click", DialogResult.OK)
+        F(h, "DataGridViewX5").Rows(0).Cells(4).Value = "2"
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S02' and Recharge_classification='赠送'")))
     End Sub
 End Class

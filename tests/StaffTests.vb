@@ -172,8 +172,9 @@ Public Class StaffTests
         Assert.Equal({"张敏", "刘芳"}, list.Items.Cast(Of ListViewItem).Select(Function(it) it.SubItems(1).Text))
         Assert.Equal({"+迟到+正常", "10"}, {list.Items(1).SubItems(9).Text, list.Items(1).SubItems(11).Text})
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "staff-check.xls")
-        Dim save As SaveFileDialog = F(c, "SaveFileDialog")
-        Assert.Equal({"保存成功!"}, SaveAs(c, "btn_OutExcel_Click", save, file))
+        IO.File.Delete(file)
+        F(c, "SaveFileDialog").FileName = file
+        Assert.Equal({"保存成功!"}, WithDialog(c, "btn_OutExcel_Click", "导出为Excel", Sub(d) d.AcceptButton.PerformClick()))
         Assert.Contains("刘芳", IO.File.ReadAllText(file))
         ' The name filter lists the staff; one chosen counts that staff only.
         F(c, "chbox_Name").Checked = True
@@ -224,12 +225,6 @@ Public Class StaffTests
             timer.Start()
             Return Click(o, handler)
         End Using
-    End Function
-
-    Private Shared Function SaveAs(ByVal o As Object, ByVal handler As String, ByVal dialog As SaveFileDialog, ByVal file As String) As List(Of String)
-        IO.File.Delete(file)
-        dialog.FileName = file
-        Return WithDialog(o, handler, dialog.Title, Sub(d) d.AcceptButton.PerformClick())
     End Function
 
     <Fact>
@@ -366,6 +361,7 @@ Public Class StaffTests
         Assert.Equal({"保存成功！"}, Click(m, "btn_SaveConfig_Click"))
         Assert.Equal("USB|2|115200", String.Join("|", Rows("select * from check_configuration").Rows.Cast(Of DataRow).Single.ItemArray))
         Click(m, "btn_Disconnection_Click")
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKey("ZKK28", False)
     End Sub
 
     <Fact>

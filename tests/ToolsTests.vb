@@ -78,19 +78,28 @@ Public Class ToolsTests
         End If
     End Sub
 
-    ' Clicks a button that opens a modal picker of type T, and does the user's part in it.
-    Private Shared Sub Pick(Of T As Form)(ByVal o As Object, ByVal button As String, ByVal inPicker As Action(Of Object))
+    ' Clicks a button that opens a modal picker of type T, and does the user's part in it. Any
+    ' other dialog that opens instead is answered OK; their texts are returned.
+    Private Shared Function Pick(Of T As Form)(ByVal o As Object, ByVal button As String, ByVal inPicker As Action(Of Object)) As String
+        Dim others As String = ""
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
-                                       Dim picker As Form = Application.OpenForms.OfType(Of T).FirstOrDefault
-                                       If picker Is Nothing OrElse Not picker.Visible Then Return
-                                       timer.Stop()
-                                       inPicker(picker)
+                                       Dim picker As Form = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal)
+                                       If picker IsNot Nothing Then
+                                           timer.Stop()
+                                           inPicker(picker)
+                                           Return
+                                       End If
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList
+                                           others &= f.Text & "|"
+                                           f.DialogResult = DialogResult.OK
+                                       Next
                                    End Sub
             timer.Start()
             Press(F(o, button))
         End Using
-    End Sub
+        Return others
+    End Function
 
     Private Shared Function SentFile() As String
         Return Path.Combine(Application.StartupPath, "SmsGateway.sent.txt")
@@ -143,6 +152,9 @@ Public Class ToolsTests
     End Function
 
     Private Shared Function Login(ByVal user As String, ByVal password As String) As DataRow
+        ' 002's own shared connection (Module1.OleConn) may still be open on an earlier test's MkData.mdb.
+        Dim oleConn As Object = LanlaLin.GetType("LanlaLin.Module1").GetField("OleConn").GetValue(Nothing)
+        If oleConn.State = ConnectionState.Open Then oleConn.Close()
         Dim form As Object = LanlaLin.CreateInstance("LanlaLin.LoginForm")
         form.adminquanxian()
         Return form.login(user, password)
@@ -346,7 +358,12 @@ Public Class ToolsTests
         Dim texts As String = ""
         For Each op In {"xiaoli", "admin"}
             settings.Tag = Login(op, If(op = "admin", "admin", "1"))
-            Pick(Of LORRIDEX.DataBackSet1)(settings, "shujubeifen_1", Sub(d) texts &= Click(d, "ButtonX5"))
+            Dim d As Form = Nothing
+            Pick(Of LORRIDEX.DataBackSet1)(settings, "shujubeifen_1", Sub(f)
+                                                                          d = f
+                                                                          d.DialogResult = DialogResult.Cancel
+                                                                      End Sub)
+            texts &= Click(d, "ButtonX5")
         Next
         Assert.Contains("您不是[admin]帐户不能使用该功能", texts)
         Assert.Contains("您目前上传的数据为：2 条", texts)

@@ -82,15 +82,18 @@ Partial Public Class MainForm
     ' USBKey加密狗 增加  End ==============================
 
     ' Every ribbon button and the home button shouye_1 open their screens through MenuClick, with
-    ' the button as sender (its Name and Tag are what MenuClick reads).
+    ' the button as sender (its Name and Tag are what MenuClick reads). Load comes again after a
+    ' change of shift (Relief): each button is joined once.
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        For Each bar As RibbonBar In RibbonControl1.Controls.OfType(Of RibbonPanel).SelectMany(Function(p) p.Controls.OfType(Of RibbonBar))
-            For Each item As BaseItem In bar.Items
-                AddHandler item.Click, AddressOf MenuClick
-            Next
+        For Each item As BaseItem In RibbonControl1.Controls.OfType(Of RibbonPanel).SelectMany(Function(p) p.Controls.OfType(Of RibbonBar)).SelectMany(Function(b) b.Items)
+            RemoveHandler item.Click, AddressOf MenuClick
+            AddHandler item.Click, AddressOf MenuClick
         Next
-        AddHandler shouye_1.Click, AddressOf MenuClick
         KeyPreview = True
+    End Sub
+
+    Private Sub shouye_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles shouye_1.Click
+        MenuClick(sender, e)
     End Sub
 
     ' F1-F6 as Label1 lists them: new member, recharge, checkout, members, consumption records,

@@ -7,6 +7,10 @@ Module Module1
     Dim Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\MkData.mdb"
     Public OleConn As OleDbConnection = New OleDbConnection(Connstr)
 
+    ' Under Mono a first load of LORRIDEX.dll by the Windows path below keeps the backslash in its
+    ' location, and its native calls (user32, kernel32) then miss the libraries beside it: it is
+    ' loaded by its reference first, and the LoadFrom below returns this same assembly.
+    Private LorridexByReference As System.Reflection.Assembly = GetType(LORRIDEX.MK).Assembly
     ''这一段等于新建当前项目的实例 .与之对应的是MKCRM项目里的实例调用分流函数
     Public assembly As System.Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\LORRIDEX.dll")
     Public LoginInfo As DataRow
@@ -75,7 +79,7 @@ Module Module1
         End If
 
         ' These utility entries skip the rights check.
-        If InStr(";HomePage;ExitSystem;OfficialSite;SysHelp;FanYi;CNotepad;Calc;Calendar;telshow;TANCHUANG;", Modulename) <= 0 Then
+        If InStr(";HomePage;ExitSystem;OfficialSite;SysHelp;FanYi;CNotepad;Calc;Calendar;telshow;TANCHUANG;ConsumeSearch;AddFundsSearch;", Modulename) <= 0 Then
 
             ' Rights for this screen are stored under "CaoZuoYuanSet1".
             If Modulename = "CaoZuoYuanSet" Then Modulename = Modulename & "1"

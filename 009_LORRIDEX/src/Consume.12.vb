@@ -54,14 +54,14 @@ Partial Public Class Consume
         itmProduct1.SubItems.Add(IntegerInput1.Value)
         itmProduct1.SubItems.Add(TextBoxX16.Text * IntegerInput1.Value)
         ' Way_ID "1" pays a fixed commission per unit, e.g. 3 units at 5 give 15. Way_ID "0" pays
-        ' a percentage of DEAR_PRICE times BUY_COUNT, e.g. 200 × 2 × 5 / 100 = 20. The other
+        ' a percentage of TextBoxX16 times IntegerInput1, e.g. 200 × 2 × 5 / 100 = 20. The other
         ' listed combinations add "0" so the column still exists.
         If Product1("Way_ID").ToString = "1" And (Product1("Deduct_a_percentage").ToString <> "0") Then
-            itmProduct1.SubItems.Add(BUY_COUNT.Value * Product1("Deduct_a_percentage"))
-            tichen_total.Text = yingcang_total.Text + (BUY_COUNT.Value * Product1("Deduct_a_percentage"))
+            itmProduct1.SubItems.Add(IntegerInput1.Value * Product1("Deduct_a_percentage"))
+            tichen_total.Text = yingcang_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
         ElseIf (Product1("Way_ID").ToString = "0" And (Product1("Deduct_a_percentage").ToString <> "0")) Then
-            itmProduct1.SubItems.Add((DEAR_PRICE.Text * BUY_COUNT.Value) * (Product1("Deduct_a_percentage") / 100))
-            tichen_total.Text = yingcang_total.Text + ((DEAR_PRICE.Text * BUY_COUNT.Value) * (Product1("Deduct_a_percentage") / 100))
+            itmProduct1.SubItems.Add((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
+            tichen_total.Text = yingcang_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
         ElseIf (Product1("Way_ID").ToString = "" And (Product1("Deduct_a_percentage").ToString = "")) Then
             itmProduct1.SubItems.Add("0")
             tichen_total.Text = "0"

@@ -53,11 +53,11 @@ Partial Public Class Consume1
 
         '提成
         If Product1("Way_ID").ToString = "1" And Product1("Deduct_a_percentage").ToString <> "0" Then '1为金额
-            item.SubItems.Add(BUY_COUNT.Value * Product1("Deduct_a_percentage"))
-            tichen_total.Text = yingcang_total.Text + (BUY_COUNT.Value * Product1("Deduct_a_percentage"))
+            item.SubItems.Add(IntegerInput1.Value * Product1("Deduct_a_percentage"))
+            tichen_total.Text = yingcang_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
         ElseIf Product1("Way_ID").ToString = "0" And Product1("Deduct_a_percentage").ToString <> "0" Then
-            item.SubItems.Add(((DEAR_PRICE.Text * BUY_COUNT.Value) * (Product1("Deduct_a_percentage") / 100)))
-            tichen_total.Text = yingcang_total.Text + ((DEAR_PRICE.Text * BUY_COUNT.Value) * (Product1("Deduct_a_percentage") / 100))
+            item.SubItems.Add(((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100)))
+            tichen_total.Text = yingcang_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
         ElseIf Product1("Way_ID").ToString = "" And Product1("Deduct_a_percentage").ToString = "" Then
             item.SubItems.Add("0")
             tichen_total.Text = "0"

@@ -243,7 +243,7 @@ Partial Public Class Consume1
                     thread3.Start()
                 ElseIf loadSysInfo("SMS_Platform").ToString = "2" Then
                     Dim bydxs As New bayouduanxing
-                    bydxs.duanxinglr(CurrMember("MOBILE_NO").ToString, msg1, "退货提示短信", Me.Tag("ADMIN_ID"))
+                    bydxs.duanxinglr(CurrMember("MOBILE_NO").ToString, msg1, "退货提示短信", caozuoyuan1)
                     bydxs.bayoudx(loadSysInfo("SMS_ACCOUT").ToString, loadSysInfo("SMS_PASSWORD").ToString, msg1, CurrMember("MOBILE_NO").ToString, "N")
                 End If
             End If

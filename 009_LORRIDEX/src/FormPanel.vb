@@ -5,8 +5,7 @@ Public Class FormPanel(Of T As {Form, New})
     Inherits UserControl
     Public ReadOnly Twin As New T
 
-    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-        MyBase.OnLoad(e)
+    Public Sub New()
         Twin.TopLevel = False
         Twin.Dock = DockStyle.Fill
         ' The Form's close pictures (PictureBox4 and its hover copy PictureBox5): the panel stays
@@ -14,6 +13,10 @@ Public Class FormPanel(Of T As {Form, New})
         Twin.Controls("PictureBox4").Visible = False
         Twin.Controls("PictureBox5").Visible = False
         Controls.Add(Twin)
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
         Twin.Show()
     End Sub
 End Class

@@ -276,7 +276,9 @@ Public Class Member1
         UpdateSQL("MEMBER", m, "MEMBER_ID=" & CurrMember("MEMBER_ID"), "", True)
         MsgBox("    会员换卡成功！新会员卡号为：" & NewMemberNo & "     ", MsgBoxStyle.Information, "会员换卡")
         myChangeNo.Close()
-        Consume_Search1.Rselect()
+        ' Found again by its new number: the list's old position may now hold another member.
+        Consume_Search1.MemberNoOrName.Text = NewMemberNo
+        Consume_Search1.ButtonX1.PerformClick()
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click

@@ -21,8 +21,9 @@ Public Class Records_Check
         Me.returnProductNo = returnProductNo
     End Sub
 
-    Private Sub Records_Check_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadRecords()
+    ' The one instance of each caller is shown again for each query, and Load runs only once.
+    Private Sub Records_Check_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Me.Visible Then LoadRecords()
     End Sub
 
     Public Sub LoadRecords()

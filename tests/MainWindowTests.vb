@@ -1,0 +1,133 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue 9: LanlaLin's login and main window (LoginForm; MainForm's ribbon joined to
+' Module1.MenuClick, which docks the screens in MainPanel), on a fresh MkData.mdb, with the program's
+' own instances (My.Forms) and Module1's fields; and 001's MemberReservation1 (issue 7), built in
+' LORRIDEX, opened as MemberManagement opens it.
+Public Class MainWindowTests
+    Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private Shared ReadOnly Lanla As Assembly = GetType(LanlaLin.LoginForm).Assembly
+
+    Private ReadOnly Db As OleDbConnection
+
+    ' Application.StartupPath first: Mono runs MK's initializer (it opens MkData.mdb) when a method
+    ' naming MK is compiled. The program's shared connections (Module1's, MK's) are closed before
+    ' their file is made anew.
+    Public Sub New()
+        UseOutAsStartupPath()
+        Db = Fresh()
+    End Sub
+
+    Private Shared Function Fresh() As OleDbConnection
+        For Each c As OleDbConnection In {Lanla.GetType("LanlaLin.Module1").GetField("OleConn", Any).GetValue(Nothing), LORRIDEX.MK.OleConn}
+            If c.State = ConnectionState.Open Then c.Close()
+        Next
+        Return New OleDbConnection(FreshDb())
+    End Function
+
+    ' My.Forms.<name>: the instance MenuClick and the login use.
+    Private Shared Function Form(ByVal name As String) As Object
+        Dim forms As Object = Lanla.GetType("LanlaLin.My.MyProject").GetProperty("Forms", Any).GetValue(Nothing)
+        Return forms.GetType.GetProperty(name, Any).GetValue(forms)
+    End Function
+
+    ' A control of a screen or form (Friend WithEvents, a property).
+    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType.GetProperty(name, Any).GetValue(o)
+    End Function
+
+    ' The main window as the login leaves it: shown, with the operator's row in Module1.LoginInfo.
+    Private Shared Function MainWindow(ByVal operatorRow As DataRow) As Form
+        Lanla.GetType("LanlaLin.Module1").GetField("LoginInfo", Any).SetValue(Nothing, operatorRow)
+        Dim mf As Form = Form("MainForm")
+        mf.Show()
+        Application.DoEvents()
+        Return mf
+    End Function
+
+    ' A ribbon button pressed (its Click, as the ribbon raises it); returns the message boxes.
+    Private Shared Function Press(ByVal mf As Form, ByVal button As String) As List(Of String)
+        Dim item As Object = F(mf, button)
+        Return AnswerDialogs(Sub() GetType(DevComponents.DotNetBar.BaseItem).GetMethod("RaiseClick", Any).Invoke(item, Nothing))
+    End Function
+
+    Private Shared Function Shown(ByVal mf As Form) As String
+        Return String.Join(",", CType(F(mf, "MainPanel"), Control).Controls.Cast(Of Control).Select(Function(c) c.GetType.Name))
+    End Function
+
+    Private Shared Function Admin(ByVal lf As Object) As DataRow
+        lf.adminquanxian()
+        Return lf.login("admin", "admin")
+    End Function
+
+    <Fact>
+    Public Sub LoginRefusesAWrongPasswordAndLetsAdminInWithTheDefaultRights()
+        Dim lf As Object = Form("LoginForm")
+        Dim row As DataRow = Nothing
+        Assert.Contains("用户名或密码错误", String.Join("|", AnswerDialogs(Sub() row = lf.login("admin", "adm"))))
+        Assert.Null(row)
+        Assert.Contains("请输入用户密码", String.Join("|", AnswerDialogs(Sub() row = lf.login("admin", ""))))
+        row = Admin(lf)
+        Assert.Equal("admin", row("ADMIN_ID"))
+        Assert.Contains(";MemberReservation;", row("ADMIN_RIGHT").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub RibbonButtonsOpenTheirScreensThroughMenuClick()
+        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
+        Press(mf, "MemberReservation")
+        Assert.Equal("MemberReservation", Shown(mf))
+        Press(mf, "SystemHome")
+        Assert.Equal("SystemNan1,SystemHome", Shown(mf))
+        Assert.Contains("该功能正在开发中", String.Join("|", Press(mf, "SysHelp")))
+        mf.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub AnOperatorWithoutTheRightGetsUserRull()
+        Dim admins As New CallaFen.CallaFen(Db, "sys_admin")
+        admins.Add(New Hashtable From {{"ADMIN_ID", "cashier"}, {"ADMIN_PASSWORD", "123"}, {"ADMIN_RIGHT", ";Consume;Member;"}})
+        Dim mf As Form = MainWindow(Form("LoginForm").login("cashier", "123"))
+        Press(mf, "Member")
+        Assert.Equal("Member", Shown(mf))
+        Press(mf, "HYFunds")
+        Assert.Equal("UserRull", Shown(mf))
+        mf.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub ChangeOfShiftGoesBackToTheLoginWindow()
+        Dim lf As Form = Form("LoginForm")
+        Dim mf As Form = MainWindow(Admin(lf))
+        Press(mf, "Relief")
+        Assert.False(mf.Visible)
+        Assert.True(lf.Visible)
+        lf.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub MemberReservationBooksTwoServicesAndAsksForTheService()
+        Dim guides As New CallaFen.CallaFen(Db, "SHOPPING_GUIDE")
+        guides.Add(New Hashtable From {{"GUIDE_NAME", "小美"}, {"GUIDE_NO", "G01"}})
+        Dim r As New LORRIDEX.MemberReservation1
+        r.caozuoyuan("admin")
+        r.Show()
+        Application.DoEvents()
+        For Each m In {New With {.No = "M001", .Name = "王丽", .Service = "面部护理"}, New With {.No = "M002", .Name = "李娜", .Service = "肩颈按摩"}}
+            F(r, "bianhao").Text = m.No
+            F(r, "TextBoxX1").Text = m.Name
+            F(r, "fuwuming").Text = m.Service
+            Assert.Contains("预约信息添加成功", String.Join("|", AnswerDialogs(Sub() F(r, "ButtonX2").PerformClick())))
+        Next
+        F(r, "fuwuming").Text = ""
+        Assert.Contains("请输入服务项目名称", String.Join("|", AnswerDialogs(Sub() F(r, "ButtonX2").PerformClick())))
+        Dim booked As DataTable = New CallaFen.CallaFen(Db, "Member_Reservation").Find("", "", "MEMBER_NO")
+        Assert.Equal({"M001|面部护理|小美|admin", "M002|肩颈按摩|小美|admin"}, booked.Rows.Cast(Of DataRow).Select(Function(b) String.Join("|", b("MEMBER_NO"), b("PRODUCT_NAME"), b("GUIDE_NAME"), b("OPERATOR_ID"))).ToArray)
+        Assert.Equal(2, CType(F(r, "ListViewEx1"), ListView).Items.Count)
+        F(r, "Member_Name").Text = "王"
+        F(r, "ButtonX1").PerformClick()
+        Assert.Equal("王丽", CType(F(r, "ListViewEx1"), ListView).Items.Cast(Of ListViewItem).Single().Text)
+        r.Close()
+    End Sub
+End Class
