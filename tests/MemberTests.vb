@@ -319,7 +319,7 @@ Public Class MemberTests
             F(c, "jieguo").Text = "满意"
             Assert.Contains("客户回访登记成功", Handler(c, "ButtonX1_Click", DialogResult.OK))
         Next
-        Assert.Equal("1回访M001王丽|2回访M002李娜", Value("select group_concat(Member_ID || Theme || Member_NAME, '|') from Customers_New where Staff=1 and Return_Visit_Results='满意'"))
+        Assert.Equal("1回访M001王丽|2回访M002李娜", Value("select group_concat(Member_ID || Theme || Member_NAME, '|') from Customers_New where Staff=1 and Return_Visit_Results='满意' and OPERATOR_ID='admin'"))
     End Sub
 
     ' CRMDetails as CRM's 所有回访记录 opens it, ClientModify as its double-click does.
@@ -387,19 +387,10 @@ Public Class MemberTests
         Assert.Equal("护理改期", Value("select group_concat(TITLE) from EVENT_ALERT where MEMBER_ID=1"))
     End Sub
 
-    ' A service package (group T01 with two services) for HYFunds' package and gift tabs.
-    Private Sub AddPackage()
-        Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "美白套餐"}, {"GROUP_Type", "服务"}, {"FW_Number", "T01"}})
-        For Each s In {"S02", "S03"}
-            Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", s}, {"PRODUCT_NAME", "美白" & s}, {"PRODUCT_GROUP_ID", 2}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 0}, {"Purchase_PRICE", 100.0}, {"PRODUCT_Type", "服务"}})
-        Next
-    End Sub
-
-    ' The package and gift buttons sit behind the paid feature TAOCANCHONGZHI: their handlers run directly.
+    ' HYFunds' package tab sells the 护理 service group as a package. The package and gift buttons sit behind the paid feature TAOCANCHONGZHI: their handlers run directly.
     <Fact>
     Public Sub SellingAPackageAddsItsServicesToTheCard()
         Dim h As Object = Open(Of LORRIDEX.HYFunds)()
-        AddPackage()
         PickMember(h, "Consume_Search1", "M001")
         F(h, "TabControl1").SelectedTab = F(h, "TabItem2")
         ConfirmOnShow(F(h, "myselectserver"), "ListViewEx2", "ButtonX6")
@@ -407,29 +398,29 @@ Public Class MemberTests
         ConfirmOnShow(F(h, "taocanxuanze1"), "ListViewEx1", "ButtonX1")
         Handler(h, "ButtonX9_Click", DialogResult.OK)
         Dim pack As DataGridViewRow = F(h, "DataGridViewX2").Rows(0), item As DataGridViewRow = F(h, "DataGridViewX3").Rows(0)
-        Assert.Contains("输入次数超过套餐(美白套餐)购买次数", String.Join("", AnswerDialogs(Sub() item.Cells(4).Value = "5")))
+        Assert.Contains("输入次数超过套餐(护理)购买次数", String.Join("", AnswerDialogs(Sub() item.Cells(4).Value = "5")))
         pack.Cells(2).Value = "300"
         pack.Cells(5).Value = "5"
         item.Cells(4).Value = "5"
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
-        Assert.Equal("T01美白套餐300.0", Value("select FW_Number || GROUP_NAME || Paid_in_money from Package_table where Member_ID='1' and Recharge_classification='充套餐'"))
-        Assert.Equal(5L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=1 and PRODUCT_NO='S02' and Recharge_classification='按套餐'")))
+        Assert.Equal("护理300.0", Value("select GROUP_NAME || Paid_in_money from Package_table where Member_ID='1' and Recharge_classification='充套餐'"))
+        Assert.Equal(5L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=1 and PRODUCT_NO='S01' and Recharge_classification='按套餐'")))
     End Sub
 
     <Fact>
     Public Sub GivingAPackageAddsItsServicesAsGifts()
         Dim h As Object = Open(Of LORRIDEX.HYFunds)()
-        AddPackage()
         F(h, "TabControl1").SelectedTab = F(h, "TabItem5")
-        Handler(h, "ButtonX6_Click", DialogResult.OK)
-        Assert.Equal("未选择会员不能操作，请先选择会员！", F(h, "zhuangtailan").Text)
         PickMember(h, "Consume_Search1", "M002")
         ConfirmOnShow(F(h, "Selectfuwu1"), "ListViewEx2", "ButtonX6")
         Handler(h, "ButtonX6_Click", DialogResult.OK)
         ConfirmOnShow(F(h, "taocanxuanze2"), "ListViewEx1", "ButtonX1")
         Handler(h, "ButtonX18_Click", DialogResult.OK)
+        F(h, "DataGridViewX6").Rows(0).Cells(3).Value = "2"
         F(h, "DataGridViewX5").Rows(0).Cells(4).Value = "2"
+        Assert.Contains("没有填写任何充值信息", Click(h, "ButtonX4", DialogResult.Yes))
+        F(h, "DataGridViewX6").Rows(0).Cells(2).Value = "100"
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
-        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S02' and Recharge_classification='赠送'")))
+        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='赠送'")))
     End Sub
 End Class

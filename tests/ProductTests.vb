@@ -93,7 +93,7 @@ Public Class ProductTests
         Return msgs & Click(screen, "ButtonX6")
     End Function
 
-    ' Sells at checkout (Consume, 订单结算, cash): P01 × count to a walk-in, as the cashier does it.
+    ' Sells at checkout (Consume, 订单结算): P01 × count to member M001, paid from her card, as the cashier does it.
     Private Sub SellAtCheckout(ByVal count As Integer)
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"SEX", 1}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 0},
@@ -198,6 +198,7 @@ Public Class ProductTests
                                                            F(m, "Button1").PerformClick()
                                                        End Sub)
         m.ShowDialog()
+        IO.File.Delete(file)
         Assert.Contains("导入成功：2条  导入失败：1 条", String.Join("", msgs))
         Assert.Equal(5L, CLng(Value("select STOCK_NUM from View_PRODUCT_INFO where PRODUCT_NO='P11' and GROUP_NAME='彩妆' and PRODUCT_Type='商品'")))
         Assert.Equal(25.0, CDbl(Value("select Purchase_PRICE from PRODUCT_INFO where PRODUCT_NO='P12' and PRODUCT_GROUP_ID=1")))

@@ -22,6 +22,8 @@ Public Class CRM
         If zhuangtai.Items.Count > 0 Then zhuangtai.SelectedIndex = 0
         If renwu.Items.Count > 0 Then renwu.SelectedIndex = 0
         HUIFANG_DATE.Value = Now
+        ' The operator box (read on save) shows the operator of the Tag row.
+        TextBoxX4.Text = Me.Tag("ADMIN_ID").ToString
         Call jieduanxuanxian()
     End Sub
     '保存
