@@ -59,4 +59,18 @@ Public Class DataTests
         Dim y1 As String = "select count(*) from (select distinct member.member_no from View_Deal_Detail  where year(DEAL_DETAIL.DEAL_DATE) ='" & Today.Year & "'and month(DEAL_DETAIL.DEAL_DATE)= '" & Today.Month & "')"
         Assert.Equal(1L, mydb.Find(y1).Rows(0)(0))
     End Sub
+
+    ' AccessHandle (frmClassManger, Records_Check, the checkout): ? parameters by position; no row
+    ' gives Nothing, and an UPDATE that matches nothing gives False.
+    <Fact>
+    Public Sub AccessHandleRunsParameterisedSql()
+        Dim conn As New OleDbConnection(FreshDb())
+        Call New CallaFen.CallaFen(conn, "SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NO", "01"}, {"GUIDE_NAME", "张敏"}})
+        Assert.True(LORRIDEX.AccessHandle.ExeTSql("update SHOPPING_GUIDE set GUIDE_NAME=? where GUIDE_NO=?", {"刘芳", "01"}))
+        Assert.False(LORRIDEX.AccessHandle.ExeTSql("update SHOPPING_GUIDE set GUIDE_NAME=? where GUIDE_NO=?", {"刘芳", "02"}))
+        Assert.Equal("刘芳", LORRIDEX.AccessHandle.GetObject("select GUIDE_NAME from SHOPPING_GUIDE where GUIDE_NO=?", {"01"}))
+        Assert.Null(LORRIDEX.AccessHandle.GetObject("select GUIDE_NAME from SHOPPING_GUIDE where GUIDE_NO=?", {"02"}))
+        Assert.Equal(1, LORRIDEX.AccessHandle.GetDataTable("select * from SHOPPING_GUIDE").Rows.Count)
+        Assert.Null(LORRIDEX.AccessHandle.GetDataTable("select * from SHOPPING_GUIDE where GUIDE_NO='02'"))
+    End Sub
 End Class
