@@ -4,6 +4,24 @@ Imports Xunit
 ' The tests share one MkData.mdb, the WinForms message loop and the program's module fields:
 ' they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: OwnFormsPerTest>
+
+' xunit may run each test on another thread: before a test, the program's files are in out/; after it, the
+' forms it opened are disposed on its thread (a later test's message box would otherwise redraw them
+' from another thread, which crashes Mono's GDI+).
+Public Class OwnFormsPerTestAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(ByVal methodUnderTest As Reflection.MethodInfo)
+        UseOutAsStartupPath()
+    End Sub
+
+    Public Overrides Sub After(ByVal methodUnderTest As Reflection.MethodInfo)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+End Class
 
 ' Helpers for the tests: a fresh MkData.mdb where the program looks for it, and an answerer for
 ' the message boxes the program's code shows.
