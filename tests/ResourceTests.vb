@@ -14,7 +14,7 @@ Public Class ResourceTests
                                     "updater.exe", "Help.exe", "CRMUpdate.exe", "TANCHUANG.exe"}
             Dim asm As Assembly = Assembly.LoadFrom(Path.Combine(Application.StartupPath, file))
             For Each t As Type In asm.GetTypes()
-                If t.IsAbstract OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+                If t.IsAbstract OrElse t.ContainsGenericParameters OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
                 If Not GetType(Form).IsAssignableFrom(t) AndAlso Not GetType(UserControl).IsAssignableFrom(t) Then Continue For
                 TestSupport.AnswerDialogs(
                     Sub()
