@@ -43,13 +43,6 @@ Public Class CheckoutTests
         Return c
     End Function
 
-    ' A control or WithEvents field of the screen (they are Friend/Private).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
-    End Function
-
     ' Opens a tab and picks the member M001 in that tab's member search.
     Private Sub PickMember(ByVal c As Object, ByVal tab As String, ByVal search As String)
         F(c, "TabControl1").SelectedTab = F(c, tab)

@@ -32,11 +32,6 @@ Public Class MainWindowTests
         Return forms.GetType.GetProperty(name, Any).GetValue(forms)
     End Function
 
-    ' A control of a screen or form (Friend WithEvents, a property).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType.GetProperty(name, Any).GetValue(o)
-    End Function
-
     ' The main window as the login leaves it: shown, with the operator's row in Module1.LoginInfo.
     Private Shared Function MainWindow(ByVal operatorRow As DataRow) As Form
         Lanla.GetType("LanlaLin.Module1").GetField("LoginInfo", Any).SetValue(Nothing, operatorRow)

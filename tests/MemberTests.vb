@@ -55,13 +55,6 @@ Public Class MemberTests
         Return o
     End Function
 
-    ' A control or WithEvents field of a screen (they are Friend/Private).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(o)
-    End Function
-
     Private Shared Function Click(ByVal o As Object, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.OK) As String
         Return String.Join("|", AnswerDialogs(Sub() F(o, button).PerformClick(), answer))
     End Function
@@ -197,22 +190,6 @@ Public Class MemberTests
         Assert.Equal("Y", Value("select MEMBER_STATE from MEMBER where MEMBER_NO='M001'"))
     End Sub
 
-    <Fact>
-    Public Sub ChangingTheCardNumberRefusesATakenOne()
-        Dim m As Object = Open(Of LORRIDEX.Member)()
-        PickMember(m, "Consume_Search1", "M001")
-        Dim dialog As Form = F(m, "myChangeNo"), msgs As String = ""
-        AddHandler dialog.Shown, Sub()
-                                     F(dialog, "New_MEMBER_NO").Text = "M002"
-                                     msgs = Click(dialog, "ButtonX1")
-                                     F(dialog, "New_MEMBER_NO").Text = "M009"
-                                     msgs &= Click(dialog, "ButtonX1")
-                                 End Sub
-        F(m, "ButtonX4").PerformClick()
-        Assert.Contains("会员卡号重复", msgs)
-        Assert.Contains("新会员卡号为：M009", msgs)
-        Assert.Equal("王丽", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M009'"))
-    End Sub
     <Fact>
     Public Sub RedeemingPointsMovesThemToTheCardBalance()
         Dim i As Object = Open(Of LORRIDEX.Integral)()

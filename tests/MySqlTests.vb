@@ -3,18 +3,11 @@ Imports MySql.Data.MySqlClient
 
 ' The shop server's database mksytem_manager on the local MariaDB (.ci/mariadb.sh), through 004's
 ' LanlaLinMySQlDb and the program's own connection string (009 MK.mysqlconnStr).
-' The parts marked WITH_LORRIDEX need 009: define it in Tests.vbproj with 009's ProjectReference
-' (<DefineConstants>$(DefineConstants);WITH_LORRIDEX=True</DefineConstants>).
 Public Class MySqlTests
 
     Private Shared Function ProgramConnStr() As String
-#If WITH_LORRIDEX Then
         FreshDb() ' MK reads SYS_INFO when first used
         Return LORRIDEX.MK.mysqlconnStr
-#Else
-        ' Built as MK.vb builds MK.mysqlconnStr.
-        Return String.Format("server={0};user id={1}; password={2}; database=mksytem_manager; pooling=false;charset=gb2312", "crm-db.example", "crm_user", "YOUR_DB_PASSWORD")
-#End If
     End Function
 
     <Fact>
@@ -48,7 +41,6 @@ Public Class MySqlTests
         End Try
     End Sub
 
-#If WITH_LORRIDEX Then
     ' MK keeps SYS_INFO's row from its first use (other tests load it first): isRegUser runs in a
     ' fresh AppDomain, where MK reads the Reg_No this test writes.
     Public Class LoginCheck
@@ -77,5 +69,4 @@ Public Class MySqlTests
             sysInfo.Update(ht, "")
         End Try
     End Sub
-#End If
 End Class

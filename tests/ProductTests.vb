@@ -45,13 +45,6 @@ Public Class ProductTests
         Return uc
     End Function
 
-    ' A control or WithEvents field of a screen (they are Friend/Private).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
-    End Function
-
     ' Presses a button and returns the texts of the message boxes it shows, all answered OK.
     Private Shared Function Click(ByVal o As Object, ByVal button As String) As String
         Return String.Join("|", AnswerDialogs(Sub() F(o, button).PerformClick()))

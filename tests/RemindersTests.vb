@@ -37,11 +37,6 @@ Public Class RemindersTests
         Return String.Join("|", AnswerDialogs(Sub() handler.Invoke(o, New Object() {Nothing, EventArgs.Empty})))
     End Function
 
-    ' A control of the screen (the designers' fields are Friend).
-    Friend Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o, Nothing)
-    End Function
-
     Private Shared Function Column(ByVal list As ListView, ByVal index As Integer) As String()
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(index).Text).ToArray
     End Function

@@ -50,13 +50,6 @@ Public Class StaffTests
         If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
     End Sub
 
-    ' A control or WithEvents field of the screen (they are Friend/Private).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
-    End Function
-
     ' Runs a button's Click handler (the method that Handles it), also when the paid-feature check
     ' left the button disabled; returns the message boxes it showed.
     Private Shared Function Click(ByVal o As Object, ByVal handler As String, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)

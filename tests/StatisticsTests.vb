@@ -49,13 +49,6 @@ Public Class StatisticsTests
         If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
     End Sub
 
-    ' A control or WithEvents field of the screen (they are Friend/Private).
-    Private Shared Function F(ByVal o As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = o.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
-    End Function
-
     Private Shared Sub Click(ByVal o As Object, ByVal button As String)
         CType(F(o, button), Button).PerformClick()
         Application.DoEvents()

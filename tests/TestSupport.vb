@@ -77,4 +77,12 @@ Public Module TestSupport
         End Using
         Return texts
     End Function
+
+    ' A control or WithEvents field of a screen (the designers declare them Friend).
+    Public Function F(ByVal o As Object, ByVal name As String) As Object
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim p As Reflection.PropertyInfo = o.GetType.GetProperty(name, flags)
+        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
+        Return o.GetType.GetField(name, flags).GetValue(o)
+    End Function
 End Module

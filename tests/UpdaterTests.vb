@@ -37,7 +37,7 @@ Public Class UpdaterTests
         Dim texts = AnswerDialogs(Sub()
                                       f.Show()
                                       Assert.False(f.IsDisposed)
-                                      RemindersTests.F(f, "Button1").PerformClick()
+                                      TestSupport.F(f, "Button1").PerformClick()
                                       Dim until As Date = Now.AddSeconds(60)
                                       Do Until f.IsDisposed OrElse Now > until
                                           Application.DoEvents()
