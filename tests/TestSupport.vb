@@ -66,7 +66,8 @@ Public Module TestSupport
             AddHandler timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If Not f.Modal OrElse f.DialogResult <> DialogResult.None Then Continue For
+                        If Not f.Modal Then Continue For
+                        If f.DialogResult <> DialogResult.None Then f.Close() : Continue For ' answered, still open
                         Dim msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                         texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                         f.DialogResult = answer
