@@ -173,13 +173,19 @@ Public Class ToolsTests
         Assert.Contains("短信内容不能低于三个字", Click(b, "ButtonX4"))
         F(b, "Context").Text = "祝您生日快乐"
         Dim before As Integer = SentCount()
+        ' The greeting goes out on a thread of its own, which then shows its "发送短信" box there:
+        ' that box is answered on its own thread, and the test waits until it is gone.
         AnswerDialogs(Sub()
                           F(b, "ButtonX4").PerformClick()
-                          Dim until As Date = Now.AddSeconds(10)
-                          While SentSince(before).Length < 2 AndAlso Now < until
-                              Application.DoEvents()
+                          Dim until As Date = Now.AddSeconds(20), box As Form = Nothing
+                          Do While box Is Nothing AndAlso Now < until
                               Threading.Thread.Sleep(50)
-                          End While
+                              box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Text = "发送短信")
+                          Loop
+                          box?.BeginInvoke(Sub() box.DialogResult = DialogResult.OK)
+                          Do While Application.OpenForms.Cast(Of Form).Contains(box) AndAlso Now < until
+                              Threading.Thread.Sleep(50)
+                          Loop
                       End Sub)
         Dim sent() As String = SentSince(before)
         Assert.Equal(2, sent.Length)
