@@ -86,4 +86,21 @@ Public Module TestSupport
         If p IsNot Nothing Then Return p.GetValue(o, Nothing)
         Return o.GetType.GetField(name, flags).GetValue(o)
     End Function
+
+    ' The UserControl as MenuClick docks it (the operator's row as Tag), or the Form twin as a section
+    ' panel opens it (caozuoyuan set; shown, not modal, so the test goes on).
+    Public Function ShowScreen(ByVal o As Object, ByVal operatorRow As DataRow) As Object
+        If TypeOf o Is Form Then
+            If o.GetType.GetMethod("caozuoyuan") IsNot Nothing Then o.caozuoyuan(operatorRow("ADMIN_ID"))
+            o.Show()
+        Else
+            o.Tag = operatorRow
+            Dim host As New Form With {.Size = New Size(1040, 700)}
+            o.Dock = DockStyle.Fill
+            host.Controls.Add(o)
+            host.Show()
+        End If
+        Application.DoEvents()
+        Return o
+    End Function
 End Module

@@ -39,22 +39,10 @@ Public Class ToolsTests
         Return Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)
     End Function
 
-    ' The UserControl as MenuClick docks it, or the Form twin as a section panel opens it.
+    ' On a fresh MkData.mdb, the screen as the program opens it (TestSupport.ShowScreen).
     Private Function Open(Of T As {Control, New})() As Object
         Dim row As DataRow = Admin()
-        Dim o As Object = New T
-        If TypeOf o Is Form Then
-            If o.GetType.GetMethod("caozuoyuan") IsNot Nothing Then o.caozuoyuan("admin")
-            o.Show()
-        Else
-            o.Tag = row
-            Dim host As New Form With {.Size = New Size(1040, 700)}
-            o.Dock = DockStyle.Fill
-            host.Controls.Add(o)
-            host.Show()
-        End If
-        Application.DoEvents()
-        Return o
+        Return ShowScreen(New T, row)
     End Function
 
     Private Shared Function Click(ByVal o As Object, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.OK) As String
