@@ -29,18 +29,7 @@ Public Class StaffTests
             Add("SHOPPING_GUIDE", "GUIDE_NO", "01", "GUIDE_NAME", "张敏", "TEL_FIELD", "13800000001", "Commission_type", 0, "Amount", 5.0)
             Add("SHOPPING_GUIDE", "GUIDE_NO", "02", "GUIDE_NAME", "刘芳", "TEL_FIELD", "13800000002", "Commission_type", 1, "Amount", 8.0)
         End If
-        Dim c As New T
-        If TypeOf c Is Form Then
-            CType(CObj(c), Form).Show()
-        Else
-            c.Tag = Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)
-            Dim f As New Form With {.Size = New Size(1040, 660)}
-            c.Dock = DockStyle.Fill
-            f.Controls.Add(c)
-            f.Show()
-        End If
-        Application.DoEvents()
-        Return c
+        Return ShowScreen(New T, Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0))
     End Function
 
     ' MK.OleConn, the program's one connection, on the file FreshDb replaces (in its own method:

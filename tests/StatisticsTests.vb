@@ -32,14 +32,7 @@ Public Class StatisticsTests
                 "VALIDITY_DATE", Now.AddYears(1).ToString, "MEMBER_STATE", "Y", "MEMBER_GRADE_ID", 1, "REG_DATE", Now.AddDays(Days(m - 1)).ToString,
                 "BIRTHDAY_YEAR", New Date(1990, m, 1).ToString, "Calendar_Judgment", "0")
         Next
-        Dim c As New T
-        c.Tag = Db("sys_admin").Find("", "", "").Rows(0)
-        Dim f As New Form With {.Size = New Size(1040, 660)}
-        c.Dock = DockStyle.Fill
-        f.Controls.Add(c)
-        f.Show()
-        Application.DoEvents()
-        Return c
+        Return ShowScreen(New T, Db("sys_admin").Find("", "", "").Rows(0))
     End Function
 
     ' MK.OleConn, the program's one connection, on the file FreshDb replaces (in its own method:
