@@ -11,17 +11,7 @@ Public Class CheckoutTests
         Return New CallaFen.CallaFen(conn, table)
     End Function
 
-    Public Sub New()
-        UseOutAsStartupPath() ' before MK (the program's module) first reads MkData.mdb
-    End Sub
-
-    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
-    Private Sub CloseProgramDb()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
-    End Sub
-
     Private Function Screen() As LORRIDEX.Consume
-        CloseProgramDb()
         conn = New OleDbConnection(FreshDb())
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})

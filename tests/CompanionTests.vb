@@ -13,10 +13,6 @@ Public Class CompanionTests
     Private ReadOnly Branch As String = Guid.NewGuid.ToString("N").Substring(0, 18)
     Private ReadOnly Server As New MySqlConnection(String.Format("server={0};user id={1}; password={2}; database=mksytem_manager; pooling=false;charset=gb2312", "db.example", "dbuser", "<password>"))
 
-    Public Sub New()
-        UseOutAsStartupPath()
-    End Sub
-
     Private Function Db(ByVal table As String) As CallaFen.CallaFen
         Return New CallaFen.CallaFen(conn, table)
     End Function
@@ -27,7 +23,6 @@ Public Class CompanionTests
 
     ' A fresh MkData.mdb with the shop's number and the given companion switches on.
     Private Sub Fresh(ByVal ParamArray switches() As String)
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
         conn = New OleDbConnection(FreshDb())
         Dim ht As New Hashtable From {{"Reg_No", Head & Branch & "000000000000000001"}}
         For Each s As String In switches

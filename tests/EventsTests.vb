@@ -8,17 +8,12 @@ Imports Xunit
 Public Class EventsTests
     Private conn As OleDbConnection
 
-    Public Sub New()
-        UseOutAsStartupPath()
-    End Sub
-
     Private Function Value(ByVal sql As String) As Object
         Return New CallaFen.CallaFen(conn, "MEMBER").Find(sql).Rows(0)(0)
     End Function
 
     Private Function Open(Of T As {Control, New})() As Object
         conn = New OleDbConnection(FreshDb())
-        CloseProgramConnection()
         Dim members As New CallaFen.CallaFen(conn, "MEMBER")
         For Each m In {New With {.No = "M001", .Name = "王丽", .Mobile = "13800000001"}, New With {.No = "M002", .Name = "李娜", .Mobile = "13800000002"}}
             members.Add(New Hashtable From {{"MEMBER_NO", m.No}, {"MEMBER_NAME", m.Name}, {"MOBILE_NO", m.Mobile}, {"BALANCE", 500.0},
@@ -39,12 +34,6 @@ Public Class EventsTests
         Application.DoEvents()
         Return o
     End Function
-
-    ' MK.OleConn, on the file FreshDb replaces (MK's initializer reads MkData.mdb: not before FreshDb).
-    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
-    Private Shared Sub CloseProgramConnection()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
-    End Sub
 
 
     Private Shared Function Click(ByVal o As Object, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.OK) As String

@@ -9,10 +9,6 @@ Public Class MemberTests
     Private conn As OleDbConnection
 
     ' Before any method that touches MK is compiled: MK opens MkData.mdb in Application.StartupPath.
-    Public Sub New()
-        UseOutAsStartupPath()
-    End Sub
-
     Private Function Db(ByVal table As String) As CallaFen.CallaFen
         Return New CallaFen.CallaFen(conn, table)
     End Function
@@ -23,7 +19,6 @@ Public Class MemberTests
 
     ' A fresh MkData.mdb with two members (M001 balance 500 and 100 points, M002) and one service.
     Private Function Admin() As DataRow
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
         conn = New OleDbConnection(FreshDb())
         For Each m In {New With {.No = "M001", .Name = "王丽", .Mobile = "13800000001"}, New With {.No = "M002", .Name = "李娜", .Mobile = "13800000002"}}
             Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", m.No}, {"MEMBER_NAME", m.Name}, {"MOBILE_NO", m.Mobile}, {"BALANCE", If(m.No = "M001", 500.0, 0.0)},

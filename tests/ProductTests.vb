@@ -19,8 +19,6 @@ Public Class ProductTests
     End Function
 
     Public Sub New()
-        UseOutAsStartupPath()   ' before the program's module MK starts (Mono starts it when it compiles a method using it)
-        CloseProgramConnection()
         conn = New OleDbConnection(FreshDb())
         admin = Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
@@ -28,10 +26,6 @@ Public Class ProductTests
             Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", p.No}, {"PRODUCT_NAME", p.Name}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", p.Price},
                 {"STOCK_NUM", 0}, {"Purchase_PRICE", 0}, {"Min_STOCK_NUM", 0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}})
         Next
-    End Sub
-
-    Private Shared Sub CloseProgramConnection()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
     End Sub
 
     ' The screen docked in a shown Form, as MenuClick docks it in MainForm.MainPanel.

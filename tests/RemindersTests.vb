@@ -23,12 +23,6 @@ Public Class RemindersTests
 
     Private Sub Fresh()
         conn = New OleDbConnection(FreshDb())
-        CloseProgramConnection()
-    End Sub
-
-    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
-    Private Shared Sub CloseProgramConnection()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
     End Sub
 
     ' Clicks a label (its private Click handler) and returns the titles of the windows it opens.

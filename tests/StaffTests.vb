@@ -24,20 +24,12 @@ Public Class StaffTests
     ' a UserControl docked in a form with the admin row as Tag, a Form twin shown itself.
     Private Function Screen(Of T As {Control, New})(Optional ByVal staff As Boolean = True) As T
         conn = New OleDbConnection(FreshDb())
-        CloseProgramConnection()
         If staff Then
             Add("SHOPPING_GUIDE", "GUIDE_NO", "01", "GUIDE_NAME", "张敏", "TEL_FIELD", "13800000001", "Commission_type", 0, "Amount", 5.0)
             Add("SHOPPING_GUIDE", "GUIDE_NO", "02", "GUIDE_NAME", "刘芳", "TEL_FIELD", "13800000002", "Commission_type", 1, "Amount", 8.0)
         End If
         Return ShowScreen(New T, Db("sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0))
     End Function
-
-    ' MK.OleConn, the program's one connection, on the file FreshDb replaces (in its own method:
-    ' MK's initializer reads out/MkData.mdb, so it runs after UseOutAsStartupPath).
-    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
-    Private Shared Sub CloseProgramConnection()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
-    End Sub
 
     ' Runs a button's Click handler (the method that Handles it), also when the paid-feature check
     ' left the button disabled; returns the message boxes it showed.

@@ -24,8 +24,6 @@ Public Class StatisticsTests
 
     ' A fresh MkData.mdb with members M001 王丽 and M002 李娜, and the screen docked in a shown form.
     Private Function Screen(Of T As {Control, New})() As T
-        UseOutAsStartupPath()
-        CloseProgramConnection()
         conn = New OleDbConnection(FreshDb())
         For m As Integer = 1 To 2
             Add("MEMBER", "MEMBER_NO", "M00" & m, "MEMBER_NAME", If(m = 1, "王丽", "李娜"), "BALANCE", 100.0, "BONUS", 50.0, "Owe_Money", 0.0,
@@ -34,13 +32,6 @@ Public Class StatisticsTests
         Next
         Return ShowScreen(New T, Db("sys_admin").Find("", "", "").Rows(0))
     End Function
-
-    ' MK.OleConn, the program's one connection, on the file FreshDb replaces (in its own method:
-    ' MK's initializer reads out/MkData.mdb, so it runs after UseOutAsStartupPath).
-    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
-    Private Shared Sub CloseProgramConnection()
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
-    End Sub
 
     Private Shared Sub Click(ByVal o As Object, ByVal button As String)
         CType(F(o, button), Button).PerformClick()

@@ -46,6 +46,7 @@ Public Module TestSupport
     ' the program opens it) and returns the connection string the program builds (MK.Connstr).
     Public Function FreshDb() As String
         UseOutAsStartupPath()
+        CloseProgramConnection()
         Dim dir As String = Application.StartupPath
         Dim db As String = Path.Combine(dir, "MkData.mdb")
         File.Delete(db)
@@ -57,6 +58,13 @@ Public Module TestSupport
         End Using
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dir & "\MkData.mdb"
     End Function
+
+    ' The program's one connection (MK.OleConn) would stay on the file that FreshDb replaces. In a
+    ' method of its own: Mono starts MK, which reads MkData.mdb, when it compiles a method naming it.
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Sub CloseProgramConnection()
+        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
+    End Sub
 
     ' Runs action on this thread and answers every modal dialog it opens (MessageBox.Show under
     ' Mono is a modal Form) with the given result. Returns the texts of the message boxes.

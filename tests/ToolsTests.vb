@@ -26,7 +26,6 @@ Public Class ToolsTests
     ' A fresh MkData.mdb with two members (one born today, one with a lunar birthday today), the
     ' gateway's account in SYS_INFO, and the admin row as LoginForm reads it.
     Private Function Admin() As DataRow
-        If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
         conn = New OleDbConnection(FreshDb())
         Dim lunar As String = New LORRIDEX.Turndate().nlgl(Today, False, False)
         For Each m In {New With {.No = "M001", .Name = "王丽", .Mobile = "13800000001", .Born = Today.AddYears(-30), .Lunar = "0"},
