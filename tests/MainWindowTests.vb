@@ -101,6 +101,35 @@ Public Class MainWindowTests
         lf.Hide()
     End Sub
 
+    ' Job 7: 退出 backs up MkData.mdb into DataBak and ends CRMUpdate (started from the program's folder,
+    ' as the login starts it). Its Application.Exit closes every form: the main window runs on a thread
+    ' of its own (My.Forms are per thread), in its own message loop, which the exit ends.
+    <Fact>
+    Public Sub ExitBacksUpTheDataAndEndsCRMUpdate()
+        Dim bak As String = IO.Path.Combine(Application.StartupPath, "DataBak", "MkData.mdb")
+        If IO.File.Exists(bak) Then IO.File.Delete(bak)
+        Dim crm As Process = Process.Start(New ProcessStartInfo(IO.Path.Combine(Application.StartupPath, "CRMUpdate.exe")) With {.WorkingDirectory = Application.StartupPath, .UseShellExecute = False})
+        Try
+            Dim ui As New Threading.Thread(
+                Sub()
+                    Lanla.GetType("LanlaLin.Module1").GetField("LoginInfo", Any).SetValue(Nothing, Admin(Form("LoginForm")))
+                    Dim mf As Form = Form("MainForm")
+                    AddHandler mf.Shown, Sub()
+                                             Press(mf, "ExitSystem")
+                                             F(CType(F(mf, "MainPanel"), Control).Controls(0), "ButtonX1").PerformClick()
+                                         End Sub
+                    Application.Run(mf)
+                End Sub) With {.IsBackground = True}
+            ui.SetApartmentState(Threading.ApartmentState.STA)
+            ui.Start()
+            Assert.True(ui.Join(30000), "the exit did not end the main window's loop")
+            Assert.True(IO.File.Exists(bak))
+            Assert.True(crm.WaitForExit(10000), "CRMUpdate still runs")
+        Finally
+            If Not crm.HasExited Then crm.Kill()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub MemberReservationBooksTwoServicesAndAsksForTheService()
         Dim guides As New CallaFen.CallaFen(Db, "SHOPPING_GUIDE")

@@ -31,6 +31,8 @@ Partial Public Class LoginForm
 
                 huiyuantishezhi() '保存卡余额提示阀值设置默认值
                 MainForm.ShowDialog() '打开主页面 
+                ' Under Mono, Application.Exit (ExitSystem) inside this dialog ends only the dialog's loop.
+                If Me.IsDisposed Then End
 
             Else
                 '登录失败或用户取消登录

@@ -59,6 +59,8 @@ Public Class zhuce
             End If
         Next
         Application.Exit()
+        ' Under Mono, Application.Exit inside a dialog ends only the dialog's loop.
+        End
     End Sub
 
     Public Sub KillProcess(ByVal ProcessesByName As String)

@@ -37,6 +37,10 @@ Public Class ExitSystem
         For Each MyProcess As Process In Process.GetProcessesByName(ProcessesByName)
             MyProcess.Kill()
         Next
+        ' Under Mono a program runs as "mono-sgen <name>.exe", so it is found by its command line.
+        For Each MyProcess As Process In Process.GetProcessesByName("mono-sgen")
+            If IO.File.ReadAllText("/proc/" & MyProcess.Id & "/cmdline").Contains(ProcessesByName & ".exe") Then MyProcess.Kill()
+        Next
     End Sub
 #End Region
 End Class
