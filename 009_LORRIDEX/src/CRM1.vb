@@ -32,6 +32,8 @@ Partial Public Class CRM1
         If zhuangtai.Items.Count > 0 Then zhuangtai.SelectedIndex = 0
         If renwu.Items.Count > 0 Then renwu.SelectedIndex = 0
         HUIFANG_DATE.Value = Now
+        ' The operator box (read on save) shows the operator handed over by caozuoyuan.
+        TextBoxX4.Text = caozuoyuan1
         ' Runs last in Load, so the permission check decides the final enabled state of save and
         ' clear.
         jieduanxuanxian()

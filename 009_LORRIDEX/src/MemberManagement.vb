@@ -99,7 +99,7 @@ Public Class MemberManagement
     ''' No operator ID is passed to this screen. Among the screens opened here, only those that call
     ''' caozuoyuan receive one.
     ''' </summary>
-    Private Sub HuiYuanGuanli_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HuiYuanGuanli_1.Click
+    Private Sub HuiYuanGuanli_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HuiYuanGuanli_1.Click, HuiYuanGuanli_2.Click
         If quanxian(";Member;") = True Then
             Me.Member1.PictureBox5.Visible = False
             Me.Member1.ShowDialog()
@@ -149,6 +149,7 @@ Public Class MemberManagement
     Private Sub Kehuhuifang_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Kehuhuifang_1.Click, Kehuhuifang_2.Click
         If quanxian(";CRM;") = True Then
             Me.CRM1.PictureBox5.Visible = False
+            Me.CRM1.caozuoyuan(Me.Tag("ADMIN_ID"))
             Me.CRM1.ShowDialog()
         Else
             tishikuang1.ShowDialog()
