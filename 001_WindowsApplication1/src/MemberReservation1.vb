@@ -361,6 +361,7 @@ Public Class MemberReservation1
             ' This relies on the row's date text converting back to a Date.
             ALERT_DATE.Value = sender.SelectedItems(0).tag("ALERT_DATE").ToString
             EVENT_STATUS.Text = ListViewEx1.SelectedItems(0).Tag("EVENT_STATUS").ToString
+            CONTENT.Text = sender.SelectedItems(0).tag("COMMENT").ToString
             Loadfuwu()
 
         End If
