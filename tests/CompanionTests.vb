@@ -85,6 +85,27 @@ Public Class CompanionTests
         End Try
     End Sub
 
+    ' A follow-up deleted in CRMDetails (as CRM's 所有回访记录 opens it) is queued for the server, where it goes too.
+    <Fact>
+    Public Sub FollowUpDeletedInItsHistoryGoesOnTheServer()
+        Fresh("Is_updata")
+        Db("Customers_New").Add(New Hashtable From {{"Theme", "初访"}, {"Member_ID", 1}})
+        Remote("customers_new").Add(New Hashtable From {{"Customers_ID", 1}, {"Theme", "初访"}, {"Head_Office", Head}, {"Branch_Office", Branch}})
+        Dim d As New LORRIDEX.CRMDetails
+        d.Memeber_ID("1", "王丽", "admin")
+        d.Show()
+        F(d, "ListViewEx2").Items(0).Selected = True
+        Assert.Contains("除成功", String.Join("", AnswerDialogs(Sub() F(d, "ButtonX4").PerformClick())))
+        Dim c As Object = Companion()
+        Try
+            Assert.True(WaitFor(Function() Db("Sys_SendData").Find("", "", "").Rows.Count = 0))
+            Assert.Equal(0, Remote("customers_new").Find("", "Head_Office='" & Head & "'", "").Rows.Count)
+        Finally
+            Remote("customers_new").Delete("Head_Office='" & Head & "'")
+            StopSync(c)
+        End Try
+    End Sub
+
     ' The server's rows for this shop run on MkData.mdb in their order and leave the server; a row for
     ' another branch stays there.
     <Fact>

@@ -163,7 +163,7 @@ Public Class CRMDetails
                     If MsgBox("    您是否要清除该记录？   ", MsgBoxStyle.Information + vbOKCancel, "回访清除") = MsgBoxResult.Ok Then
                         If dtTask.Rows.Count > 0 Then
                             mytb.Delete("Customers_ID=" & ListViewEx2.SelectedItems(0).SubItems(0).Text)
-                            DeleteSQL("Customers_New", "Customers_ID=" & "'" & ListViewEx2.SelectedItems(0).SubItems(0).Text, "")
+                            DeleteSQL("Customers_New", "Customers_ID=" & ListViewEx2.SelectedItems(0).SubItems(0).Text, "")
                             ' The item is removed from the list only after the delete calls.
                             ListViewEx2.SelectedItems.Item(0).Remove()
                             MsgBox("     回访内容,除成功！   ", MsgBoxStyle.Information, "回访内容")

@@ -76,7 +76,7 @@ Public Class ProductStorage
                 param.Add("STOCK_NUM", num)
                 param.Add("Purchase_PRICE", jg)
                 mypi.Update(param, "PRODUCT_NO ='" & Replace(CStr(thisrow.Cells(1).Value), "'", "''") & "'")
-                UpdateSQL("PRODUCT_INFO", param, "PRODUCT_NO ='" & Replace(CStr(thisrow.Cells(1).Value), "'", "''"), "", True)
+                UpdateSQL("PRODUCT_INFO", param, "PRODUCT_NO ='" & Replace(CStr(thisrow.Cells(1).Value), "'", "''") & "'", "", True)
             Next
             param = Nothing
         End If

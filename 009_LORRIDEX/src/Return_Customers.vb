@@ -103,7 +103,7 @@ Public Class Return_Customers
                     If (MsgBox("    您是否要删除该记录？   ", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "回访删除")) = MsgBoxResult.Ok Then
                         If rst.Rows.Count > 0 Then
                             mytb.Delete("Customers_ID=" & ListViewEx2.SelectedItems.Item(0).SubItems(0).Text)
-                            MK.DeleteSQL("Customers_New", "Customers_ID='" & ListViewEx2.SelectedItems.Item(0).SubItems(0).Text, "")
+                            MK.DeleteSQL("Customers_New", "Customers_ID=" & ListViewEx2.SelectedItems.Item(0).SubItems(0).Text, "")
                             ListViewEx2.SelectedItems.Item(0).Remove()
                             MsgBox("     回访内容删除成功！   ", MsgBoxStyle.Information, "回访内容")
                             ' Reloading after the delete keeps the list and the record count label

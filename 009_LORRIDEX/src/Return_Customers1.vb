@@ -119,7 +119,7 @@ Public Class Return_Customers1
                             mytb.Delete("Customers_ID=" & Me.ListViewEx2.SelectedItems.Item(0).SubItems.Item(0).Text)
                             ' Both deletes read the ID from the selected item, so its removal from
                             ' the list has to come after them.
-                            DeleteSQL("Customers_New", "Customers_ID='" & Me.ListViewEx2.SelectedItems.Item(0).SubItems.Item(0).Text, "") ''删除云端数据
+                            DeleteSQL("Customers_New", "Customers_ID=" & Me.ListViewEx2.SelectedItems.Item(0).SubItems.Item(0).Text, "") ''删除云端数据
                             Me.ListViewEx2.SelectedItems.Item(0).Remove()
                             MsgBox("     回访内容删除成功！   ", MsgBoxStyle.Information, "回访内容")
                             ' The list is queried again so the count label matches what is left.
