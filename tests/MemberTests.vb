@@ -281,13 +281,15 @@ Public Class MemberTests
         Assert.Equal("1回访M001王丽|2回访M002李娜", Value("select group_concat(Member_ID || Theme || Member_NAME, '|') from Customers_New where Staff=1 and Return_Visit_Results='满意' and OPERATOR_ID='admin'"))
     End Sub
 
-    ' CRMDetails as CRM's 所有回访记录 opens it, ClientModify as its double-click does.
+    ' CRMDetails as CRM's 所有回访记录 opens it, ClientModify as its double-click does: the modify keeps
+    ' the visit's own time, staff (the second one) and operator.
     <Fact>
     Public Sub FollowUpHistoryListsAMembersVisitsModifiesOneAndDeletesOne()
         Admin()
+        Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小李"}, {"GUIDE_NO", "G2"}})
         For Each t In {"初访", "复访"}
-            Db("Customers_New").Add(New Hashtable From {{"Theme", t}, {"Member_ID", 1}, {"Member_NAME", "王丽"}, {"Type_Of_Task", "回访"}, {"Staff", 1},
-                                                        {"Revisiting_Time", Now.ToString}, {"Status", "进行中"}, {"OPERATOR_ID", "admin"}})
+            Db("Customers_New").Add(New Hashtable From {{"Theme", t}, {"Member_ID", 1}, {"Member_NAME", "王丽"}, {"Type_Of_Task", "回访"}, {"Staff", 2},
+                                                        {"Revisiting_Time", "2026/12/1 23:23:29"}, {"Status", "进行中"}, {"OPERATOR_ID", "admin"}})
         Next
         Dim d As New LORRIDEX.CRMDetails
         d.Memeber_ID("1", "王丽", "admin")
@@ -302,7 +304,8 @@ Public Class MemberTests
         Assert.Contains("客户回访修改成功", Click(m, "ButtonX1"))
         F(d, "ListViewEx2").Items(1).Selected = True
         Assert.Contains("除成功", Click(d, "ButtonX4"))
-        Assert.Equal("初访改回访进行中", Value("select group_concat(Theme || Type_Of_Task || Status) from Customers_New"))
+        Assert.Equal("初访改回访进行中2.0admin", Value("select group_concat(Theme || Type_Of_Task || Status || Staff || OPERATOR_ID) from Customers_New"))
+        Assert.Equal(#12/1/2026 11:23:29 PM#, CDate(Value("select Revisiting_Time from Customers_New")))
     End Sub
 
     ' MemberDetails as CRM's 会员详细资料 opens it.

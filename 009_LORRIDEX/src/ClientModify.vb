@@ -1,12 +1,6 @@
 Imports CallaFen
 Public Class ClientModify
     Dim myts As New CallaFen.CallaFen(CALNELIA.OleConn, "Customers_New") '定义数据库变量
-    Private Sub ClientModify_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' ceshi loads no stored time, so this value is saved unless changed.
-        Me.HUIFANG_DATE.Value = Now()
-
-        CALNELIA.Load_Shopping_GUIDE(Me.renyuan) '载入员工的列表
-    End Sub
     Dim CustomersID As Integer '定义客户资料的ID号
     ''' <summary>
     ''' Must run before saving. It sets CustomersID and fills the fields, and throws if no row has
@@ -21,7 +15,10 @@ Public Class ClientModify
         Me.jieguo.Text = dt.Rows(0).Item("Return_Visit_Results").ToString
         Me.LabelX2.Text = dt.Rows(0).Item("Member_NAME").ToString
         Me.renwu.Text = dt.Rows(0).Item("Type_Of_Task").ToString
-        Me.renyuan.Text = dt.Rows(0).Item("Member_NAME").ToString
+        CALNELIA.Load_Shopping_GUIDE(Me.renyuan) '载入员工的列表
+        Me.renyuan.Text = CALNELIA.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dt.Rows(0).Item("Staff").ToString))
+        Me.HUIFANG_DATE.Value = dt.Rows(0).Item("Revisiting_Time")
+        Me.TextBoxX4.Text = dt.Rows(0).Item("OPERATOR_ID").ToString
         Me.zhuangtai.Text = dt.Rows(0).Item("Status").ToString
 
         dt = Nothing

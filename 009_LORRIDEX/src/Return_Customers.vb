@@ -77,7 +77,7 @@ Public Class Return_Customers
             itemtemp.SubItems.Add(rsts.Rows(i).Item("Return_Visit_Results").ToString())
             itemtemp.SubItems.Add(rsts.Rows(i).Item("Status").ToString())
             itemtemp.SubItems.Add(rsts.Rows(i).Item("Revisiting_Time").ToString())
-            itemtemp.SubItems.Add(rsts.Rows(i).Item("Member_NAME").ToString())
+            itemtemp.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(rsts.Rows(i).Item("Staff").ToString())))
             itemtemp.SubItems.Add(rsts.Rows(i).Item("ADDRESS").ToString())
             itemtemp.SubItems.Add(rsts.Rows(i).Item("OPERATOR_ID").ToString())
             ' The double-click handler reads Customers_ID back from the DataRow kept in Tag.

@@ -88,7 +88,7 @@ Public Class Return_Customers1
             itm.SubItems.Add(DateT.Rows(i).Item("Return_Visit_Results").ToString)
             itm.SubItems.Add(DateT.Rows(i).Item("Status").ToString)
             itm.SubItems.Add(DateT.Rows(i).Item("Revisiting_Time").ToString)
-            itm.SubItems.Add(DateT.Rows(i).Item("Member_NAME").ToString)
+            itm.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(DateT.Rows(i).Item("Staff").ToString)))
             itm.SubItems.Add(DateT.Rows(i).Item("ADDRESS").ToString)
             itm.SubItems.Add(DateT.Rows(i).Item("OPERATOR_ID").ToString)
             ' The whole row is kept in Tag so a double-click can read Customers_ID without another
