@@ -362,10 +362,12 @@ Public Class MemberTests
         Dim pack As DataGridViewRow = F(h, "DataGridViewX2").Rows(0), item As DataGridViewRow = F(h, "DataGridViewX3").Rows(0)
         Assert.Contains("输入次数超过套餐(护理)购买次数", String.Join("", AnswerDialogs(Sub() item.Cells(4).Value = "5")))
         pack.Cells(2).Value = "300"
+        pack.Cells(3).Value = "0.8"
         pack.Cells(5).Value = "5"
         item.Cells(4).Value = "5"
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
-        Assert.Equal("护理300.0", Value("select GROUP_NAME || Paid_in_money from Package_table where Member_ID='1' and Recharge_classification='充套餐'"))
+        Assert.Equal("护理240.0", Value("select GROUP_NAME || Paid_in_money from Package_table where Member_ID='1' and Recharge_classification='充套餐'"))
+        Assert.Equal("300.0|240.0", Value("select Charge_packages_money || '|' || Package_amount from CHARGE_HISTORY")) ' price, amount received
         Assert.Equal(5L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=1 and PRODUCT_NO='S01' and Recharge_classification='按套餐'")))
     End Sub
 

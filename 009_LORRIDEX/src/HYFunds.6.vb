@@ -92,10 +92,10 @@ Partial Public Class HYFunds
             Owe_Money.Text = 0
             taocanqiaokuan.Text = 0
             For i As Integer = 0 To Me.DataGridViewX2.Rows.Count - 1 Step 1
-                ' Column 2 feeds shishoutaocan, column 4 feeds taochanzong, column 5 the count and
+                ' Column 4 feeds shishoutaocan, column 2 feeds taochanzong, column 5 the count and
                 ' column 6 the package debt.
-                shishoutaocan.Text = Val(shishoutaocan.Text) + Me.DataGridViewX2(2, i).Value
-                taochanzong.Text = Val(taochanzong.Text) + Me.DataGridViewX2(4, i).Value
+                shishoutaocan.Text = Val(shishoutaocan.Text) + Me.DataGridViewX2(4, i).Value
+                taochanzong.Text = Val(taochanzong.Text) + Me.DataGridViewX2(2, i).Value
                 taocaancishu.Text = Val(taocaancishu.Text) + Me.DataGridViewX2(5, i).Value
                 taocanqiaokuan.Text = Val(taocanqiaokuan.Text) + Me.DataGridViewX2(6, i).Value
             Next
@@ -194,7 +194,7 @@ Partial Public Class HYFunds
                     End If
                     Me.taochanzong.Text = 0
                     For i As Integer = 0 To Me.DataGridViewX2.Rows.Count - 1 Step 1
-                        Me.taochanzong.Text = Math.Round(Val(Me.taochanzong.Text) + Val(Me.DataGridViewX2(4, i).Value), 2)
+                        Me.taochanzong.Text = Math.Round(Val(Me.taochanzong.Text) + Val(Me.DataGridViewX2(2, i).Value), 2)
                     Next
                 Else
                     Me.DataGridViewX2(3, hang).Value = 1

@@ -77,8 +77,8 @@ Partial Public Class HYFunds1
             taocanqiaokuan.Text = 0
             Dim i As Integer
             For i = 0 To DataGridViewX2.Rows.Count - 1
-                shishoutaocan.Text = Val(shishoutaocan.Text) + DataGridViewX2(2, i).Value
-                taochanzong.Text = Val(taochanzong.Text) + DataGridViewX2(4, i).Value
+                shishoutaocan.Text = Val(shishoutaocan.Text) + DataGridViewX2(4, i).Value
+                taochanzong.Text = Val(taochanzong.Text) + DataGridViewX2(2, i).Value
                 taocaancishu.Text = Val(taocaancishu.Text) + DataGridViewX2(5, i).Value
                 taocanqiaokuan.Text = Val(taocanqiaokuan.Text) + DataGridViewX2(6, i).Value
             Next
@@ -176,7 +176,7 @@ Partial Public Class HYFunds1
                     End If
                     taochanzong.Text = 0
                     For shuliang = 0 To DataGridViewX2.Rows.Count - 1
-                        taochanzong.Text = Math.Round(Val(taochanzong.Text) + Val(DataGridViewX2(4, shuliang).Value), 2)
+                        taochanzong.Text = Math.Round(Val(taochanzong.Text) + Val(DataGridViewX2(2, shuliang).Value), 2)
                     Next
                 Else
                     ' Discounts above 1 are forced back to 1. That write re-enters this branch,
