@@ -349,6 +349,14 @@ Public Class MemberTests
         Assert.Equal("护理改期", Value("select group_concat(TITLE) from EVENT_ALERT where MEMBER_ID=1"))
     End Sub
 
+    ' 会员到店率 as MenuClick builds it, in the current year. 统计 sits behind the paid feature HUIYUANDAODIAN: its handler runs directly.
+    <Fact>
+    Public Sub MembersToShopCountsTheCurrentYear()
+        Dim m As Object = Open(Of LORRIDEX.MembersToShop)()
+        Handler(m, "ButtonX2_Click", DialogResult.OK)
+        Assert.Equal(Year(Now) & "(年度)", F(m, "Label33").Text)
+    End Sub
+
     ' HYFunds' package tab sells the 护理 service group as a package. The package and gift buttons sit behind the paid feature TAOCANCHONGZHI: their handlers run directly.
     <Fact>
     Public Sub SellingAPackageAddsItsServicesToTheCard()

@@ -426,6 +426,7 @@ Public Class MembersToShop
             year_1.Items.Add("2018")
             year_1.Items.Add("2019")
             year_1.Items.Add("2020")
+            For y As Integer = 2021 To Year(Now) : year_1.Items.Add(y.ToString) : Next
         End If
         ' Selection works only when the current year appears in the list as text.
         year_1.SelectedItem = Year(Now).ToString

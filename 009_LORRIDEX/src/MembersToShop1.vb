@@ -470,8 +470,9 @@ Public Class MembersToShop1
             year_1.Items.Add("2018")
             year_1.Items.Add("2019")
             year_1.Items.Add("2020")
+            For y As Integer = 2021 To Year(Now) : year_1.Items.Add(y.ToString) : Next
         End If
-        ' The current year, as text, selects the matching item; the items run from 2006 to 2020.
+        ' The current year, as text, selects the matching item; the items run from 2006 to the current year.
         year_1.SelectedItem = Year(Now()).ToString
         '加载月份
         If Month_1.Items.Count <= 0 Then
