@@ -253,6 +253,8 @@ Public Class ProductTests
         Click(s, "ButtonX1")
         Assert.Equal(2, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("14", F(s, "SULIANG_MONEY").Text)
+        Assert.Equal("1200", F(s, "jinghuo").Text)      ' 10 × 60 + 4 × 150
+        Assert.Equal("1800", F(s, "xiaoshuo").Text)     ' 10 × 100 + 4 × 200
     End Sub
 
     <Fact>
@@ -284,5 +286,14 @@ Public Class ProductTests
         Assert.Equal(1, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("200", F(s, "YINGSHOU_MONEY1").Text)
         Assert.Equal("200", F(s, "SHISHOU_MONEY1").Text)
+    End Sub
+
+    <Fact>
+    Public Sub StockInDetailsTwinTotalsPriceTimesQuantity() ' issue 29: StorageDetails1, as CommodityManagement shows it
+        StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
+        Dim s As Object = ShowScreen(New LORRIDEX.StorageDetails1, admin)
+        Click(s, "ButtonX1")
+        Assert.Equal("1200", F(s, "jinghuo").Text)
+        Assert.Equal("1800", F(s, "xiaoshuo").Text)
     End Sub
 End Class

@@ -118,12 +118,12 @@ Public Class StorageDetails
                 If (Tb.Rows(c)("Purchase_PRICE").ToString = "") Then
                     jinghuo.Text = jinghuo.Text + 0
                 Else
-                    jinghuo.Text = jinghuo.Text + Tb.Rows(c)("Purchase_PRICE")
+                    jinghuo.Text = jinghuo.Text + Tb.Rows(c)("Purchase_PRICE") * Tb.Rows(c)("GOODS_QUANTITY")
                 End If
                 If Tb.Rows(c)("STORAGE_PRICE").ToString = "" Then
                     xiaoshuo.Text = xiaoshuo.Text + 0
                 Else
-                    xiaoshuo.Text = xiaoshuo.Text + Tb.Rows(c)("STORAGE_PRICE")
+                    xiaoshuo.Text = xiaoshuo.Text + Tb.Rows(c)("STORAGE_PRICE") * Tb.Rows(c)("GOODS_QUANTITY")
                 End If
             End With
         Next

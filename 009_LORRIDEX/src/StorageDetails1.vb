@@ -144,12 +144,12 @@ Public Class StorageDetails1
             If tb.Rows(i)("Purchase_PRICE").ToString = "" Then
                 jinghuo.Text = CDbl(jinghuo.Text) + 0
             Else
-                jinghuo.Text = jinghuo.Text + tb.Rows(i)("Purchase_PRICE")
+                jinghuo.Text = jinghuo.Text + tb.Rows(i)("Purchase_PRICE") * tb.Rows(i)("GOODS_QUANTITY")
             End If
             If tb.Rows(i)("STORAGE_PRICE").ToString = "" Then
                 xiaoshuo.Text = CDbl(xiaoshuo.Text) + 0
             Else
-                xiaoshuo.Text = xiaoshuo.Text + tb.Rows(i)("STORAGE_PRICE")
+                xiaoshuo.Text = xiaoshuo.Text + tb.Rows(i)("STORAGE_PRICE") * tb.Rows(i)("GOODS_QUANTITY")
             End If
 
         Next
