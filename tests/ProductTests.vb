@@ -296,4 +296,18 @@ Public Class ProductTests
         Assert.Equal("1200", F(s, "jinghuo").Text)
         Assert.Equal("1800", F(s, "xiaoshuo").Text)
     End Sub
+
+    <Fact>
+    Public Sub ProfitTakesAReturnOffTheTotals() ' issue 29: P01 × 2 sold, one returned (its price, count, total and commission stored negative)
+        For Each d In {New With {.Id = "D1", .Count = 2}, New With {.Id = "D2", .Count = -1}}
+            Db("DEAL_HISTORY").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"MEMBER_NO", 1}, {"DEAL_DATETIME", Now.ToString}})
+            Db("DEAL_DETAIL").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"PRODUCT_INFO_ID", "P01"}, {"BUY_COUNT", d.Count}, {"TOTAL_PRICE", 100.0 * d.Count},
+                                                     {"Purchase_PRICE", 60.0 * Math.Sign(d.Count)}, {"COMMISSION_MONEY", 10.0 * d.Count}, {"DEAL_DATE", Today.ToShortDateString}})
+        Next
+        Dim s As LORRIDEX.ProfitAnalysis = Dock(New LORRIDEX.ProfitAnalysis)
+        s.LoadVwList()
+        Assert.Equal("60", F(s, "jinghuo_1").Text)         ' 2 × 60 - 60
+        Assert.Equal("30", F(s, "zonglirun").Text)         ' 100 - 60 - 10
+        Assert.Equal("-30", F(s, "DataGridViewX1").Rows(1).Cells(14).Value.ToString)
+    End Sub
 End Class

@@ -82,7 +82,7 @@ Public Class ProfitAnalysis
             If dt.Rows(i)("TOTAL_PRICE").ToString <> "" And dt.Rows(i)("Purchase_PRICE").ToString <> "" Then
                 ' The strings are converted to numbers implicitly. Gross profit is the amount
                 ' received minus unit purchase price times quantity, so 100 - 30 * 2 = 40.
-                row.Cells(10).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * dt.Rows(i)("BUY_COUNT").ToString
+                row.Cells(10).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * Math.Abs(CDbl(dt.Rows(i)("BUY_COUNT")))
             ElseIf dt.Rows(i)("TOTAL_PRICE").ToString <> "" And dt.Rows(i)("Purchase_PRICE").ToString = "" Then
                 ' With no purchase price, the whole amount received counts as gross profit.
                 row.Cells(10).Value = dt.Rows(i)("TOTAL_PRICE").ToString
@@ -97,7 +97,7 @@ Public Class ProfitAnalysis
             ' The last block forces 0 when TOTAL_PRICE is empty. For example, 100 - 30 * 2 - 5 =
             ' 35.
             If dt.Rows(i)("TOTAL_PRICE").ToString <> "" And dt.Rows(i)("Purchase_PRICE").ToString <> "" And dt.Rows(i)("COMMISSION_MONEY").ToString <> "" Then
-                row.Cells(14).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * dt.Rows(i)("BUY_COUNT").ToString - dt.Rows(i)("COMMISSION_MONEY").ToString
+                row.Cells(14).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * Math.Abs(CDbl(dt.Rows(i)("BUY_COUNT"))) - dt.Rows(i)("COMMISSION_MONEY").ToString
             End If
 
             If dt.Rows(i)("TOTAL_PRICE").ToString <> "" And dt.Rows(i)("Purchase_PRICE").ToString = "" Then
@@ -109,7 +109,7 @@ Public Class ProfitAnalysis
             End If
 
             If dt.Rows(i)("TOTAL_PRICE").ToString <> "" And dt.Rows(i)("Purchase_PRICE").ToString <> "" And dt.Rows(i)("COMMISSION_MONEY").ToString = "" Then
-                row.Cells(14).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * dt.Rows(i)("BUY_COUNT").ToString - 0
+                row.Cells(14).Value = dt.Rows(i)("TOTAL_PRICE").ToString - dt.Rows(i)("Purchase_PRICE").ToString * Math.Abs(CDbl(dt.Rows(i)("BUY_COUNT"))) - 0
             End If
 
 
@@ -126,7 +126,7 @@ Public Class ProfitAnalysis
             ' the boxes were reset to 0 first, as ButtonX1_Click does.
             TextBoxX_zong.Text += dt.Rows(i)("COMMISSION_MONEY")  '提成
             xiaoshuo_1.Text += dt.Rows(i)("TOTAL_PRICE")  '销售总额
-            jinghuo_1.Text += dt.Rows(i)("Purchase_PRICE") * dt.Rows(i)("BUY_COUNT")   '进货总额
+            jinghuo_1.Text += dt.Rows(i)("Purchase_PRICE") * Math.Abs(CDbl(dt.Rows(i)("BUY_COUNT")))   '进货总额
             ' The totals are recomputed from the running sums on every row, so after the last row
             ' they reflect the whole result set.
             MAO_MONEY.Text = xiaoshuo_1.Text - jinghuo_1.Text

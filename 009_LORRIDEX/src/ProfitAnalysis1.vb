@@ -91,7 +91,7 @@ Partial Public Class ProfitAnalysis1
                 ' TOTAL_PRICE is the line total and Purchase_PRICE the unit cost, so gross = total
                 ' − unit cost × count. Example: 100 − 30 × 2 = 40. An empty cost counts as zero
                 ' cost, and an empty total gives 0.
-                row.Cells(10).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * rs.Rows(i).Item("BUY_COUNT").ToString
+                row.Cells(10).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * Math.Abs(CDbl(rs.Rows(i).Item("BUY_COUNT")))
             ElseIf (rs.Rows(i).Item("TOTAL_PRICE").ToString <> "") And (rs.Rows(i).Item("Purchase_PRICE").ToString = "") Then
                 row.Cells(10).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString
             Else
@@ -104,7 +104,7 @@ Partial Public Class ProfitAnalysis1
             ' commission gives 35. These blocks cover each empty/non-empty mix, with an empty
             ' commission taken as 0.
             If (rs.Rows(i).Item("TOTAL_PRICE").ToString <> "") And (rs.Rows(i).Item("Purchase_PRICE").ToString <> "") And (rs.Rows(i).Item("COMMISSION_MONEY").ToString <> "") Then
-                row.Cells(14).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * rs.Rows(i).Item("BUY_COUNT").ToString - rs.Rows(i).Item("COMMISSION_MONEY").ToString
+                row.Cells(14).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * Math.Abs(CDbl(rs.Rows(i).Item("BUY_COUNT"))) - rs.Rows(i).Item("COMMISSION_MONEY").ToString
             End If
             If (rs.Rows(i).Item("TOTAL_PRICE").ToString <> "") And (rs.Rows(i).Item("Purchase_PRICE").ToString = "") Then
                 If rs.Rows(i).Item("COMMISSION_MONEY").ToString <> "" Then
@@ -114,7 +114,7 @@ Partial Public Class ProfitAnalysis1
                 End If
             End If
             If (rs.Rows(i).Item("TOTAL_PRICE").ToString <> "") And (rs.Rows(i).Item("Purchase_PRICE").ToString <> "") And (rs.Rows(i).Item("COMMISSION_MONEY").ToString = "") Then
-                row.Cells(14).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * rs.Rows(i).Item("BUY_COUNT").ToString - 0
+                row.Cells(14).Value = rs.Rows(i).Item("TOTAL_PRICE").ToString - rs.Rows(i).Item("Purchase_PRICE").ToString * Math.Abs(CDbl(rs.Rows(i).Item("BUY_COUNT"))) - 0
             End If
             ' Checked last so that a row with no TOTAL_PRICE always ends with a net profit of 0.
             If (rs.Rows(i).Item("TOTAL_PRICE").ToString = "") Then
@@ -132,7 +132,7 @@ Partial Public Class ProfitAnalysis1
             ' they cover all rows.
             TextBoxX_zong.Text = TextBoxX_zong.Text + rs.Rows(i).Item("COMMISSION_MONEY") ''提成总金额
             xiaoshuo_1.Text = xiaoshuo_1.Text + rs.Rows(i).Item("TOTAL_PRICE")           ''小计
-            jinghuo_1.Text = jinghuo_1.Text + rs.Rows(i).Item("Purchase_PRICE") * rs.Rows(i).Item("BUY_COUNT") '进货价格
+            jinghuo_1.Text = jinghuo_1.Text + rs.Rows(i).Item("Purchase_PRICE") * Math.Abs(CDbl(rs.Rows(i).Item("BUY_COUNT"))) '进货价格
             MAO_MONEY.Text = xiaoshuo_1.Text - jinghuo_1.Text                          ''总毛利润
             zonglirun.Text = xiaoshuo_1.Text - jinghuo_1.Text - TextBoxX_zong.Text     ''总纯利润
         Next
