@@ -15,7 +15,7 @@ Public Class ProductStorage1
     Dim mypi As New TableDatabase(OleConn, "PRODUCT_INFO")
     Dim myxt As New TableDatabase(OleConn, "Sys_Info")
     Private WithEvents myform As New shanping
-    Private caozuoyuan1 As String = ""
+    Private caozuoyuan1 As String = "tanchuangtixing"
     Private ordno As String = CreateFormNo()
 
 
@@ -131,7 +131,7 @@ Public Class ProductStorage1
         bfs.Add("STORAGE_WAY", Me.TextBoxX4.Text)
         bfs.Add("COMPANY_DEPARTMENTS", Me.UnitBox.Text)
         bfs.Add("PRICE_TOTAL", 0)
-        bfs.Add("OPERATOR_ID", "tanchuangtixing")
+        bfs.Add("OPERATOR_ID", caozuoyuan1)
         bfs.Add("REMARKS", Me.PRODUCT_DJ.Text)
         mybf.Add(bfs)
         Me.AddSQL("RecordStorage", bfs, "")

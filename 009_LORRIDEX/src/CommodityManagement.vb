@@ -20,7 +20,7 @@ Public Class CommodityManagement
 
         If quanxian(";PruductSet;") = True Then
             PruductSet1.PictureBox5.Visible = False
-            ' Only this dialog receives the operator's ADMIN_ID, and it must be passed before
+            ' This dialog and ProductStorage1 receive the operator's ADMIN_ID; it must be passed before
             ' ShowDialog.
             PruductSet1.caozuoyuan(Me.Tag("ADMIN_ID"))
             PruductSet1.ShowDialog()
@@ -51,6 +51,7 @@ Public Class CommodityManagement
 
         If quanxian(";ProductStorage;") = True Then
             ProductStorage1.PictureBox5.Visible = False
+            ProductStorage1.SetOperator(Me.Tag("ADMIN_ID"))
             ProductStorage1.ShowDialog()
         Else
             tishikuang1.ShowDialog()
