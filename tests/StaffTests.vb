@@ -375,4 +375,29 @@ Public Class StaffTests
         Assert.Equal({"删除张敏数据成功！"}, Click(s, "tsml_delUser_Click"))
         Assert.Equal({"02"}, zkemkeeper.CZKEM.Users.Keys)
     End Sub
+
+    <Fact>
+    Public Sub ClassMangerOpensAgainFromFrmMainWithTheSavedShifts() ' issue 29: four punches a day saved, then 班次管理 again
+        Dim m As LORRIDEX.frmMain1 = Screen(Of LORRIDEX.frmMain1)(False)
+        Dim c As New LORRIDEX.frmClassManger1
+        c.Show()
+        F(c, "rdo_Four").Checked = True
+        F(c, "dtp_pan2ZWXBSJ").Value = Today.AddHours(12)
+        F(c, "dtp_pan5mdOffStartTime").Value = Today.AddHours(11.5)
+        Click(c, "btn_Ok_Click")
+        F(c, "TabControl1").SelectedIndex = 1    ' the time windows' page, where its OK button is
+        Click(c, "btn_timeScopeOK_Click")
+        Dim seen As String = ""
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms.OfType(Of LORRIDEX.frmClassManger).Where(Function(x) x.Modal).ToList()
+                                       seen = Format(F(d, "dtp_pan2ZWXBSJ").Value, "HH:mm") & "|" & Format(F(d, "dtp_pan5mdOffStartTime").Value, "HH:mm")
+                                       d.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            m.GetType.GetMethod("btn_BCGL_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {m, EventArgs.Empty})
+        End Using
+        Assert.Equal("12:00|11:30", seen)
+    End Sub
 End Class

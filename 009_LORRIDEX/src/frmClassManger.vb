@@ -291,10 +291,10 @@ Public Class frmClassManger
                     Panel3.Visible = False
                     '显示每天两次考勤
                     Panel1.Visible = True
-                    ' The stored value's ToString text is parsed by the picker. Only the
-                    ' time-of-day part shows because the picker uses the Time format.
-                    dtp_pan1ZSSBSJ.Text = dt1.Rows(0)("monringStartWorkTime").ToString
-                    dtp_pan1XWXBSJ.Text = dt1.Rows(0)("afternoonOffdutyTime").ToString
+                    ' The stored time goes to the picker as its long-time text ("T"), the text
+                    ' that the Time format parses; an empty value gives "", which resets it.
+                    dtp_pan1ZSSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("monringStartWorkTime"))
+                    dtp_pan1XWXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("afternoonOffdutyTime"))
                     '隐藏四次和六次时间段考勤
                     Panel4.Location = New System.Drawing.Point(19, 70)
                     Panel5.Visible = False
@@ -305,20 +305,20 @@ Public Class frmClassManger
                     ' columns belonging to other modes are ignored, and if the scope table is
                     ' empty the pickers keep their defaults.
                     If Not dt2 Is Nothing AndAlso dt2.Rows.Count > 0 Then
-                        dtp_pan4mStartTime.Text = dt2.Rows(0)("mStartTime").ToString
-                        dtp_pan4mEndTime.Text = dt2.Rows(0)("mEndTime").ToString
-                        dtp_pan4afOffStartTime.Text = dt2.Rows(0)("afOffStartTime").ToString
-                        dtp_pan4afOffEndTime.Text = dt2.Rows(0)("afOffEndTime").ToString
+                        dtp_pan4mStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("mStartTime"))
+                        dtp_pan4mEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("mEndTime"))
+                        dtp_pan4afOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffStartTime"))
+                        dtp_pan4afOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffEndTime"))
                     End If
                 Case 4
                     rdo_Four.Checked = True
                     Panel1.Visible = False
                     Panel3.Visible = False
                     Panel2.Visible = True
-                    dtp_pan2ZSSBSJ.Text = dt1.Rows(0)("monringStartWorkTime").ToString
-                    dtp_pan2ZWXBSJ.Text = dt1.Rows(0)("middayOffdutyTime").ToString
-                    dtp_pan2XWSBSJ.Text = dt1.Rows(0)("afternoonStartWorkTime").ToString
-                    dtp_pan2XWXBSJ.Text = dt1.Rows(0)("afternoonOffdutyTime").ToString
+                    dtp_pan2ZSSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("monringStartWorkTime"))
+                    dtp_pan2ZWXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("middayOffdutyTime"))
+                    dtp_pan2XWSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("afternoonStartWorkTime"))
+                    dtp_pan2XWXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("afternoonOffdutyTime"))
                     '隐藏两次和六次时间段考勤
                     Panel5.Location = New System.Drawing.Point(19, 70)
                     Panel4.Visible = False
@@ -326,14 +326,14 @@ Public Class frmClassManger
                     '显示每天四次考勤
                     Panel5.Visible = True
                     If Not dt2 Is Nothing AndAlso dt2.Rows.Count > 0 Then
-                        dtp_pan5mStartTime.Text = dt2.Rows(0)("mStartTime").ToString
-                        dtp_pan5mEndTime.Text = dt2.Rows(0)("mEndTime").ToString
-                        dtp_pan5mdOffStartTime.Text = dt2.Rows(0)("mdOffStartTime").ToString
-                        dtp_pan5mdOffEndTime.Text = dt2.Rows(0)("mdOffEndTime").ToString
-                        dtp_pan5afStartTime.Text = dt2.Rows(0)("afStartTime").ToString
-                        dtp_pan5afEndTime.Text = dt2.Rows(0)("afEndTime").ToString
-                        dtp_pan5afOffStartTime.Text = dt2.Rows(0)("afOffStartTime").ToString
-                        dtp_pan5afOffEndTime.Text = dt2.Rows(0)("afOffEndTime").ToString
+                        dtp_pan5mStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("mStartTime"))
+                        dtp_pan5mEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("mEndTime"))
+                        dtp_pan5mdOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("mdOffStartTime"))
+                        dtp_pan5mdOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("mdOffEndTime"))
+                        dtp_pan5afStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("afStartTime"))
+                        dtp_pan5afEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("afEndTime"))
+                        dtp_pan5afOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffStartTime"))
+                        dtp_pan5afOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffEndTime"))
                     End If
                 Case Else
                     rdo_Six.Checked = True
@@ -343,12 +343,12 @@ Public Class frmClassManger
                     Panel2.Visible = False
                     '显示每天六次
                     Panel3.Visible = True
-                    dtp_pan3ZSSBSJ.Text = dt1.Rows(0)("monringStartWorkTime").ToString
-                    dtp_pan3ZWXBSJ.Text = dt1.Rows(0)("middayOffdutyTime").ToString
-                    dtp_pan3XWSBSJ.Text = dt1.Rows(0)("afternoonStartWorkTime").ToString
-                    dtp_pan3XWXBSJ.Text = dt1.Rows(0)("afternoonOffdutyTime").ToString
-                    dtp_pan3WSSBSJ.Text = dt1.Rows(0)("eveningStartWorkTime").ToString
-                    dtp_pan3WSXBSJ.Text = dt1.Rows(0)("eveningOffdutyTime").ToString
+                    dtp_pan3ZSSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("monringStartWorkTime"))
+                    dtp_pan3ZWXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("middayOffdutyTime"))
+                    dtp_pan3XWSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("afternoonStartWorkTime"))
+                    dtp_pan3XWXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("afternoonOffdutyTime"))
+                    dtp_pan3WSSBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("eveningStartWorkTime"))
+                    dtp_pan3WSXBSJ.Text = String.Format("{0:T}", dt1.Rows(0)("eveningOffdutyTime"))
                     '显示每天六次考勤的时间段
                     Panel6.Location = New System.Drawing.Point(19, 20)
                     Panel4.Visible = False
@@ -356,18 +356,18 @@ Public Class frmClassManger
                     Panel6.Visible = True
 
                     If Not dt2 Is Nothing AndAlso dt2.Rows.Count > 0 Then
-                        dtp_pan6mStartTime.Text = dt2.Rows(0)("mStartTime").ToString
-                        dtp_pan6mEndTime.Text = dt2.Rows(0)("mEndTime").ToString
-                        dtp_pan6mdOffStartTime.Text = dt2.Rows(0)("mdOffStartTime").ToString
-                        dtp_pan6mdOffEndTime.Text = dt2.Rows(0)("mdOffEndTime").ToString
-                        dtp_pan6afStartTime.Text = dt2.Rows(0)("afStartTime").ToString
-                        dtp_pan6afEndTime.Text = dt2.Rows(0)("afEndTime").ToString
-                        dtp_pan6afOffStartTime.Text = dt2.Rows(0)("afOffStartTime").ToString
-                        dtp_pan6afOffEndTime.Text = dt2.Rows(0)("afOffEndTime").ToString
-                        dtp_pan6evenStartTime.Text = dt2.Rows(0)("evenStartTime").ToString
-                        dtp_pan6evenEndTime.Text = dt2.Rows(0)("evenEndTime").ToString
-                        dtp_pan6evenOffStartTime.Text = dt2.Rows(0)("evenOffStartTime").ToString
-                        dtp_pan6evenOffEndTime.Text = dt2.Rows(0)("evenOffEndTime").ToString
+                        dtp_pan6mStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("mStartTime"))
+                        dtp_pan6mEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("mEndTime"))
+                        dtp_pan6mdOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("mdOffStartTime"))
+                        dtp_pan6mdOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("mdOffEndTime"))
+                        dtp_pan6afStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("afStartTime"))
+                        dtp_pan6afEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("afEndTime"))
+                        dtp_pan6afOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffStartTime"))
+                        dtp_pan6afOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("afOffEndTime"))
+                        dtp_pan6evenStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("evenStartTime"))
+                        dtp_pan6evenEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("evenEndTime"))
+                        dtp_pan6evenOffStartTime.Text = String.Format("{0:T}", dt2.Rows(0)("evenOffStartTime"))
+                        dtp_pan6evenOffEndTime.Text = String.Format("{0:T}", dt2.Rows(0)("evenOffEndTime"))
                     End If
             End Select
         End If
