@@ -11,7 +11,6 @@ Partial Public Class AddFondsStat
     Dim mytb As New CallaFen.CallaFen(MK.OleConn, "Product_Group")
     Dim mytc As New CallaFen.CallaFen(MK.OleConn, "Package_Schedule")
     Dim ProductClass1 As New DataTable
-    'DUP Private Property jizhanhuiyuan As New jizhanhuiyuan
 
     Public Sub New()
         InitializeComponent()

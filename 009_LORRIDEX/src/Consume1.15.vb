@@ -1,9 +1,7 @@
 Partial Public Class Consume1
     Inherits System.Windows.Forms.Form
 
-    'DUP Private Property Replacementshop() As Replacement
     '换货
-    'DUP Private Property tuihuanzhifu() As tuihuanzhifu
 
     ''' <summary>
     ''' 保存客户相关信息

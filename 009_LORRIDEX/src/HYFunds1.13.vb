@@ -5,9 +5,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class HYFunds1
     Inherits System.Windows.Forms.Form
 
-    'DUP <DllImport("user32", EntryPoint:="AnimateWindow", CharSet:=CharSet.Auto, SetLastError:=True)> _
-    'DUP Public Shared Function AnimateWindow(ByVal hwnd As IntPtr, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
-    'DUP End Function
     ''' <summary>
     ''' Builds the receipt text for the package rows, two lines per row: the item with its package,
     ''' then the name, unit price and count.

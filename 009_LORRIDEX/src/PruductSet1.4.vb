@@ -3,7 +3,6 @@ Imports System.Runtime.InteropServices
 Partial Public Class PruductSet1
     Inherits System.Windows.Forms.Form
 
-    'DUP Public Declare Auto Function AnimateWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
 
     Private Sub ListViewEx4_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ListViewEx4.ItemSelectionChanged
         ' While the selection is being cleared, SelectedItems is empty. The edit fields then keep

@@ -6,7 +6,6 @@ Partial Public Class Staff1
 #Region "窗体调用效果"
 
     '窗体动画效果
-    'DUP Declare Auto Function AnimateWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal dwTime As Int32, ByVal dwFlags As Int32) As Boolean
 
 #End Region
 
