@@ -253,6 +253,8 @@ Public Class ProductTests
         Click(s, "ButtonX1")
         Assert.Equal(2, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("14", F(s, "SULIANG_MONEY").Text)
+        Assert.Equal("1200", F(s, "jinghuo").Text)      ' 10 × 60 + 4 × 150
+        Assert.Equal("1800", F(s, "xiaoshuo").Text)     ' 10 × 100 + 4 × 200
     End Sub
 
     <Fact>
@@ -284,5 +286,28 @@ Public Class ProductTests
         Assert.Equal(1, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("200", F(s, "YINGSHOU_MONEY1").Text)
         Assert.Equal("200", F(s, "SHISHOU_MONEY1").Text)
+    End Sub
+
+    <Fact>
+    Public Sub StockInDetailsTwinTotalsPriceTimesQuantity() ' issue 29: StorageDetails1, as CommodityManagement shows it
+        StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
+        Dim s As Object = ShowScreen(New LORRIDEX.StorageDetails1, admin)
+        Click(s, "ButtonX1")
+        Assert.Equal("1200", F(s, "jinghuo").Text)
+        Assert.Equal("1800", F(s, "xiaoshuo").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ProfitTakesAReturnOffTheTotals() ' issue 29: P01 × 2 sold, one returned (its price, count, total and commission stored negative)
+        For Each d In {New With {.Id = "D1", .Count = 2}, New With {.Id = "D2", .Count = -1}}
+            Db("DEAL_HISTORY").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"MEMBER_NO", 1}, {"DEAL_DATETIME", Now.ToString}})
+            Db("DEAL_DETAIL").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"PRODUCT_INFO_ID", "P01"}, {"BUY_COUNT", d.Count}, {"TOTAL_PRICE", 100.0 * d.Count},
+                                                     {"Purchase_PRICE", 60.0 * Math.Sign(d.Count)}, {"COMMISSION_MONEY", 10.0 * d.Count}, {"DEAL_DATE", Today.ToShortDateString}})
+        Next
+        Dim s As LORRIDEX.ProfitAnalysis = Dock(New LORRIDEX.ProfitAnalysis)
+        s.LoadVwList()
+        Assert.Equal("60", F(s, "jinghuo_1").Text)         ' 2 × 60 - 60
+        Assert.Equal("30", F(s, "zonglirun").Text)         ' 100 - 60 - 10
+        Assert.Equal("-30", F(s, "DataGridViewX1").Rows(1).Cells(14).Value.ToString)
     End Sub
 End Class
