@@ -1,6 +1,6 @@
 ' Stand-in for DevComponents DotNetBar (DevComponents.DotNetBar2.dll): the editors ComboItem,
-' DoubleInput, IntegerInput and DateTimeInput. The number inputs are text boxes whose Text is the
-' value (Value parses it); DateTimeInput is a DateTimePicker that starts empty and shows a short date.
+' DoubleInput, IntegerInput and DateTimeInput. The number inputs are text boxes that keep the Value typed
+' or set and show it with DisplayFormat; DateTimeInput is a DateTimePicker that starts empty and shows a short date.
 Imports System.ComponentModel
 Imports System.Globalization
 Imports DevComponents.DotNetBar
@@ -22,11 +22,12 @@ Namespace DevComponents.Editors
         Custom = 8
     End Enum
 
-    ''' <summary>What DoubleInput and IntegerInput share: Text holds the number, clamped and formatted on leaving.</summary>
+    ''' <summary>What DoubleInput and IntegerInput share: the number typed or set, clamped, shown with DisplayFormat on leaving.</summary>
     Public MustInherit Class NumericInputBase
         Inherits TextBox
         Implements ISupportInitialize
-        Private _last As Double
+        Private _value As Double
+        Private _showing As Boolean
         Private _format As String = ""
         Protected Minimum As Double = Double.MinValue
         Protected Maximum As Double = Double.MaxValue
@@ -60,23 +61,31 @@ Namespace DevComponents.Editors
 
         Protected ReadOnly Property Number As Double
             Get
-                Dim d As Double
-                Double.TryParse(Text, NumberStyles.Any, CultureInfo.CurrentCulture, d)
-                Return d
+                Return _value
             End Get
         End Property
 
         Protected Sub ShowNumber(v As Double)
             v = Math.Min(Math.Max(v, Minimum), Maximum)
+            _showing = True
             Text = If(_format = "", v.ToString(CultureInfo.CurrentCulture), v.ToString(_format, CultureInfo.CurrentCulture))
+            _showing = False
+            SetNumber(v)
         End Sub
 
+        Private Sub SetNumber(v As Double)
+            If v = _value Then Return
+            _value = v
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        End Sub
+
+        ' Typed text (not the shown one) is the new value.
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
-            Dim v = Number
-            If v = _last Then Return
-            _last = v
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            If _showing Then Return
+            Dim d As Double
+            Double.TryParse(Text, NumberStyles.Any, CultureInfo.CurrentCulture, d)
+            SetNumber(d)
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
