@@ -672,10 +672,11 @@ CREATE TABLE StorageList (
   Purchase_PRICE    DOUBLE
 );
 
+-- The operator screens (CaoZuoYuanSet, CaoZuoYuanSet2) show a row's column 0 as the operator: ADMIN_ID first.
 CREATE TABLE sys_admin (
-  ADMIN_RIGHT    TEXT,
   ADMIN_ID       TEXT,
-  ADMIN_PASSWORD TEXT
+  ADMIN_PASSWORD TEXT,
+  ADMIN_RIGHT    TEXT
 );
 
 CREATE TABLE SYS_INFO (
