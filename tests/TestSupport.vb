@@ -40,6 +40,25 @@ Public Module TestSupport
             args(0) = Path.Combine(outDir, Path.GetFileName(args(0)))
             mono_runtime_set_main_args(args.Length, args)
         End If
+        KeepMkData()
+    End Sub
+
+    ' The run leaves out/MkData.mdb as it found it (the user's data, or the build's fresh file): a copy
+    ' is kept before a test first opens it and put back when xunit unloads the tests' AppDomain at the
+    ' run's end (Mono's test host is then ended without ProcessExit). A copy left by a run that never
+    ' ended is the one put back.
+    Private keptDb As String
+
+    Private Sub KeepMkData()
+        If keptDb IsNot Nothing Then Return
+        Dim db As String = Path.Combine(Application.StartupPath, "MkData.mdb")
+        keptDb = db & ".beforetests"
+        If Not File.Exists(keptDb) Then File.Copy(db, keptDb)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                            File.Delete(db & "-journal")
+                                                            File.Copy(keptDb, db, True)
+                                                            File.Delete(keptDb)
+                                                        End Sub
     End Sub
 
     ' Makes a fresh out/MkData.mdb from out/MkData.sql (both in Application.StartupPath, where
