@@ -254,6 +254,7 @@ Public Class ToolsTests
             Assert.Contains("操作员添加成功", Click(c, "ButtonX1"))
         Next
         Assert.Equal(2L, Count("sys_admin", "ADMIN_ID in ('xiaoli','xiaowang') and ADMIN_PASSWORD='1' and ADMIN_RIGHT like '%;Birthday;%' and ADMIN_RIGHT not like '%MsmSet%'"))
+        Assert.Equal("admin,xiaoli,xiaowang", String.Join(",", CType(F(c, "ListViewEx1"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text)))
         ' The new operator logs in (002's LoginForm.login) and MenuClick's rights check
         ' (Module1.isAuthorities) lets through only the screen granted.
         Dim row As DataRow = Login("xiaoli", "1")
@@ -369,10 +370,41 @@ Public Class ToolsTests
         Assert.Equal(0L, Count("SMS_SEND_HISTORY"))
     End Sub
 
-    ' The calendar page (its host page is absent here): the screen opens and stays up.
+    ' The calendar window opens and stays up; the page it shows ships in out/ (Mono's WebBrowser shows none).
     <Fact>
     Public Sub CalendarOpens()
         Dim c As Object = Open(Of LORRIDEX.Calendar1)()
         Assert.True(c.Visible)
+        Assert.True(File.Exists(Path.Combine(Application.StartupPath, "calendar.htm")))
     End Sub
+
+    ' 计算器 and 记事本, from the ribbon (MenuClick builds LORRIDEX.Calc, CNotepad) and from CommonTools'
+    ' flow items: each starts the stand-in out/calc.exe or out/notepad.exe.
+    <Fact>
+    Public Sub CalculatorAndNotepadStartTheirStandIns()
+        Dim tools As Object = Open(Of LORRIDEX.CommonTools)()
+        Dim menuClick As MethodInfo = LanlaLin.GetType("LanlaLin.Module1").GetMethod("MenuClick")
+        For Each host In {New With {.Exe = "calc.exe", .Ribbon = "Calc", .Item = "jisuanqi_1"}, New With {.Exe = "notepad.exe", .Ribbon = "CNotepad", .Item = "jishiben_1"}}
+            Assert.True(Starts(host.Exe, Sub() menuClick.Invoke(Nothing, {New DevComponents.DotNetBar.ButtonItem With {.Name = host.Ribbon, .Tag = "class"}, EventArgs.Empty})))
+            Assert.True(Starts(host.Exe, Sub() Press(F(tools, host.Item))))
+        Next
+    End Sub
+
+    ' Whether action starts a process of <exe> (Mono runs it as "mono-sgen <exe>"; ended here).
+    Private Shared Function Starts(ByVal exe As String, ByVal action As Action) As Boolean
+        Dim before As New HashSet(Of Integer)(Process.GetProcesses().Select(Function(p) p.Id))
+        action()
+        For i As Integer = 1 To 100
+            Threading.Thread.Sleep(100)
+            For Each p As Process In Process.GetProcesses().Where(Function(x) Not before.Contains(x.Id))
+                Dim cmd As String = ""
+                Try
+                    cmd = File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                Catch ex As IOException
+                End Try
+                If cmd.Contains(ChrW(0) & exe & ChrW(0)) Then p.Kill() : Return True
+            Next
+        Next
+        Return False
+    End Function
 End Class

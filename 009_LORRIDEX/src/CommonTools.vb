@@ -124,7 +124,7 @@ Public Class CommonTools
     Private Sub jisuanqi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jisuanqi_2.Click, jisuanqi_1.Click
         ' This starts a separate process without waiting for it, so each click opens another
         ' calculator.
-        System.Diagnostics.Process.Start("calc.exe ")
+        System.Diagnostics.Process.Start("calc.exe")
 
     End Sub
 
@@ -138,7 +138,7 @@ Public Class CommonTools
     End Sub
 
     Private Sub jishiben_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jishiben_2.Click, jishiben_1.Click
-        System.Diagnostics.Process.Start("notepad.exe ")
+        System.Diagnostics.Process.Start("notepad.exe")
 
     End Sub
 
