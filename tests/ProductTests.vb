@@ -141,6 +141,18 @@ Public Class ProductTests
     End Sub
 
     <Fact>
+    Public Sub FixedCommissionKeepsItsDecimals() ' issue 26.3: DisplayFormat "0" shows 9, PRODUCT_INFO keeps 8.5
+        Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
+        F(s, "TabControl1").SelectedTab = F(s, "TabItem2")
+        F(s, "PRODUCT_NO").Text = "P05"
+        F(s, "PRODUCT_NAME").Text = "眼霜"
+        F(s, "RadioButton2").Checked = True
+        F(s, "Deduct_a_percentage").Value = 8.5
+        Assert.Contains("添加成功", Click(s, "ButtonX4"))
+        Assert.Equal(8.5, CDbl(Value("select Deduct_a_percentage from PRODUCT_INFO where PRODUCT_NO='P05'")))
+    End Sub
+
+    <Fact>
     Public Sub ServiceCategoriesAreAddedWithTheirNumbers() ' job 56
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem3")
@@ -284,17 +296,5 @@ Public Class ProductTests
         Assert.Equal(1, F(s, "DataGridViewX1").Rows.Count)
         Assert.Equal("200", F(s, "YINGSHOU_MONEY1").Text)
         Assert.Equal("200", F(s, "SHISHOU_MONEY1").Text)
-    End Sub
-
-    <Fact>
-    Public Sub FixedCommissionKeepsItsDecimals() ' issue 26.3: DisplayFormat "0" shows 9, PRODUCT_INFO keeps 8.5
-        Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
-        F(s, "TabControl1").SelectedTab = F(s, "TabItem2")
-        F(s, "PRODUCT_NO").Text = "P05"
-        F(s, "PRODUCT_NAME").Text = "眼霜"
-        F(s, "RadioButton2").Checked = True
-        F(s, "Deduct_a_percentage").Value = 8.5
-        Assert.Contains("添加成功", Click(s, "ButtonX4"))
-        Assert.Equal(8.5, CDbl(Value("select Deduct_a_percentage from PRODUCT_INFO where PRODUCT_NO='P05'")))
     End Sub
 End Class
