@@ -91,14 +91,29 @@ Public Class MainWindowTests
         mf.Hide()
     End Sub
 
+    ' 换班 (Relief) ends the main window, the login's ShowDialog: the login window takes a user name
+    ' and password again, and the next operator gets the main window with that operator's rights.
     <Fact>
     Public Sub ChangeOfShiftGoesBackToTheLoginWindow()
-        Dim lf As Form = Form("LoginForm")
-        Dim mf As Form = MainWindow(Admin(lf))
-        Press(mf, "Relief")
-        Assert.False(mf.Visible)
+        Dim admins As New CallaFen.CallaFen(Db, "sys_admin")
+        admins.Add(New Hashtable From {{"ADMIN_ID", "cashier"}, {"ADMIN_PASSWORD", "123"}, {"ADMIN_RIGHT", ";Consume;Member;"}})
+        Dim lf As Form = Form("LoginForm"), mf As Form = Form("MainForm"), seen As New List(Of String)
+        lf.Show()
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   If Not mf.Visible Then Return
+                                   Press(mf, "HYFunds")
+                                   seen.Add(Shown(mf))
+                                   Press(mf, "Relief")
+                               End Sub
+            For Each op In {"admin admin", "cashier 123"}
+                F(lf, "TxtUserName").Text = op.Split(" "c)(0)
+                F(lf, "TxtPassWord").Text = op.Split(" "c)(1)
+                F(lf, "BtLogin").PerformClick()
+            Next
+        End Using
         Assert.True(lf.Visible)
-        lf.Hide()
+        Assert.Equal({"HYFunds", "UserRull"}, seen)
     End Sub
 
     ' Job 7: 退出 backs up MkData.mdb into DataBak and ends CRMUpdate (started from the program's folder,

@@ -31,10 +31,11 @@ Module Module1
         Modulename = sender.name.ToString
 
 
-        ' Returns to the login form without closing the main window.
+        ' Returns to the login form. The main window is the login's ShowDialog: closing it ends that
+        ' dialog and keeps the form; hidden only, it leaves the login window disabled under Mono.
         If Modulename = "Relief" Then
             LoginForm.Show()
-            MainForm.Hide()
+            MainForm.Close()
             Exit Sub
         End If
 
