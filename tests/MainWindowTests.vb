@@ -91,6 +91,27 @@ Public Class MainWindowTests
         mf.Hide()
     End Sub
 
+    ' Each tab checked in turn (as a click on its header does): every visible item of its bars shows
+    ' as a button that lies inside its bar and inside the main window. LabelX shows its text without markup.
+    <Fact>
+    Public Sub EveryRibbonItemLiesInsideItsBarAndTheWindow()
+        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
+        Dim outside As New List(Of String)
+        For Each page In CType(F(mf, "RibbonControl1"), DevComponents.DotNetBar.RibbonControl).Items.OfType(Of DevComponents.DotNetBar.RibbonTabItem).Where(Function(t) t.Visible)
+            page.Checked = True
+            Application.DoEvents()
+            For Each bar In page.Panel.Controls.OfType(Of DevComponents.DotNetBar.RibbonBar)
+                For Each item In bar.Items.Where(Function(i) i.Visible)
+                    Dim b As Control = bar.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Tag Is item)
+                    If b Is Nothing OrElse Not bar.ClientRectangle.Contains(b.Bounds) OrElse Not mf.ClientRectangle.Contains(mf.RectangleToClient(bar.RectangleToScreen(b.Bounds))) Then outside.Add(item.Name)
+                Next
+            Next
+        Next
+        mf.Hide()
+        Assert.Empty(outside)
+        Assert.Equal("提示：切换到流程界面", F(mf, "LabelX1").Text)
+    End Sub
+
     ' 换班 (Relief) ends the main window, the login's ShowDialog: the login window takes a user name
     ' and password again, and the next operator gets the main window with that operator's rights.
     <Fact>

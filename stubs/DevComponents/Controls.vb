@@ -69,6 +69,16 @@ Namespace DevComponents.DotNetBar
 
     Public Class LabelX
         Inherits Label
+
+        ' Texts may carry markup such as <b>...</b>; the label shows the plain text.
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = System.Text.RegularExpressions.Regex.Replace(If(value, ""), "<[^>]*>", "")
+            End Set
+        End Property
     End Class
 
 End Namespace

@@ -119,15 +119,18 @@ Namespace DevComponents.DotNetBar
             Dim x = 2
             For Each item In Buttons(Items)
                 Dim it = item
-                ' Item texts may carry markup such as <b>...</b>; the button shows the plain text.
-                Dim b As New Button With {.Text = System.Text.RegularExpressions.Regex.Replace(it.Text, "<[^>]*>", ""), .Image = it.Image, .Tag = it, .FlatStyle = FlatStyle.Flat,
+                ' Item texts may carry markup such as <b>...</b>; the button shows, and is sized to, the plain text.
+                Dim text = System.Text.RegularExpressions.Regex.Replace(it.Text, "<[^>]*>", "")
+                Dim b As New Button With {.Text = text, .Image = it.Image, .Tag = it, .FlatStyle = FlatStyle.Flat,
                     .TextImageRelation = TextImageRelation.ImageAboveText, .Location = New Point(x, 2),
-                    .Size = New Size(Math.Max(56, TextRenderer.MeasureText(it.Text, Font).Width + 12), Height - CaptionHeight - 4)}
+                    .Size = New Size(Math.Max(56, TextRenderer.MeasureText(text, Font).Width + 12), Height - CaptionHeight - 4)}
                 b.FlatAppearance.BorderSize = 0
                 AddHandler b.Click, Sub() it.RaiseClick()
                 Controls.Add(b)
                 x += b.Width + 2
             Next
+            ' The bar holds its items: it widens past its designer width when they need it.
+            If x > Width Then Width = x
             ResumeLayout()
         End Sub
 
