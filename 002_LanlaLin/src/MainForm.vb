@@ -90,6 +90,12 @@ Partial Public Class MainForm
             AddHandler item.Click, AddressOf MenuClick
         Next
         KeyPreview = True
+        ' The day's appointment reminder opens with the main window when appointments are due. Posted: it
+        ' shows once the main window's dialog runs (a window shown during this Load stays disabled by it).
+        If LORRIDEX.MK.GetExpireyuyue().Rows.Count > 0 Then
+            yuyuetixingtanchu2 = New yuyuetixingtanchu1
+            BeginInvoke(New MethodInvoker(AddressOf yuyuetixingtanchu2.Show))
+        End If
     End Sub
 
     Private Sub shouye_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles shouye_1.Click
