@@ -91,14 +91,71 @@ Public Class MainWindowTests
         mf.Hide()
     End Sub
 
+    ' The main window opens the day's appointment reminder (yuyuetixingtanchu2) when appointments are due,
+    ' and none when none is. Closed, the reminder closes Module1's connection: the screens and the login
+    ' after it still work.
+    <Fact>
+    Public Sub MainWindowOpensTheAppointmentReminderWhenAppointmentsAreDue()
+        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
+        Assert.Null(F(mf, "yuyuetixingtanchu2"))
+        mf.Dispose()
+        Dim bookings As New CallaFen.CallaFen(Db, "Member_Reservation")
+        bookings.Add(New Hashtable From {{"ALERT_DATE", Now.AddHours(1).ToString}, {"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"EVENT_STATUS", "预约"}})
+        mf = MainWindow(Admin(Form("LoginForm")))
+        Dim reminder As Form = F(mf, "yuyuetixingtanchu2")
+        Assert.True(reminder IsNot Nothing AndAlso reminder.Visible, "no appointment reminder")
+        Assert.Equal("王丽", CType(F(reminder, "DataGridViewX1"), DataGridView).Rows(0).Cells(1).Value)
+        F(reminder, "ButtonX1").PerformClick()
+        Press(mf, "MemberReservation")
+        Assert.Equal("MemberReservation", Shown(mf))
+        Assert.Equal("admin", Admin(Form("LoginForm"))("ADMIN_ID"))
+        mf.Hide()
+    End Sub
+
+    ' Each tab checked in turn (as a click on its header does): every visible item of its bars shows
+    ' as a button that lies inside its bar and inside the main window. LabelX shows its text without markup.
+    <Fact>
+    Public Sub EveryRibbonItemLiesInsideItsBarAndTheWindow()
+        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
+        Dim outside As New List(Of String)
+        For Each page In CType(F(mf, "RibbonControl1"), DevComponents.DotNetBar.RibbonControl).Items.OfType(Of DevComponents.DotNetBar.RibbonTabItem).Where(Function(t) t.Visible)
+            page.Checked = True
+            Application.DoEvents()
+            For Each bar In page.Panel.Controls.OfType(Of DevComponents.DotNetBar.RibbonBar)
+                For Each item In bar.Items.Where(Function(i) i.Visible)
+                    Dim b As Control = bar.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Tag Is item)
+                    If b Is Nothing OrElse Not bar.ClientRectangle.Contains(b.Bounds) OrElse Not mf.ClientRectangle.Contains(mf.RectangleToClient(bar.RectangleToScreen(b.Bounds))) Then outside.Add(item.Name)
+                Next
+            Next
+        Next
+        mf.Hide()
+        Assert.Empty(outside)
+        Assert.Equal("提示：切换到流程界面", F(mf, "LabelX1").Text)
+    End Sub
+
+    ' 换班 (Relief) ends the main window, the login's ShowDialog: the login window takes a user name
+    ' and password again, and the next operator gets the main window with that operator's rights.
     <Fact>
     Public Sub ChangeOfShiftGoesBackToTheLoginWindow()
-        Dim lf As Form = Form("LoginForm")
-        Dim mf As Form = MainWindow(Admin(lf))
-        Press(mf, "Relief")
-        Assert.False(mf.Visible)
+        Dim admins As New CallaFen.CallaFen(Db, "sys_admin")
+        admins.Add(New Hashtable From {{"ADMIN_ID", "cashier"}, {"ADMIN_PASSWORD", "123"}, {"ADMIN_RIGHT", ";Consume;Member;"}})
+        Dim lf As Form = Form("LoginForm"), mf As Form = Form("MainForm"), seen As New List(Of String)
+        lf.Show()
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   If Not mf.Visible Then Return
+                                   Press(mf, "HYFunds")
+                                   seen.Add(Shown(mf))
+                                   Press(mf, "Relief")
+                               End Sub
+            For Each op In {"admin admin", "cashier 123"}
+                F(lf, "TxtUserName").Text = op.Split(" "c)(0)
+                F(lf, "TxtPassWord").Text = op.Split(" "c)(1)
+                F(lf, "BtLogin").PerformClick()
+            Next
+        End Using
         Assert.True(lf.Visible)
-        lf.Hide()
+        Assert.Equal({"HYFunds", "UserRull"}, seen)
     End Sub
 
     ' Job 7: 退出 backs up MkData.mdb into DataBak and ends CRMUpdate (started from the program's folder,
