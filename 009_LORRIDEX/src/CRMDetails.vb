@@ -64,7 +64,7 @@ Public Class CRMDetails
                 LvItem.SubItems.Add(dtGoods.Rows(i).Item("Return_Visit_Results").ToString)
                 LvItem.SubItems.Add(dtGoods.Rows(i).Item("Status").ToString)
                 LvItem.SubItems.Add(dtGoods.Rows(i).Item("Revisiting_Time").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Member_NAME").ToString)
+                LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtGoods.Rows(i).Item("Staff").ToString)))
                 LvItem.SubItems.Add(dtGoods.Rows(i).Item("ADDRESS").ToString)
                 LvItem.SubItems.Add(dtGoods.Rows(i).Item("OPERATOR_ID").ToString)
                 ' The DataRow is kept so the double-click handler can read Customers_ID from it.
@@ -118,7 +118,7 @@ Public Class CRMDetails
             LvItem.SubItems.Add(dtGoods.Rows(i).Item("Return_Visit_Results").ToString)
             LvItem.SubItems.Add(dtGoods.Rows(i).Item("Status").ToString)
             LvItem.SubItems.Add(dtGoods.Rows(i).Item("Revisiting_Time").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Member_NAME").ToString)
+            LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtGoods.Rows(i).Item("Staff").ToString)))
             LvItem.SubItems.Add(dtGoods.Rows(i).Item("ADDRESS").ToString)
             LvItem.SubItems.Add(dtGoods.Rows(i).Item("OPERATOR_ID").ToString)
             ' The DataRow is kept so the double-click handler can read Customers_ID from it.

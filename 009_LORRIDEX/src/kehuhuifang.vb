@@ -61,7 +61,7 @@ Public Class kehuhuifang
                 vw.SubItems.Add(dtExc.Rows(i)("Return_Visit_Results").ToString)
                 vw.SubItems.Add(dtExc.Rows(i)("Status").ToString)
                 vw.SubItems.Add(dtExc.Rows(i)("Revisiting_Time").ToString)
-                vw.SubItems.Add(dtExc.Rows(i)("Member_NAME").ToString)
+                vw.SubItems.Add(CALNELIA.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtExc.Rows(i)("Staff").ToString)))
                 vw.SubItems.Add(dtExc.Rows(i)("ADDRESS").ToString)
                 vw.SubItems.Add(dtExc.Rows(i)("OPERATOR_ID").ToString)
                 ' The double-click handler reads Customers_ID back from this DataRow, so the Tag
@@ -110,7 +110,7 @@ Public Class kehuhuifang
             vw.SubItems.Add(dtExc.Rows(i)("Return_Visit_Results").ToString)
             vw.SubItems.Add(dtExc.Rows(i)("Status").ToString)
             vw.SubItems.Add(dtExc.Rows(i)("Revisiting_Time").ToString)
-            vw.SubItems.Add(dtExc.Rows(i)("Member_NAME").ToString)
+            vw.SubItems.Add(CALNELIA.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtExc.Rows(i)("Staff").ToString)))
             vw.SubItems.Add(dtExc.Rows(i)("ADDRESS").ToString)
             vw.SubItems.Add(dtExc.Rows(i)("OPERATOR_ID").ToString)
             vw.Tag = dtExc.Rows(i)
