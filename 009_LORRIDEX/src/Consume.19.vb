@@ -229,8 +229,9 @@ Partial Public Class Consume
         danxiangcishu = Val(Server("LEAVING_DEAL_TIMES").ToString)
         PRODUCT_NO1.Text = Server("PRODUCT_NO").ToString
         PRODUCT_NAME1.Text = Server("PRODUCT_NAME").ToString
-        kouchucishu.Text = 1
-        xiaoshou.Text = Val(Server("SALE_PRICE").ToString) * BUY_COUNT1.Value
+        kouchucishu.Text = Val(Server("SALE_PRICE").ToString)
+        Xiaofeijifen.Text = Val(Server("STOCK_NUM").ToString)
+        xiaoshou.Text = Val(Server("Purchase_PRICE").ToString) * BUY_COUNT1.Value
     End Sub
     Sub saoma2()
         Dim Server As DataRow = Nothing
@@ -270,7 +271,7 @@ Partial Public Class Consume
         curtaocan = Product2
     End Sub
     Private Sub BUY_COUNT1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BUY_COUNT1.ValueChanged
-        If Not currServer Is Nothing Then xiaoshou.Text = Val(currServer("SALE_PRICE").ToString) * BUY_COUNT1.Value
+        If Not currServer Is Nothing Then xiaoshou.Text = Val(currServer("Purchase_PRICE").ToString) * BUY_COUNT1.Value
     End Sub
     '加入到购买列表
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
@@ -299,7 +300,7 @@ Partial Public Class Consume
         Row.Tag = currServer
         KOUCHU_DEALTIME.Text = KOUCHU_DEALTIME.Text + Row.Cells(8).Value
         GET_BONUS2.Text = GET_BONUS2.Text + Row.Cells(11).Value
-        xiaoshuozong.Text = xiaoshuozong.Text + Row.Cells(12).Value
+        xiaoshuozong.Text = Val(xiaoshuozong.Text) + Val(Row.Cells(12).Value)
         ButtonX5.Enabled = True
         ButtonX1.Enabled = True
         ServerClear()
@@ -364,8 +365,8 @@ Partial Public Class Consume
         h.Add("PRODUCT_INFO_ID", Row.Cells(2).Value.ToString)
         h.Add("PRODUCT_NAME", Row.Cells(3).Value.ToString)
         h.Add("PRODUCT_GROUP_NAME", Row.Cells(4).Value.ToString)
-        h.Add("ORIGINAL_PRICE", Val(Row.Tag("SALE_PRICE").ToString))
-        h.Add("DEAR_PRICE", Val(Row.Tag("SALE_PRICE").ToString))
+        h.Add("ORIGINAL_PRICE", Val(Row.Tag("Purchase_PRICE").ToString))
+        h.Add("DEAR_PRICE", Val(Row.Tag("Purchase_PRICE").ToString))
         h.Add("BUY_COUNT", CInt(Row.Cells(6).Value))
         h.Add("TOTAL_PRICE", Val(Row.Cells(12).Value & ""))
         h.Add("KOUCHU_DEALTIME", CInt(Row.Cells(8).Value))

@@ -59,6 +59,7 @@ Partial Public Class Consume1
     Public Sub ServerListClear()
         Me.KOUCHU_DEALTIME.Text = 0
         Me.GET_BONUS2.Text = 0
+        Me.xiaoshuozong.Text = 0
         Me.COMMENT2.Text = ""
         Me.DataGridViewX1.Rows.Clear()
     End Sub
