@@ -142,6 +142,7 @@ Partial Public Class Consume
         Summary.Add(h)
         AddSQL("Points_Referral_Summary", h, "")
         AddToField("MEMBER", "BONUS", "MEMBER_ID", CInt(tjID), h("Referral_Points"))
+        Savezuanjieshao(tjID)
     End Sub
     '订单结算：每个商品的推荐积分明细
     Sub PointsReferral1(ByVal R As DataGridViewRow)
