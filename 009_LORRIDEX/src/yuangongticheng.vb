@@ -11,7 +11,6 @@ Public Class yuangongticheng
         Me.Close()
     End Sub
     Private Sub yuangongticheng_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        CALNELIA.Load_Shopping_GUIDE(SHOPPING_GUIDE_ID)
         '加载提成方式选择
         If ComboBoxEx1.Items.Count <= 0 Then
             ComboBoxEx1.Items.Add("按比例")
@@ -20,6 +19,7 @@ Public Class yuangongticheng
             ComboBoxEx1.Items.Add("固定提成+超出部分按阶段提成")
             ComboBoxEx1.Items.Add("未设置提成")
         End If
+        CALNELIA.Load_Shopping_GUIDE(SHOPPING_GUIDE_ID)
         ' Needs a selected employee and at least one matching row. Otherwise SelectedItem or
         ' Rows(0) throws.
         dt = mydb.Find("", "GUIDE_ID =" & SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_ID"), "")
