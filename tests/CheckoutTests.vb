@@ -2,8 +2,9 @@ Imports System.Reflection
 Imports Xunit
 
 ' Issue 10: the checkout screen (LORRIDEX.Consume) built as MenuClick builds it, on a fresh
-' MkData.mdb holding one guide, one product (stock 10, 10% commission), one service and a
-' member (balance 500, password 123) with 5 recharged visits of that service.
+' MkData.mdb holding one guide, one product (stock 10, 10% commission), one service (as 服务设置 keeps
+' it: deduct count 2 in SALE_PRICE, 5 points in STOCK_NUM, price 30 in Purchase_PRICE) and a member
+' (balance 500, password 123) with 5 recharged visits of that service.
 Public Class CheckoutTests
     Private conn As OleDbConnection
 
@@ -11,13 +12,15 @@ Public Class CheckoutTests
         Return New CallaFen.CallaFen(conn, table)
     End Function
 
-    Private Function Screen() As LORRIDEX.Consume
+    Private Function Screen(Optional ByVal sysInfo As Hashtable = Nothing) As LORRIDEX.Consume
         conn = New OleDbConnection(FreshDb())
+        If sysInfo IsNot Nothing Then Db("SYS_INFO").Update(sysInfo, "1=1")
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P01"}, {"PRODUCT_NAME", "面霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 10},
                                                    {"Purchase_PRICE", 60.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 10.0}, {"Way_ID", 0}, {"Bar_Code", "6901"}})
-        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 80.0}, {"PRODUCT_Type", "服务"}})
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S01"}, {"PRODUCT_NAME", "洗面"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 2.0}, {"STOCK_NUM", 5},
+                                                   {"Purchase_PRICE", 30.0}, {"PRODUCT_Type", "服务"}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P02"}, {"PRODUCT_NAME", "眼霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 150.0}, {"STOCK_NUM", 5},
                                                    {"Purchase_PRICE", 90.0}, {"PRODUCT_Type", "商品"}, {"Deduct_a_percentage", 0.0}, {"Way_ID", 0}, {"Bar_Code", "6902"}})
         Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 500.0}, {"BONUS", 0}, {"LEAVING_DEAL_TIMES", 5}, {"Owe_Money", 0},
@@ -83,22 +86,30 @@ Public Class CheckoutTests
         Assert.Equal(20.0, CDbl(Value("select COMMISSION_MONEY from DEAL_DETAIL where SHOPPING_GUIDE_ID=1 and BUY_COUNT=2")))
     End Sub
 
+    ' Two lines of S01: each shows and saves the service's own deduct count, points and amount, and
+    ' the totals add up as numbers.
     <Fact>
-    Public Sub PayByVisitCountDeductsTheRechargedServiceAndRecordsCommission()
+    Public Sub PayByVisitCountTakesEachServicesCountPointsAndAmount()
         Dim c As LORRIDEX.Consume = Screen()
         PickMember(c, "TabItem3", "Consume_Search3")
-        F(c, "PRODUCT_NO1").Text = "S01"
-        F(c, "ButtonX13").PerformClick()
-        F(c, "ButtonX6").PerformClick()
-        F(c, "DataGridViewX1").Rows(0).Cells(13).Value = "1" ' the staff picked on the line
+        For i As Integer = 1 To 2
+            F(c, "PRODUCT_NO1").Text = "S01"
+            F(c, "ButtonX13").PerformClick()
+            Assert.Equal("2 5 30", String.Join(" ", F(c, "kouchucishu").Text, F(c, "Xiaofeijifen").Text, F(c, "xiaoshou").Text))
+            F(c, "ButtonX6").PerformClick()
+        Next
+        Assert.Equal("60", F(c, "xiaoshuozong").Text)
+        F(c, "DataGridViewX1").Rows(0).Cells(13).Value = "1" ' the staff picked on the first line
         PayOnShow(F(c, "myCSZhiFu"), "000")
         Assert.Contains("密码错误", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
         PayOnShow(F(c, "myCSZhiFu"), "123")
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
-        Assert.Equal(4L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT")))
-        Assert.Equal(4L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER")))
-        Assert.Equal(1L, CLng(Value("select KOUCHU_DEALTIME from DEAL_DETAIL where PRODUCT_Type='服务'")))
-        Assert.Equal(8.0, CDbl(Value("select Service_Amount from Service_Commission where GUIDE_NAME='小张'")))
+        Assert.Equal(1L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT")))
+        Assert.Equal(1L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER")))
+        Assert.Equal(10L, CLng(Value("select BONUS from MEMBER")))
+        Assert.Equal(60.0, CDbl(Value("select Item_Amount from DEAL_HISTORY")))
+        Assert.Equal(2L, CLng(Value("select count(*) from DEAL_DETAIL where KOUCHU_DEALTIME=2 and GET_BONUS=5 and ORIGINAL_PRICE=30 and TOTAL_PRICE=30")))
+        Assert.Equal(3.0, CDbl(Value("select sum(Service_Amount) from Service_Commission")))
     End Sub
 
     <Fact>
@@ -121,6 +132,29 @@ Public Class CheckoutTests
         Assert.False(F(c, "ButtonX22").Enabled) ' 手工选择商品 (return)
         Assert.False(F(c, "Returned_Enter").Enabled)
         Assert.True(F(c, "tishi").Visible)
+    End Sub
+
+    ' With referral points on, the referral member picked at an order checkout (M002) is kept on the
+    ' member and shown at the member's next checkout.
+    <Fact>
+    Public Sub ReferralChosenAtCheckoutIsShownAtTheNext()
+        Dim c As LORRIDEX.Consume = Screen(New Hashtable From {{"Redeem_open", "Y"}, {"Redeem_Money", 10}})
+        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M002"}, {"MEMBER_NAME", "李娜"}, {"BONUS", 0}, {"MEMBER_GRADE_ID", 1}})
+        PickMember(c, "TabItem2", "Consume_Search4")
+        F(c, "PRODUCT_NO").Text = "P01"
+        F(c, "ButtonX9").PerformClick()
+        F(c, "ButtonX11").PerformClick()
+        OnShow(F(c, "jizhanhuiyuan"), Sub(d)
+                                          F(d, "DataGridViewX1").Rows(1).Selected = True
+                                          F(d, "ButtonX12").PerformClick()
+                                      End Sub)
+        F(c, "ButtonX17").PerformClick()
+        Assert.Equal("李娜", F(c, "MEMBER_NAME").Text)
+        PayOnShow(F(c, "myZhiFu"), "123")
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes)))
+        PickMember(c, "TabItem2", "Consume_Search4")
+        Assert.Equal("李娜", F(c, "MEMBER_NAME").Text)
+        Assert.Equal(10L, CLng(Value("select BONUS from MEMBER where MEMBER_NO='M002'")))
     End Sub
 
     ' Returns and exchanges sit behind the paid-feature check TUIHUANHUO: their buttons are used
