@@ -15,8 +15,8 @@ Partial Public Class Consume1
         If MK.OleConn.State = ConnectionState.Open Then
             MK.OleConn.Close()
         End If
-        ' The screen's dialogs go with it: left to the finalizer, a dialog that owned a message box
-        ' lays out its owner off the UI thread, which ends the program in Mono's GDI+.
+        ' The screen's dialogs go with it: left to the finalizer, a message box that a dialog showed
+        ' lays that dialog out off the UI thread, which ends the program in Mono's GDI+.
         For Each d As Form In New Form() {myform1, ticheng, Replacementshop, myForm, myFormReturnChoice, myZhiFu, myselectserver, myCSZhiFu, xuanzehuiyan1, RecordsCheck, tuihuozhifu, tuihuanzhifu, jizhanhuiyuan, myyuangong, xiugaimi1}
             d.Dispose()
         Next
