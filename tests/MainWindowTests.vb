@@ -154,6 +154,10 @@ Public Class MainWindowTests
                 F(lf, "BtLogin").PerformClick()
             Next
         End Using
+        ' Each login started CRMUpdate (Shell): its sync would run on the next tests' data.
+        For Each p In Process.GetProcessesByName("mono-sgen").Where(Function(x) IO.File.ReadAllText("/proc/" & x.Id & "/cmdline").Contains("CRMUpdate.exe"))
+            p.Kill()
+        Next
         Assert.True(lf.Visible)
         Assert.Equal({"HYFunds", "UserRull"}, seen)
     End Sub
