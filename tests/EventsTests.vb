@@ -21,17 +21,7 @@ Public Class EventsTests
                 {"MEMBER_STATE", "Y"}, {"MEMBER_GRADE_ID", 1}, {"BIRTHDAY_YEAR", "1990-01-01"}, {"IDENTITY_TYPE", 0}})
         Next
         Dim o As Object = New T
-        If TypeOf o Is Form Then
-            If o.GetType.GetMethod("caozuoyuan") IsNot Nothing Then o.caozuoyuan("admin")
-            AnswerDialogs(Sub() o.Show())
-        Else
-            o.Tag = New CallaFen.CallaFen(conn, "sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)
-            Dim host As New Form With {.Size = New Size(1040, 700)}
-            o.Dock = DockStyle.Fill
-            host.Controls.Add(o)
-            host.Show()
-        End If
-        Application.DoEvents()
+        AnswerDialogs(Sub() ShowScreen(o, New CallaFen.CallaFen(conn, "sys_admin").Find("", "ADMIN_ID='admin'", "").Rows(0)))
         Return o
     End Function
 

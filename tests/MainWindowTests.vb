@@ -155,9 +155,9 @@ Public Class MainWindowTests
             Next
         End Using
         ' Each login started CRMUpdate (Shell): its sync would run on the next tests' data.
-        For Each p In Process.GetProcessesByName("mono-sgen").Where(Function(x) IO.File.ReadAllText("/proc/" & x.Id & "/cmdline").Contains("CRMUpdate.exe"))
-            p.Kill()
-        Next
+        Using exitScreen As New LORRIDEX.ExitSystem
+            exitScreen.KillProcess("CRMUpdate")
+        End Using
         Assert.True(lf.Visible)
         Assert.Equal({"HYFunds", "UserRull"}, seen)
     End Sub
