@@ -12,9 +12,10 @@ Public Class CheckoutTests
         Return New CallaFen.CallaFen(conn, table)
     End Function
 
-    Private Function Screen(Optional ByVal sysInfo As Hashtable = Nothing) As LORRIDEX.Consume
+    Private Function Screen(Optional ByVal sysInfo As Hashtable = Nothing, Optional ByVal commissionSetUp As Hashtable = Nothing) As LORRIDEX.Consume
         conn = New OleDbConnection(FreshDb())
         If sysInfo IsNot Nothing Then Db("SYS_INFO").Update(sysInfo, "1=1")
+        If commissionSetUp IsNot Nothing Then Db("Commission_set_up").Update(commissionSetUp, "1=1")
         Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小张"}, {"GUIDE_NO", "G1"}, {"Consumption_Category", 0}, {"Consumer_Commission", 10}})
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "护肤"}, {"GROUP_Type", "商品"}})
         Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P01"}, {"PRODUCT_NAME", "面霜"}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 100.0}, {"STOCK_NUM", 10},
@@ -110,6 +111,32 @@ Public Class CheckoutTests
         Assert.Equal(60.0, CDbl(Value("select Item_Amount from DEAL_HISTORY")))
         Assert.Equal(2L, CLng(Value("select count(*) from DEAL_DETAIL where KOUCHU_DEALTIME=2 and GET_BONUS=5 and ORIGINAL_PRICE=30 and TOTAL_PRICE=30")))
         Assert.Equal(3.0, CDbl(Value("select sum(Service_Amount) from Service_Commission")))
+    End Sub
+
+    ' Issue 34.1: with Multi_commission "Y", the staff added in 员工服务提成设置 (ButtonX14) are paid
+    ' at a by-count checkout as at 手工结算.
+    <Fact>
+    Public Sub PayByVisitCountWritesTheStaffSetInTheCommissionDialog()
+        Dim c As LORRIDEX.Consume = Screen(, New Hashtable From {{"Multi_commission", "Y"}})
+        Db("SHOPPING_GUIDE").Add(New Hashtable From {{"GUIDE_NAME", "小李"}, {"GUIDE_NO", "G2"}})
+        PickMember(c, "TabItem3", "Consume_Search3")
+        F(c, "PRODUCT_NO1").Text = "S01"
+        F(c, "ButtonX13").PerformClick()
+        F(c, "ButtonX6").PerformClick()
+        OnShow(F(c, "ticheng"), Sub(d)
+                                    For Each staff As Object() In {New Object() {0, "按比例", 10}, New Object() {1, "按金额", 5}}
+                                        F(d, "SHOPPING_GUIDE_ID").SelectedIndex = staff(0)
+                                        F(d, "ComboBoxEx1").SelectedItem = staff(1)
+                                        F(d, "BUY_COUNT1").Text = staff(2)
+                                        F(d, "ButtonX2").PerformClick()
+                                    Next
+                                    F(d, "ButtonX1").PerformClick()
+                                End Sub)
+        F(c, "ButtonX14").PerformClick()
+        PayOnShow(F(c, "myCSZhiFu"), "123")
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
+        Dim paid As DataTable = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO=(select DEAL_HISTORY_ID from DEAL_HISTORY) order by GUIDE_NO")
+        Assert.Equal("小张 3 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
     End Sub
 
     <Fact>

@@ -342,6 +342,9 @@ Partial Public Class Consume
             SaveServerItem(Row)
         Next
         danxiang()
+        If sz.Rows(0).Item("Multi_commission") = "Y" Then
+            YGSGTC()                             '员工服务提成设置的提成，同手工结算
+        End If
         If CheckPrint1 Then
             Try
                 PrintDocument3.Print()
