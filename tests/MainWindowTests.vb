@@ -91,21 +91,26 @@ Public Class MainWindowTests
         mf.Hide()
     End Sub
 
-    ' The main window opens the day's appointment reminder (yuyuetixingtanchu2) when appointments are due,
-    ' and none when none is. Closed, the reminder closes Module1's connection: the screens and the login
-    ' after it still work.
+    ' The main window opens the day's appointment reminder (yuyuetixingtanchu2) when appointments are due
+    ' (within the 240 minutes it lists), and none for one tomorrow. Closed, the reminder gives the focus
+    ' (F1-F6) back to the main window and closes Module1's connection: the screens and the login after it
+    ' still work.
     <Fact>
     Public Sub MainWindowOpensTheAppointmentReminderWhenAppointmentsAreDue()
-        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
-        Assert.Null(F(mf, "yuyuetixingtanchu2"))
-        mf.Dispose()
         Dim bookings As New CallaFen.CallaFen(Db, "Member_Reservation")
+        bookings.Add(New Hashtable From {{"ALERT_DATE", Now.AddDays(1).ToString}, {"MEMBER_NO", "M002"}, {"MEMBER_NAME", "李娜"}, {"EVENT_STATUS", "预约"}})
+        Dim mf As Form = MainWindow(Admin(Form("LoginForm")))
+        Dim reminder As Form = F(mf, "yuyuetixingtanchu2")
+        Assert.True(reminder Is Nothing OrElse Not reminder.Visible, "a reminder with nothing to list")
+        mf.Dispose()
         bookings.Add(New Hashtable From {{"ALERT_DATE", Now.AddHours(1).ToString}, {"MEMBER_NO", "M001"}, {"MEMBER_NAME", "王丽"}, {"EVENT_STATUS", "预约"}})
         mf = MainWindow(Admin(Form("LoginForm")))
-        Dim reminder As Form = F(mf, "yuyuetixingtanchu2")
+        reminder = F(mf, "yuyuetixingtanchu2")
         Assert.True(reminder IsNot Nothing AndAlso reminder.Visible, "no appointment reminder")
         Assert.Equal("王丽", CType(F(reminder, "DataGridViewX1"), DataGridView).Rows(0).Cells(1).Value)
         F(reminder, "ButtonX1").PerformClick()
+        Application.DoEvents()
+        Assert.True(mf.ContainsFocus, "the keys do not come back to the main window")
         Press(mf, "MemberReservation")
         Assert.Equal("MemberReservation", Shown(mf))
         Assert.Equal("admin", Admin(Form("LoginForm"))("ADMIN_ID"))

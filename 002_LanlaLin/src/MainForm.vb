@@ -90,10 +90,12 @@ Partial Public Class MainForm
             AddHandler item.Click, AddressOf MenuClick
         Next
         KeyPreview = True
-        ' The day's appointment reminder opens with the main window when appointments are due. Posted: it
-        ' shows once the main window's dialog runs (a window shown during this Load stays disabled by it).
+        ' The day's appointment reminder opens with the main window when appointments are due (it closes
+        ' itself when none is within the time it lists). Posted: it shows once the main window's dialog runs
+        ' (a window shown during this Load stays disabled by it). Closed, it gives the keys back here.
         If LORRIDEX.MK.GetExpireyuyue().Rows.Count > 0 Then
             yuyuetixingtanchu2 = New yuyuetixingtanchu1
+            AddHandler yuyuetixingtanchu2.FormClosed, Sub() Focus()
             BeginInvoke(New MethodInvoker(AddressOf yuyuetixingtanchu2.Show))
         End If
     End Sub

@@ -14,6 +14,7 @@ Public Class yuyuetixingtanchu1
             OleConn.Open()
         End If
         yytx1()
+        If DataGridViewX1.Rows.Count = 0 Then Close()
 
     End Sub
 
