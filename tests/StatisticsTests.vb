@@ -76,6 +76,33 @@ Public Class StatisticsTests
         Assert.Equal(400.0, Val(F(c, "YINGSHOU_MONEY").Text))
     End Sub
 
+    ' Issue 33.2: deleting a sale of P01 × 2 puts the 2 back on its stock of 8, in MkData.mdb and in the
+    ' statement queued for the server (queued for a shop with its number, as BaseSet stores it).
+    <Fact>
+    Public Sub ConsumeStatDeletingASalePutsItsCountBackOnTheStock()
+        Dim c As LORRIDEX.ConsumeStat = Screen(Of LORRIDEX.ConsumeStat)()
+        Db("SYS_INFO").Update(New Hashtable From {{"Reg_No", New String("1"c, 54)}}, "")
+        Add("PRODUCT_INFO", "PRODUCT_NO", "P01", "PRODUCT_NAME", "面霜", "STOCK_NUM", 8, "PRODUCT_Type", "商品")
+        Add("DEAL_HISTORY", "DEAL_HISTORY_ID", "D1", "MEMBER_NO", 1, "OPERATOR_ID", "admin", "DEAL_DATETIME", Now.ToString, "DEAL_DATE", Now.ToString,
+            "YINGSHOU_MONEY", 200.0, "SHISHOU_MONEY", 200.0, "PAY_TYPE", "订单结算", "SHOPPING_GUIDE_ID", 1)
+        Add("DEAL_DETAIL", "DEAL_HISTORY_ID", "D1", "MEMBER_NO", 1, "SHOPPING_GUIDE_ID", 1, "OPERATOR_ID", "admin", "PRODUCT_INFO_ID", "P01", "PRODUCT_NAME", "面霜",
+            "ORIGINAL_PRICE", 100.0, "DEAR_PRICE", 100.0, "BUY_COUNT", 2, "TOTAL_PRICE", 200.0, "DEAL_DATE", Now.ToString, "PRODUCT_Type", "商品")
+        Db("Commission_set_up").Update(New Hashtable From {{"Commission_Password", "810,23"}}, "") ' 123, as 提成设置 stores it
+        LastWeek(c, "StarData", "EndData")
+        Click(c, "ButtonX1")
+        CType(F(c, "DataGridViewX1"), DataGridView).Rows(0).Selected = True
+        ' 打开删除权限: the password dialog, answered with 123.
+        ReadDialog(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F(c, "Label66"), {EventArgs.Empty}),
+                   Function(d)
+                       F(d, "TextBoxX1").Text = "123"
+                       Click(d, "ButtonX3")
+                       Return Nothing
+                   End Function)
+        Assert.Contains("删除成功", String.Join("", AnswerDialogs(Sub() Click(c, "shanchu1"), DialogResult.Yes)))
+        Assert.Equal(10, CInt(Db("PRODUCT_INFO").Find("", "PRODUCT_NO='P01'", "").Rows(0)("STOCK_NUM")))
+        Assert.Contains("Update PRODUCT_INFO  set STOCK_NUM= 10 where PRODUCT_NO ='P01' and", String.Join(vbLf, Db("Sys_SendData").Find("", "", "").Rows.Cast(Of DataRow).Select(Function(r) r("SendData"))))
+    End Sub
+
     ' One record of each member on each of Days: its id is prefix & member & n.
     Private Sub AddDated(ByVal table As String, ByVal dateColumn As String, ByVal idColumn As String, ByVal prefix As String, ByVal ParamArray kv() As Object)
         For m As Integer = 1 To 2

@@ -333,13 +333,13 @@ Partial Public Class ConsumeStat
     Public Sub tjkuchu(ByVal bianhao As String)
         ' An empty number skips the stock adjustment entirely. The argument arrives already
         ' escaped.
-        If bianhao <> "" Then '调减库存
+        If bianhao <> "" Then '增加库存
             Dim dtk1 As New DataTable
             dtk1 = mymx.Find("", "DEAL_HISTORY_ID='" & bianhao & "'", "")
             If dtk1.Rows.Count > 0 Then
                 For i As Integer = 0 To dtk1.Rows.Count - 1
                     ht = New Hashtable
-                    ht.Add("STOCK_NUM", dtk1.Rows(i).Item("BUY_COUNT"))
+                    ht.Add("STOCK_NUM", mypi.Find("", "PRODUCT_NO ='" & dtk1.Rows(i).Item("PRODUCT_INFO_ID") & "'", "").Rows(0).Item("STOCK_NUM") + dtk1.Rows(i).Item("BUY_COUNT"))
                     ' Each item updates mypi and PRODUCT_INFO with the same PRODUCT_NO filter.
                     ' Changing one filter without the other splits them.
                     mypi.Update(ht, "PRODUCT_NO ='" & dtk1.Rows(i).Item("PRODUCT_INFO_ID") & "'")

@@ -416,9 +416,9 @@ Partial Public Class ConsumeStat1
                 Dim i As Integer
                 For i = 0 To dtthc.Rows.Count - 1
                     ht = New Hashtable
-                    ' BUY_COUNT from each detail row is passed as STOCK_NUM for the product whose
-                    ' number matches PRODUCT_INFO_ID; the same hashtable drives both updates.
-                    ht.Add("STOCK_NUM", dtthc.Rows(i).Item("BUY_COUNT"))
+                    ' The stock plus BUY_COUNT from each detail row is passed as STOCK_NUM for the product
+                    ' whose number matches PRODUCT_INFO_ID; the same hashtable drives both updates.
+                    ht.Add("STOCK_NUM", mypi.Find("", "PRODUCT_NO ='" & Replace(dtthc.Rows(i).Item("PRODUCT_INFO_ID").ToString, "'", "''") & "'", "").Rows(0).Item("STOCK_NUM") + dtthc.Rows(i).Item("BUY_COUNT"))
                     mypi.Update(ht, "PRODUCT_NO ='" & Replace(dtthc.Rows(i).Item("PRODUCT_INFO_ID").ToString, "'", "''") & "'")
                     UpdateSQL("PRODUCT_INFO", ht, "PRODUCT_NO ='" & Replace(dtthc.Rows(i).Item("PRODUCT_INFO_ID").ToString, "'", "''") & "'", "", True)
                 Next
