@@ -308,6 +308,24 @@ Public Class MemberTests
         Assert.Equal(#12/1/2026 11:23:29 PM#, CDate(Value("select Revisiting_Time from Customers_New")))
     End Sub
 
+    ' Issue 33: 回访明细 opened by the flow panel MemberManagement (built as MenuClick builds it) gets the
+    ' panel's operator for its 删除. 查询 and 删除 sit behind the paid feature HUIFANGMINGXI: they run directly.
+    <Fact>
+    Public Sub FollowUpDetailsFromTheMemberPanelDeletesAVisit()
+        Dim row As DataRow = Admin()
+        Db("sys_admin").Update(New Hashtable From {{"ADMIN_RIGHT", ";Return_Customers;"}}, "ADMIN_ID='admin'")
+        Db("Customers_New").Add(New Hashtable From {{"Theme", "初访"}, {"Member_ID", 1}, {"Member_NAME", "王丽"}, {"Staff", 1}, {"Revisiting_Time", Now.ToString}, {"OPERATOR_ID", "admin"}})
+        Dim panel As Object = ShowScreen(New LORRIDEX.MemberManagement, row)
+        Dim d As Object = F(panel, "Return_Customers1")
+        OnShow(d, Sub()
+                      d.LoadVwList1()
+                      F(d, "ListViewEx2").Items(0).Selected = True
+                      d.GetType.GetMethod("ButtonX4_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(d, {Nothing, EventArgs.Empty})
+                  End Sub)
+        Assert.Contains("回访内容删除成功", Handler(panel, "huifangminxi_1_Click", DialogResult.OK))
+        Assert.Equal(0L, CLng(Value("select count(*) from Customers_New")))
+    End Sub
+
     ' MemberDetails as CRM's 会员详细资料 opens it.
     <Fact>
     Public Sub MemberDetailsShowsTheCardAndSavesAnEdit()

@@ -122,6 +122,7 @@ Public Class FinancialManagement
     Private Sub xiaofenchaxun_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xiaofenchaxun_2.Click, xiaofenchaxun_1.Click
         If quanxian(";ConsumeStat;") = True Then
             ConsumeStat1.PictureBox5.Visible = False
+            ConsumeStat1.Tag = Me.Tag ' 删除 reads the operator from Tag
             ConsumeStat1.ShowDialog()
         Else
             tishikuang1.ShowDialog()

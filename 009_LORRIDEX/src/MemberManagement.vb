@@ -186,6 +186,7 @@ Public Class MemberManagement
     Private Sub xiaofeichaxun_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xiaofeichaxun_1.Click, xiaofeichaxun_2.Click
         If quanxian(";ConsumeStat;") = True Then
             Me.ConsumeStat1.PictureBox5.Visible = False
+            Me.ConsumeStat1.Tag = Me.Tag ' 删除 reads the operator from Tag
             Me.ConsumeStat1.ShowDialog()
         Else
             tishikuang1.ShowDialog()
@@ -311,6 +312,7 @@ Public Class MemberManagement
     Private Sub huifangminxi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles huifangminxi_1.Click, huifangminxi_2.Click
         If quanxian(";Return_Customers;") = True Then
             Me.Return_Customers1.PictureBox5.Visible = False
+            Me.Return_Customers1.Tag = Me.Tag ' 删除 reads the operator from Tag
             Me.Return_Customers1.ShowDialog()
         Else
             tishikuang1.ShowDialog()
@@ -327,6 +329,7 @@ Public Class MemberManagement
     Private Sub cheshiminxi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cheshiminxi_1.Click, cheshiminxi_2.Click
         If quanxian(";Test_Details;") = True Then
             Me.Test_Details1.PictureBox5.Visible = False
+            Me.Test_Details1.Tag = Me.Tag ' 删除 reads the operator from Tag
             Me.Test_Details1.ShowDialog()
         Else
             tishikuang1.ShowDialog()

@@ -41,6 +41,7 @@ Public Class SystemSettings
             ' This is set before every showing, not just the first, because the same dialog
             ' instance is reused.
             BaseSet1.PictureBox5.Visible = False
+            BaseSet1.Tag = Me.Tag ' 密码提示问题/回答 read the operator from Tag
             BaseSet1.ShowDialog()
         Else
             ' A denied click opens only the notice, and the settings dialog is never shown.
