@@ -92,7 +92,7 @@ Public Class StatisticsTests
         Click(c, "ButtonX1")
         CType(F(c, "DataGridViewX1"), DataGridView).Rows(0).Selected = True
         ' 打开删除权限: the password dialog, answered with 123.
-        ReadDialog(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F(c, "Label66"), {EventArgs.Empty}),
+        ReadDialog(Sub() Press(F(c, "Label66")),
                    Function(d)
                        F(d, "TextBoxX1").Text = "123"
                        Click(d, "ButtonX3")

@@ -106,6 +106,16 @@ Public Module TestSupport
         Return texts
     End Function
 
+    ' A click on a button; one on a tab page not in front (the user brings the page up first) or a
+    ' picture is raised by the control's own OnClick.
+    Public Sub Press(ByVal c As Control)
+        If TypeOf c Is IButtonControl AndAlso c.CanSelect Then
+            CType(c, IButtonControl).PerformClick()
+        Else
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        End If
+    End Sub
+
     ' A control or WithEvents field of a screen (the designers declare them Friend).
     Public Function F(ByVal o As Object, ByVal name As String) As Object
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public

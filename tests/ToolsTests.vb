@@ -48,16 +48,6 @@ Public Class ToolsTests
         Return String.Join("|", AnswerDialogs(Sub() Press(F(o, button)), answer))
     End Function
 
-    ' A click on a button; one on a tab page not in front (the user brings the page up first) or a
-    ' picture is raised by the control's own OnClick.
-    Private Shared Sub Press(ByVal c As Control)
-        If TypeOf c Is IButtonControl AndAlso c.CanSelect Then
-            CType(c, IButtonControl).PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-        End If
-    End Sub
-
     ' Clicks a button that opens a modal picker of type T, and does the user's part in it. Any
     ' other dialog that opens instead is answered OK; their texts are returned.
     Private Shared Function Pick(Of T As Form)(ByVal o As Object, ByVal button As String, ByVal inPicker As Action(Of Object)) As String
