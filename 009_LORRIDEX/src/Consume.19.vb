@@ -302,6 +302,7 @@ Partial Public Class Consume
         KOUCHU_DEALTIME.Text = KOUCHU_DEALTIME.Text + Row.Cells(8).Value
         GET_BONUS2.Text = GET_BONUS2.Text + Row.Cells(11).Value
         xiaoshuozong.Text = Val(xiaoshuozong.Text) + Val(Row.Cells(12).Value)
+        ticheng.DataGridViewX1.Rows.Clear()
         ButtonX5.Enabled = True
         ButtonX1.Enabled = True
         ServerClear()
@@ -314,6 +315,7 @@ Partial Public Class Consume
             GET_BONUS2.Text = GET_BONUS2.Text - Row.Cells(11).Value
             xiaoshuozong.Text = xiaoshuozong.Text - Row.Cells(12).Value
             DataGridViewX1.Rows.Remove(Row)
+            ticheng.DataGridViewX1.Rows.Clear()
             MsgBox("   服务[" & Row.Cells(3).Value & "],删除成功！  ", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "会员消费")
         Else
             MsgBox("   请选中服务后，再移除服务！ ", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "会员消费")
