@@ -133,15 +133,22 @@ Public Class CheckoutTests
                                     F(d, "ButtonX1").PerformClick()
                                 End Sub)
         F(c, "ButtonX14").PerformClick()
-        PayOnShow(F(c, "myCSZhiFu"), "123")
-        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
-        Dim paid As DataTable = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO=(select DEAL_HISTORY_ID from DEAL_HISTORY) order by GUIDE_NO")
-        Assert.Equal("小张 3 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
-        ' Adding a service clears the staff set (the tab's own hint): the next payment pays none of them again.
+        ' Adding a service clears the staff set (the tab's own hint): they are set again for the whole list.
         F(c, "PRODUCT_NO1").Text = "S01"
         F(c, "ButtonX13").PerformClick()
         F(c, "ButtonX6").PerformClick()
+        F(c, "ButtonX14").PerformClick()
+        PayOnShow(F(c, "myCSZhiFu"), "123")
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
+        Dim paid As DataTable = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO=(select DEAL_HISTORY_ID from DEAL_HISTORY) order by GUIDE_NO")
+        Assert.Equal("小张 6 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
+        ' The next payment (手工结算, the dialog's other tab) pays none of them again.
+        PickMember(c, "TabItem1", "Consume_Search1")
+        F(c, "huiyuanka").Checked = False
+        F(c, "YINGSHOU_MONEY").Value = 50
+        F(c, "SHISHOU_CASH").Value = 50
+        F(c, "ConsumePWD").Text = "123"
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
         Assert.Equal(2L, CLng(Value("select count(*) from Service_Commission where Commission_Type='手工结算提成'")))
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class Consume
     ''' <summary>
     ''' Writes one Service_Commission record for each row of the commission form's grid, all under
     ''' CurrFormNo and typed as manual commission; an empty grid writes nothing. CurrMember must
-    ''' already be set.
+    ''' already be set. The grid is then emptied, so the next payment pays none of them again.
     ''' </summary>
     Public Sub YGSGTC()
         ' The local ticheng is the Service_Commission table and hides the ticheng field, so
@@ -54,6 +54,7 @@ Partial Public Class Consume
             Ha.Add("OPERATOR_ID", Me.Tag("ADMIN_ID")) '操作人ID
             ticheng.Add(Ha)
         Next
+        Me.ticheng.DataGridViewX1.Rows.Clear()
 
     End Sub
 

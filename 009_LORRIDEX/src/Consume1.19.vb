@@ -3,7 +3,7 @@ Partial Public Class Consume1
 
     ''' <summary>
     ''' Writes one Service_Commission row per staff row, all under the current form number and
-    ''' Service_No2.
+    ''' Service_No2. The grid is then emptied, so the next payment pays none of them again.
     ''' </summary>
     Public Sub YGSGTC()
         Dim BCMDS As New CallaFen.CallaFen(OleConn, "Service_Commission")
@@ -39,6 +39,7 @@ Partial Public Class Consume1
             BCMDS.Add(ROW_CMD)
             ROW_CMD = Nothing
         Next
+        ticheng.DataGridViewX1.Rows.Clear()
         BCMDS = Nothing
     End Sub
     Private Sub DataGridViewX2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellContentClick
