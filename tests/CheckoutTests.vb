@@ -114,7 +114,7 @@ Public Class CheckoutTests
     End Sub
 
     ' Issue 34.1: with Multi_commission "Y", the staff added in 员工服务提成设置 (ButtonX14) are paid
-    ' at a by-count checkout as at 手工结算.
+    ' at a by-count checkout as at 手工结算, which shares the dialog (ButtonX27), each once.
     <Fact>
     Public Sub PayByVisitCountWritesTheStaffSetInTheCommissionDialog()
         Dim c As LORRIDEX.Consume = Screen(, New Hashtable From {{"Multi_commission", "Y"}})
@@ -150,6 +150,14 @@ Public Class CheckoutTests
         F(c, "ConsumePWD").Text = "123"
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
         Assert.Equal(2L, CLng(Value("select count(*) from Service_Commission where Commission_Type='手工结算提成'")))
+        ' 手工结算's own 手工提成设置 takes that tab's amount as the base.
+        F(c, "YINGSHOU_MONEY").Value = 50
+        F(c, "SHISHOU_CASH").Value = 50
+        F(c, "ConsumePWD").Text = "123"
+        F(c, "ButtonX27").PerformClick()
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        paid = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO in (select DEAL_HISTORY_ID from DEAL_HISTORY where PAY_TYPE='手工结算') order by GUIDE_NO")
+        Assert.Equal("小张 5 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
     End Sub
 
     <Fact>

@@ -469,7 +469,7 @@ Partial Public Class Consume
         If Me.SHISHOU_MONEY.Text.Trim() > 0.0 Then
             ' Val reads the leading number and ignores the rest, so "12件" gives 12 and blank gives
             ' 0. The Double is then rounded to fit the IntegerInput.
-            ticheng.IntegerInput1.Value = Val(xiaoshuozong.Text.Trim())
+            ticheng.IntegerInput1.Value = Val(SHISHOU_MONEY.Text.Trim())
 
             ticheng.ShowDialog()
         Else

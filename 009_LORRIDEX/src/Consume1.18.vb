@@ -309,10 +309,10 @@ Partial Public Class Consume1
 #Region "选择提成"
     Private Sub ButtonX27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX27.Click
         ' The trimmed text is converted to a number for this test, and the dialog opens only for a
-        ' positive amount. xiaoshuozong seeds its IntegerInput1, with Val giving 0 for non-numeric
+        ' positive amount. That amount seeds its IntegerInput1, with Val giving 0 for non-numeric
         ' text.
         If Trim(SHISHOU_MONEY.Text) > 0 Then
-            ticheng.IntegerInput1.Value = Val(xiaoshuozong.Text.Trim)
+            ticheng.IntegerInput1.Value = Val(SHISHOU_MONEY.Text.Trim)
             ticheng.ShowDialog()
         Else
             MsgBox("    请输入收款金额！   ", MsgBoxStyle.Information, "未输金额")
