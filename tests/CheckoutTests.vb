@@ -64,6 +64,16 @@ Public Class CheckoutTests
                        End Sub)
     End Sub
 
+    ' 手工结算: 50 in cash, password 123, optionally 手工提成设置 first; the confirm box answered Yes.
+    Private Function PayManually(ByVal c As Object, Optional ByVal commissionDialog As Boolean = False) As String
+        F(c, "huiyuanka").Checked = False
+        F(c, "YINGSHOU_MONEY").Value = 50
+        F(c, "SHISHOU_CASH").Value = 50
+        F(c, "ConsumePWD").Text = "123"
+        If commissionDialog Then F(c, "ButtonX27").PerformClick()
+        Return String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes))
+    End Function
+
     Private Function Value(ByVal sql As String) As Object
         Return Db("MEMBER").Find(sql).Rows(0)(0)
     End Function
@@ -144,18 +154,10 @@ Public Class CheckoutTests
         Assert.Equal("小张 6 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
         ' The next payment (手工结算, the dialog's other tab) pays none of them again.
         PickMember(c, "TabItem1", "Consume_Search1")
-        F(c, "huiyuanka").Checked = False
-        F(c, "YINGSHOU_MONEY").Value = 50
-        F(c, "SHISHOU_CASH").Value = 50
-        F(c, "ConsumePWD").Text = "123"
-        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        Assert.Contains("支付成功", PayManually(c))
         Assert.Equal(2L, CLng(Value("select count(*) from Service_Commission where Commission_Type='手工结算提成'")))
         ' 手工结算's own 手工提成设置 takes that tab's amount as the base.
-        F(c, "YINGSHOU_MONEY").Value = 50
-        F(c, "SHISHOU_CASH").Value = 50
-        F(c, "ConsumePWD").Text = "123"
-        F(c, "ButtonX27").PerformClick()
-        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        Assert.Contains("支付成功", PayManually(c, True))
         paid = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO in (select DEAL_HISTORY_ID from DEAL_HISTORY where PAY_TYPE='手工结算') order by GUIDE_NO")
         Assert.Equal("小张 5 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
     End Sub
@@ -164,11 +166,7 @@ Public Class CheckoutTests
     Public Sub ManualSettlementInCashKeepsTheCardBalance()
         Dim c As LORRIDEX.Consume = Screen()
         PickMember(c, "TabItem1", "Consume_Search1")
-        F(c, "huiyuanka").Checked = False
-        F(c, "YINGSHOU_MONEY").Value = 50
-        F(c, "SHISHOU_CASH").Value = 50
-        F(c, "ConsumePWD").Text = "123"
-        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        Assert.Contains("支付成功", PayManually(c))
         Assert.Equal(500.0, CDbl(Value("select BALANCE from MEMBER")))
         Assert.Equal(50.0, CDbl(Value("select SHISHOU_CASH from DEAL_HISTORY where PAY_TYPE='手工结算'")))
     End Sub
