@@ -152,15 +152,24 @@ Public Class ToolsTests
         Dim before As Integer = SentCount()
         ' The greeting goes out on a thread of its own, which then shows its "发送短信" box there:
         ' that box is answered on its own thread, and the test waits until it is gone.
+        ' The list of open forms is read again when that thread changes it meanwhile.
+        Dim openForms As Func(Of Form()) = Function()
+                                               Do
+                                                   Try
+                                                       Return Application.OpenForms.Cast(Of Form).ToArray()
+                                                   Catch ex As InvalidOperationException
+                                                   End Try
+                                               Loop
+                                           End Function
         AnswerDialogs(Sub()
                           F(b, "ButtonX4").PerformClick()
                           Dim until As Date = Now.AddSeconds(20), box As Form = Nothing
                           Do While box Is Nothing AndAlso Now < until
                               Threading.Thread.Sleep(50)
-                              box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Text = "发送短信")
+                              box = openForms().FirstOrDefault(Function(x) x.Text = "发送短信")
                           Loop
                           box?.BeginInvoke(Sub() box.DialogResult = DialogResult.OK)
-                          Do While Application.OpenForms.Cast(Of Form).Contains(box) AndAlso Now < until
+                          Do While openForms().Contains(box) AndAlso Now < until
                               Threading.Thread.Sleep(50)
                           Loop
                       End Sub)
