@@ -150,16 +150,15 @@ Public Class CheckoutTests
         F(c, "ButtonX14").PerformClick()
         PayOnShow(F(c, "myCSZhiFu"), "123")
         Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
-        Dim paid As DataTable = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO=(select DEAL_HISTORY_ID from DEAL_HISTORY) order by GUIDE_NO")
-        Assert.Equal("小张 6 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
+        Dim staffPaid As Func(Of String, String) = Function(deals) String.Join(" ", Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO in (select DEAL_HISTORY_ID from DEAL_HISTORY" & deals & ") order by GUIDE_NO").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)))
+        Assert.Equal("小张 6 小李 5", staffPaid(""))
         ' The next payment (手工结算, the dialog's other tab) pays none of them again.
         PickMember(c, "TabItem1", "Consume_Search1")
         Assert.Contains("支付成功", PayManually(c))
         Assert.Equal(2L, CLng(Value("select count(*) from Service_Commission where Commission_Type='手工结算提成'")))
         ' 手工结算's own 手工提成设置 takes that tab's amount as the base.
         Assert.Contains("支付成功", PayManually(c, True))
-        paid = Db("Service_Commission").Find("select GUIDE_NAME, Service_Amount from Service_Commission where Commission_Type='手工结算提成' and CHARGE_HISTORY_NO in (select DEAL_HISTORY_ID from DEAL_HISTORY where PAY_TYPE='手工结算') order by GUIDE_NO")
-        Assert.Equal("小张 5 小李 5", String.Join(" ", paid.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
+        Assert.Equal("小张 5 小李 5", staffPaid(" where PAY_TYPE='手工结算'"))
     End Sub
 
     <Fact>

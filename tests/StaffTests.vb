@@ -192,7 +192,7 @@ Public Class StaffTests
     Private Shared Function WithDialog(ByVal o As Object, ByVal handler As String, ByVal title As String, ByVal act As Action(Of Form)) As List(Of String)
         Using timer As New Timer With {.Interval = 10}
             AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       For Each d As Form In OpenFormsNow()
                                            If d.Modal AndAlso d.Visible AndAlso d.Text = title Then act(d)
                                        Next
                                    End Sub

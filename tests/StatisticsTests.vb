@@ -157,7 +157,7 @@ Public Class StatisticsTests
         Dim result As Object = Nothing
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       For Each d As Form In OpenFormsNow()
                                            If d.Modal AndAlso d.Visible AndAlso d.DialogResult = DialogResult.None Then
                                                result = read(d)
                                                d.DialogResult = DialogResult.Cancel

@@ -17,7 +17,7 @@ Public Class OwnFormsPerTestAttribute
     End Sub
 
     Public Overrides Sub After(ByVal methodUnderTest As Reflection.MethodInfo)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each f As Form In OpenFormsNow()
             f.Dispose()
         Next
     End Sub
@@ -85,6 +85,17 @@ Public Module TestSupport
         If LORRIDEX.MK.OleConn.State = ConnectionState.Open Then LORRIDEX.MK.OleConn.Close()
     End Sub
 
+    ' The forms open now. A screen's own thread may open or close one while the list is read: it is
+    ' then read again.
+    Public Function OpenFormsNow() As Form()
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form).ToArray()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+    End Function
+
     ' Runs action on this thread and answers every modal dialog it opens (MessageBox.Show under
     ' Mono is a modal Form) with the given result. Returns the texts of the message boxes.
     Public Function AnswerDialogs(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
@@ -92,7 +103,7 @@ Public Module TestSupport
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
-                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    For Each f As Form In OpenFormsNow()
                         If Not f.Modal Then Continue For
                         If f.DialogResult <> DialogResult.None Then f.Close() : Continue For ' answered, still open
                         Dim msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)

@@ -60,7 +60,7 @@ Public Class ToolsTests
                                            inPicker(picker)
                                            Return
                                        End If
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList
+                                       For Each f As Form In OpenFormsNow().Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList
                                            others &= f.Text & "|"
                                            f.DialogResult = DialogResult.OK
                                        Next
@@ -152,24 +152,15 @@ Public Class ToolsTests
         Dim before As Integer = SentCount()
         ' The greeting goes out on a thread of its own, which then shows its "发送短信" box there:
         ' that box is answered on its own thread, and the test waits until it is gone.
-        ' The list of open forms is read again when that thread changes it meanwhile.
-        Dim openForms As Func(Of Form()) = Function()
-                                               Do
-                                                   Try
-                                                       Return Application.OpenForms.Cast(Of Form).ToArray()
-                                                   Catch ex As InvalidOperationException
-                                                   End Try
-                                               Loop
-                                           End Function
         AnswerDialogs(Sub()
                           F(b, "ButtonX4").PerformClick()
                           Dim until As Date = Now.AddSeconds(20), box As Form = Nothing
                           Do While box Is Nothing AndAlso Now < until
                               Threading.Thread.Sleep(50)
-                              box = openForms().FirstOrDefault(Function(x) x.Text = "发送短信")
+                              box = OpenFormsNow().FirstOrDefault(Function(x) x.Text = "发送短信")
                           Loop
                           box?.BeginInvoke(Sub() box.DialogResult = DialogResult.OK)
-                          Do While openForms().Contains(box) AndAlso Now < until
+                          Do While OpenFormsNow().Contains(box) AndAlso Now < until
                               Threading.Thread.Sleep(50)
                           Loop
                       End Sub)
