@@ -40,12 +40,12 @@ Public Class BasicRemind
             For i = 0 To dt.Rows.Count - 1
                 item = New ListViewItem  '定义列表名称
                 item.Text = dt.Rows(i).Item("PRODUCT_NO").ToString   '添加第一列数据
-                item.SubItems.Add(dt.Rows(i).Item("Bar_Code")).ToString()    '添加2列到最后一列数据，下面方法同
-                item.SubItems.Add(dt.Rows(i).Item("PRODUCT_NAME")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("GROUP_NAME")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("STOCK_NUM")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("SALE_PRICE")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("STORAGE_UNITS")).ToString()
+                item.SubItems.Add(dt.Rows(i).Item("Bar_Code").ToString())    '添加2列到最后一列数据，下面方法同
+                item.SubItems.Add(dt.Rows(i).Item("PRODUCT_NAME").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("GROUP_NAME").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("STOCK_NUM").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("SALE_PRICE").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("STORAGE_UNITS").ToString())
                 ' Keeps the whole DataRow, including columns not shown in the list.
                 item.Tag = dt.Rows(i)
                 ' Items are appended and the list is never cleared here, so calling this again
@@ -71,14 +71,14 @@ Public Class BasicRemind
             For i = 0 To dt.Rows.Count - 1
                 item = New ListViewItem  '定义列表名称
                 item.Text = dt.Rows(i).Item("MEMBER_NO").ToString   '添加第一列数据
-                item.SubItems.Add(dt.Rows(i).Item("MEMBER_NAME")).ToString()    '添加2列到最后一列数据，下面方法同
-                item.SubItems.Add(dt.Rows(i).Item("GRADE_Name")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("BALANCE")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("Owe_Money")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("SEXName")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("TEL")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("MOBILE_NO")).ToString()
-                item.SubItems.Add(dt.Rows(i).Item("ADDRESS")).ToString()
+                item.SubItems.Add(dt.Rows(i).Item("MEMBER_NAME").ToString())    '添加2列到最后一列数据，下面方法同
+                item.SubItems.Add(dt.Rows(i).Item("GRADE_Name").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("BALANCE").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("Owe_Money").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("SEXName").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("TEL").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("MOBILE_NO").ToString())
+                item.SubItems.Add(dt.Rows(i).Item("ADDRESS").ToString())
                 item.Tag = dt.Rows(i)
                 ListViewEx1.Items.Add(item)    '把列表数据添加到listview里面
             Next
@@ -118,6 +118,11 @@ Public Class BasicRemind
     '会员欠款——鼠标移动
     Private Sub Label1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove
         Label1.ForeColor = System.Drawing.Color.Red
+    End Sub
+
+    Private Sub BasicRemind_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
+        ProductStorage1.Dispose()
+        MemberStat1.Dispose()
     End Sub
 
 End Class
