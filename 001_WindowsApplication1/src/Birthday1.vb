@@ -57,10 +57,10 @@ Public Class Birthday1
         ' and the lunar month is added by LoadVwList1.
         If feilei = "1" Then
             riqi = Now.Year.ToString & "-" & DateMonth.SelectedItem.ToString & "-" & DateDay.SelectedItem.ToString
-            ' The Or is not grouped with StrWhere, so rows whose Lunar_Calendar equals the
-            ' turn.nlgl result are added whatever their Calendar_Judgment. riqi always uses the
-            ' current year, e.g. month 3, day 5 in 2024 gives "2024-3-5".
-            mysql = mydb.Find("", StrWhere & "Or Lunar_Calendar='" & turn.nlgl(CDate(riqi), False, False) & "'", "")
+            ' Rows whose Calendar_Judgment selects the lunar calendar and whose Lunar_Calendar
+            ' equals the turn.nlgl result are added too. riqi always uses the current year, e.g.
+            ' month 3, day 5 in 2024 gives "2024-3-5".
+            mysql = mydb.Find("", StrWhere & "Or (Lunar_Calendar='" & turn.nlgl(CDate(riqi), False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", "")
         Else
             mysql = mydb.Find("", StrWhere, "")
         End If
@@ -238,7 +238,7 @@ Public Class Birthday1
 
         ' Make sure we're clicking on the form
         Dim oPointClient As System.Drawing.Point
-        oPointClient = Me.PointToClient(New Point(e.X, e.Y))
+        oPointClient = Me.PointToClient(PictureBox1.PointToScreen(New Point(e.X, e.Y)))
         ' Dragging starts only when the click falls within the form width and the caption-height
         ' band.
         If oPointClient.X >= 0 AndAlso oPointClient.X <= Me.Width AndAlso oPointClient.Y >= 0 AndAlso oPointClient.Y <= SystemInformation.CaptionHeight Then
