@@ -124,7 +124,7 @@ Public Class CEvent1
             lvi.SubItems.Add(da.Rows(i)("ALERT_DATE").ToString)
             lvi.SubItems.Add(da.Rows(i)("EVENT_STATUS").ToString)
             ' Access stores a Yes/No value as -1 for yes and 0 for no.
-            If da.Rows(i)("IS_SMS_ALERT").ToString = "0" Then
+            If Not CBool(da.Rows(i)("IS_SMS_ALERT")) Then
                 lvi.SubItems.Add("否")
             Else
                 lvi.SubItems.Add("是")
@@ -137,11 +137,11 @@ Public Class CEvent1
             Me.ListViewEx1.Items.Add(lvi)
         Next
         If Me.ListViewEx1.Items.Count > 0 Then
-            ' After a delete the list can be one row shorter, so CurrIndex steps back one row to
-            ' stay in range. For example, deleting row 4 of 5 leaves rows 0 to 3, so CurrIndex
-            ' becomes 3.
+            ' After a delete or a filter change the list can be shorter, so CurrIndex moves to the
+            ' last row to stay in range. For example, deleting row 4 of 5 leaves rows 0 to 3, so
+            ' CurrIndex becomes 3.
             If Me.ListViewEx1.Items.Count - 1 < CurrIndex Then
-                CurrIndex = CurrIndex - 1
+                CurrIndex = Me.ListViewEx1.Items.Count - 1
             End If
             If CurrIndex >= 0 Then
                 ' Selecting the row raises SelectedIndexChanged, which refills the editor fields
@@ -208,8 +208,8 @@ Public Class CEvent1
             Me.CONTENT.Text = ListViewEx1.SelectedItems(0).Tag("CONTENT").ToString
             Me.ALERT_DATE.Text = ListViewEx1.SelectedItems(0).Tag("ALERT_DATE").ToString
             Me.EVENT_STATUS.Text = ListViewEx1.SelectedItems(0).Tag("EVENT_STATUS").ToString
-            ' The check box is ticked only when the stored value reads "-1".
-            If ListViewEx1.SelectedItems(0).Tag("IS_SMS_ALERT").ToString = "-1" Then
+            ' The check box is ticked only when the stored value is true.
+            If CBool(ListViewEx1.SelectedItems(0).Tag("IS_SMS_ALERT")) Then
                 Me.IS_SMS_ALERT.Checked = True
             Else
                 Me.IS_SMS_ALERT.Checked = False
