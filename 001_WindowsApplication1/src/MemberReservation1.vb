@@ -42,9 +42,9 @@ Public Class MemberReservation1
         End If
         If Member_Name.Text <> "" Then
             If sql <> "" Then
-                sql = sql & "  and Member_Name= like'%" & Member_Name.Text.Trim.Replace("'", "''") & "%' "
+                sql = sql & "  and Member_Name like'%" & Member_Name.Text.Trim.Replace("'", "''") & "%' "
             Else
-                sql = sql & " Member_Name= like'%" & Member_Name.Text.Trim.Replace("'", "''") & "%'  "
+                sql = sql & " Member_Name like'%" & Member_Name.Text.Trim.Replace("'", "''") & "%'  "
             End If
         End If
 
@@ -211,6 +211,11 @@ Public Class MemberReservation1
         NewFile.Add("PRODUCT_NAME", fuwuming.Text.ToString)
         ' A staff member must be selected. Its Tag is the Shopping_GUIDE row stored by
         ' Load_Shopping_GUIDE.
+        If SHOPPING_GUIDE_ID1.SelectedItem Is Nothing Then
+            MsgBox("    请选择导购员！   ", MsgBoxStyle.Information, "会员预约")
+            SHOPPING_GUIDE_ID1.Focus()
+            Exit Sub
+        End If
         NewFile.Add("GUIDE_NAME", SHOPPING_GUIDE_ID1.SelectedItem.tag("GUIDE_NAME").ToString)
         NewFile.Add("ALERT_DATE", ALERT_DATE.Value.ToString)
         ' An empty status text falls back to "预约".
@@ -223,8 +228,8 @@ Public Class MemberReservation1
         NewFile.Add("COMMENT", CONTENT.Text.ToString)
         mytt.Add(NewFile)
         ' The id is read back by member number after the insert so the table passed to AddSQL
-        ' carries it. GetFeileValue gives the first matching row's value, or "" when none matches.
-        NewFile.Add("Member_Reservation_ID", GetFeileValue("Member_Reservation", "Member_Reservation_ID", "MEMBER_NO='" & Me.bianhao.Text.Replace("'", "''") & "'"))
+        ' carries it. The largest id for the member is the row just inserted, or "" when none matches.
+        NewFile.Add("Member_Reservation_ID", GetFeileValue("Member_Reservation", "max(Member_Reservation_ID)", "MEMBER_NO='" & Me.bianhao.Text.Replace("'", "''") & "'"))
         MkUtilities.AddSQL("Member_Reservation", NewFile, "")
 
         MsgBox("    预约信息添加成功！   ", MsgBoxStyle.Information, "预约管理")
