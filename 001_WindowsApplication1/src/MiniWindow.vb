@@ -34,8 +34,8 @@ Public Class MiniWindow
     Private Sub MiniWindow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Me.Handle creates the window handle if it does not exist yet. The call runs a 200 ms
-        ' blend with the hide flag set.
-        Call AnimateWindow(Me.Handle, 200, AW_HIDE Or AW_BLEND)
+        ' blend that shows and activates the window.
+        Call AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)
         Me.UpdateStyles()
         ' The date label is filled once here and is not refreshed afterwards.
         jiazaiday()
@@ -56,6 +56,9 @@ Public Class MiniWindow
         Dim r1 As New RoutineRemind
         ' Clear comes before Add, so Panel1 holds exactly one reminder control at a time. State in
         ' the previous one does not carry over.
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Panel1.Controls(i).Dispose()
+        Next
         Panel1.Controls.Clear()
         Panel1.Controls.Add(r1)
         r1.Show()
@@ -65,6 +68,9 @@ Public Class MiniWindow
     ''' </summary>
     Sub jibengtixing1()
         Dim r2 As New BasicRemind
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Panel1.Controls(i).Dispose()
+        Next
         Panel1.Controls.Clear()
         Panel1.Controls.Add(r2)
         r2.Show()
@@ -77,10 +83,9 @@ Public Class MiniWindow
         If bFormDragging Then
             With Me
                 Dim oPoint As Drawing.Point = .PointToScreen(New Drawing.Point(e.X, e.Y))
-                ' New location = mouse on screen minus the press point, minus CaptionHeight +
-                ' BorderSize.Height vertically. Example: pressed at (100,20), mouse now at screen
-                ' (500,320), caption plus border 24: the form goes to (400,276).
-                oPoint.Offset(oPointClicked.X * -1, (oPointClicked.Y + SystemInformation.CaptionHeight + SystemInformation.BorderSize.Height) * -1)
+                ' New location = mouse on screen minus the press point. Example: pressed at
+                ' (100,20), mouse now at screen (500,320): the form goes to (400,300).
+                oPoint.Offset(oPointClicked.X * -1, oPointClicked.Y * -1)
                 Me.Location = oPoint
             End With
         End If
