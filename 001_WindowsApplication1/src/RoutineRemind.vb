@@ -32,10 +32,9 @@ Public Class RoutineRemind
     Dim shaixuan1 As String
     shaixuan1 = "  Day(BIRTHDAY_YEAR)=day(date()) and month(BIRTHDAY_YEAR)=month(date()) and (Calendar_Judgment is null or Calendar_Judgment='0')"
 
-    ' AND binds tighter than Or, so a member whose Lunar_Calendar text equals the string nlgl
-    ' returns for today is listed whatever Calendar_Judgment holds; the Calendar_Judgment test
-    ' applies only to the solar day and month match.
-    dt = mydb.Find("", shaixuan1 & "Or Lunar_Calendar='" & c.nlgl(Now, False, False) & "'", " ")
+    ' A member whose Lunar_Calendar text equals the string nlgl returns for today is listed only
+    ' when Calendar_Judgment selects the lunar calendar; solar members match on day and month.
+    dt = mydb.Find("", shaixuan1 & "Or (Lunar_Calendar='" & c.nlgl(Now, False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", " ")
 
 
     ListViewEx2.Items.Clear()
@@ -156,6 +155,7 @@ Public Class RoutineRemind
 
       huiyuanjiludan.LoadMember(huiyuanid)
       huiyuanjiludan.ShowDialog()
+      huiyuanjiludan.Dispose()
     End If
   End Sub
 
@@ -183,9 +183,8 @@ Public Class RoutineRemind
   Public Function ContainsPhoneNumber(ByVal leirong As String, ByVal shouji As String) As Boolean
     ContainsPhoneNumber = False
     ' InStr matches any substring, so a number inside a longer list of receivers counts. An empty
-    ' shouji gives 1 against any non-empty leirong, so a member with no mobile number reads as
-    ' sent once any SMS went out today.
-    If InStr(leirong, shouji) > 0 Then
+    ' shouji never matches, so a member with no mobile number reads as not sent.
+    If shouji <> "" AndAlso InStr(leirong, shouji) > 0 Then
       ContainsPhoneNumber = True
     End If
   End Function
@@ -229,5 +228,11 @@ Public Class RoutineRemind
 
   Private Sub Label3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseMove
     Label3.ForeColor = Color.Red
+  End Sub
+
+  Private Sub RoutineRemind_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
+    Birthday1.Dispose()
+    CEvent1.Dispose()
+    MemberReservation1.Dispose()
   End Sub
 End Class
