@@ -38,6 +38,8 @@ Partial Public Class LoginForm
                 '登录失败或用户取消登录
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "用户登录")
+            Me.Show()
         End Try
     End Sub
 
@@ -112,7 +114,7 @@ Partial Public Class LoginForm
     Public Function CheckURL(ByVal UrL As String, ByVal Port As String) As Boolean
         ' 检查URL是否有效(通过扫描是否打开指定服务的端口)
         Try
-            Dim MyTcpClient As New System.Net.Sockets.TcpClient
+            Using MyTcpClient As New System.Net.Sockets.TcpClient
             MyTcpClient.Connect(UrL, Port)
             If MyTcpClient.Connected <> True Then
                 CheckURL = False
@@ -120,6 +122,7 @@ Partial Public Class LoginForm
                 CheckURL = True
             End If
             MyTcpClient.Close()
+            End Using
         Catch MyError As Exception
             CheckURL = False
         End Try
@@ -314,6 +317,7 @@ Partial Public Class LoginForm
         Dim fr As System.IO.StreamReader
         aFile = System.IO.File.OpenRead(FileName)
         fr = New System.IO.StreamReader(aFile)
+        Try
         oo = ""
 
         strStartupProgram = fr.ReadLine
@@ -321,8 +325,10 @@ Partial Public Class LoginForm
             MsgBox("   您是第一次使用该系统，系统会自动配置文件请稍后！  ", MsgBoxStyle.Information, "文件配置")
             Shell("DriveLoadSdk.bat", AppWinStyle.NormalFocus)
         End If
+        Finally
         fr.Close()
         aFile.Close()
+        End Try
         If strStartupProgram = "100" Then
             tianjia()
         End If
