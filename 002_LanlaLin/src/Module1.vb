@@ -89,6 +89,9 @@ Module Module1
 
             If Not isAuthorities(LoginInfo, Modulename) Then
                 obj = New UserRull()
+                For i As Integer = MainForm.MainPanel.Controls.Count - 1 To 0 Step -1
+                    MainForm.MainPanel.Controls(i).Dispose()
+                Next
                 MainForm.MainPanel.Controls.Clear()
                 MainForm.MainPanel.Controls.Add(obj)
                 obj.dock = DockStyle.Fill
@@ -110,8 +113,10 @@ Module Module1
                 If MainForm.MainPanel.Controls(0).ToString = obj.ToString Then
                     Exit Sub
                 Else
-                    ' Only the first control is disposed. Clear detaches the rest.
-                    MainForm.MainPanel.Controls(0).Dispose()
+                    ' Every control is disposed before the panel is cleared.
+                    For i As Integer = MainForm.MainPanel.Controls.Count - 1 To 0 Step -1
+                        MainForm.MainPanel.Controls(i).Dispose()
+                    Next
                     MainForm.MainPanel.Controls.Clear()
                 End If
             End If
