@@ -71,7 +71,7 @@ Public Class SYSDeskTop
     End Sub
 
     Private Sub ButtonX5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
-        System.Diagnostics.Process.Start("http://www.vendor.example/index.php?do=intro&class_id=006", "iexplorer.exe")
+        System.Diagnostics.Process.Start("iexplore.exe", "http://www.vendor.example/index.php?do=intro&class_id=006")
     End Sub
     Sub jiazaiday()
 
