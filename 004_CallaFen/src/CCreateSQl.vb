@@ -16,9 +16,13 @@ Public Class CCreateSQl
         For Each _Key In Fields.Keys
             _FieldsStr = _FieldsStr & _Key & ","
             _Value = Fields(_Key)
-            If _Value.GetType.Name = "String" Then
+            If _Value Is Nothing Then
+                _ValuesStr = _ValuesStr & "NULL,"
+            ElseIf _Value.GetType.Name = "String" Then
                 _Value = CStr(_Value).Replace("'", "''")
                 _ValuesStr = _ValuesStr & "'" & _Value & "',"
+            ElseIf TypeOf _Value Is Date Then
+                _ValuesStr = _ValuesStr & "'" & CDate(_Value).ToString("yyyy-MM-dd HH:mm:ss") & "',"
             Else
                 _ValuesStr = _ValuesStr & _Value & ","
             End If
@@ -38,9 +42,13 @@ Public Class CCreateSQl
         Dim _Str As String = ""
         For Each _Key In Fields.Keys
             _Value = Fields(_Key)
-            If _Value.GetType.Name = "String" Then
+            If _Value Is Nothing Then
+                _Str = _Str & _Key & "= NULL,"
+            ElseIf _Value.GetType.Name = "String" Then
                 _Value = CStr(_Value).Replace("'", "''")
                 _Str = _Str & _Key & "= '" & _Value & "',"
+            ElseIf TypeOf _Value Is Date Then
+                _Str = _Str & _Key & "= '" & CDate(_Value).ToString("yyyy-MM-dd HH:mm:ss") & "',"
             Else
                 _Str = _Str & _Key & "= " & _Value & ","
             End If
