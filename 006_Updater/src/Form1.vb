@@ -28,15 +28,17 @@ Public Class Form1
         Label4.Visible = False
     End Sub
     Public Function UpdateTable(ByVal TableName1 As String, ByVal TableName2 As String) As Boolean
+        Dim FromConn As ADODB.Connection = Nothing    '声明一个Connection，用于连接源数据库
+        Dim ToConn As ADODB.Connection = Nothing
         Try
             Dim FromConnString As String
             FromConnString = CreateConnString(TableName1)    '创建源数据库字符串
             Dim ToConnString As String
             ToConnString = CreateConnString(TableName2)     '创建目标数据库字符串
-            Dim FromConn As New ADODB.Connection    '实例化一个Connection，用于连接源数据库
+            FromConn = New ADODB.Connection    '实例化一个Connection，用于连接源数据库
             FromConn.ConnectionString = FromConnString      '设置连接数据库的字符串
             FromConn.Open()      '打开源数据库
-            Dim ToConn As New ADODB.Connection
+            ToConn = New ADODB.Connection
             ToConn.ConnectionString = ToConnString
             ToConn.Open()   '打开目标数据库
             Dim FromCat As New ADOX.Catalog     '实例化一个目录，表示源数据库
@@ -100,6 +102,8 @@ Public Class Form1
             FromCommand = Nothing
             Return True
         Catch ex As Exception   '如果发生任何错误则代码在此可以捕获错误
+            If FromConn IsNot Nothing AndAlso FromConn.State <> ADODB.ObjectStateEnum.adStateClosed Then FromConn.Close()
+            If ToConn IsNot Nothing AndAlso ToConn.State <> ADODB.ObjectStateEnum.adStateClosed Then ToConn.Close()
             Return False
         End Try
     End Function
@@ -194,22 +198,21 @@ Public Class Form1
                     End If
                     MsgBox("数据库升级失败")
                 Else
-                    Label2.Visible = False
-                    Label3.Visible = False
-                    Label5.Visible = True
+                    Invoke(New MethodInvoker(AddressOf ShowFinished))
                     MsgBox("更新成功,您已经更新到最新版本!(" + SeverVer + ")！", MsgBoxStyle.Information, "更新成功")
-                    Button2.Enabled = True
+                    Invoke(New dChangeTitle(AddressOf ChangeText), Button2, True, "Enabled")
                 End If
             Else
-                Label2.Visible = False
-                Label3.Visible = False
-                Label5.Visible = True
+                Invoke(New MethodInvoker(AddressOf ShowFinished))
                 MsgBox("升级成功,您已经更新到最新版本!(" + SeverVer + ")！", MsgBoxStyle.Information, "升级成功")
-                Button2.Enabled = True
+                Invoke(New dChangeTitle(AddressOf ChangeText), Button2, True, "Enabled")
             End If
             DeleteDirectory(LocalPath)
             Invoke(New dCloseForm(AddressOf CloseForm))
         Catch ex As Exception
+            Invoke(New dChangeTitle(AddressOf ChangeText), Label1, ex.Message, "")
+            Invoke(New dChangeTitle(AddressOf ChangeText), Button1, True, "Enabled")
+            Invoke(New dChangeTitle(AddressOf ChangeText), Button2, True, "Enabled")
         End Try
     End Function
 
@@ -221,6 +224,13 @@ Public Class Form1
     '声明关闭窗口
     Sub CloseForm()
         Me.Close()
+    End Sub
+
+    '显示更新完成界面
+    Private Sub ShowFinished()
+        Label2.Visible = False
+        Label3.Visible = False
+        Label5.Visible = True
     End Sub
 
     Sub ChangeText(ByVal Control As Object, ByVal Msg As Object, ByVal Cmd As String)
@@ -241,7 +251,7 @@ Public Class Form1
         Dim UpdateNum As Integer = 0
         Dim FileNames As Array
         FileNames = FileLists.Split("|")
-        ProgressBar1.Maximum = FileNames.Length
+        Invoke(New dChangeTitle(AddressOf ChangeText), ProgressBar1, FileNames.Length, "Maximum")
         Dim Currfile As String = ""
 
         Invoke(New dChangeTitle(AddressOf ChangeText), Label1, "正在准备更新...", "")
