@@ -1,9 +1,12 @@
 Imports System.IO
 Imports System.Text
 Public Class Form1
+    Private bangzhuCuowu As Boolean = False
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RichTextBox1.Text = ""
         zhenghuanduqu()
+        If bangzhuCuowu Then Return
         xianshi()
     End Sub
 
@@ -45,6 +48,7 @@ Public Class Form1
             Dim aa As String = Mid(SbText, 18, Len(SbText))
             RichTextBox1.Text = aa
         Catch ex As Exception
+            bangzhuCuowu = True
             MsgBox("    对不起，没有找到程序帮助文件！   ", MsgBoxStyle.Information, "帮助文件错误")
             Me.Close()
         End Try
