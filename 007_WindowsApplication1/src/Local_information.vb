@@ -83,10 +83,8 @@ Public Class Local_information
                         Dim myliwu1 As Integer = dirt.Rows.Count
                         ProgressBar1.Value = 0
                         ProgressBar1.Minimum = 0
-                        ' Maximum is a 36th of the row count, but PerformStep runs once per row
-                        ' and stops at Maximum. So 720 members give Maximum 20 and a full bar
-                        ' after 20 rows, and fewer than 36 members give 0.
-                        ProgressBar1.Maximum = Int(myliwu1 / 36)
+                        ' Maximum is the row count, and PerformStep runs once per row.
+                        ProgressBar1.Maximum = myliwu1
                         StrSQL = ""
                         For Each dr In dirt.Rows
                             Dim hs1 As New Hashtable
@@ -107,8 +105,8 @@ Public Class Local_information
                                         huiyuan1()
                                     End If
                                     ' Members link to local grades by name, not by id. huiyuanbh
-                                    ' is a field, so if huiyuan found no server grade the previous
-                                    ' member's grade name is used. If no local grade has the name,
+                                    ' is a field; if huiyuan found no server grade it holds the
+                                    ' default grade name. If no local grade has the name,
                                     ' Rows(0) throws and the outer Catch ends the run; members
                                     ' already added stay.
                                     Dim gradeTable As DataTable = mysa1.Find("", "GRADE_NAME='" & SqlText(huiyuanbh) & "'", "")
@@ -147,9 +145,10 @@ Public Class Local_information
                                                 hs1.Add("BIRTHDAY_YEAR", Format(Now(), "yyyy-MM-dd"))
                                             End If
                                         End If
-                                        ' On this path the validity date loses its time part, and
-                                        ' both dates become the import moment.
-                                        hs1.Add("VALIDITY_DATE", Format(Now(), "yyyy-MM-dd"))
+                                        ' On this path a validity date not read above becomes the
+                                        ' import day, without its time part, and the registration
+                                        ' date the import moment.
+                                        If Not hs1.ContainsKey("VALIDITY_DATE") Then hs1.Add("VALIDITY_DATE", Format(Now(), "yyyy-MM-dd"))
                                         hs1.Add("REG_DATE", Format(Now(), "yyyy-MM-dd HH:mm:ss"))
                                     End Try
 
@@ -186,6 +185,7 @@ Public Class Local_information
         Dim mywhere, mydate As String
         Dim mysn1 As New Hashtable()
         Try
+            huiyuan1()
             Dim mytable As New CallaFen.CallaFen(LORRIDEX.MK.OleConn, "MEMBER_GRADE")
 
             mySQL2 = New CallaFen.LanlaLinMySQlDb(mysqlconn, "member_grade") '会员等级
@@ -206,7 +206,7 @@ Public Class Local_information
                     hs = Nothing
                 End If
                 ' With several matching rows the last GRADE_NAME wins. Errors are swallowed and
-                ' leave huiyuanbh unchanged.
+                ' leave huiyuanbh at the name last set.
                 huiyuanbh = dr("GRADE_NAME")
             Next
         Catch ex As Exception
@@ -521,13 +521,14 @@ Public Class Local_information
         If dirt.Rows.Count > 0 Then
             huiyuanbianhao = dirt.Rows(0)("MEMBER_NO")
         End If
-        ' When the server has the member but no local MEMBER_NO matches, huiyanbID keeps the
-        ' previous call's value. It is reset to 0 only when the server row is missing or has no
-        ' MEMBER_NO.
+        ' huiyanbID is reset to 0 when the server row is missing, has no MEMBER_NO, or has no
+        ' local MEMBER_NO match.
         If Not huiyuanbianhao = "" Then
             Dim dt As DataTable = mysa.Find("", "MEMBER_NO" & "='" & SqlText(huiyuanbianhao) & "'", "")
             If dt.Rows.Count > 0 Then
                 huiyanbID = dt.Rows(0)("Member_ID")
+            Else
+                huiyanbID = 0
             End If
         Else
             huiyanbID = 0
@@ -679,7 +680,7 @@ Public Class Local_information
                                             hs.Add("Free_Single", Val(dr("Free_Single").ToString)) '免单
                                             hs.Add("Other", Val(dr("Other").ToString)) '其他
                                             hs.Add("GET_BONUS", Val(dr("GET_BONUS").ToString)) '获得红利
-                                            hs.Add("PAY_TYPE", dr("GET_BONUS").ToString) '支付类型
+                                            hs.Add("PAY_TYPE", dr("PAY_TYPE").ToString) '支付类型
                                             hs.Add("Payment", dr("Payment").ToString) '支付类型
                                             hs.Add("SHOPPING_GUIDE_ID", yuangong(mysn2, Val(dr("SHOPPING_GUIDE_ID").ToString), dr("DEAL_HISTORY_ID"))) '员工编号
                                             hs.Add("Change1", Val(dr("Change1").ToString)) '找零
@@ -729,12 +730,12 @@ Public Class Local_information
         mydate1 = "and DEAL_HISTORY_ID=" & SqlNumber(xiliehao)
         Dim dirt As DataTable = mySQL4.Find("", mywhere & mydate1, "")
         If dirt.Rows.Count > 0 Then
+            ' The check is per deal id and runs once before the lines are copied, so a deal that
+            ' already has local detail rows gets no further lines.
+            Dim dirt1 As DataTable = mytable1.Find("", "DEAL_HISTORY_ID=" & "'" & SqlText(xiliehao) & "'", "")
             Dim dr As DataRow
             For Each dr In dirt.Rows
                 If dr("DEAL_HISTORY_ID").ToString <> "" Then '会员消费明细 order_no
-                    ' The check is per deal id, not per line, so once a deal has any local detail
-                    ' row no further lines of it are added.
-                    Dim dirt1 As DataTable = mytable1.Find("", "DEAL_HISTORY_ID=" & "'" & SqlText(dr("DEAL_HISTORY_ID")) & "'", "")
                     If dirt1.Rows.Count <= 0 Then
                         hs = New Hashtable
                         ' huiyanbID is whatever the last xiaodui call left. This must run right
@@ -820,13 +821,15 @@ Public Class Local_information
                         hs.Add("A_fixed_amount", Val(dr("A_fixed_amount").ToString)) '员工固定提成
                         hs.Add("Consumption_Category", Val(dr("Consumption_Category").ToString))
                         hs.Add("Consumer_Commission", Val(dr("Consumer_Commission").ToString))
-                        mysa.Add(hs)
+                        If mysa.Find("", "GUIDE_NO ='" & SqlText(dr("GUIDE_NO").ToString) & "'", "").Rows.Count <= 0 Then
+                            mysa.Add(hs)
+                        End If
                         mywhere1 = dr("GUIDE_NO").ToString
                     End If
                 Next
-                ' GUIDE_NO is matched against GUIDE_ID through SqlNumber. A non-numeric guide
-                ' number becomes NULL, matches nothing and leaves the result at -1.
-                Dim mydt4 As DataTable = mysa.Find("", "GUIDE_ID =" & SqlNumber(mywhere1), "") '员工编号
+                ' The copied guide is looked up locally by its GUIDE_NO; if none is found the
+                ' result stays -1.
+                Dim mydt4 As DataTable = mysa.Find("", "GUIDE_NO ='" & SqlText(mywhere1) & "'", "") '员工编号
                 If mydt4.Rows.Count > 0 Then '工号
                     yuangongbianhao = mydt4.Rows(0)("GUIDE_NO")
                     yuangongxinm = mydt4.Rows(0)("GUIDE_NAME")
