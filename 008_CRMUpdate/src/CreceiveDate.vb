@@ -44,6 +44,7 @@ Public Class CreceiveDate
                         End If
                         _mySQldb.Delete("Sys_SendData_ID=" & dr("Sys_SendData_ID"))
                     Catch ex As Exception
+                        System.Diagnostics.Trace.TraceError("Sys_SendData_ID=" & dr("Sys_SendData_ID").ToString & ": " & ex.ToString)
                     End Try
                     Thread.Sleep(500)
                 Next
@@ -52,7 +53,7 @@ Public Class CreceiveDate
                 End If
             End While
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Receive", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
