@@ -7,6 +7,7 @@ Public Class CsendDate
     Private _conn As MySql.Data.MySqlClient.MySqlConnection
     Private _OleConn As OleDbConnection
     Public isStop As Boolean = False
+    Private _sentIds As New System.Collections.Generic.List(Of String)
     Public Sub New(ByVal OleConn As OleDbConnection, ByVal conn As MySql.Data.MySqlClient.MySqlConnection)
         _OleConn = OleConn
         _conn = conn
@@ -24,27 +25,36 @@ Public Class CsendDate
                         If _conn.State = ConnectionState.Closed Then
                             _conn.Open()
                         End If
-                        MySQLcmd.CommandText = "set names gbk"
-                        MySQLcmd.ExecuteNonQuery()
-                        MySQLcmd.CommandText = dr("SendData").ToString
-                        MySQLcmd.ExecuteNonQuery()
+                        If Not _sentIds.Contains(dr("Sys_SendData_ID").ToString) Then
+                            MySQLcmd.CommandText = "set names gbk"
+                            MySQLcmd.ExecuteNonQuery()
+                            MySQLcmd.CommandText = dr("SendData").ToString
+                            MySQLcmd.ExecuteNonQuery()
+                            _sentIds.Add(dr("Sys_SendData_ID").ToString)
+                        End If
                         If _OleConn.State = ConnectionState.Closed Then
                             _OleConn.Open()
                         End If
                         _mydb.Delete("Sys_SendData_ID=" & dr("Sys_SendData_ID"))
+                        _sentIds.Remove(dr("Sys_SendData_ID").ToString)
                     Else
                         Dim h As New Hashtable
                         h.Add("SendData", dr("SendData").ToString)
                         h.Add("MemberType", dr("MemberType").ToString)
                         h.Add("Branch_Office", dr("Branch_Office").ToString)
                         h.Add("Head_Office", dr("Head_Office").ToString)
-                        _mySQldb.Add(h)
+                        If Not _sentIds.Contains(dr("Sys_SendData_ID").ToString) Then
+                            _mySQldb.Add(h)
+                            _sentIds.Add(dr("Sys_SendData_ID").ToString)
+                        End If
                         If _OleConn.State = ConnectionState.Closed Then
                             _OleConn.Open()
                         End If
                         _mydb.Delete("Sys_SendData_ID=" & dr("Sys_SendData_ID"))
+                        _sentIds.Remove(dr("Sys_SendData_ID").ToString)
                     End If
                 Catch ex As Exception
+                    System.Diagnostics.Trace.TraceError("Sys_SendData_ID=" & dr("Sys_SendData_ID").ToString & ": " & ex.ToString)
                 End Try
                 Thread.Sleep(1000)
             Next
