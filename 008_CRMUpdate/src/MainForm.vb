@@ -514,8 +514,12 @@ Public Class MainForm
 
     Private Sub ZaiXianShenJi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZaiXianShenJi.CheckedChanged
         If ZaiXianShenJi.Checked Then
-            ' Shell is outside the Try, so only failures inside dakai are caught below.
-            Shell("updater.exe", AppWinStyle.NormalFocus)
+            ' Shell has its own Try, so a missing updater.exe does not stop dakai from running.
+            Try
+                Shell("updater.exe", AppWinStyle.NormalFocus)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+            End Try
             Try
                 dakai()
             Catch ex As Exception
