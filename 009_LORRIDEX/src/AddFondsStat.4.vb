@@ -152,9 +152,9 @@ Partial Public Class AddFondsStat
         findstr = findstr & " and (MEMBER_NO like'%" & TextBoxX16.Text.Replace("'", "''") & "%'or MEMBER_NAME like'%" & TextBoxX16.Text.Replace("'", "''") & "%')"
 
 
-        ' SelectedItem must not be Nothing, so CreateServerClassList1 has to run first to select
+        ' SelectedItem must not be Nothing, so CreateServerClassList2 has to run first to select
         ' index 0. The text compared here must match the first item added there.
-        If PRODUCT_GROUP_ID2.SelectedItem.ToString = "全部类别" Then
+        If ComboBoxEx6.SelectedItem.ToString = "全部类别" Then
 
         Else
             findstr = findstr & " and Recharge_classification='" & ComboBoxEx6.SelectedItem.ToString & "'" '类别
