@@ -244,8 +244,8 @@ Partial Public Class AddFondsStat1
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             CardTypeFileName = SaveFileDialog1.FileName
-            ' Only DataGridViewX1, the summary grid, is written to the file.
-            MK.DataToExecl(DataGridViewX1, CardTypeFileName)
+            ' Only DataGridViewX3, the detail grid, is written to the file.
+            MK.DataToExecl(DataGridViewX3, CardTypeFileName)
         End If
 
     End Sub
