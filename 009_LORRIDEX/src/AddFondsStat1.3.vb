@@ -118,8 +118,8 @@ Partial Public Class AddFondsStat1
         ' whose number or name is not null.
         findString &= " and (MEMBER_NO like'%" & TextBoxX16.Text.Replace("'", "''") & "%'or MEMBER_NAME like'%" & TextBoxX16.Text.Replace("'", "''") & "%')"
         ' The first entry is the plain string 全部类别. Choosing it skips the recharge-type condition,
-        ' so this text must match the one added in CreateServerClassList1.
-        If PRODUCT_GROUP_ID2.SelectedItem.ToString = "全部类别" Then
+        ' so this text must match the one added in CreateServerClassList2.
+        If ComboBoxEx6.SelectedItem.ToString = "全部类别" Then
             '没有选择任何商品区
         Else
             findString &= " and Recharge_classification='" & ComboBoxEx6.SelectedItem.ToString & "'"
