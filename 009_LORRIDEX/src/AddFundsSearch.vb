@@ -45,12 +45,12 @@ Public Class AddFundsSearch
                 .Cells.Item(6).Value = ldtb.Rows(i)("Owe_Money").ToString()
                 .Cells.Item(7).Value = ldtb.Rows(i)("Payment_of_arrears").ToString()
                 .Cells.Item(8).Value = ldtb.Rows(i)("OPERATOR_ID").ToString()
-                ' These four columns must hold numbers. CLng rounds each value, so "12.5" adds 12,
-                ' and the empty text from a null throws.
-                CHARGE_NUM.Text = CLng(CHARGE_NUM.Text) + CLng(ldtb.Rows(i)("CHARGE_NUM").ToString())
-                BONUS.Text = CLng(BONUS.Text) + CLng(ldtb.Rows(i)("BONUS").ToString())
-                LEAVING_DEAL_TIMES.Text = CLng(LEAVING_DEAL_TIMES.Text) + CLng(ldtb.Rows(i)("LEAVING_DEAL_TIMES").ToString())
-                SHISHOU_MONEY.Text = CLng(SHISHOU_MONEY.Text) + CLng(ldtb.Rows(i)("SHISHOU_MONEY").ToString())
+                ' These four columns must hold numbers. CDec keeps any fractional part, and the
+                ' empty text from a null throws.
+                CHARGE_NUM.Text = CDec(CHARGE_NUM.Text) + CDec(ldtb.Rows(i)("CHARGE_NUM").ToString())
+                BONUS.Text = CDec(BONUS.Text) + CDec(ldtb.Rows(i)("BONUS").ToString())
+                LEAVING_DEAL_TIMES.Text = CDec(LEAVING_DEAL_TIMES.Text) + CDec(ldtb.Rows(i)("LEAVING_DEAL_TIMES").ToString())
+                SHISHOU_MONEY.Text = CDec(SHISHOU_MONEY.Text) + CDec(ldtb.Rows(i)("SHISHOU_MONEY").ToString())
                 ' A null debt gives empty text and counts as zero. The Else branch keeps the box
                 ' numeric.
                 If ldtb.Rows(i)("Owe_Money").ToString <> "" Then
