@@ -44,7 +44,7 @@ Public Class AddMember01
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        Me.MEMBER_NO.Text = CALNELIA.ClearMark(Me.MEMBER_NO.Text) '统一清除特殊符号
+        Me.MEMBER_NO.Text = StrConv(CALNELIA.ClearMark(Me.MEMBER_NO.Text), vbNarrow) '统一清除特殊符号
         If Me.MEMBER_NO.Text.Trim = "" Then
             MsgBox("    会员卡号不能为空，请输入卡号！   ", MsgBoxStyle.Information, "新建会员")
             Exit Sub
@@ -61,6 +61,7 @@ Public Class AddMember01
             MsgBox("    密码输入不一致！   ", MsgBoxStyle.Information, "新建会员")
             Exit Sub
         End If
+        RegDate = Now '建卡时间
         Dim MemberInfo As New Hashtable
         MemberInfo.Add("MEMBER_NO", StrConv(Me.MEMBER_NO.Text, vbNarrow)) '会员卡号
         MemberInfo.Add("BONUS", Me.BONUS.Text) '会员积分
@@ -112,8 +113,12 @@ Public Class AddMember01
     Sub ClearFrom()
         Me.MEMBER_NO.Text = ""
         Me.BONUS.Text = 0 '会员积分
+        Me.BALANCE.Text = 0 '会员存款(元)
+        Me.Owe_Money.Text = 0 '会员欠款
+        Me.LEAVING_DEAL_TIMES.Text = 0 '会员可消费次数
         Me.MEMBER_NAME.Text = "" '姓名
         Me.MEMBER_PASSWORD.Text = "" '消费密码
+        Me.RMEMBER_PASSWORD.Text = "" '确认密码
         Me.IDENTITY_NO.Text = "" '证件编号
         Me.MOBILE_NO.Text = "" '手机号码
         Me.TEL.Text = "" '固定电话
@@ -229,12 +234,16 @@ Public Class AddMember01
 
     Private Sub PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseLeave
         Dim myfile As String = Path.Combine(Application.StartupPath, "Close1.gif")
+        Dim oldImage As System.Drawing.Image = PictureBox2.BackgroundImage
         PictureBox2.BackgroundImage = System.Drawing.Image.FromFile(myfile)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub PictureBox2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseMove
         Dim myfile As String = Path.Combine(Application.StartupPath, "Close2.gif")
+        Dim oldImage As System.Drawing.Image = PictureBox2.BackgroundImage
         PictureBox2.BackgroundImage = System.Drawing.Image.FromFile(myfile)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 
