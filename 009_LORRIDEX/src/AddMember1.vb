@@ -73,11 +73,12 @@ Public Class AddMember1
     End Function
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        MEMBER_NO.Text = ClearMark(MEMBER_NO.Text)
+        MEMBER_NO.Text = StrConv(ClearMark(MEMBER_NO.Text), VbStrConv.Narrow, 0)
         If MEMBER_NO.Text.Trim = "" Then MsgBox("    会员卡号不能为空，请输入卡号！   ", MsgBoxStyle.Information, "新建会员") : Exit Sub
         If isMemberNo(MEMBER_NO.Text) Then MsgBox("    会员卡号重复，请重新输入！   ", MsgBoxStyle.Information, "新建会员") : Exit Sub
         If MEMBER_NAME.Text.Trim = "" Then MsgBox("    会员姓名不能为空！   ", MsgBoxStyle.Information, "新建会员") : Exit Sub
         If MEMBER_PASSWORD.Text <> RMEMBER_PASSWORD.Text Then MsgBox("    密码输入不一致！   ", MsgBoxStyle.Information, "新建会员") : Exit Sub
+        RegDate = Now
         Dim SQLdata As New Hashtable()
         SQLdata.Add("MEMBER_NO", StrConv(MEMBER_NO.Text, VbStrConv.Narrow, 0))
         SQLdata.Add("BONUS", BONUS.Text)
@@ -147,9 +148,13 @@ Public Class AddMember1
     Public Sub ClearFrom()
         MEMBER_NO.Text = ""
         BONUS.Text = 0
+        BALANCE.Text = 0
+        LEAVING_DEAL_TIMES.Text = 0
+        Owe_Money.Text = 0
 
         MEMBER_NAME.Text = ""
         MEMBER_PASSWORD.Text = ""
+        RMEMBER_PASSWORD.Text = ""
         IDENTITY_NO.Text = ""
         MOBILE_NO.Text = ""
         TEL.Text = ""
