@@ -39,9 +39,9 @@ Public Class Birthday
         TelList = ""
         If feilei = "1" Then
             shuju = Now.Year.ToString & "" & "-" & DateMonth.SelectedItem.ToString & "" & "-" & Me.DateDay.SelectedItem.ToString
-            ' Adds members whose Lunar_Calendar equals this year's chosen date after GLnl.nlgl, so
-            ' lunar birthdays falling on that solar day are found too.
-            dt1 = mydb.Find("", StrWhere + "Or Lunar_Calendar='" & GLnl.nlgl(shuju, False, False) & "'", "")
+            ' Adds lunar-calendar members whose Lunar_Calendar equals this year's chosen date after
+            ' GLnl.nlgl, so lunar birthdays falling on that solar day are found too.
+            dt1 = mydb.Find("", StrWhere + "Or (Lunar_Calendar='" & GLnl.nlgl(shuju, False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", "")
         Else
             dt1 = mydb.Find("", StrWhere, "")
         End If
@@ -63,7 +63,9 @@ Public Class Birthday
                 row.Cells(5).Value = dt1.Rows(ii)("Lunar_Calendar").ToString() '生日
             End If
             row.Cells(6).Value = dt1.Rows(ii)("ADDRESS").ToString() '地址
-            TelList = TelList & dt1.Rows(ii)("MOBILE_NO").ToString() & ","
+            If dt1.Rows(ii)("MOBILE_NO").ToString() <> "" Then
+                TelList = TelList & dt1.Rows(ii)("MOBILE_NO").ToString() & ","
+            End If
         Next
         ' The trailing comma is trimmed only when the list is longer than 10 characters; one
         ' 11-digit number gives 12 characters and is trimmed.
@@ -110,7 +112,7 @@ Public Class Birthday
                     row.Cells(4).Value = dt1.Rows(idx)("EMAIL").ToString() '电子邮箱
                     row.Cells(5).Value = dt1.Rows(idx)("Lunar_Calendar").ToString() '生日
                     row.Cells(6).Value = dt1.Rows(idx)("ADDRESS").ToString() '地址
-                    shouji = shouji & dt1.Rows(idx)("MOBILE_NO").ToString() & ","
+                    If dt1.Rows(idx)("MOBILE_NO").ToString() <> "" Then shouji = shouji & dt1.Rows(idx)("MOBILE_NO").ToString() & ","
                     jishu = jishu + 1
                 Next
 
@@ -123,7 +125,11 @@ Public Class Birthday
             shouji = Mid(shouji, 1, shouji.Length - 1)
         End If
         If shouji <> "" Then
-            TelList = TelList + "," + shouji
+            If TelList <> "" Then
+                TelList = TelList + "," + shouji
+            Else
+                TelList = shouji
+            End If
         End If
     End Sub
 
