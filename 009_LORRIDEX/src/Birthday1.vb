@@ -56,10 +56,10 @@ Public Class Birthday1
         DataGridViewRowXbirthday = ""
         If feilei = "1" Then
             DataGridViewRowXbirthday = Now.Year.ToString + "-" & DateMonth.SelectedItem.ToString + "-" & DateDay.SelectedItem.ToString
-            ' "Or" follows StrWhere with no space, so StrWhere must end in ")" or a space. AND
-            ' binds tighter than OR, so any member whose Lunar_Calendar equals this year's lunar
-            ' form of the chosen date matches, whatever Calendar_Judgment holds.
-            datalist = mydb.Find("", StrWhere + "Or Lunar_Calendar='" & clndr1.nlgl(CDate(DataGridViewRowXbirthday), False, False) & "'", "")
+            ' "Or" follows StrWhere with no space, so StrWhere must end in ")" or a space. A
+            ' member whose Calendar_Judgment selects the lunar calendar and whose Lunar_Calendar
+            ' equals this year's lunar form of the chosen date matches too.
+            datalist = mydb.Find("", StrWhere + "Or (Lunar_Calendar='" & clndr1.nlgl(CDate(DataGridViewRowXbirthday), False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", "")
         Else
             datalist = mydb.Find("", StrWhere, "")
         End If
@@ -82,7 +82,7 @@ Public Class Birthday1
             End If
             DataGridViewRowX.Cells(6).Value = datalist.Rows(i)("ADDRESS").ToString
 
-            TelList = TelList & datalist.Rows(i)("MOBILE_NO").ToString & ","
+            If datalist.Rows(i)("MOBILE_NO").ToString <> "" Then TelList = TelList & datalist.Rows(i)("MOBILE_NO").ToString & ","
         Next
         ' An 11-digit mobile plus its comma is 12 characters, so the trailing comma is cut once
         ' the list holds at least one number.
@@ -125,7 +125,7 @@ Public Class Birthday1
                     DataGridViewRowX.Cells(4).Value = datalist.Rows(i)("EMAIL").ToString
                     DataGridViewRowX.Cells(5).Value = datalist.Rows(i)("Lunar_Calendar").ToString
                     DataGridViewRowX.Cells(6).Value = datalist.Rows(i)("ADDRESS").ToString
-                    shouji = shouji & datalist.Rows(i)("MOBILE_NO").ToString & ","
+                    If datalist.Rows(i)("MOBILE_NO").ToString <> "" Then shouji = shouji & datalist.Rows(i)("MOBILE_NO").ToString & ","
                     i1 = i1 + 1
                 Next
             End If
@@ -140,7 +140,7 @@ Public Class Birthday1
         If shouji <> "" Then
             ' TelList has already lost its trailing comma, so a separator is put between the two
             ' lists.
-            TelList = TelList & "," & shouji
+            TelList = If(TelList = "", shouji, TelList & "," & shouji)
         End If
     End Sub
 
@@ -205,8 +205,8 @@ Public Class Birthday1
         Dim charData As Char
         charData = e.KeyChar
 
-        ' Once no characters remain, only control keys and Delete get through.
-        If CDbl(SyZS.Text) <= 0 And Not Char.IsControl(charData) And Asc(e.KeyChar) <> System.Windows.Forms.Keys.Delete Then
+        ' Once no characters remain, only control keys get through.
+        If CDbl(SyZS.Text) <= 0 And Not Char.IsControl(charData) Then
             e.Handled = True
         End If
     End Sub
