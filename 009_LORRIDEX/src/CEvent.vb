@@ -108,8 +108,8 @@ Public Class CEvent
             Item.SubItems.Add(Tbl.Rows(i)("CONTENT").ToString)
             Item.SubItems.Add(Tbl.Rows(i)("ALERT_DATE").ToString)
             Item.SubItems.Add(Tbl.Rows(i)("EVENT_STATUS").ToString)
-            ' A stored "0" shows 否 and any other value shows 是.
-            If Tbl.Rows(i)("IS_SMS_ALERT").ToString = "0" Then
+            ' A stored false shows 否 and true shows 是.
+            If Not CBool(Tbl.Rows(i)("IS_SMS_ALERT")) Then
                 Item.SubItems.Add("否")
             Else
                 Item.SubItems.Add("是")
@@ -128,7 +128,7 @@ Public Class CEvent
             ' After a delete the list can shrink past the old position. With 3 rows and CurrIndex
             ' 2, one delete leaves 2 rows, so CurrIndex steps back to 1.
             If ListViewEx1.Items.Count - 1 < CurrIndex Then
-                CurrIndex = CurrIndex - 1
+                CurrIndex = ListViewEx1.Items.Count - 1
             End If
             If CurrIndex >= 0 Then
                 ListViewEx1.Items(CurrIndex).Selected = True
@@ -167,8 +167,8 @@ Public Class CEvent
             CONTENT.Text = ListViewEx1.SelectedItems(0).Tag("CONTENT").ToString
             ALERT_DATE.Text = ListViewEx1.SelectedItems(0).Tag("ALERT_DATE").ToString
             EVENT_STATUS.Text = ListViewEx1.SelectedItems(0).Tag("EVENT_STATUS").ToString
-            ' The box is ticked only for "-1"; any other stored value leaves it clear.
-            If ListViewEx1.SelectedItems(0).Tag("IS_SMS_ALERT").ToString = "-1" Then
+            ' The box is ticked only when the stored value is true.
+            If CBool(ListViewEx1.SelectedItems(0).Tag("IS_SMS_ALERT")) Then
                 IS_SMS_ALERT.Checked = True
             Else
                 IS_SMS_ALERT.Checked = False
