@@ -33,6 +33,10 @@ Public Class CRM
             MsgBox("    对不起，您没有选择会员！   ", MsgBoxStyle.Information, "操作错误")
             Exit Sub
         End If
+        If renyuan.SelectedItem Is Nothing Then
+            MsgBox("    对不起，您没有选择人员！   ", MsgBoxStyle.Information, "操作错误")
+            Exit Sub
+        End If
         Dim args As New Hashtable
         If huifang.Text.Trim = "" Then
             ' A blank title is stored as "<空>", the same text as the lists' empty first item.
@@ -56,7 +60,7 @@ Public Class CRM
         mydb.Add(args)
         ' Customers_ID is added only after mydb.Add, so that call never receives it; only
         ' MK.AddSQL gets the full set.
-        args.Add("Customers_ID", MK.GetFeileValue("Customers_New", "Customers_ID", "Member_ID=" + ID.Text))
+        args.Add("Customers_ID", MK.GetFeileValue("Customers_New", "Customers_ID", "Customers_ID=(SELECT MAX(Customers_ID) FROM Customers_New WHERE Member_ID=" + ID.Text + ")"))
         MK.AddSQL("Customers_New", args, "")
         MsgBox("    客户回访登记成功！   ", MsgBoxStyle.Information, "登记成功")
     End Sub
@@ -69,13 +73,14 @@ Public Class CRM
             Dim CRMDetails As New CRMDetails
             CRMDetails.Memeber_ID(Member_ID, NAME, ADMIN_ID)
             CRMDetails.ShowDialog()
+            CRMDetails.Dispose()
         Else
             MsgBox("   请选择要查询的会员！ ", MsgBoxStyle.Information, "会员未选择")
         End If
     End Sub
     '会员信息
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        ' Any error while opening the profile is dropped without a message.
+        ' Any error while opening the profile is shown in a message.
         Try
             If MEMBER_NO.Text.Trim <> "" Then
                 Dim Member_ID As String = ID.Text.Trim
@@ -86,6 +91,7 @@ Public Class CRM
                 MsgBox("   请选择要查询的会员！ ", MsgBoxStyle.Information, "会员未选择")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "错误")
         End Try
     End Sub
     ''' <summary>
