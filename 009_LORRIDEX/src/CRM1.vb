@@ -48,6 +48,10 @@ Partial Public Class CRM1
             MsgBox("    对不起，您没有选择会员！   ", MsgBoxStyle.Information + vbOKOnly, "操作错误")
             Exit Sub
         End If
+        If Me.renyuan.SelectedItem Is Nothing Then
+            MsgBox("    对不起，您没有选择人员！   ", MsgBoxStyle.Information + vbOKOnly, "操作错误")
+            Exit Sub
+        End If
         Dim ht As New Hashtable
         ' A blank or whitespace-only topic is stored as "<空>", the same text as the first combo
         ' entries. Other text is stored untrimmed.
@@ -72,9 +76,9 @@ Partial Public Class CRM1
         ht.Add("OPERATOR_ID", Me.TextBoxX4.Text)
         mydb.Add(ht)
         ' Customers_ID is added only after mydb.Add has been given the table, so the first write
-        ' does not carry it. The lookup filters on Val(ID.Text), the numeric value of the hidden
-        ' member id.
-        ht.Add("Customers_ID", MK.GetFeileValue("Customers_New", "Customers_ID", "Member_ID=" & Val(Me.ID.Text)))
+        ' does not carry it. The lookup takes the newest row of Val(ID.Text), the numeric value of
+        ' the hidden member id, which is the row just written.
+        ht.Add("Customers_ID", MK.GetFeileValue("Customers_New", "Customers_ID", "Customers_ID=(SELECT MAX(Customers_ID) FROM Customers_New WHERE Member_ID=" & Val(Me.ID.Text) & ")"))
         MK.AddSQL("Customers_New", ht, "")
         MsgBox("    客户回访登记成功！   ", MsgBoxStyle.Information + vbOKOnly, "登记成功")
 
@@ -88,6 +92,7 @@ Partial Public Class CRM1
             Dim detail As New CRMDetails
             detail.Memeber_ID(ID, MEMBER_NAME, caozuoyuan)
             detail.ShowDialog()
+            detail.Dispose()
         Else
             MsgBox("   请选择要查询的会员！ ", MsgBoxStyle.Information + vbOKOnly, "会员未选择")
         End If
@@ -104,7 +109,7 @@ Partial Public Class CRM1
                 MsgBox("   请选择要查询的会员！ ", MsgBoxStyle.Information + vbOKOnly, "会员未选择")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical + vbOKOnly, "错误")
         End Try
       
     End Sub
