@@ -166,7 +166,7 @@ Public Class CaoZuoYuanSet2
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        If ADMIN_ID.Text.Trim = "admin" Then
+        If ADMIN_ID1.Text.Trim = "admin" Then
             MsgBox("   [admin]是系统默认 操作员，不能删除！   ", vbInformation, "操作员管理")
             Exit Sub
         End If
