@@ -199,11 +199,11 @@ Public Class CommissionSetUp
             If Tempvector(0) <> "" Then
                 tempcfg = Trim(Chr(CInt((CDbl(Tempvector(0)) / 15) - 5)))
             End If
-            Tempvector = Temp.Split(CChar(","))
+            Tempvector = Temp.Split(New Char() {CChar(",")}, 2)
             For mi = 0 To Tempvector.Length - 1
                 If (mi <> 0) Then
                     If Tempvector(mi) <> "" Then
-                        tempcfg1 = Trim(Tempvector(mi))
+                        tempcfg1 = Tempvector(mi)
                     End If
                 End If
             Next
@@ -237,7 +237,12 @@ Public Class CommissionSetUp
         myht.Add("End_money", Me.zuizhongzhi.Value)
         myht.Add("Discount", Me.DISCOUNT_PERCENT.Value)
         mydb.Add(myht)
-        myht.Add("discounts_ID", GetFeileValue1("Trade_discounts", "discounts_ID", CInt(Me.zuizhongzhi.Value)))
+        Dim mydt As DataTable = mydb.Find("discounts_ID", "End_money=" + Me.zuizhongzhi.Value.ToString(Globalization.CultureInfo.InvariantCulture), "")
+        Dim myid As String = "0"
+        If mydt.Rows.Count > 0 Then
+            myid = mydt.Rows(0).Item(0).ToString
+        End If
+        myht.Add("discounts_ID", myid)
         CALNELIA.AddSQL("Trade_discounts", myht, "")
         LoadVwList()
         MsgBox("    商品折扣提成添加成功！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "商品折扣提成设置")
@@ -298,7 +303,7 @@ Public Class CommissionSetUp
 
 
     Private Sub Modifygai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifygai.Click
-        If Me.cushizhi1.Value <= 0 Then
+        If Me.zuizhongzhi1.Value <= 0 Then
             MsgBox("    请输入提成范围！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "商品折扣提成设置")
             Me.cushizhi1.Focus()
             Exit Sub
@@ -308,7 +313,7 @@ Public Class CommissionSetUp
             Me.zuizhongzhi.Focus()
             Exit Sub
         End If
-        If Me.Find1(Me.zuizhongzhi.Value.ToString) And Me.Find1(Me.cushizhi1.Value.ToString) And Mid(Me.NGRADE_NAME.Text, 1, Len(Me.NGRADE_NAME.Text) - 1) = Me.NDISCOUNT_PERCENT.Value.ToString Then
+        If Me.Find1("=" & Me.zuizhongzhi1.Value.ToString) And Me.Find1(Me.cushizhi1.Value.ToString) And Val(Me.NGRADE_NAME.Text) = Me.NDISCOUNT_PERCENT.Value Then
             MsgBox("  没有修改项，请重新输入！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "商品折扣提成设置")
             Me.NDISCOUNT_PERCENT.Focus()
             Exit Sub
