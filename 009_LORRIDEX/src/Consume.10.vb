@@ -7,8 +7,8 @@ Partial Public Class Consume
         Dim rows As DataGridViewRow
         Dim PrnStr As String = ""
         Dim cishu As Double
-        ' An exception on any row ends the loop with nothing reported. The slip still gets its
-        ' footer, and the total holds only the rows finished before it.
+        ' An exception on any row ends the loop and is reported to the user. The slip still gets
+        ' its footer, and the total holds only the rows finished before it.
         Try
             For Each rows In DataGridViewX1.Rows
                 If rows.Cells(1).Value.ToString = "单项" Then
@@ -20,13 +20,13 @@ Partial Public Class Consume
                             ' line and the counts go on the next line after 15 spaces.
                             PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]" & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                         Else
-                            PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 15) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 15, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
+                            PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 15) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 16, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                         End If
                     Else
                         ' Names over 15 characters are split across two lines before the counts
                         ' line.
                         If Len(rows.Cells(3).Value) > 15 Then
-                            PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value, 1, 15) + vbCrLf + Mid(rows.Cells(3).Value, 15, Len(rows.Cells(3).Value) - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
+                            PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value, 1, 15) + vbCrLf + Mid(rows.Cells(3).Value, 16, Len(rows.Cells(3).Value) - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                         Else
                             PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), "", rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                         End If
@@ -39,7 +39,7 @@ Partial Public Class Consume
                             If Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") < 14 Then
                                 PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]" & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), rows.Cells(1).Value.ToString, rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                             Else
-                                PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 14) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 14, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 14) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), rows.Cells(1).Value.ToString, rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
+                                PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 14) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 15, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 14) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), rows.Cells(1).Value.ToString, rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
                             End If
                         Else
                             PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]" & Space(2) & rows.Cells(8).Value & "次" & Space(4) & taocancongfuMX1(CurrMember("MEMBER_ID"), rows.Cells(1).Value.ToString, rows.Cells(2).Value) - taocangoumaicisu(rows.Cells(2).Value) & "次"
@@ -62,7 +62,7 @@ Partial Public Class Consume
                             If Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") < 15 Then
                                 PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]" & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & Num1 - taocanweichongcisu(rows.Cells(2).Value) & "次"
                             Else
-                                PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 15) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 15, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & Num1 - taocanweichongcisu(rows.Cells(2).Value) & "次"
+                                PrnStr = PrnStr & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 1, 15) & vbCrLf & Mid(rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]", 16, Len(rows.Cells(3).Value + "[单价:" + rows.Cells(12).Value.ToString + "元]") - 15) & vbCrLf & Space(15) & rows.Cells(8).Value & "次" & Space(4) & Num1 - taocanweichongcisu(rows.Cells(2).Value) & "次"
                             End If
                         Else
                             PrnStr = PrnStr & vbCrLf & rows.Cells(3).Value & "[单价:" & rows.Cells(12).Value & "元]" & Space(2) & rows.Cells(8).Value & "次" & Space(4) & Num1 - taocanweichongcisu(rows.Cells(2).Value) & "次"
@@ -80,7 +80,7 @@ Partial Public Class Consume
                 cishu = cishu + CDbl(rows.Cells(8).Value)
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         PrnStr = PrnStr & vbCrLf & "----------------------"
         PrnStr = PrnStr & vbCrLf & "合计：" & cishu & " 次" & vbCrLf
