@@ -66,26 +66,27 @@ Partial Public Class Consume
                             ' This call must come first because it sets tichebili, which the next
                             ' line reads. For example, a total of 300 that falls in a bracket
                             ' paying 8% gives 24.
+                            tichebili = 0
                             fenjieduan(DataGridViewX1(12, i).Value)
                             GgObj1.Add("Service_Amount", DataGridViewX1(12, i).Value * (tichebili / 100))
                             GgObj1.Add("Commission_percentage", tichebili.ToString & "%")
                         ElseIf mydt.Rows(0)("Consumption_Category").ToString = "3" Then ' 阶梯加分阶段
-                            ' If either Amount or A_fixed_amount is empty, no Service_Amount key
-                            ' is added for this guide.
-                            If mydt.Rows(0)("Amount").ToString = "" Or mydt.Rows(0)("A_fixed_amount").ToString = "" Then
+                            ' If either Consumer_Commission or A_fixed_amount is empty, no
+                            ' Service_Amount key is added for this guide.
+                            If mydt.Rows(0)("Consumer_Commission").ToString = "" Or mydt.Rows(0)("A_fixed_amount").ToString = "" Then
                             Else
-                                ' The part up to A_fixed_amount earns Amount percent. The rest
-                                ' earns the bracket rate for the rest alone. For example, a total
-                                ' of 1000 with A_fixed_amount 400 and Amount 5, and 600 in a 10%
-                                ' bracket, gives 400 * 0.05 + 600 * 0.10 = 80.
+                                ' The part up to A_fixed_amount earns Consumer_Commission percent.
+                                ' The rest earns the bracket rate for the rest alone. For example,
+                                ' a total of 1000 with A_fixed_amount 400 and Consumer_Commission
+                                ' 5, and 600 in a 10% bracket, gives 400 * 0.05 + 600 * 0.10 = 80.
                                 If mydt.Rows(0)("A_fixed_amount") < DataGridViewX1(12, i).Value Then
                                     fenjieduan(DataGridViewX1(12, i).Value - (mydt.Rows(0)("A_fixed_amount")))
-                                    GgObj1.Add("Service_Amount", mydt.Rows(0)("A_fixed_amount") * (mydt.Rows(0)("Amount") / 100) + tichebili / 100 * (DataGridViewX1(12, i).Value - (mydt.Rows(0)("A_fixed_amount"))))
+                                    GgObj1.Add("Service_Amount", mydt.Rows(0)("A_fixed_amount") * (mydt.Rows(0)("Consumer_Commission") / 100) + tichebili / 100 * (DataGridViewX1(12, i).Value - (mydt.Rows(0)("A_fixed_amount"))))
                                     GgObj1.Add("Commission_percentage", "固定提成：" & mydt.Rows(0)("Consumer_Commission").ToString & "%")
                                 Else
                                     ' A total at or below A_fixed_amount is paid entirely at
-                                    ' Amount percent. For example, 300 at 5% gives 15.
-                                    GgObj1.Add("Service_Amount", DataGridViewX1(12, i).Value * (mydt.Rows(0)("Amount") / 100))
+                                    ' Consumer_Commission percent. For example, 300 at 5% gives 15.
+                                    GgObj1.Add("Service_Amount", DataGridViewX1(12, i).Value * (mydt.Rows(0)("Consumer_Commission") / 100))
                                     GgObj1.Add("Commission_percentage", mydt.Rows(0)("Consumer_Commission").ToString & "%")
                                 End If
                                 ' Cleared so the rate found here is not carried into the next
@@ -250,7 +251,7 @@ Partial Public Class Consume
         Dim mydb As New CallaFen.CallaFen(OleConn, "View_Deal_Detail")
         Dim sqlstr As String = ""
 
-        sqlstr = "select * from View_Deal_Detail where PRODUCT_INFO_ID='" + TextBoxX20.Text.Trim.Replace("'", "''") + "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & " and ORIGINAL_PRICE>= 0 and DEAL_DATETIME=(select max(DEAL_DATETIME) from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & ") "
+        sqlstr = "select * from View_Deal_Detail where PRODUCT_INFO_ID='" + TextBoxX20.Text.Trim.Replace("'", "''") + "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & " and ORIGINAL_PRICE>= 0 and DEAL_DATETIME=(select max(DEAL_DATETIME) from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & " and ORIGINAL_PRICE>= 0) "
         If mydb.Find(sqlstr).Rows.Count > 0 Then
             loadtuihuan = mydd.Find(sqlstr).Rows(0)
         Else
