@@ -157,7 +157,7 @@ Partial Public Class Consume
         If (SysInfo("BONUS_RATIO") = 0) Then
             TextBoxX3.Text = 0
         Else
-            TextBoxX3.Text = CInt(yingfu1.Text / SysInfo("BONUS_RATIO"))
+            TextBoxX3.Text = CInt(shifu1.Text / SysInfo("BONUS_RATIO"))
         End If
 
         Me.ListViewEx3.Items.Remove(itmProduct1)
