@@ -191,10 +191,10 @@ Partial Public Class Consume
         h.Add("MEMBER_NAME", CurrMember("MEMBER_NAME"))
         h.Add("PRODUCT_Type", "商品")
         h.Add("Ticket_No", TextBoxX9.Text)
-        ' Points come from column 4 divided by BONUS_RATIO, rounded by CInt to the nearest even
-        ' number. For example, 25 / 10 = 2.5 gives 2. A ratio of zero records 0 instead of
-        ' dividing.
-        If SysInfo("BONUS_RATIO") <> 0 Then h.Add("Returns_Integral", CInt(lv.SubItems(4).Text / SysInfo("BONUS_RATIO"))) Else h.Add("Returns_Integral", 0)
+        ' Points come from column 4 times column 5 divided by BONUS_RATIO, rounded by CInt to the
+        ' nearest even number. For example, 25 / 10 = 2.5 gives 2. A ratio of zero records 0
+        ' instead of dividing.
+        If SysInfo("BONUS_RATIO") <> 0 Then h.Add("Returns_Integral", CInt(lv.SubItems(4).Text * lv.SubItems(5).Text / SysInfo("BONUS_RATIO"))) Else h.Add("Returns_Integral", 0)
         h.Add("Returns_classification", "退货")
         ' YES marks the return as part of an exchange, meaning the replacement list holds items.
         If Replacementshop.ListViewEx1.Items.Count > 0 Then
@@ -224,7 +224,7 @@ Partial Public Class Consume
     Public Sub SaveProductItemD(ByVal lv As ListViewItem)  'deal detail
         Dim h As New Hashtable
         h.Add("DEAL_HISTORY_ID", CurrFormNo2)
-        If SHOPPING_GUIDE_ID1.Items.Count > 0 Then
+        If SHOPPING_GUIDE_ID1.Items.Count > 0 AndAlso ComboBoxEx2.SelectedItem IsNot Nothing Then
             h.Add("SHOPPING_GUIDE_ID", ComboBoxEx2.SelectedItem.tag("GUIDE_ID"))
             h.Add("SHOPPING_GUIDE_NAME", ComboBoxEx2.SelectedItem.tag("GUIDE_NAME"))
         End If
