@@ -71,7 +71,7 @@ Partial Public Class Consume
             CmdPara.Add("Replacement_the_price", Replacementshop.yingfu1.Text)
             CmdPara.Add("Replacement_Paid", Replacementshop.shifu1.Text)
             CmdPara.Add("Replacement_Total", Replacementshop.shifu1.Text)
-            CmdPara.Add("Replacement_Integral", TextBoxX3.Text)  '退货积分
+            CmdPara.Add("Replacement_Integral", Replacementshop.TextBoxX3.Text)  '换货积分
             CmdPara.Add("Replacement_Difference", TextBoxX15.Text)
             CmdPara.Add("Replacement_Points_Difference", TextBoxX11.Text)
             CmdPara.Add("Total_Receivables", TextBoxX15.Text)
@@ -222,7 +222,7 @@ Partial Public Class Consume
         InvoiceText &= "品名/条码     数量     金额" & ControlChars.NewLine
         InvoiceText &= tuihuomsg2 & ControlChars.NewLine
         InvoiceText &= Now.ToString & ControlChars.NewLine
-        InvoiceText &= "美容顾问：" & ComboBoxEx2.SelectedItem.tag("GUIDE_NAME") & ControlChars.NewLine
+        InvoiceText &= "美容顾问：" & If(ComboBoxEx2.SelectedItem Is Nothing, "", ComboBoxEx2.SelectedItem.tag("GUIDE_NAME")) & ControlChars.NewLine
         InvoiceText &= "操作员：" & Me.Tag("ADMIN_ID") & ControlChars.NewLine
         InvoiceText &= "服务热线：" & Me.SysInfo("REPORT_TEL") & ControlChars.NewLine
         InvoiceText &= "地址：" & Me.SysInfo("REPORT_ADDRESS") & ControlChars.NewLine
