@@ -89,7 +89,7 @@ Partial Public Class Consume
             Msg_1 = Msg_1 & "实退金额：" & SHISHOU_CASH_1 & "元  " & vbCrLf
             Msg_1 = Msg_1 & "找回金额：" & ZhaoLing_1 & "元  " & vbCrLf
             Msg_1 = Msg_1 & "扣减积分：" & Me.TextBoxX11.Text & vbCrLf
-            Msg_1 = Msg_1 & "卡内余额：" & Math.Round(CurrMember("BALANCE"), 2) & "元  " & vbCrLf
+            Msg_1 = Msg_1 & "卡内余额：" & Math.Round(CurrMember("BALANCE") + If(CheckBoxX3, KOUCHU_CARD_BALANCE3, 0), 2) & "元  " & vbCrLf
             Msg_2 = Msg_1
 
             tuihuomsg1 = "[退货商品]" & vbCrLf
@@ -109,7 +109,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             End If
@@ -117,7 +117,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             End If
@@ -127,7 +127,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             End If
@@ -135,7 +135,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             End If
@@ -163,7 +163,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             End If
@@ -171,7 +171,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), 0, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             End If
@@ -181,7 +181,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), 0, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             End If
@@ -189,7 +189,7 @@ Partial Public Class Consume
                             If CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), 0)
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, 0, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), 0, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             End If
