@@ -279,6 +279,9 @@ Partial Public Class Consume
 
                     If CDbl(ZhaoLing.Text.Trim()) < 0 Then
                         ' The points needed must not exceed the member's BONUS balance.
+                        If SysInfo.Item("BONUSTOMONEY_RATIO").ToString <> "" AndAlso SysInfo.Item("BONUSTOMONEY_RATIO") <> 0 Then
+                            yinfu_jifen.Text = Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo.Item("BONUSTOMONEY_RATIO")), 2))
+                        End If
                         If Val(yinfu_jifen.Text.Trim) <= CurrMember.Item("BONUS") Then
                             DoubleInput5.Enabled = True
                             ' Label14 caps the prefill: if it is below the amount owed, its value
@@ -298,13 +301,13 @@ Partial Public Class Consume
 
                                 ' A ratio of zero or empty disables points payment, so both the
                                 ' points and the money they cover are zeroed.
-                                If SysInfo.Item("BONUSTOMONEY_RATIO") <> 0 And SysInfo.Item("BONUSTOMONEY_RATIO").ToString <> "" Then
+                                If SysInfo.Item("BONUSTOMONEY_RATIO").ToString <> "" AndAlso SysInfo.Item("BONUSTOMONEY_RATIO") <> 0 Then
                                     ' Points are worth BONUSTOMONEY_RATIO money each, so points =
                                     ' owed / ratio, rounded to 2 places and then truncated. For
                                     ' example, owed 25 at ratio 2 gives 12.5, which becomes 12
                                     ' points worth 24, leaving 1 still owed.
                                     DoubleInput5.Value = Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo.Item("BONUSTOMONEY_RATIO")), 2))
-                                    zhifu_jine.Text = Math.Abs(sumje)
+                                    zhifu_jine.Text = Math.Round(CDbl(DoubleInput5.Value * SysInfo.Item("BONUSTOMONEY_RATIO")), 2)
                                     yinfu_jifen.Text = Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo.Item("BONUSTOMONEY_RATIO")), 2))
                                 Else
                                     DoubleInput5.Value = 0
@@ -369,10 +372,10 @@ Partial Public Class Consume
         Dim sumje As Double
         sumje = Math.Round((CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput11.Value + DoubleInput12.Value) - CDbl(SHISHOU_MONEY.Text), 2)
         If jifen.Checked Then
-            ' A change of zero or less means the points do not exceed what is owed, so they are
-            ' converted and the change is recomputed.
-            If Val(ZhaoLing.Text.Trim) <= 0 Then
-                If SysInfo.Item("BONUSTOMONEY_RATIO") <> 0 And SysInfo.Item("BONUSTOMONEY_RATIO").ToString <> "" Then
+            ' A change of zero or less with these points means they do not exceed what is owed, so
+            ' they are converted and the change is recomputed. A blank or zero ratio zeroes them.
+            If SysInfo.Item("BONUSTOMONEY_RATIO").ToString = "" OrElse SysInfo.Item("BONUSTOMONEY_RATIO") = 0 OrElse Math.Round(sumje - Val(zhifu_jine.Text.Trim) + DoubleInput5.Value * SysInfo.Item("BONUSTOMONEY_RATIO"), 2) <= 0 Then
+                If SysInfo.Item("BONUSTOMONEY_RATIO").ToString <> "" AndAlso SysInfo.Item("BONUSTOMONEY_RATIO") <> 0 Then
                     ' This is the reverse conversion: money = points × ratio, to 2 places. For
                     ' example, 40 points at ratio 0.5 pays 20.
                     zhifu_jine.Text = Math.Round(CDbl(DoubleInput5.Value * SysInfo.Item("BONUSTOMONEY_RATIO")), 2)
