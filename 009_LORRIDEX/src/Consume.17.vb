@@ -383,8 +383,10 @@ Partial Public Class Consume
             Case CheckState.Checked
                 zhifufangshi()
                 If Me.YINGSHOU_MONEY.Value <> 0 Then
-                    If Me.KOUCHU_CARD_BALANCE.Text - Me.SHISHOU_CASH.Value > 0.0 Then
-                        Me.KOUCHU_CARD_BALANCE.Text = Me.SHISHOU_CASH.Value
+                    If CurrMember Is Nothing Then Exit Sub
+                    If (CurrMember("BALANCE") - Me.SHISHOU_MONEY.Text) >= 0 Then
+                        Me.KOUCHU_CARD_BALANCE.Text = Me.SHISHOU_MONEY.Text
+                        Me.SHISHOU_CASH.Value = 0
 
                         kaiqi()
                         delClear()
