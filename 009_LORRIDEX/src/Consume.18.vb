@@ -140,7 +140,7 @@ Partial Public Class Consume
             SHISHOU_MONEY1.Text = Math.Round(YINGSHOU_MONEY1.Text * gudingzhekou.Text.Trim, 2)
             YOUHUI_MONEY1.Text = YINGSHOU_MONEY1.Text - SHISHOU_MONEY1.Text
 
-            If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then
+            If Convert.ToString(SysInfo("BONUS_RATIO")) <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                 ' CInt rounds to the nearest point, e.g. 175 / 10 = 17.5 gives 18; a zero ratio
                 ' gives no points.
                 GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
