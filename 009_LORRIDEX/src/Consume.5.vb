@@ -250,7 +250,6 @@ Partial Public Class Consume
         CurrMember = Member
         If CurrMember("VALIDITY_DATE") > Now Then
             If CurrMember("MEMBER_STATE") = "Y" Then
-                Consume_MemberInfo3.LoadMemberInfo(Member, ChargeCount)
                 ButtonX13.Enabled = True
                 ButtonX7.Enabled = True
                 ButtonX6.Enabled = True
@@ -259,7 +258,6 @@ Partial Public Class Consume
                 ButtonX5.Enabled = False
                 ButtonX1.Enabled = False
             Else
-                MsgBox("    会员[" & CurrMember("Member_NO") & "]已挂失，不能使用！   ", MsgBoxStyle.Information, "会员消费")
                 ButtonX13.Enabled = False
                 ButtonX7.Enabled = False
                 ButtonX6.Enabled = False
@@ -267,7 +265,6 @@ Partial Public Class Consume
                 ButtonX1.Enabled = False
             End If
         Else
-            MsgBox("    会员[" & CurrMember("Member_NO") & "]已过有效期，不能使用！   ", MsgBoxStyle.Information, "会员消费")
             ButtonX13.Enabled = False
             ButtonX7.Enabled = False
             ButtonX6.Enabled = False
@@ -324,6 +321,7 @@ Partial Public Class Consume
                 ButtonX23.Enabled = False '显示-解锁 +加锁
                 ButtonX22.Enabled = False '隐藏-解锁 +加锁
                 ButtonX21.Enabled = False '显示退换记录
+                ButtonX16.Enabled = False '隐藏退换记录
 
             End If
         Else
@@ -335,6 +333,7 @@ Partial Public Class Consume
             ButtonX23.Enabled = False '显示-解锁 +加锁
             ButtonX22.Enabled = False '隐藏-解锁 +加锁
             ButtonX21.Enabled = False '显示退换记录
+            ButtonX16.Enabled = False '隐藏退换记录
         End If
         If MemberType = "本店会员" Then
             Consume_MemberInfo5.MemberInfoTile.ForeColor = Color.Green
@@ -346,8 +345,8 @@ Partial Public Class Consume
 #Region "快捷键摘要信息窗体"
 
     ''' <summary>
-    ''' The function never assigns a result, so it returns False. The keys are not marked as handled
-    ''' and still reach the focused control.
+    ''' The keys are passed on to the base processing and are not marked as handled here, so they
+    ''' still reach the focused control.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
@@ -367,7 +366,7 @@ Partial Public Class Consume
 
                 MK.OpenMoneyBox()
         End Select
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 
