@@ -113,7 +113,7 @@ Partial Public Class Consume
 
         ' Way_ID "1" means a fixed commission per unit. Way_ID "0" means a percentage of the final
         ' price, e.g. 80 × 2 units × 5/100 = 8. Every other listed combination adds a "0" column
-        ' and sets yingcang_total to "0".
+        ' and keeps yingcang_total, setting it to "0" only when it is empty.
         If Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString <> "0" Then
             xListViewItem.SubItems.Add(BUY_COUNT.Value * Product("Deduct_a_percentage"))
 
@@ -128,19 +128,19 @@ Partial Public Class Consume
 
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "" Then
             xListViewItem.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "0" Then
             xListViewItem.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString = "0" Then
             xListViewItem.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString <> "" Then
             xListViewItem.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "0" And Product("Deduct_a_percentage").ToString = "0" Then
             xListViewItem.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         End If
 
         If Product("Purchase_PRICE").ToString <> "" Then
@@ -164,7 +164,7 @@ Partial Public Class Consume
 
         ' Points are the amount paid divided by BONUS_RATIO. CInt rounds half to even, so 165 / 10
         ' = 16.5 gives 16. A ratio of 0 or blank gives 0 points and avoids dividing by zero.
-        If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then
+        If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
             GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
         Else
 
