@@ -21,10 +21,14 @@ Partial Public Class Consume
         Row.Cells(1).Value = Product("PRODUCT_NAME")
         Row.Cells(2).Value = Product("GROUP_NAME")
         Row.Cells(3).Value = Product("SALE_PRICE")
-        ' A blank rate becomes 0 so the multiplication below converts a number, not an empty
+        ' A blank rate becomes 1 (no discount) so the multiplication below converts a number, not an empty
         ' string.
         If Me.ZheKou1.Text = "" Then
-            Me.ZheKou1.Text = 0
+            Me.ZheKou1.Text = 1
+        End If
+        ' A blank unit price becomes 0 before it is multiplied below.
+        If Me.DEAR_PRICE.Text = "" Then
+            Me.DEAR_PRICE.Text = 0
         End If
 
 
@@ -42,7 +46,7 @@ Partial Public Class Consume
                 Row.Cells(6).Value = Me.BUY_COUNT.Value * Product("SALE_PRICE") * zhekuoje
 
             Else '直接折扣
-                Row.Cells(4).Value = Product("SALE_PRICE") * zhekuoje '折扣
+                Row.Cells(4).Value = Product("SALE_PRICE") * Me.ZheKou1.Text '折扣
                 Row.Cells(6).Value = Me.BUY_COUNT.Value * Me.DEAR_PRICE.Text
             End If
         Else
@@ -69,19 +73,19 @@ Partial Public Class Consume
             Me.yingcang_total.Text = Me.yingcang_total.Text + Me.DEAR_PRICE.Text * Me.BUY_COUNT.Value * (Product("Deduct_a_percentage") / 100)   '存储抽佣 折扣
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "" Then
             Row.Cells(9).Value = "0"  '存储抽佣
-            Me.yingcang_total.Text = "0" '应存抽佣合计
+            If Me.yingcang_total.Text = "" Then Me.yingcang_total.Text = "0" '应存抽佣合计
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "0" Then
             Row.Cells(9).Value = "0"  '存储抽佣
-            Me.yingcang_total.Text = "0" '应存抽佣合计
+            If Me.yingcang_total.Text = "" Then Me.yingcang_total.Text = "0" '应存抽佣合计
         ElseIf Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString = "0" Then
             Row.Cells(9).Value = "0"  '存储抽佣
-            Me.yingcang_total.Text = "0" '应存抽佣合计 
+            If Me.yingcang_total.Text = "" Then Me.yingcang_total.Text = "0" '应存抽佣合计 
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString <> "" Then
             Row.Cells(9).Value = "0"  '存储抽佣
-            Me.yingcang_total.Text = "0" '应存抽佣合计 
+            If Me.yingcang_total.Text = "" Then Me.yingcang_total.Text = "0" '应存抽佣合计 
         ElseIf Product("Way_ID").ToString = "0" And Product("Deduct_a_percentage").ToString = "0" Then
             Row.Cells(9).Value = "0"  '存储抽佣
-            Me.yingcang_total.Text = "0" '应存抽佣合计 
+            If Me.yingcang_total.Text = "" Then Me.yingcang_total.Text = "0" '应存抽佣合计 
         End If
 
 
@@ -94,17 +98,18 @@ Partial Public Class Consume
 
         Row.Tag = Product
         Me.YINGSHOU_MONEY1.Text = Me.YINGSHOU_MONEY1.Text + Me.BUY_COUNT.Value * Product("SALE_PRICE")  '应收金额
-        ' Unlike the check above, this reads sz.Rows(0) directly, so sz must hold at least one row
+        ' Like the check above, this reads sz.Rows(0) only when sz holds at least one row
         ' here.
-        If sz.Rows(0).Item("Discount_commission").ToString = "Y" Then
+        If sz.Rows.Count > 0 AndAlso sz.Rows(0).Item("Discount_commission").ToString = "Y" Then
 
+            zhekuoje = 1
             shopzhekou(Me.YINGSHOU_MONEY1.Text)  '直接使用原始价格
             Me.gudingzhekou.Text = zhekuoje
             ' The tier is chosen from the whole bill, not per item: a total of 1000 at rate 0.9
             ' gives 900 paid and 100 off.
             Me.SHISHOU_MONEY1.Text = Me.YINGSHOU_MONEY1.Text * zhekuoje  '金额乘以折扣
             Me.YOUHUI_MONEY1.Text = Me.YINGSHOU_MONEY1.Text - Me.SHISHOU_MONEY1.Text
-            If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then
+            If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                 ' CInt rounds to the nearest whole number, ties to even: 250 paid at ratio 100
                 ' gives 2 points, 350 gives 4.
                 Me.GET_BONUS1.Text = CInt(Me.SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
@@ -117,7 +122,7 @@ Partial Public Class Consume
         Else
             Me.SHISHOU_MONEY1.Text = Me.SHISHOU_MONEY1.Text + Me.BUY_COUNT.Value * Me.DEAR_PRICE.Text  '实收金额加上折扣金额数量
             Me.YOUHUI_MONEY1.Text = Me.YINGSHOU_MONEY1.Text - Me.SHISHOU_MONEY1.Text   '应收-实收
-            If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then
+            If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                 Me.GET_BONUS1.Text = CInt(Me.SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
             Else
                 Me.GET_BONUS1.Text = 0
@@ -177,6 +182,7 @@ Partial Public Class Consume
     Public Sub DeleteProduct()
         ' Reads the selected row, so this must run before that row is removed from the grid.
         Me.YINGSHOU_MONEY1.Text = Me.YINGSHOU_MONEY1.Text - (Me.DataGridViewX2.SelectedRows(0).Cells(5).Value * Me.DataGridViewX2.SelectedRows(0).Cells(3).Value)
+        Me.yingcang_total.Text = Me.yingcang_total.Text - Me.DataGridViewX2.SelectedRows(0).Cells(9).Value '应存抽佣合计
         If sz.Rows(0).Item("Discount_commission").ToString = "Y" Then
             shopzhekou(Me.YINGSHOU_MONEY1.Text)
             Me.SHISHOU_MONEY1.Text = Me.YINGSHOU_MONEY1.Text * zhekuoje '金额乘以折扣
@@ -215,6 +221,7 @@ Partial Public Class Consume
         Me.SHISHOU_MONEY1.Text = 0
         Me.YOUHUI_MONEY1.Text = 0
         Me.GET_BONUS1.Text = 0
+        Me.yingcang_total.Text = 0
         Me.COMMENT1.Text = ""
         ' A rate of 1 means no discount on an empty bill.
         Me.gudingzhekou.Text = 1
