@@ -132,10 +132,12 @@ Partial Public Class Consume
             '新增记录
 
             Try
-                AddRecord1()
+                If zhifuleixing(3) > 0 Then
+                    AddRecord1()
+                End If
 
             Catch ex As Exception
-
+                MsgBox("  积分兑换记录保存失败：" & ex.Message, MsgBoxStyle.Information, "会员消费")
             End Try
 
             If CheckPrint Then
