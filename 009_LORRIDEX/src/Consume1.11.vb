@@ -4,11 +4,12 @@ Partial Public Class Consume1
     Function CreateServerPrnList() As Object
         Dim Num As Double
         Dim Stmp As String = ""
-        ' Any exception inside the loop is swallowed. The rows already added and their total stay,
+        ' An exception inside the loop is reported to the user. The rows already added and their total stay,
         ' and the footer is still appended.
         Try
             Dim M As DataGridViewRow
             For Each M In DataGridViewX1.Rows
+                If M.IsNewRow Then Continue For
                 If M.Cells(1).Value.ToString = "单项" Then
                     If M.Cells(12).Value.ToString <> "" Then
                         ' A name plus price label under 15 characters fits one line. Otherwise it
@@ -70,6 +71,7 @@ Partial Public Class Consume1
                 Num = Num + CDbl(M.Cells(8).Value)
             Next
         Catch Ex As Exception
+            MessageBox.Show(Ex.Message)
         End Try
         Stmp = Stmp + vbCrLf + "----------------------"
         Stmp = Stmp + vbCrLf + "合计：" & Num & " 次" + vbCrLf
