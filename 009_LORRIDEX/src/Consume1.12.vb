@@ -70,23 +70,25 @@ Partial Public Class Consume1
 
                         ElseIf tuihuanj.Rows(0).Item("Consumption_Category").ToString = "2" Then
                             '分阶段提成
+                            tichebili = 0
                             fenjieduan(DataGridViewX1.Item(12, i).Value)
                             param1.Add("Service_Amount", DataGridViewX1.Item(12, i).Value * (tichebili / 100))
                             param1.Add("Commission_percentage", tichebili.ToString & "%")
                         ElseIf tuihuanj.Rows(0).Item("Consumption_Category").ToString = "3" Then
                             '固定和分阶段提成
-                            If tuihuanj.Rows(0).Item("Amount").ToString <> "" And tuihuanj.Rows(0).Item("A_fixed_amount").ToString <> "" Then
+                            If tuihuanj.Rows(0).Item("Consumer_Commission").ToString <> "" And tuihuanj.Rows(0).Item("A_fixed_amount").ToString <> "" Then
                                 If tuihuanj.Rows(0).Item("A_fixed_amount") < (DataGridViewX1.Item(12, i).Value) Then
                                     fenjieduan(DataGridViewX1.Item(12, i).Value - tuihuanj.Rows(0).Item("A_fixed_amount"))
-                                    ' Mixed rule: the part up to A_fixed_amount earns the Amount
-                                    ' percentage, and only the excess is priced by the band table.
-                                    ' With A_fixed_amount 100, Amount 10, a line total of 300 and
+                                    ' Mixed rule: the part up to A_fixed_amount earns the
+                                    ' Consumer_Commission percentage, and only the excess is priced
+                                    ' by the band table. With A_fixed_amount 100,
+                                    ' Consumer_Commission 10, a line total of 300 and
                                     ' a band rate of 5 for the 200 excess, this gives 100*0.10 +
                                     ' 0.05*200 = 20.
-                                    param1.Add("Service_Amount", (tuihuanj.Rows(0).Item("A_fixed_amount") * (tuihuanj.Rows(0).Item("Amount") / 100)) + ((tichebili / 100) * ((DataGridViewX1.Item(12, i).Value - tuihuanj.Rows(0).Item("A_fixed_amount")))))
+                                    param1.Add("Service_Amount", (tuihuanj.Rows(0).Item("A_fixed_amount") * (tuihuanj.Rows(0).Item("Consumer_Commission") / 100)) + ((tichebili / 100) * ((DataGridViewX1.Item(12, i).Value - tuihuanj.Rows(0).Item("A_fixed_amount")))))
                                     param1.Add("Commission_percentage", "固定提成：" & tuihuanj.Rows(0).Item("Consumer_Commission").ToString & "%")
                                 Else
-                                    param1.Add("Service_Amount", (DataGridViewX1.Item(12, i).Value * (tuihuanj.Rows(0).Item("Amount") / 100)))
+                                    param1.Add("Service_Amount", (DataGridViewX1.Item(12, i).Value * (tuihuanj.Rows(0).Item("Consumer_Commission") / 100)))
                                     param1.Add("Commission_percentage", tuihuanj.Rows(0).Item("Consumer_Commission").ToString & "%")
                                 End If
                                 ' Clears the shared band rate after the mixed rule.
@@ -260,7 +262,7 @@ Partial Public Class Consume1
         & "and DEAL_DETAIL.MEMBER_NO =" & CurrMember.Item("MEMBER_ID") _
         & " and ORIGINAL_PRICE>= 0 and DEAL_DATETIME=(select max(DEAL_DATETIME) from View_Deal_Detail" _
         & " where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'" _
-        & "and DEAL_DETAIL.MEMBER_NO =" & CurrMember.Item("MEMBER_ID") & ") "
+        & "and DEAL_DETAIL.MEMBER_NO =" & CurrMember.Item("MEMBER_ID") & " and ORIGINAL_PRICE>= 0) "
         If mytuan.Find(sql).Rows.Count > 0 Then
             row = mydd.Find(sql).Rows(0)
         Else
