@@ -206,9 +206,9 @@ Partial Public Class Consume1
         h.Add("PRODUCT_Type", "商品")
         h.Add("Ticket_No", TextBoxX9.Text)
         If SysInfo("BONUS_RATIO") <> 0 Then
-            ' CInt rounds half to even, so 25 / 10 = 2.5 gives 2 points. A zero ratio is skipped
-            ' to avoid dividing by zero.
-            h.Add("Returns_Integral", CInt(lv.SubItems(4).Text / SysInfo("BONUS_RATIO")))
+            ' Column 4 times column 5 over the ratio. CInt rounds half to even, so 25 / 10 = 2.5
+            ' gives 2 points. A zero ratio is skipped to avoid dividing by zero.
+            h.Add("Returns_Integral", CInt(lv.SubItems(4).Text * lv.SubItems(5).Text / SysInfo("BONUS_RATIO")))
         Else
             h.Add("Returns_Integral", 0)
         End If
@@ -240,7 +240,7 @@ Partial Public Class Consume1
     Public Sub SaveProductItemD(ByVal lv As ListViewItem)
         Dim h As Hashtable = New Hashtable()
         h.Add("DEAL_HISTORY_ID", CurrFormNo2)
-        If SHOPPING_GUIDE_ID1.Items.Count > 0 Then
+        If SHOPPING_GUIDE_ID1.Items.Count > 0 AndAlso ComboBoxEx2.SelectedItem IsNot Nothing Then
             h.Add("SHOPPING_GUIDE_ID", ComboBoxEx2.SelectedItem.tag("GUIDE_ID"))
             h.Add("SHOPPING_GUIDE_NAME", ComboBoxEx2.SelectedItem.tag("GUIDE_NAME"))
         End If
