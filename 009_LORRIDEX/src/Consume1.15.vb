@@ -82,7 +82,7 @@ Partial Public Class Consume1
             newdbvalue.Add("Replacement_the_price", Replacementshop.yingfu1.Text)
             newdbvalue.Add("Replacement_Paid", Replacementshop.shifu1.Text)
             newdbvalue.Add("Replacement_Total", Replacementshop.shifu1.Text)
-            newdbvalue.Add("Replacement_Integral", TextBoxX3.Text)
+            newdbvalue.Add("Replacement_Integral", Replacementshop.TextBoxX3.Text)
             newdbvalue.Add("Replacement_Difference", TextBoxX15.Text)
             newdbvalue.Add("Replacement_Points_Difference", TextBoxX11.Text)
             newdbvalue.Add("Total_Receivables", TextBoxX15.Text)
@@ -227,9 +227,11 @@ Partial Public Class Consume1
         message += "品名/条码     数量     金额" + vbCrLf
         message += message10 + vbCrLf
         message += Now.ToString + vbCrLf
-        ' Printing assumes an advisor is selected in ComboBoxEx2. Unlike the save methods, there
-        ' is no item-count check here.
-        message = message + "美容顾问：" & ComboBoxEx2.SelectedItem.tag("GUIDE_NAME") & vbCrLf
+        ' The advisor line is printed only when an advisor is selected in ComboBoxEx2. Unlike the
+        ' save methods, there is no item-count check here.
+        If ComboBoxEx2.SelectedItem IsNot Nothing Then
+            message = message + "美容顾问：" & ComboBoxEx2.SelectedItem.tag("GUIDE_NAME") & vbCrLf
+        End If
         message += "操作员：" & caozuoyuan1 + vbCrLf
         message = message + "服务热线：" & SysInfo("REPORT_TEL") & vbCrLf
         message = message + "地址：" & SysInfo("REPORT_ADDRESS") & vbCrLf
