@@ -76,8 +76,9 @@ Partial Public Class Consume1
             msg = msg & "实退金额：" & SHISHOU_CASH_1 & "元  " & vbCrLf
             msg = msg & "找回金额：" & ZhaoLing_1 & "元  " & vbCrLf
             msg = msg & "扣减积分：" & TextBoxX11.Text & vbCrLf
-            ' In the refund case the preview shows the balance before the card amount is added.
-            msg = msg & "卡内余额：" & Math.Round(CurrMember("BALANCE"), 2) & "元  " & vbCrLf
+            ' In the refund case the preview shows the balance with the card amount added when
+            ' it goes onto the card, as SaveTotal saves it.
+            msg = msg & "卡内余额：" & Math.Round(CurrMember("BALANCE") + If(CheckBoxX3, KOUCHU_CARD_BALANCE3, 0), 2) & "元  " & vbCrLf
             msg1 = msg
             tuihuomsg1 = "[退货商品]" & vbCrLf & CreatePrnList1(ListViewEx3) & vbCrLf & "-----------------------------" & vbCrLf & "[换货商品]"
             tuihuomsg1 = tuihuomsg1 & vbCrLf & CreatePrnList1(Replacementshop.ListViewEx1) & msg
@@ -100,7 +101,7 @@ Partial Public Class Consume1
                                 ' so an existing debt of 50 is saved as 70.
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money") + Math.Abs(ZhaoLing_1))
                             End If
@@ -108,7 +109,7 @@ Partial Public Class Consume1
                             If CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), Math.Abs(ZhaoLing_1))
                             End If
@@ -120,7 +121,7 @@ Partial Public Class Consume1
                             If CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), CurrMember("Owe_Money"))
                             End If
@@ -128,7 +129,7 @@ Partial Public Class Consume1
                             If CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 >= 0 Then
                                 SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 = True And CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3 < 0 Then
-                                SaveTotal(KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
+                                SaveTotal(CurrMember("BALANCE") - KOUCHU_CARD_BALANCE3, CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             ElseIf CheckBoxX3 = False Then
                                 SaveTotal(CurrMember("BALANCE"), CurrMember("BONUS") - TextBoxX11.Text, CurrMember("LEAVING_DEAL_TIMES"), 0)
                             End If
@@ -231,17 +232,17 @@ Partial Public Class Consume1
             End If
 
             If loadSysInfo("IS_SEND_DEAL_SMS") = "Y" Then
-                ' Only an 11-character mobile number gets the Cmsm message. It is sent on a
-                ' separate thread so the form is not blocked, and send failures are not reported
-                ' back here.
-                If CurrMember("MOBILE_NO").ToString <> "" And CurrMember("MOBILE_NO").ToString.Length = 11 Then
+                ' Only an 11-character mobile number gets a message: the Cmsm one, or bayouduanxing's
+                ' when SMS_Platform is 2. Cmsm sends on a separate thread so the form is not
+                ' blocked, and send failures are not reported back here.
+                If CurrMember("MOBILE_NO").ToString <> "" And CurrMember("MOBILE_NO").ToString.Length = 11 And loadSysInfo("SMS_Platform").ToString <> "2" Then
                     ' The text is the member name, then the summary without the prompt, then the
                     ' configured signature.
                     msg1 = CurrMember("MEMBER_NAME").ToString & "：您好！您的" & msg1 & loadSysInfo("SMS_SEND_NAME").ToString
                     Dim duanxing As New Cmsm(loadSysInfo("SMS_ACCOUT").ToString, loadSysInfo("SMS_PASSWORD").ToString, CurrMember("MOBILE_NO").ToString, msg1, "退货提示短信", caozuoyuan1)
                     Dim thread3 As New System.Threading.Thread(AddressOf duanxing.Send)
                     thread3.Start()
-                ElseIf loadSysInfo("SMS_Platform").ToString = "2" Then
+                ElseIf loadSysInfo("SMS_Platform").ToString = "2" And CurrMember("MOBILE_NO").ToString.Length = 11 Then
                     Dim bydxs As New bayouduanxing
                     bydxs.duanxinglr(CurrMember("MOBILE_NO").ToString, msg1, "退货提示短信", caozuoyuan1)
                     bydxs.bayoudx(loadSysInfo("SMS_ACCOUT").ToString, loadSysInfo("SMS_PASSWORD").ToString, msg1, CurrMember("MOBILE_NO").ToString, "N")
