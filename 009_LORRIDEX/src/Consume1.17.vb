@@ -247,17 +247,18 @@ Partial Public Class Consume1
                             ' This block replaces the value just chosen from Label14 whenever a
                             ' ratio is configured.
                             If YINGSHOU_MONEY.Value <> 0 Then
-                                ' A ratio of zero or blank turns points into no money. Plain And
-                                ' evaluates both conditions.
-                                If SysInfo("BONUSTOMONEY_RATIO") <> 0 And SysInfo("BONUSTOMONEY_RATIO").ToString <> "" Then
+                                ' A ratio of zero or blank turns points into no money. The blank
+                                ' check runs first and AndAlso skips the numeric one.
+                                If Convert.ToString(SysInfo("BONUSTOMONEY_RATIO")) <> "" AndAlso SysInfo("BONUSTOMONEY_RATIO") <> 0 Then
                                     ' Points needed = shortfall / ratio, rounded to 2 places and
-                                    ' then truncated by Fix. With ratio 0.1, a shortfall of 25.5
-                                    ' gives 255 points. Setting DoubleInput5.Value raises
+                                    ' then truncated by Fix, capped at the member's BONUS. With
+                                    ' ratio 0.1, a shortfall of 25.5 gives 255 points. Setting
+                                    ' DoubleInput5.Value raises
                                     ' DoubleInput5_ValueChanged, which rewrites zhifu_jine and
                                     ' ZhaoLing before the next two lines run.
-                                    DoubleInput5.Value = Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo("BONUSTOMONEY_RATIO")), 2))
-                                    zhifu_jine.Text = Math.Abs(sumje)
-                                    yinfu_jifen.Text = Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo("BONUSTOMONEY_RATIO")), 2))
+                                    DoubleInput5.Value = Math.Min(Fix(Math.Round(CDbl(Math.Abs(sumje) / SysInfo("BONUSTOMONEY_RATIO")), 2)), CDbl(CurrMember("BONUS")))
+                                    zhifu_jine.Text = Math.Round(CDbl(DoubleInput5.Value * SysInfo("BONUSTOMONEY_RATIO")), 2)
+                                    yinfu_jifen.Text = DoubleInput5.Value
                                 Else
                                     DoubleInput5.Value = 0
                                     zhifu_jine.Text = 0
@@ -312,8 +313,9 @@ Partial Public Class Consume1
         Dim sumji1 As Double
         sumji1 = Math.Round(KOUCHU_CARD_BALANCE.Text + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput11.Value + DoubleInput12.Value - SHISHOU_MONEY.Text, 2)
         If jifen.Checked Then
-            If Val(ZhaoLing.Text.Trim) <= 0 Then
-                If SysInfo("BONUSTOMONEY_RATIO") <> 0 And SysInfo("BONUSTOMONEY_RATIO").ToString <> "" Then
+            ' The change these points would give decides; a blank or zero ratio zeroes them.
+            If Convert.ToString(SysInfo("BONUSTOMONEY_RATIO")) = "" OrElse SysInfo("BONUSTOMONEY_RATIO") = 0 OrElse Math.Round(sumji1 - Val(zhifu_jine.Text.Trim) + DoubleInput5.Value * SysInfo("BONUSTOMONEY_RATIO"), 2) <= 0 Then
+                If Convert.ToString(SysInfo("BONUSTOMONEY_RATIO")) <> "" AndAlso SysInfo("BONUSTOMONEY_RATIO") <> 0 Then
                     ' Money from points = points × ratio, rounded to 2 places. For example, 200
                     ' points at 0.05 gives 10.00.
                     zhifu_jine.Text = Math.Round(CDbl(DoubleInput5.Value * SysInfo("BONUSTOMONEY_RATIO")), 2)
