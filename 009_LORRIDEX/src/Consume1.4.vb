@@ -259,7 +259,7 @@ Partial Class Consume1
             Me.SHISHOU_CASH.Value = (Me.SHISHOU_MONEY.Text) - Me.KOUCHU_CARD_BALANCE.Text
         End If
         ' A ratio of 0 gives no points instead of dividing by zero.
-        If SysInfo.Item("BONUS_RATIO") <> 0 And SysInfo.Item("BONUS_RATIO").ToString <> "" Then
+        If SysInfo.Item("BONUS_RATIO").ToString <> "" AndAlso SysInfo.Item("BONUS_RATIO") <> 0 Then
             ' CInt rounds half to even. With BONUS_RATIO 10, net 85 gives 8 points and net 95
             ' gives 10.
             Me.GET_BONUS.Text = CInt(Me.SHISHOU_MONEY.Text / SysInfo.Item("BONUS_RATIO"))
