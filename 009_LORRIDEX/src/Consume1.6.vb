@@ -108,7 +108,6 @@ Partial Public Class Consume1
         ' This block sets ButtonX6 again, so its result is the one that stands for this tab.
         If CDate(CurrMember("VALIDITY_DATE")) > Now Then
             If CurrMember("MEMBER_STATE") = "Y" Then
-                Consume_MemberInfo3.LoadMemberInfo(Member, ChargeCount)
                 ButtonX13.Enabled = True
                 ButtonX7.Enabled = True
                 ButtonX6.Enabled = True
@@ -117,7 +116,6 @@ Partial Public Class Consume1
                 ButtonX5.Enabled = False
                 ButtonX1.Enabled = False
             Else
-                MsgBox("    会员[" & CurrMember("Member_NO") & "]已挂失，不能使用！   ", vbInformation, "会员消费")
                 ButtonX13.Enabled = False
                 ButtonX7.Enabled = False
                 ButtonX6.Enabled = False
@@ -125,7 +123,6 @@ Partial Public Class Consume1
                 ButtonX1.Enabled = False
             End If
         Else
-            MsgBox("    会员[" & CurrMember("Member_NO") & "]已过有效期，不能使用！   ", vbInformation, "会员消费")
             ButtonX13.Enabled = False
             ButtonX7.Enabled = False
             ButtonX6.Enabled = False
@@ -177,6 +174,7 @@ Partial Public Class Consume1
                 ButtonX23.Enabled = False
                 ButtonX22.Enabled = False
                 ButtonX21.Enabled = False
+                ButtonX16.Enabled = False
             End If
         Else
             MsgBox("    会员[" & CurrMember("Member_NO") & "]已过有效期，不能使用！   ", vbInformation, "会员消费")
@@ -186,6 +184,7 @@ Partial Public Class Consume1
             ButtonX23.Enabled = False
             ButtonX22.Enabled = False
             ButtonX21.Enabled = False
+            ButtonX16.Enabled = False
         End If
         If MemberType = "本店会员" Then
             Consume_MemberInfo5.MemberInfoTile.ForeColor = Color.Green
@@ -195,8 +194,8 @@ Partial Public Class Consume1
     End Sub
 #Region "快捷键"
     ''' <summary>
-    ''' Nothing is returned, so the result is False and the key still goes on to normal handling
-    ''' after the tab switch or drawer opening.
+    ''' After the tab switch or drawer opening the key goes on to the base processing, which
+    ''' returns whether it was handled there; otherwise it still goes on to normal handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case (keyData)
@@ -210,6 +209,7 @@ Partial Public Class Consume1
                 MK.OpenMoneyBox()
 
         End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     '搭作按键刷卡 
     Private Sub ButtonX9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX9.Click
