@@ -35,21 +35,21 @@ Partial Public Class Consume1
             yingcang_total.Text += (DEAR_PRICE.Text * BUY_COUNT.Value) * (Product("Deduct_a_percentage") / 100)
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "" Then
             ' In this and each later branch the line gets no commission, and the running
-            ' commission total is set back to 0, not only this line's share.
+            ' commission total keeps its value; an empty total becomes 0.
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Not (Product("Deduct_a_percentage").ToString() = "") Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "0" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         End If
 
 
@@ -69,7 +69,7 @@ Partial Public Class Consume1
         YOUHUI_MONEY1.Text = YINGSHOU_MONEY1.Text - SHISHOU_MONEY1.Text
         ' Points are the amount paid divided by BONUS_RATIO, rounded by CInt to the nearest whole
         ' number with halves to even, so 250 at ratio 100 gives 2.
-        If SysInfo("BONUS_RATIO") <> 0 And Not SysInfo("BONUS_RATIO").ToString = "" Then
+        If Not SysInfo("BONUS_RATIO").ToString = "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
             GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
         Else
             GET_BONUS1.Text = 0
@@ -95,6 +95,9 @@ Partial Public Class Consume1
         If ZheKou1.Text = "" Then
             ZheKou1.Text = 0
         End If
+        If DEAR_PRICE.Text = "" Then
+            DEAR_PRICE.Text = 0
+        End If
 
         If sz.Rows.Count > 0 Then '判断是否开启商场折扣
             If sz.Rows(0)("Discount_commission").ToString() = "Y" Then
@@ -113,7 +116,7 @@ Partial Public Class Consume1
                 item.Cells(4).Value = (Product("SALE_PRICE") * zhekuoje) '应收金额赋值
                 item.Cells(6).Value = ((BUY_COUNT.Value * Product("SALE_PRICE"))) * zhekuoje
             Else
-                item.Cells(4).Value = (Product("SALE_PRICE") * zhekuoje) '应收金额赋值
+                item.Cells(4).Value = (Product("SALE_PRICE") * ZheKou1.Text) '应收金额赋值
                 item.Cells(6).Value = (BUY_COUNT.Value * DEAR_PRICE.Text)
             End If
         Else
@@ -134,19 +137,19 @@ Partial Public Class Consume1
             yingcang_total.Text += (DEAR_PRICE.Text * BUY_COUNT.Value) * (Product("Deduct_a_percentage") / 100)
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "" Then
             item.Cells(9).Value = "0"
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "0" Then
             item.Cells(9).Value = "0"
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString = "0" Then
             item.Cells(9).Value = "0"
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "" And Not (Product("Deduct_a_percentage").ToString() = "") Then
             item.Cells(9).Value = "0"
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         ElseIf Product("Way_ID").ToString = "0" And Product("Deduct_a_percentage").ToString = "0" Then
             item.Cells(9).Value = "0"
-            yingcang_total.Text = "0"
+            If yingcang_total.Text = "" Then yingcang_total.Text = "0"
         End If
         If Product("Purchase_PRICE").ToString <> "" Then     '进价
             item.Cells(10).Value = Product("Purchase_PRICE")
@@ -162,11 +165,12 @@ Partial Public Class Consume1
             ' The tier is chosen from the running amount due, not this line. The amount paid is
             ' recomputed from that total rather than added to, so 300 due at rate 0.8 gives 240
             ' paid and 60 discount.
+            zhekuoje = 1
             shopzhekou(YINGSHOU_MONEY1.Text)
             gudingzhekou.Text = zhekuoje
             SHISHOU_MONEY1.Text = YINGSHOU_MONEY1.Text * zhekuoje
             YOUHUI_MONEY1.Text = YINGSHOU_MONEY1.Text - SHISHOU_MONEY1.Text
-            If SysInfo("BONUS_RATIO") <> 0 And Not SysInfo("BONUS_RATIO").ToString = "" Then
+            If Not SysInfo("BONUS_RATIO").ToString = "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                 GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
             Else
                 GET_BONUS1.Text = 0
@@ -177,7 +181,7 @@ Partial Public Class Consume1
         Else
             SHISHOU_MONEY1.Text = SHISHOU_MONEY1.Text + BUY_COUNT.Value * DEAR_PRICE.Text
             YOUHUI_MONEY1.Text = YINGSHOU_MONEY1.Text - SHISHOU_MONEY1.Text
-            If SysInfo("BONUS_RATIO") <> 0 And Not SysInfo("BONUS_RATIO").ToString = "" Then
+            If Not SysInfo("BONUS_RATIO").ToString = "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                 GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
             Else
                 GET_BONUS1.Text = 0
