@@ -115,11 +115,12 @@ Partial Public Class Consume1
 
             ' Both "Y" and "N" open the drawer. Any other value, or an empty one, skips it.
             If (SysInfo("Openthebox") = "Y" Or SysInfo("Openthebox") = "N") And (SysInfo("Openthebox").ToString <> "") Then OpenMoneyBox()
-            ' A failure here is ignored so the finished sale is not interrupted. A row is written
-            ' even when no points were paid.
+            ' A failure here is reported, and the finished sale goes on. A row is written only
+            ' when points were paid.
             Try
-                AddRecord1()
+                If zhifuleixing(3) > 0 Then AddRecord1()
             Catch ex As Exception
+                MsgBox("  积分兑换记录保存失败：" & ex.Message, MsgBoxStyle.Information, "会员消费")
             End Try
             ' The sale is already saved, so a print failure only shows a message.
             If CheckPrint = True Then
