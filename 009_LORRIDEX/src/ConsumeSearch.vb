@@ -101,6 +101,9 @@ Public Class ConsumeSearch
     End Sub
 
     Private Sub DataGridViewX1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellDoubleClick
+        If DataGridViewX1.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
         Dim strl As String
         strl = DataGridViewX1.SelectedRows(0).Cells(0).Value
         Dim form As New mingxiform
