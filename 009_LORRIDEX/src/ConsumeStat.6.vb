@@ -288,8 +288,8 @@ Partial Public Class ConsumeStat
                             rukufangshi()
                         End If
                         ' Each removal pairs the table object's Delete with DeleteSQL on the same
-                        ' table and filter. Any table added to this cascade follows the same
-                        ' pattern.
+                        ' table and filter. Any table sent to the shop server that is added to this
+                        ' cascade follows the same pattern.
                         mymx.Delete("DEAL_HISTORY_ID='" & orderno & "'")
                         DeleteSQL("DEAL_DETAIL", "DEAL_HISTORY_ID='" & orderno & "'", "")
                     End If
@@ -313,6 +313,10 @@ Partial Public Class ConsumeStat
                         referralPoints.Delete("Order_No='" & orderno & "'")
                         DeleteSQL("Referral_Points", "Order_No='" & orderno & "'", "")
                     End If
+
+                    ' Commission rows carry the order number as CHARGE_HISTORY_NO. They are kept
+                    ' only here and never sent to the shop server, so no DeleteSQL follows.
+                    ServiceCommission.Delete("CHARGE_HISTORY_NO='" & orderno & "'")
 
                     MsgBox("   删除成功！   ", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "删除成功")
                     suosuo()
