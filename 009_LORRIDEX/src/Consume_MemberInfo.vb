@@ -29,8 +29,10 @@ Public Class Consume_MemberInfo
             MEMBER_STATE.Text = "挂失，被锁定"
         End If
         BALANCE.Text = Member("BALANCE").ToString
-        ' A SEX value other than 0, 1 or 2 leaves the previous member's text in the box.
-        If Member("SEX") = 1 Then
+        ' A SEX value that is null or other than 0, 1 or 2 leaves the box empty.
+        SEX_1.Text = ""
+        If IsDBNull(Member("SEX")) Then
+        ElseIf Member("SEX") = 1 Then
             SEX_1.Text = "女"
         ElseIf Member("SEX") = 0 Then
             SEX_1.Text = "男"
@@ -86,7 +88,7 @@ Public Class Consume_MemberInfo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -107,7 +109,7 @@ Public Class Consume_MemberInfo
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class
