@@ -6,6 +6,7 @@ Public Class Consume_Search
     Dim mydb As New CallaFen.CallaFen(MK.OleConn, "Member")
     Dim SysInfo As DataRow = MK.loadSysInfo()
     Dim CurrIndex As Integer = 0
+    Dim RemoteLookupFailed As Boolean = False
     Dim mySQL As LanlaLinMySQlDb
     Dim mysqlconn As New MySqlConnection(MK.mysqlconnStr)
 
@@ -33,13 +34,14 @@ Public Class Consume_Search
 
     Sub LoadVwList()
         ListViewEx1.Items.Clear()
+        RemoteLookupFailed = False
         LoadLocalMember()
         If SysInfo("Cross_Shop").ToString = "Y" Or SysInfo("Cross_Shop").ToString = "" Then
             If Not MemberNoOrName.Text.Trim = "" And ListViewEx1.Items.Count = 0 Then
                 LoadRemoteMember()
             End If
         End If
-        If Not MemberNoOrName.Text.Trim = "" And ListViewEx1.Items.Count = 0 Then
+        If Not MemberNoOrName.Text.Trim = "" And ListViewEx1.Items.Count = 0 And Not RemoteLookupFailed Then
             MsgBox("    对不起,没有查到该会员信息!   ", MsgBoxStyle.Information, "会员查询")
             MemberNoOrName.Focus()
         End If
@@ -99,7 +101,7 @@ Public Class Consume_Search
                 Else
                     item.SubItems.Add("卡已过期")
                 End If
-                item.SubItems.Add(dt.Rows(i)("MOBILE_NO")).ToString()
+                item.SubItems.Add(dt.Rows(i)("MOBILE_NO").ToString())
                 item.SubItems.Add("跨店会员")
                 item.BackColor = Drawing.Color.Red
                 item.Tag = dt.Rows(i)
@@ -112,6 +114,8 @@ Public Class Consume_Search
                 End If
             End If
         Catch ex As Exception
+            RemoteLookupFailed = True
+            MsgBox("    跨店会员查询失败: " & ex.Message, MsgBoxStyle.Exclamation, "会员查询")
         End Try
         dt = Nothing
         item = Nothing
