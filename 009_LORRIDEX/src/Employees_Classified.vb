@@ -6,7 +6,7 @@ Public Class Employees_Classified
             Me.GUIDE_NO.Focus()
             Exit Sub
         End If
-        If Find(Me.GUIDE_NO.Text) Then
+        If Find(Me.GUIDE_NO.Text.Trim) Then
             MsgBox("  已经有该员工分类，请重新输入！   ", MsgBoxStyle.Information, "员工分类设置")
             Exit Sub
         End If
@@ -15,7 +15,7 @@ Public Class Employees_Classified
         mydb.Add(col_table)
         ' GUIDE_ID can only be read after mydb.Add, because the Staff_ID key exists only once the
         ' row is inserted. Apostrophes are doubled so the name fits inside the quoted SQL literal.
-        col_table.Add("GUIDE_ID", MK.GetFeileValue("Employees_Classified", "Staff_ID", "Classified='" + Me.GUIDE_NO.Text.Replace("'", "''") + "'"))
+        col_table.Add("GUIDE_ID", MK.GetFeileValue("Employees_Classified", "Staff_ID", "Classified='" + Me.GUIDE_NO.Text.Trim.Replace("'", "''") + "'"))
         MK.AddSQL("Employees_Classified", col_table, "")
         LoadVwList()
         MsgBox("    员工职称分类添加成功！   ", MsgBoxStyle.Information, "员工职称分类")
@@ -62,11 +62,14 @@ Public Class Employees_Classified
             Exit Sub
         End If
 
-        ' The entry is rejected only when the new name matches both an existing entry and the
-        ' selected entry's current name.
-        If Find(Me.NGUIDE_NAME.Text) And Me.NGUIDE_NO.Text = Me.NGUIDE_NAME.Text Then
+        ' The entry is rejected only when the new name matches an existing entry and differs from
+        ' the selected entry's current name.
+        If Find(Me.NGUIDE_NAME.Text) And Me.NGUIDE_NO.Text <> Me.NGUIDE_NAME.Text Then
             MsgBox("  已经有该员工职称分类，请重新输入！   ", MsgBoxStyle.Information, "员工职称分类设置")
             Me.NGUIDE_NAME.Focus()
+            Exit Sub
+        End If
+        If Me.StaffID.Text.Trim.Length = 0 Then
             Exit Sub
         End If
         Dim col_table As New Hashtable
@@ -89,6 +92,9 @@ Public Class Employees_Classified
 
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+        If Me.StaffID.Text.Trim.Length = 0 Then
+            Exit Sub
+        End If
         '判断员工是否被使用
         If MK.GetFeileValue("SHOPPING_GUIDE", "Staff_ID", "Staff_ID='" + Me.StaffID.Text.Trim + "'") <> "" Then
             MsgBox("    [员工职称分类]已经使用，不能删除！   ", MsgBoxStyle.Information, "员工职称分类设置")
