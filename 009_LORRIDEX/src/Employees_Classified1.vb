@@ -15,7 +15,7 @@ Public Class Employees_Classified1
         End If
         ' The duplicate check searches only the names shown in the list, so it depends on
         ' LoadVwList having run first.
-        If Find(GUIDE_NO.Text) = True Then
+        If Find(GUIDE_NO.Text.Trim) = True Then
             MsgBox("  已经有该员工分类，请重新输入！   ", MsgBoxStyle.Information, "员工分类设置")
             Exit Sub
         End If
@@ -25,7 +25,7 @@ Public Class Employees_Classified1
         ' The lookup must follow the insert, because Staff_ID is read back by matching the new
         ' Classified name. Doubling single quotes keeps a name like O'Neil valid inside the
         ' criteria.
-        oEntity.Add("GUIDE_ID", CALNELIA.GetFeileValue("Employees_Classified", "Staff_ID", "Classified='" & GUIDE_NO.Text.Replace("'", "''") & "'"))
+        oEntity.Add("GUIDE_ID", CALNELIA.GetFeileValue("Employees_Classified", "Staff_ID", "Classified='" & GUIDE_NO.Text.Trim.Replace("'", "''") & "'"))
         ' The sync record carries the Staff_ID read back above as GUIDE_ID, along with the name.
         AddSQL("Employees_Classified", oEntity, "")
         Me.LoadVwList()
@@ -67,9 +67,12 @@ Public Class Employees_Classified1
             NGUIDE_NAME.Focus()
             Exit Sub
         End If
-        If Find(Me.NGUIDE_NAME.Text) And NGUIDE_NO.Text = NGUIDE_NAME.Text Then
+        If Find(Me.NGUIDE_NAME.Text) And NGUIDE_NO.Text <> NGUIDE_NAME.Text Then
             MsgBox("  已经有该员工职称分类，请重新输入！   ", MsgBoxStyle.Information, "员工职称分类设置")
             NGUIDE_NAME.Focus()
+            Exit Sub
+        End If
+        If StaffID.Text.Trim.Length = 0 Then
             Exit Sub
         End If
         Dim oEntity As Hashtable = New Hashtable()
@@ -93,6 +96,9 @@ Public Class Employees_Classified1
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+        If StaffID.Text.Trim.Length = 0 Then
+            Exit Sub
+        End If
         ' Deletion is refused while any SHOPPING_GUIDE row has this Staff_ID.
         If GetFeileValue("SHOPPING_GUIDE", "Staff_ID", "Staff_ID='" & StaffID.Text.Trim.Replace("'", "''") & "'") <> "" Then
             MsgBox("    [员工职称分类]已经使用，不能删除！   ", MsgBoxStyle.Information, "员工职称分类设置")
