@@ -46,6 +46,7 @@ Partial Public Class HYFunds
             Dim contro As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             contro.SelectAll()
 
+            RemoveHandler contro.KeyPress, AddressOf Cells_KeyPress
             AddHandler contro.KeyPress, AddressOf Cells_KeyPress
             Dim textChangedHandler As EventHandler = AddressOf control_TextChanged
         Catch ex As Exception
@@ -105,8 +106,9 @@ Partial Public Class HYFunds
             If InStr(DataGridViewX5.Item(a, b).Value, "-", CompareMethod.Binary) > 0 Then '判断是否有-号
                 aa = 1
 
-                ' c still holds the zero count from the scan above, and this scan of s also starts
+                ' c is cleared of the zero count from the scan above, and this scan of s also starts
                 ' at its second character.
+                c = 0
                 Do While aa <> 0
                     aa = aa + 1
                     aa = InStr(aa, s, "-", CompareMethod.Text)
@@ -137,11 +139,11 @@ Partial Public Class HYFunds
         zsxiaohao = 0
         zsfuwu = ""
         If DataGridViewX6.Rows.Count > 0 And DataGridViewX5.Rows.Count > 0 Then
-            ' No loop exits early, so the allowance and service kept come from the last matching
+            ' For a row index only that row is matched. A negative hang keeps the last matching
             ' pair in scan order.
             For zsj = 0 To DataGridViewX5.Rows.Count - 1
                 For zsi = 0 To DataGridViewX6.Rows.Count - 1
-                    If DataGridViewX6.Item(1, zsi).Value.ToString = DataGridViewX5.Item(2, zsj).Value.ToString Then '服务项目一样的时候
+                    If DataGridViewX6.Item(1, zsi).Value.ToString = DataGridViewX5.Item(2, zsj).Value.ToString And (hang < 0 Or zsj = hang) Then '服务项目一样的时候
 
                         zszengsong = Val(DataGridViewX6.Item(3, zsi).Value)
                         zsfuwu = DataGridViewX6.Item(1, zsi).Value.ToString
@@ -188,8 +190,9 @@ Partial Public Class HYFunds
         Else
             zhuangtailan.Text = "未选择服务项目，请选择后再重试！"
             zhuangtailan.ForeColor = Color.Red
+            Exit Sub
         End If
-        ' When rows remain, this replaces the red message set above.
+        ' This runs only after a selected row was removed.
         If DataGridViewX5.Rows.Count > 0 Then
             zhuangtailan.Text = "您的套餐(" & zsfuwu & ")总次数还剩余：" & zschaxuncishu(-1) & "次"
             zhuangtailan.ForeColor = Color.Blue
@@ -242,7 +245,7 @@ Partial Public Class HYFunds
                 End If
             Else
                 ' 如果有这钟服务项目的话，就只更新本月有治疗的消费表里的服务项目服务的总次数状况
-                Item.Add("LEAVING_DEAL_TIMES", TAOCANDANCI + OrderItem("LEAVING_DEAL_TIMES"))
+                Item.Add("LEAVING_DEAL_TIMES", ZENGSONGDANCI + OrderItem("LEAVING_DEAL_TIMES"))
                 ' Cross-store members only go through MK.UpdateSQL with their branch. Other
                 ' members are updated both locally and through MK.UpdateSQL.
                 If myMemberType = "跨店会员" Then
