@@ -194,15 +194,15 @@ Partial Public Class HYFunds
                     tichejine = (tichebilie / 100) * zongjia
                 ElseIf mydg.Rows(i)("Commission_type").ToString = "3" Then '固定提成+超出部分按阶段提成
                     ' If Amount or A_fixed_amount is blank, tichejine is left unchanged.
-                    If mydg.Rows(0)("Amount").ToString <> "" And mydg.Rows(0)("A_fixed_amount").ToString <> "" Then
+                    If mydg.Rows(i)("Amount").ToString <> "" And mydg.Rows(i)("A_fixed_amount").ToString <> "" Then
                         ' Above the fixed threshold, the threshold earns Amount% and the excess
                         ' earns the tier rate. With A_fixed_amount 1000, Amount 5, zongjia 1500
                         ' and a 10% tier for 500: 1000×5% + 500×10% = 100.
-                        If mydg.Rows(0)("A_fixed_amount") < zongjia Then
-                            fenjieduan(zongjia - mydg.Rows(0)("A_fixed_amount"))
-                            tichejine = mydg.Rows(0)("A_fixed_amount") * (mydg.Rows(0)("Amount") / 100) + (tichebilie / 100) * (zongjia - mydg.Rows(0)("A_fixed_amount"))
+                        If mydg.Rows(i)("A_fixed_amount") < zongjia Then
+                            fenjieduan(zongjia - mydg.Rows(i)("A_fixed_amount"))
+                            tichejine = mydg.Rows(i)("A_fixed_amount") * (mydg.Rows(i)("Amount") / 100) + (tichebilie / 100) * (zongjia - mydg.Rows(i)("A_fixed_amount"))
                         Else
-                            tichejine = zongjia * (mydg.Rows(0)("Amount") / 100)
+                            tichejine = zongjia * (mydg.Rows(i)("Amount") / 100)
                         End If
                     End If
                 Else
