@@ -20,7 +20,7 @@ Partial Public Class HYFunds
             If length <= 15 Then
                 str = str & dgr.Cells(0).Value & "(所属套餐：" & dgr.Cells(2).Value & ")" & vbCrLf & dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)" & "            " & dgr.Cells(4).Value & "次" & vbCrLf
             Else
-                str = str & dgr.Cells(0).Value & "(所属套餐：" & dgr.Cells(2).Value & ")" & vbCrLf & Mid((dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)" & vbCrLf), 1, 15) & Mid((dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)" & vbCrLf), 16, Len(dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)") - 15) & "             " & dgr.Cells(4).Value & "次" & vbCrLf
+                str = str & dgr.Cells(0).Value & "(所属套餐：" & dgr.Cells(2).Value & ")" & vbCrLf & Mid((dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)"), 1, 15) & vbCrLf & Mid((dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)"), 16, Len(dgr.Cells(1).Value & "(单价：" & dgr.Cells(3).Value & "元)") - 15) & "             " & dgr.Cells(4).Value & "次" & vbCrLf
             End If
 
         Next
@@ -46,7 +46,7 @@ Partial Public Class HYFunds
             ElseIf Len(dgr.Cells(1).Value) <= 15 Then
                 str = str & dgr.Cells(0).Value & vbCrLf & "  " & dgr.Cells(1).Value & vbCrLf & "   " & dgr.Cells(2).Value & "元   " & dgr.Cells(3).Value & "次" & vbCrLf
             Else
-                str = str & dgr.Cells(0).Value & vbCrLf & "  " & Mid((dgr.Cells(1).Value & vbCrLf), 1, 15) & Mid((dgr.Cells(1).Value & vbCrLf), 16, Len(dgr.Cells(1).Value) - 15) & "   " & dgr.Cells(2).Value & "元   " & dgr.Cells(3).Value & "次" & vbCrLf
+                str = str & dgr.Cells(0).Value & vbCrLf & "  " & Mid((dgr.Cells(1).Value), 1, 15) & vbCrLf & Mid((dgr.Cells(1).Value), 16, Len(dgr.Cells(1).Value) - 15) & vbCrLf & "   " & dgr.Cells(2).Value & "元   " & dgr.Cells(3).Value & "次" & vbCrLf
             End If
 
         Next
