@@ -45,12 +45,15 @@ Partial Public Class HYFunds
 
     Sub jisuan(ByVal qk As Double)
         If Me.DataGridViewX4.Rows.Count > 0 Then
+            Me.DEAL_TIMES_Money.Text = 0
+            Me.Owe_Money.Text = Val(Me.taocanqiaokuan.Text)
+            Me.LEAVING_DEAL_TIMES.Text = 0
             For i As Integer = 0 To Me.DataGridViewX4.Rows.Count - 1
-                ' Each row is added onto the current text, so values already shown are included;
-                ' columns 4 and 5 are added and column 6 is subtracted.
+                ' The totals start again from 0 (the debt from the package debt), and columns 4,
+                ' 5 and 6 of each row are added.
                 Me.DEAL_TIMES_Money.Text = Val(Me.DEAL_TIMES_Money.Text) + Me.DataGridViewX4.Item(4, i).Value
                 Me.Owe_Money.Text = Val(Me.Owe_Money.Text) + Me.DataGridViewX4.Item(5, i).Value
-                Me.LEAVING_DEAL_TIMES.Text = Val(Me.LEAVING_DEAL_TIMES.Text) - Me.DataGridViewX4.Item(6, i).Value
+                Me.LEAVING_DEAL_TIMES.Text = Val(Me.LEAVING_DEAL_TIMES.Text) + Me.DataGridViewX4.Item(6, i).Value
             Next
             ' The received total is payments + package paid + BALANCE1 + BONUS_Money1, e.g. 100 +
             ' 50 + 20 + 5 = 175.
@@ -196,7 +199,8 @@ Partial Public Class HYFunds
 
         If InStr(Me.DataGridViewX4.Item(a, b).Value, "-", CompareMethod.Binary) > 0 Then
             e = 1
-            ' j is not reset here, so '0's counted above also count toward rejection.
+            j = 0
+            ' j is reset here, so only '-'s after the first position count toward rejection.
             Do While (e)
                 e = e + 1
                 e = InStr(e, ds, "-", CompareMethod.Text)
@@ -222,8 +226,11 @@ Partial Public Class HYFunds
             Dim tb As TextBox = CType(CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl, TextBox) '文本 
             Dim dgvtb As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl) '文本 
             dgvtb.SelectAll()
+            RemoveHandler dgvtb.KeyPress, AddressOf Cells_KeyPress
             AddHandler dgvtb.KeyPress, AddressOf Cells_KeyPress
             Dim _editHandler As New EventHandler(AddressOf control_TextChanged) '当文本修改时产生的事件
+            RemoveHandler dgvtb.TextChanged, _editHandler
+            AddHandler dgvtb.TextChanged, _editHandler
         Catch ex As Exception
         End Try
     End Sub
