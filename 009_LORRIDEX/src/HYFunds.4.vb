@@ -93,7 +93,7 @@ Partial Public Class HYFunds
                                     ' is refused once two characters follow the point; a '-'
                                     ' keystroke is not checked on this path.
                                     glishuzu = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If glishuzu.Length > 1 Then
+                                    If glishuzu.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
 
@@ -122,9 +122,9 @@ Partial Public Class HYFunds
                             End If
                         End If
                     Else
-                        ' The text holds neither a point nor a minus, so digits, '.' and '-' all
-                        ' pass.
-                        If Char.IsNumber(e.KeyChar) = False And e.KeyChar <> Microsoft.VisualBasic.ChrW(46) And e.KeyChar <> Microsoft.VisualBasic.ChrW(45) Then
+                        ' The text holds neither a point nor a minus, so digits and '.' pass, and
+                        ' '-' passes only at the start.
+                        If Char.IsNumber(e.KeyChar) = False And e.KeyChar <> Microsoft.VisualBasic.ChrW(46) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(45) Or CType(sender, DataGridViewTextBoxEditingControl).SelectionStart > 0) Then
                             e.Handled = True
                         End If
                     End If
@@ -146,8 +146,9 @@ Partial Public Class HYFunds
                 tehbyecolumnindex = c.ColumnIndex
             Next
 
-            ' Here the whole-value clear runs for every column and before the key is checked. Even
-            ' a refused key or a Backspace therefore empties a fully selected cell.
+            ' Here the whole-value clear runs for every column and before the key is checked. A
+            ' Backspace therefore empties a fully selected cell; a refused key gets the value back.
+            Dim yuanwenbenDataGridViewX2 As String = CType(sender, DataGridViewTextBoxEditingControl).Text
             If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim() = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
@@ -268,7 +269,7 @@ Partial Public Class HYFunds
                                 ' '.' is refused.
                                 If glishuzuDataGridViewX2.ToString <> "" Then
 
-                                    If glishuzuDataGridViewX2.Length > 1 Then
+                                    If glishuzuDataGridViewX2.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
 
@@ -299,6 +300,11 @@ Partial Public Class HYFunds
 
             End If
 
+
+            If (e.Handled Or e.KeyChar = Microsoft.VisualBasic.ChrW(0)) And CType(sender, DataGridViewTextBoxEditingControl).Text <> yuanwenbenDataGridViewX2 Then
+                CType(sender, DataGridViewTextBoxEditingControl).Text = yuanwenbenDataGridViewX2
+                CType(sender, DataGridViewTextBoxEditingControl).SelectAll()
+            End If
 
         ElseIf fuwuliebie = "DataGridViewX3" Then
 
@@ -372,7 +378,7 @@ Partial Public Class HYFunds
                                     ElseIf InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
 
                                         glishuzuDataGridViewX3 = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If glishuzuDataGridViewX3.Length > 1 Then
+                                        If glishuzuDataGridViewX3.Length > 1 Or e.KeyChar = "." Then
                                             e.Handled = True
                                         End If
                                     End If
@@ -431,7 +437,8 @@ Partial Public Class HYFunds
 
 
             ' As in DataGridViewX2, this clear runs for every column and before the key is
-            ' checked, so a refused key still empties a fully selected cell.
+            ' checked, and a refused key gets the value back below.
+            Dim yuanwenbenDataGridViewX6 As String = CType(sender, DataGridViewTextBoxEditingControl).Text
             If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim() = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
@@ -544,6 +551,11 @@ Partial Public Class HYFunds
                 End If
             End If
 
+            If (e.Handled Or e.KeyChar = Microsoft.VisualBasic.ChrW(0)) And CType(sender, DataGridViewTextBoxEditingControl).Text <> yuanwenbenDataGridViewX6 Then
+                CType(sender, DataGridViewTextBoxEditingControl).Text = yuanwenbenDataGridViewX6
+                CType(sender, DataGridViewTextBoxEditingControl).SelectAll()
+            End If
+
         ElseIf fuwuliebie = "DataGridViewX5" Then
 
             Dim tehbyecolumnindexDataGridViewX5 As Integer
@@ -616,7 +628,7 @@ Partial Public Class HYFunds
                                     ElseIf InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
 
                                         glishuzuDataGridViewX5 = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If glishuzuDataGridViewX5.Length > 1 Then
+                                        If glishuzuDataGridViewX5.Length > 1 Or e.KeyChar = "." Then
                                             e.Handled = True
                                         End If
 
