@@ -99,7 +99,9 @@ Partial Public Class HYFunds
                     myHash.Add("Remarks", "")
                 End If
                 myHash.Add("Recharge_classification", "充套餐")
-                myHash.Add("SHOPPING_GUIDE_NAME", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NAME"))
+                If SHOPPING_GUIDE_ID.SelectedItem IsNot Nothing Then
+                    myHash.Add("SHOPPING_GUIDE_NAME", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NAME"))
+                End If
                 myHash.Add("OPERATOR_ID", Me.Tag("ADMIN_ID"))
                 myHash.Add("data", Now.ToString)
                 If myMemberType = "跨店会员" Then
@@ -262,11 +264,10 @@ Partial Public Class HYFunds
         Dim mydt As New DataTable
         ' Single quotes are doubled so the number stays inside the SQL literal.
         mydt = mydb.Find("", "PRODUCT_NO='" & tcID.Replace("'", "''") & "' and PRODUCT_Type='服务'", "")
-        ' The row is added before the lookup, so a number with no matching service leaves a row
-        ' with empty cells.
-        DataGridViewX3.Rows.Add()
-        With DataGridViewX3.Rows.Item(myrowID)
-            If mydt.Rows.Count > 0 Then
+        ' A row is added only when the lookup finds the number.
+        If mydt.Rows.Count > 0 Then
+            DataGridViewX3.Rows.Add()
+            With DataGridViewX3.Rows.Item(myrowID)
                 .Cells(0).Value = mydt.Rows(0).Item("PRODUCT_NO").ToString
                 .Cells(1).Value = mydt.Rows(0).Item("PRODUCT_NAME").ToString
                 .Cells(2).Value = mydt.Rows(0).Item("GROUP_NAME").ToString
@@ -281,8 +282,8 @@ Partial Public Class HYFunds
                 .Cells(5).Value = "按套餐"
                 .Cells(6).Value = mydt.Rows(0).Item("PRODUCT_INFO_ID").ToString
                 .Cells(7).Value = mydt.Rows(0).Item("PRODUCT_GROUP_ID").ToString
-            End If
-        End With
+            End With
+        End If
     End Sub
     '判断所选服务项目是不是该套餐内的服务
     '手工输入时判断是否产品，一般用于手工输入判断时；传入一个单号“TCID2”
@@ -370,9 +371,10 @@ Partial Public Class HYFunds
         If DataGridViewX2.Rows.Count > 0 And DataGridViewX3.Rows.Count > 0 Then
             For jj = 0 To DataGridViewX3.Rows.Count - 1
                 For ii = 0 To DataGridViewX2.Rows.Count - 1
-                    ' Packages are matched to services by group name; the last matching pair over
-                    ' all rows sets the count and name used below.
-                    If DataGridViewX2.Item(1, ii).Value.ToString = DataGridViewX3.Item(2, jj).Value.ToString Then
+                    ' Packages are matched to services by group name: for a row index only that
+                    ' row's package, otherwise the last matching pair over all rows, sets the
+                    ' count and name used below.
+                    If (hang < 0 OrElse jj = hang) AndAlso DataGridViewX2.Item(1, ii).Value.ToString = DataGridViewX3.Item(2, jj).Value.ToString Then
                         taocancishu = Val(DataGridViewX2.Item(5, ii).Value)
                         str = DataGridViewX2.Item(1, ii).Value.ToString
 
@@ -413,6 +415,7 @@ Partial Public Class HYFunds
             e2 = CType(e.Control, DataGridViewTextBoxEditingControl)
 
             e2.SelectAll()
+            RemoveHandler e2.KeyPress, AddressOf Cells_KeyPress
             AddHandler e2.KeyPress, AddressOf Cells_KeyPress
             key2 = AddressOf Me.control_TextChanged
         Catch
