@@ -49,11 +49,12 @@ Partial Public Class HYFunds
                 DataGridViewX3.Item(a, b).Value = 0
             End If
             If InStr(DataGridViewX3.Item(a, b).Value, "-") > 0 Then
+                c1 = 0
                 c = 1
                 Do While c <> 0
                     c = c + 1
-                    ' c1 still holds the zero count from above, so it adds to the minus count
-                    ' here. Any count of 1 or more rejects the entry and resets it to 0.
+                    ' c1 counts only the minus signs found here. Any count of 1 or more rejects
+                    ' the entry and resets it to 0.
                     c = InStr(c, a1, "-", vbTextCompare)
                     If c <> 0 Then c1 = c1 + 1
                 Loop
@@ -83,13 +84,13 @@ Partial Public Class HYFunds
         Dim a As String = ""
         If DataGridViewX3.SelectedRows.Count > 0 Then
             ' The name is kept before the row is removed, for the message below. With no selection
-            ' it stays empty, and the message below still replaces the error text when rows
-            ' remain.
+            ' the error text is shown and the sub returns.
             a = DataGridViewX3.SelectedRows(0).Cells(2).Value
             DataGridViewX3.Rows.Remove(DataGridViewX3.SelectedRows(0))
         Else
             zhuangtailan.Text = "未选择服务项目，请选择后再重试！"
             zhuangtailan.ForeColor = Color.Red
+            Exit Sub
         End If
         If DataGridViewX3.Rows.Count > 0 Then
             zhuangtailan.Text = "您的套餐(" & a & ")总次数还剩余：" & chaxuncishu(-1) & "次"
@@ -142,10 +143,10 @@ Partial Public Class HYFunds
                 ' For cross-branch members only MK.UpdateSQL runs. Local members are updated
                 ' through db.Update as well.
                 If myMemberType = "跨店会员" Then
-                    MK.UpdateSQL("CHARGE_COUNT", newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & "and Recharge_classification='按套餐'", CurrMember.Item("Branch_Office"), True)
+                    MK.UpdateSQL("CHARGE_COUNT", newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & " and Recharge_classification='按套餐'", CurrMember.Item("Branch_Office"), True)
                 Else
-                    db.Update(newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & "and Recharge_classification='按套餐'")
-                    MK.UpdateSQL("CHARGE_COUNT", newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & "and Recharge_classification='按套餐'", "", False)
+                    db.Update(newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & " and Recharge_classification='按套餐'")
+                    MK.UpdateSQL("CHARGE_COUNT", newItemtaocan, "PRODUCT_INFO_ID=" & OrderItem.Item("PRODUCT_INFO_ID") & " and Member_ID= " & OrderItem.Item("MEMBER_ID") & " and Recharge_classification='按套餐'", "", False)
                 End If
             End If
             newItemtaocan = Nothing
