@@ -24,14 +24,15 @@ Partial Public Class HYFunds
             ElseIf zsdanlie = 3 Then '赠送次数
                 qudiaobuguifanzzs2(3, zshang) '替换不规范字符'
                 If DataGridViewX5.Rows.Count > 0 Then
-                    ' A negative result from chaxuncishu means more visits were typed than
-                    ' were bought. The message is shown and the cell is overwritten.
-                    If chaxuncishu(-1) >= 0 Then
+                    ' A negative result from zschaxuncishu means the gift services below use
+                    ' more visits than were typed. The message is shown and the cell is set
+                    ' back to the visits used (zssum2).
+                    If zschaxuncishu(-1) >= 0 Then
                         zhuangtailan.Text = "您的套餐(" & DataGridViewX6.Item(1, zshang).Value & ")总次数还剩余：" & zschaxuncishu(-1) & "次"
                         zhuangtailan.ForeColor = System.Drawing.Color.Blue
                     Else
                         MsgBox("   输入套餐(" & DataGridViewX6.Item(1, zshang).Value & ")购买次数不足，请重新输入！   ", MsgBoxStyle.Information, "输入错误")
-                        DataGridViewX6.Item(5, zshang).Value = sum2
+                        DataGridViewX6.Item(3, zshang).Value = zssum2
                     End If
 
                 End If
@@ -50,6 +51,7 @@ Partial Public Class HYFunds
             Dim textBox1 As TextBox = CType(CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl, TextBox)
             Dim cells As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             cells.SelectAll()
+            RemoveHandler cells.KeyPress, AddressOf Cells_KeyPress
             AddHandler cells.KeyPress, AddressOf Cells_KeyPress
             Dim e1 As New EventHandler(AddressOf control_TextChanged)
         Catch
@@ -112,6 +114,7 @@ Partial Public Class HYFunds
             ' inside the number, e.g. "5-3", resets the cell to 0 with a message.
             If InStr(DataGridViewX6.Item(a, b).Value, "-") > 0 Then
                 c = 1
+                z = 0
                 While c <> 0
                     c += 1
                     c = InStr(c, d, "-", CompareMethod.Text)
@@ -182,7 +185,7 @@ Partial Public Class HYFunds
                 ' A gift already on record is topped up rather than replaced. The new value is
                 ' the grid value plus the earlier total, e.g. 3 visits typed and 5 on record
                 ' store 8.
-                ht.Add("Subscription_money", CLng(dr.Cells(2).Value) + zsjinge)
+                ht.Add("Subscription_money", CDbl(dr.Cells(2).Value) + zsjinge)
                 ht.Add("Package_number_of", CLng(dr.Cells(3).Value) + zscishu)
 
                 If myMemberType = "跨店会员" Then
@@ -277,7 +280,7 @@ Partial Public Class HYFunds
             For a = 0 To NO
                 If bccf(a, 1) = huiyuanID.ToString And bccf(a, 0) = feileiID.ToString And bccf(a, 10) = "赠送" Then  ''该会员已经赠送过项目
                     zscishu = CInt(bccf(a, 7))
-                    zsjinge = CInt(bccf(a, 6))
+                    zsjinge = CDbl(bccf(a, 6))
                     TAOCANZS = True '该会员已经赠送过项目
                 End If
             Next
@@ -385,8 +388,8 @@ Partial Public Class HYFunds
         Next
     End Sub
     ''' <summary>
-    ''' The row is added before the lookup, so a number with no matching service product leaves
-    ''' a blank row.
+    ''' A row is added only when the number matches a service product; otherwise nothing is
+    ''' added.
     ''' </summary>
     Public Sub zengsongtaocan(ByVal tcID As String)
         Dim aa As Integer
@@ -395,6 +398,7 @@ Partial Public Class HYFunds
         ' Quotes are doubled so a product number containing an apostrophe stays inside the SQL
         ' literal.
         dt2 = mydb.Find("", "PRODUCT_NO='" & Replace(tcID, "'", "''") & "' and PRODUCT_Type='服务'", "")
+        If dt2.Rows.Count = 0 Then Exit Sub
         DataGridViewX5.Rows.Add()
         Dim drx As DataGridViewRow = DataGridViewX5.Rows(aa)
         If dt2.Rows.Count > 0 Then

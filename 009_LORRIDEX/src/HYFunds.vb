@@ -190,9 +190,9 @@ Partial Public Class HYFunds
     Private TAOCANZS As Boolean
     Private zscishu As Integer = 0
     ''' <summary>
-    ''' Whole numbers only, rounded the same way as TCjinge.
+    ''' The earlier gift amount on record, decimals kept.
     ''' </summary>
-    Private zsjinge As Integer = 0
+    Private zsjinge As Double = 0
 
 
     ''' <summary>
