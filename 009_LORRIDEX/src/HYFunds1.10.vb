@@ -24,13 +24,13 @@ Partial Public Class HYFunds1
                 Call qudiaobuguifanzzs2(3, zshang)
                 If DataGridViewX5.Rows.Count > 0 Then
                     ' Count edits are checked only while DataGridViewX5 has rows. A negative
-                    ' chaxuncishu(-1) result is reported as not enough uses left.
-                    If chaxuncishu(-1) >= 0 Then '检查套餐次数
+                    ' zschaxuncishu(-1) result is reported as not enough uses left.
+                    If zschaxuncishu(-1) >= 0 Then '检查套餐次数
                         Me.zhuangtailan.Text = "您的套餐(" & DataGridViewX6(1, zshang).Value & ")总次数还剩余：" & zschaxuncishu(-1) & "次"
                         Me.zhuangtailan.ForeColor = Color.Blue
                     Else
                         MsgBox("   输入套餐(" & DataGridViewX6(1, zshang).Value & ")购买次数不足，请重新输入！   ", MsgBoxStyle.Information, "输入错误")
-                        DataGridViewX6(5, zshang).Value = sum2
+                        DataGridViewX6(3, zshang).Value = zssum2
                     End If
                 End If
             End If
@@ -43,6 +43,7 @@ Partial Public Class HYFunds1
             Dim objTextBox As TextBox = CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl
             Dim txt As DataGridViewTextBoxEditingControl = e.Control
             txt.SelectAll()
+            RemoveHandler txt.KeyPress, AddressOf Cells_KeyPress
             AddHandler txt.KeyPress, AddressOf Cells_KeyPress
             Dim MyHandler As EventHandler = New EventHandler(AddressOf control_TextChanged)
         Catch ex As Exception
@@ -97,6 +98,7 @@ Partial Public Class HYFunds1
             If InStr(DataGridViewX6(a, b).Value, "-", CompareMethod.Binary) > 0 Then
                 ' The "-" count reads the text as typed and also starts at its second character,
                 ' so "5-3" is rejected and the cell is reset to 0.
+                sum1 = 0
                 pos1 = 1
                 While pos1 <> 0
                     pos1 += 1
@@ -160,9 +162,9 @@ Partial Public Class HYFunds1
             Else
                 lsparams = New Hashtable
                 ' New totals are the typed values plus the stored ones: stored 100 and 3 times
-                ' plus typed 50 and 2 gives 150 and 5. CLng rounds half to even, so a typed 12.5
-                ' counts as 12.
-                lsparams.Add("Subscription_money", CLng(row.Cells(2).Value) + zsjinge)
+                ' plus typed 50 and 2 gives 150 and 5. The amount keeps its decimals, so a typed
+                ' 12.5 counts as 12.5.
+                lsparams.Add("Subscription_money", CDec(row.Cells(2).Value) + zsjinge)
                 lsparams.Add("Package_number_of", CLng(row.Cells(3).Value) + zscishu)
                 If myMemberType = "跨店会员" Then
                     MK.UpdateSQL("Package_table", lsparams, "PRODUCT_GROUP_ID=" & row.Cells(5).Value & " and Member_ID= '" & CurrMember.Item("Member_ID") & "'and Recharge_classification='赠送'", CurrMember.Item("Branch_Office"), True)
@@ -356,6 +358,7 @@ Partial Public Class HYFunds1
         ' Quotes are doubled so a typed number cannot end the SQL literal. Only service-type
         ' products match.
         dtb = mydb.Find("", "PRODUCT_NO='" & Replace(tcID, "'", "''") & "' and PRODUCT_Type='" & "服务" & "'", "")
+        If dtb.Rows.Count = 0 Then Exit Sub
         DataGridViewX5.Rows.Add()
         With DataGridViewX5.Rows(i)
             If dtb.Rows.Count > 0 Then

@@ -36,7 +36,7 @@ Partial Public Class HYFunds1
     Private WithEvents Selectfuwu1 As New Selectfuwu
     Private zscf As Boolean = False
     Private zscishu As Integer = 0
-    Private zsjinge As Integer = 0
+    Private zsjinge As Double = 0
     Private WithEvents taocanxuanze2 As New taocanxuanze
     Dim panduanzstaocan As Boolean = False
     Private BHNOZS As String = ""
