@@ -39,6 +39,7 @@ Partial Public Class HYFunds1
             Dim tb As TextBox = CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl
             Dim e1 As DataGridViewTextBoxEditingControl = e.Control
             e1.SelectAll()
+            RemoveHandler e1.KeyPress, AddressOf Cells_KeyPress
             AddHandler e1.KeyPress, AddressOf Cells_KeyPress
             Dim handel As EventHandler = New EventHandler(AddressOf control_TextChanged)
         Catch ex As Exception
@@ -89,6 +90,7 @@ Partial Public Class HYFunds1
                 DataGridViewX5.Item(a, b).Value = 0
             End If
             If InStr(DataGridViewX5.Item(a, b).Value, "-") > 0 Then
+                ii1 = 0
                 kongge1 = 1
                 Do While kongge1 <> 0
                     kongge1 = kongge1 + 1
@@ -116,11 +118,11 @@ Partial Public Class HYFunds1
         k = 0
         yaochaxun = ""
         If DataGridViewX6.Rows.Count > 0 And DataGridViewX5.Rows.Count > 0 Then
-            ' When several grid rows match a package, the last match sets the total and the
-            ' package name counted below.
+            ' For a row index only that row is matched. Otherwise, when several grid rows match
+            ' a package, the last match sets the total and the package name counted below.
             For k6 = 0 To DataGridViewX5.Rows.Count - 1
                 For i11 = 0 To DataGridViewX6.Rows.Count - 1
-                    If DataGridViewX6.Item(1, i11).Value.ToString = DataGridViewX5.Item(2, k6).Value.ToString Then
+                    If DataGridViewX6.Item(1, i11).Value.ToString = DataGridViewX5.Item(2, k6).Value.ToString And (hang < 0 Or k6 = hang) Then
                         i1 = Val(DataGridViewX6.Item(3, i11).Value)
                         yaochaxun = DataGridViewX6.Item(1, i11).Value.ToString
                     End If
@@ -157,6 +159,7 @@ Partial Public Class HYFunds1
         Else
             zhuangtailan.Text = "未选择服务项目，请选择后再重试！"
             zhuangtailan.ForeColor = Color.Red
+            Exit Sub
         End If
         If DataGridViewX5.Rows.Count > 0 Then
             zhuangtailan.Text = "您的套餐(" & qufuwunames1 & ")总次数还剩余：" & zschaxuncishu(-1) & "次"
@@ -204,8 +207,8 @@ Partial Public Class HYFunds1
                 End If
                 '存在更新次数
             Else
-                ' The new count is TAOCANDANCI plus this entry's count. Example: 5 + 3 = 8.
-                parm.Add("LEAVING_DEAL_TIMES", CLng(TAOCANDANCI) + OrderItem("LEAVING_DEAL_TIMES"))
+                ' The new count is ZENGSONGDANCI plus this entry's count. Example: 5 + 3 = 8.
+                parm.Add("LEAVING_DEAL_TIMES", CLng(ZENGSONGDANCI) + OrderItem("LEAVING_DEAL_TIMES"))
                 If myMemberType = "跨店会员" Then
                     ' For a member of another branch only the branch table is updated; otherwise
                     ' both the local table and MK.UpdateSQL are written.
