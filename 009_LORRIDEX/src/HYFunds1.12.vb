@@ -200,15 +200,15 @@ Partial Public Class HYFunds1
                     fenjieduan(zongjia)
                     tichejine = (tichebilie / 100) * zongjia
                 ElseIf dtd.Rows(ii).Item("Commission_type").ToString = "3" Then
-                    If Not dtd.Rows(0).Item("Amount").ToString = "" And Not dtd.Rows(0).Item("A_fixed_amount").ToString = "" Then
+                    If Not dtd.Rows(ii).Item("Amount").ToString = "" And Not dtd.Rows(ii).Item("A_fixed_amount").ToString = "" Then
                         ' The base is paid at Amount%, and only the excess is tiered. The tier is
                         ' chosen by the excess, not the total. For example, a base of 1000 at 10%
                         ' and a total of 3000 with 2000 in a 5% tier gives 100 + 100 = 200.
-                        If dtd.Rows(0).Item("A_fixed_amount") < zongjia Then
-                            fenjieduan(zongjia - dtd.Rows(0).Item("A_fixed_amount"))
-                            tichejine = dtd.Rows(0).Item("A_fixed_amount") * (dtd.Rows(0).Item("Amount") / 100) + (tichebilie / 100) * (zongjia - dtd.Rows(0).Item("A_fixed_amount"))
+                        If dtd.Rows(ii).Item("A_fixed_amount") < zongjia Then
+                            fenjieduan(zongjia - dtd.Rows(ii).Item("A_fixed_amount"))
+                            tichejine = dtd.Rows(ii).Item("A_fixed_amount") * (dtd.Rows(ii).Item("Amount") / 100) + (tichebilie / 100) * (zongjia - dtd.Rows(ii).Item("A_fixed_amount"))
                         Else
-                            tichejine = zongjia * (dtd.Rows(0).Item("Amount") / 100)
+                            tichejine = zongjia * (dtd.Rows(ii).Item("Amount") / 100)
                         End If
                     End If
                 Else
