@@ -17,7 +17,7 @@ Partial Public Class HYFunds1
             If Len(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)") <= 15 Then
                 TAOCANIEN = TAOCANIEN & row2.Cells(0).Value & "(所属套餐：" & row2.Cells(2).Value & ")" & vbCrLf & row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)" & "            " & row2.Cells(4).Value & "次" & vbCrLf
             Else
-                TAOCANIEN = TAOCANIEN & row2.Cells(0).Value & "(所属套餐：" & row2.Cells(2).Value & ")" & vbCrLf & Mid(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)" & vbCrLf, 1, 15) & Mid(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)" & vbCrLf, 16, Len(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)") - 15) & "             " & row2.Cells(4).Value & "次" & vbCrLf
+                TAOCANIEN = TAOCANIEN & row2.Cells(0).Value & "(所属套餐：" & row2.Cells(2).Value & ")" & vbCrLf & Mid(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)", 1, 15) & vbCrLf & Mid(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)", 16, Len(row2.Cells(1).Value & "(单价：" & row2.Cells(3).Value & "元)") - 15) & "             " & row2.Cells(4).Value & "次" & vbCrLf
             End If
         Next
         Return TAOCANIEN
@@ -39,7 +39,7 @@ Partial Public Class HYFunds1
                 If Len(row2.Cells(1).Value) <= 15 Then
                     ZENGSONG = ZENGSONG & row2.Cells(0).Value & vbCrLf & "  " & row2.Cells(1).Value & vbCrLf & "   " & row2.Cells(2).Value & "元   " & row2.Cells(3).Value & "次" & vbCrLf
                 Else
-                    ZENGSONG = ZENGSONG & row2.Cells(0).Value & vbCrLf & "  " & Mid(row2.Cells(1).Value & vbCrLf, 1, 15) & Mid(row2.Cells(1).Value & vbCrLf, 16, Len(row2.Cells(1).Value) - 15) & "   " & row2.Cells(2).Value & "元   " & row2.Cells(3).Value & "次" & vbCrLf
+                    ZENGSONG = ZENGSONG & row2.Cells(0).Value & vbCrLf & "  " & Mid(row2.Cells(1).Value, 1, 15) & vbCrLf & Mid(row2.Cells(1).Value, 16, Len(row2.Cells(1).Value) - 15) & vbCrLf & "   " & row2.Cells(2).Value & "元   " & row2.Cells(3).Value & "次" & vbCrLf
                 End If
             End If
         Next
