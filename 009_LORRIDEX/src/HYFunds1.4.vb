@@ -77,10 +77,13 @@ Partial Public Class HYFunds1
     End Sub
     Public Sub jisuan(ByVal qk As Double)
         If DataGridViewX4.Rows.Count > 0 Then
+            DEAL_TIMES_Money.Text = 0
+            Owe_Money.Text = Val(taocanqiaokuan.Text)
+            LEAVING_DEAL_TIMES.Text = 0
             For i As Integer = 0 To DataGridViewX4.Rows.Count - 1
                 DEAL_TIMES_Money.Text = Val(DEAL_TIMES_Money.Text) + DataGridViewX4.Item(4, i).Value
                 Owe_Money.Text = Val(Owe_Money.Text) + DataGridViewX4.Item(5, i).Value
-                LEAVING_DEAL_TIMES.Text = Val(LEAVING_DEAL_TIMES.Text) - DataGridViewX4.Item(6, i).Value
+                LEAVING_DEAL_TIMES.Text = Val(LEAVING_DEAL_TIMES.Text) + DataGridViewX4.Item(6, i).Value
             Next
 
             ' Amount paid is the service amounts plus shishoutaocan, balance and bonus. For
@@ -268,8 +271,11 @@ Partial Public Class HYFunds1
             Dim txtControl As DataGridViewTextBoxEditingControl = DirectCast(e.Control, DataGridViewTextBoxEditingControl)
             ' The old value is selected so that typing replaces it.
             txtControl.SelectAll()
+            RemoveHandler txtControl.KeyPress, AddressOf Cells_KeyPress
             AddHandler txtControl.KeyPress, AddressOf Cells_KeyPress
             Dim textHandler As EventHandler = New EventHandler(AddressOf control_TextChanged)
+            RemoveHandler txtControl.TextChanged, textHandler
+            AddHandler txtControl.TextChanged, textHandler
         Catch
 
         End Try
