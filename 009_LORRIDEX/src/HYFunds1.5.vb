@@ -74,7 +74,7 @@ Partial Public Class HYFunds1
                                     ' point, "75", already has two characters.
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
                                         Dim bbb As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If bbb.Length > 1 Then
+                                        If bbb.Length > 1 Or e.KeyChar = "." Then
                                             e.Handled = True
                                         End If
                                     End If
@@ -88,7 +88,8 @@ Partial Public Class HYFunds1
                     End If
                 Else
                     ' With no point yet and a minus present, digits and "." are allowed but no
-                    ' second "-". With neither present, digits, "." and "-" are all allowed.
+                    ' second "-". With neither present, digits and "." are allowed, and "-" only at
+                    ' the start.
                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split("-").Length >= 2 Then
                         If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                             If Char.IsNumber(e.KeyChar) = False Then
@@ -100,7 +101,7 @@ Partial Public Class HYFunds1
                             End If
                         End If
                     Else
-                        If Char.IsNumber(e.KeyChar) = False And e.KeyChar <> "." And e.KeyChar <> "-" Then
+                        If Char.IsNumber(e.KeyChar) = False And e.KeyChar <> "." And (e.KeyChar <> "-" Or CType(sender, DataGridViewTextBoxEditingControl).SelectionStart > 0) Then
                             e.Handled = True
                         End If
                     End If
@@ -121,9 +122,9 @@ Partial Public Class HYFunds1
                 ccc = Cell.ColumnIndex
             Next
 
-            ' Unlike DataGridViewX4, the clear runs before the key is checked. In any column of
-            ' this grid, a key that is then refused still empties a fully selected cell.
-            If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
+            ' As in DataGridViewX4, the clear runs only for keys that the column would accept, so
+            ' a refused key leaves a fully selected cell as it was.
+            If (ccc < 2 Or ccc > 6 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or (e.KeyChar = "." And ccc <> 5) Or (e.KeyChar = "-" And (ccc = 2 Or ccc = 4 Or ccc = 6))) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
             ' Columns 2, 4 and 6 take signed money values with up to two decimals, by the same
@@ -223,14 +224,14 @@ Partial Public Class HYFunds1
                     e.KeyChar = ""
                 Else
                     ' With a point present, any key but Backspace is refused once two decimals
-                    ' exist, and a second "." is refused while nothing follows the point. For
-                    ' example, "5." refuses "." and takes "2", and "5.25" then refuses everything.
+                    ' exist, and a second "." is always refused. For example, "5." refuses "."
+                    ' and takes "2", and "5.25" then refuses everything.
                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 Then
                             If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                                 Dim c As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
                                 If c.ToString <> "" Then
-                                    If c.Length > 1 Then
+                                    If c.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
                                 ElseIf c.ToString = "" And e.KeyChar = "." Then
@@ -316,7 +317,7 @@ Partial Public Class HYFunds1
                                     Else
                                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
                                             Dim ffff As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                            If ffff.Length > 1 Then
+                                            If ffff.Length > 1 Or e.KeyChar = "." Then
                                                 e.Handled = True
                                             End If
                                         End If
@@ -362,12 +363,12 @@ Partial Public Class HYFunds1
             End If
         ElseIf fuwuliebie = "DataGridViewX6" Then
             ' As for DataGridViewX2, the column comes from the last selected cell, and the clear
-            ' below runs for every column before any key is checked.
+            ' below runs only for keys that the column would accept.
             Dim ggg As Integer
             For Each Cell As DataGridViewCell In CType(DataGridViewX6, DataGridView).SelectedCells
                 ggg = Cell.ColumnIndex
             Next
-            If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
+            If (ggg < 2 Or ggg > 3 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or ((e.KeyChar = "." Or e.KeyChar = "-") And ggg = 2)) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
             ' Column 2 is signed money with up to two decimals, and column 3 takes whole numbers
@@ -521,7 +522,7 @@ Partial Public Class HYFunds1
                                     Else
                                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
                                             Dim lll As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                            If lll.Length > 1 Then
+                                            If lll.Length > 1 Or e.KeyChar = "." Then
                                                 e.Handled = True
                                             End If
                                         End If
