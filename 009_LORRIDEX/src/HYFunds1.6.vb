@@ -243,7 +243,7 @@ Partial Public Class HYFunds1
                 ElseIf qiankuan_1.Value - CurrMember("Owe_Money") = 0 Then
                     ht.Add("Owe_Money", 0) '剩余金额充值到会员卡内
                 Else
-                    If BALANCE.Text - CurrMember("Owe_Money") < 0 Then
+                    If qiankuan_1.Value - CurrMember("Owe_Money") < 0 Then
                         If MsgBox("[支付欠款金额]小于[欠款]，是否需要继续？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "会员欠款支付") = vbYes Then
                             ' Partial payment leaves the rest owing, e.g. 30 owed and 10 paid
                             ' saves 20.
