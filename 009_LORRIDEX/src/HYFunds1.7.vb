@@ -53,9 +53,9 @@ Partial Public Class HYFunds1
     End Sub
 
     Public Sub chaxuncunzai()
-        ' With DataGridViewX3 empty the flag is not reset and keeps its value from the last call.
+        ' The flag is reset first, so with DataGridViewX3 empty it stays False.
+        chaxuncunzai1 = False
         If DataGridViewX3.Rows.Count > 0 Then
-            chaxuncunzai1 = False
             Dim i As Integer
             For i = 0 To DataGridViewX3.Rows.Count - 1
                 ' The caller must ensure a selected row. Column 1 of DataGridViewX2 holds the
@@ -237,6 +237,7 @@ Partial Public Class HYFunds1
             Dim tb = CType(CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl, TextBox)
             Dim tbb = CType(e.Control, DataGridViewTextBoxEditingControl)
             tbb.SelectAll()
+            RemoveHandler tbb.KeyPress, AddressOf Cells_KeyPress
             AddHandler tbb.KeyPress, AddressOf Cells_KeyPress
 
             Dim fdr2 As New System.EventHandler(AddressOf control_TextChanged)
@@ -286,10 +287,11 @@ Partial Public Class HYFunds1
             ElseIf DataGridViewX2(a, b).Value.ToString = "-0" Then
                 DataGridViewX2(a, b).Value = 0
             End If
-            ' num is not reset after the zero count, so a negative value that also had zeros, such
-            ' as "-50", is rejected here. The scan reads the text as typed and starts at the
+            ' num is reset after the zero count, so a negative value that also had zeros, such
+            ' as "-50", is accepted here. The scan reads the text as typed and starts at the
             ' second character.
             If InStr(DataGridViewX2(a, b).Value, "-") > 0 Then
+                num = 0
                 k = 1
                 While k <> 0
                     k = k + 1
