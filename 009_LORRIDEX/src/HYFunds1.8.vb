@@ -97,7 +97,7 @@ Partial Public Class HYFunds1
                     htbaocun.Add("Remarks", "")
                 End If
                 htbaocun.Add("Recharge_classification", "充套餐")
-                htbaocun.Add("SHOPPING_GUIDE_NAME", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NAME"))
+                If SHOPPING_GUIDE_ID.SelectedItem IsNot Nothing Then htbaocun.Add("SHOPPING_GUIDE_NAME", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NAME"))
                 htbaocun.Add("OPERATOR_ID", caozuoyuan1)
                 htbaocun.Add("data", Now.ToString)
                 If myMemberType = "跨店会员" Then htbaocun.Add("Branch_Office1", CurrMember("Branch_Office").ToString)
@@ -279,11 +279,11 @@ Partial Public Class HYFunds1
         Dim mydt As DataTable
         mydt = New DataTable
         mydt = mydb.Find("", "PRODUCT_NO='" & Replace(tcID, "'", "''") & "' and PRODUCT_Type='服务'", "")
-        ' The row is added before the lookup, so an unknown code still leaves an empty row.
-        DataGridViewX3.Rows.Add()
+        ' A row is added only when the lookup finds the code.
         Dim dgr As DataGridViewRow
-        dgr = DataGridViewX3.Rows(hang)
         If mydt.Rows.Count > 0 Then
+            DataGridViewX3.Rows.Add()
+            dgr = DataGridViewX3.Rows(hang)
             dgr.Cells(0).Value = mydt.Rows(0)("PRODUCT_NO").ToString
             dgr.Cells(1).Value = mydt.Rows(0)("PRODUCT_NAME").ToString
             dgr.Cells(2).Value = mydt.Rows(0)("GROUP_NAME").ToString
@@ -394,7 +394,7 @@ Partial Public Class HYFunds1
                 For j = 0 To DataGridViewX2.Rows.Count - 1 Step +1
                     ' DGV2 column 1 is matched against DGV3 column 2, and zjine takes the bought
                     ' uses from DGV2 column 5.
-                    If DataGridViewX2.Item(1, j).Value.ToString = DataGridViewX3.Item(2, k).Value.ToString Then
+                    If (hang < 0 OrElse k = hang) AndAlso DataGridViewX2.Item(1, j).Value.ToString = DataGridViewX3.Item(2, k).Value.ToString Then
                         zjine = Val(DataGridViewX2.Item(5, j).Value)
                         biaotai = DataGridViewX2.Item(1, j).Value.ToString()
                     End If
@@ -429,6 +429,7 @@ Partial Public Class HYFunds1
             Dim Vtextbox As TextBox = CType(sender, DataGridView).CurrentCell.DataGridView.EditingControl
             Dim editingcontrol As DataGridViewTextBoxEditingControl = e.Control
             editingcontrol.SelectAll()
+            RemoveHandler editingcontrol.KeyPress, AddressOf Cells_KeyPress
             AddHandler editingcontrol.KeyPress, AddressOf Cells_KeyPress
             Dim textChangedHandler As New EventHandler(AddressOf control_TextChanged)
         Catch
