@@ -96,6 +96,7 @@ Partial Public Class HYFunds1
         Else
             zhuangtailan.Text = "未选择服务项目，请选择后再重试！"
             zhuangtailan.ForeColor = Color.Red
+            Exit Sub
         End If
         If DataGridViewX3.Rows.Count > 0 Then
             zhuangtailan.Text = "您的套餐(" & str & ")总次数还剩余：" & chaxuncishu(-1) & "次"
@@ -149,7 +150,7 @@ Partial Public Class HYFunds1
                 ' here.
                 CCOUNtTable.Add("LEAVING_DEAL_TIMES", TAOCANDANCI + OrderItem("LEAVING_DEAL_TIMES"))
                 Dim taocanWhere As String
-                taocanWhere = "PRODUCT_INFO_ID=" & IdText(OrderItem("PRODUCT_INFO_ID")) & " and Member_ID= " & IdText(OrderItem("MEMBER_ID")) & "and Recharge_classification='按套餐'"
+                taocanWhere = "PRODUCT_INFO_ID=" & IdText(OrderItem("PRODUCT_INFO_ID")) & " and Member_ID= " & IdText(OrderItem("MEMBER_ID")) & " and Recharge_classification='按套餐'"
                 If myMemberType = "跨店会员" Then
                     MK.UpdateSQL("CHARGE_COUNT", CCOUNtTable, taocanWhere, CurrMember("Branch_Office"), True)
                 Else
