@@ -582,6 +582,7 @@ Public Class HelperClass
     Public Shared Sub SaveDataToExcel(ByVal list As ListView, ByVal path As String)
         Dim ex As New Excel.Application
         Dim work As Excel.Workbook = ex.Workbooks.Add(True)
+        Try
         Dim i, j, k As Integer
         ex.Visible = False
         Dim columns As Integer
@@ -605,10 +606,12 @@ Public Class HelperClass
 
         Next
         work.SaveAs(path)
-        ' The workbook is closed after saving, and Quit then ends the Excel instance this method
+        Finally
+        ' The workbook is closed, saved or not, and Quit then ends the Excel instance this method
         ' started.
-        work.Close()
+        work.Close(False)
         ex.Quit()
+        End Try
         MessageBox.Show("保存成功!")
 
     End Sub
