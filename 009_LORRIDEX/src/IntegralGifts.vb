@@ -47,6 +47,7 @@ Public Class IntegralGifts
         h.Add("STOCK_NUM", STOCK_NUM1.Value)
 
         mydb.Add(h)
+        GIFTS_ID1.Text = ""
         LoadProductList()
         ' The new row's GIFTS_ID is only known after the insert, so it is read back by GIFTS_NO,
         ' which the check above keeps unique. It is added to h after mydb.Add, so the insert
@@ -109,6 +110,10 @@ Public Class IntegralGifts
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        If GIFTS_ID1.Text.Trim.Length = 0 Then
+            MsgBox("    请选择要修改的礼品！   ", MsgBoxStyle.Information, "礼品管理")
+            Exit Sub
+        End If
         If GIFTS_NO1.Text.Trim.Length = 0 Then
             MsgBox("    请输入礼品编号！   ", MsgBoxStyle.Information, "礼品管理")
             GIFTS_NO1.Focus()
@@ -169,12 +174,12 @@ Public Class IntegralGifts
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        If GIFTS_NO1.Text.ToString = "" Then
+        If GIFTS_ID1.Text.Trim = "" Then
             MsgBox("    请请选择要删除的产品！   ", MsgBoxStyle.Information, "礼品管理")
             Exit Sub
         End If
         If MsgBox("    您确定要删除该商品！   ", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "礼品管理") = MsgBoxResult.Ok Then
-            ' The row is removed by the hidden GIFTS_ID, not by the code checked above.
+            ' The row is removed by the hidden GIFTS_ID checked above, not by the code.
             mydb.Delete("GIFTS_ID=" & GIFTS_ID1.Text)
             MK.DeleteSQL("Gifts_INFO", "GIFTS_ID=" & GIFTS_ID1.Text, "")
             LoadProductList()
