@@ -115,6 +115,7 @@ Public Module MK
     Private Const GENERIC_WRITE As Integer = &H40000000
     Private Const OPEN_EXISTING As Integer = 3
     Public Declare Function CreateFile Lib "kernel32" Alias "CreateFileA" (ByVal lpFileName As String, ByVal dwDesiredAccess As Integer, ByVal dwShareMode As Integer, ByVal lpSecurityAttributes As Integer, ByVal dwCreationDisposition As Integer, ByVal dwFlagsAndAttributes As Integer, ByVal hTemplateFile As Integer) As IntPtr
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As IntPtr) As Boolean
     Private yhflag As Object = 0
     Public DbName As String = Application.StartupPath & "\MkData.mdb"
     Public Connstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DbName
@@ -146,7 +147,7 @@ Public Module MK
                         If PrtPtr.ToInt32 = -1 Then
                             MsgBox("没有打开钱箱,没有连接打印机或者打印机端口不对,请检查设置！")
                         Else
-                            Dim MyIOStream As FileStream = New FileStream(PrtPtr, FileAccess.ReadWrite)
+                            Dim MyIOStream As FileStream = New FileStream(PrtPtr, FileAccess.ReadWrite, False)
                             Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                             Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                             MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -154,7 +155,7 @@ Public Module MK
                             MyIOStream.Close()
                         End If
                     Else
-                        Dim MyIOStream As FileStream = New FileStream(MOChar, FileAccess.ReadWrite)
+                        Dim MyIOStream As FileStream = New FileStream(MOChar, FileAccess.ReadWrite, False)
                         Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                         Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                         MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -162,7 +163,7 @@ Public Module MK
                         MyIOStream.Close()
                     End If
                 Else
-                    Dim MyIOStream As FileStream = New FileStream(MRptr, FileAccess.ReadWrite)
+                    Dim MyIOStream As FileStream = New FileStream(MRptr, FileAccess.ReadWrite, False)
                     Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                     Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                     MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -178,6 +179,10 @@ Public Module MK
             End If
         Catch
             MsgBox("没有打开钱箱,没有连接打印机或者打印机端口不对,请检查设置！")
+        Finally
+            If MRptr.ToInt32 <> -1 Then CloseHandle(MRptr)
+            If MOChar.ToInt32 <> -1 Then CloseHandle(MOChar)
+            If PrtPtr.ToInt32 <> -1 Then CloseHandle(PrtPtr)
         End Try
 
     End Function
@@ -936,7 +941,7 @@ Public Module MK
 #Region "生成自定义订单号---返回订单号字符串"
     Public Function CreateFormNo() As String
         Dim returnstr As String
-        returnstr = Now.Year.ToString & Now.Month.ToString & Now.Day.ToString & Now.Hour.ToString & Now.Minute.ToString & Now.Second.ToString & Now.Millisecond.ToString
+        returnstr = Now.ToString("yyyyMMddHHmmssfff")
         Return returnstr
     End Function
 #End Region
@@ -1053,6 +1058,7 @@ Public Module MK
         Dim myWorksbooks As Microsoft.Office.Interop.Excel.Workbook
         Dim myWorksheets As Microsoft.Office.Interop.Excel.Worksheet
         myExecl = New Microsoft.Office.Interop.Excel.Application
+        Try
         myWorksbooks = myExecl.Workbooks.Add
         myWorksheets = myWorksbooks.Worksheets(1)
         Dim r, c As Integer
@@ -1068,7 +1074,10 @@ Public Module MK
 
         myWorksheets = Nothing
         myWorksbooks = Nothing
-        myExecl.Quit()
+        Finally
+            myExecl.DisplayAlerts = False
+            myExecl.Quit()
+        End Try
         myExecl = Nothing
         MsgBox("  数据导出成功！  ", MsgBoxStyle.Information, "数据导出")
     End Sub
@@ -1250,7 +1259,7 @@ Public Module MK
         Dim where As String
         Dim dt As DataTable
         where = "  Day(BIRTHDAY_YEAR)=day(date()) and month(BIRTHDAY_YEAR)=month(date()) and (Calendar_Judgment is null or Calendar_Judgment='0') "
-        dt = MEMBER.Find("", where & "Or Lunar_Calendar='" & Tday.nlgl(Now, False, False) & "'", " ")
+        dt = MEMBER.Find("", where & "Or (Lunar_Calendar='" & Tday.nlgl(Now, False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", " ")
         Return dt
     End Function
 #End Region
