@@ -82,7 +82,7 @@ Public Class MemberEvent
         Dim DB As New CallaFen.CallaFen(OleConn, "EVENT_ALERT")
         Dim WHERE_STR As String = " Member_ID=" & CurrMember("MEMBER_ID")
         If ALERT_DATE1.Text <> "" Then
-            WHERE_STR = WHERE_STR & " and format(ALERT_DATE,'YY-MM-DD')=#" & ALERT_DATE1.Text & "#"
+            WHERE_STR = WHERE_STR & " and format(ALERT_DATE,'yyyy-mm-dd')='" & CDate(ALERT_DATE1.Text).ToString("yyyy-MM-dd") & "'"
         End If
 
         If EVENT_STATUS1.SelectedItem.ToString <> "" Then
