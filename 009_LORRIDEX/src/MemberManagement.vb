@@ -48,15 +48,15 @@ Public Class MemberManagement
             tishikuang1.ShowDialog()
         End If
     End Sub
-    Private Sub JianDang_1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles JianDang_1.MouseLeave
+    Private Sub JianDang_1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles JianDang_1.MouseLeave, JianDang_2.MouseLeave
         JianDang_2.ForeColor = Color.Black
     End Sub
 
     ''' <summary>
     ''' MouseMove fires on every pointer movement, so the caption is set to red repeatedly while the
-    ''' pointer is over the icon. MouseLeave is what restores it to black.
+    ''' pointer is over the icon or the caption. MouseLeave is what restores it to black.
     ''' </summary>
-    Private Sub JianDang_1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles JianDang_1.MouseMove
+    Private Sub JianDang_1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles JianDang_1.MouseMove, JianDang_2.MouseMove
         JianDang_2.ForeColor = Color.Red
     End Sub
     Private Sub ChongZhi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChongZhi_1.Click, ChongZhi_2.Click
@@ -294,7 +294,7 @@ Public Class MemberManagement
     Private Sub zhuanjieshao_1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles zhuanjieshao_1.MouseMove, zhuanjieshao_2.MouseMove
         zhuanjieshao_1.ForeColor = Color.Red
     End Sub
-    Private Sub qiankuanminxi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qiankuanminxi_1.Click
+    Private Sub qiankuanminxi_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qiankuanminxi_1.Click, qiankuanminxi_2.Click
         If quanxian(";ArrearsDetailQuery;") = True Then
             Me.ArrearsDetailQuery1.PictureBox5.Visible = False
             Me.ArrearsDetailQuery1.ShowDialog()
