@@ -136,9 +136,10 @@ Public Class MemberStat
             vwdr.Cells(11).Value = vwdt.Rows(rownum).Item("IDENTITY_NO").ToString
             vwdr.Cells(12).Value = vwdt.Rows(rownum).Item("QQ").ToString
             ' A Calendar_Judgment of "0" or empty shows BIRTHDAY_YEAR as a short date, which must
-            ' then convert with CDate. Any other value shows the Lunar_Calendar text as stored.
+            ' then convert with CDate, or an empty cell when BIRTHDAY_YEAR is null. Any other value
+            ' shows the Lunar_Calendar text as stored.
             If vwdt.Rows(rownum).Item("Calendar_Judgment").ToString = "0" Or vwdt.Rows(rownum).Item("Calendar_Judgment").ToString = "" Then
-                vwdr.Cells(13).Value = CDate(vwdt.Rows(rownum).Item("BIRTHDAY_YEAR")).ToShortDateString
+                vwdr.Cells(13).Value = If(IsDBNull(vwdt.Rows(rownum).Item("BIRTHDAY_YEAR")), "", CDate(vwdt.Rows(rownum).Item("BIRTHDAY_YEAR")).ToShortDateString)
             Else
                 vwdr.Cells(13).Value = vwdt.Rows(rownum).Item("Lunar_Calendar").ToString
             End If
