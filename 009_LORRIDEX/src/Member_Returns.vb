@@ -37,7 +37,7 @@ Public Class Member_Returns
         Dim r As Integer              '视图的第几行
         Dim row As DataGridViewRow  '视图的行
         ' Both ends are inclusive by whole day, since DateDiff in days ignores time of day.
-        Dim strFilter As String = "DateDiff('d',Returns_time,#" & DateTime_track.Value.ToShortDateString & "#)<=0 " & " and  DateDiff('d',Returns_time,#" & DateTime_track1.Value.ToShortDateString & "#)>=0"
+        Dim strFilter As String = "DateDiff('d',Returns_time,#" & DateTime_track.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#)<=0 " & " and  DateDiff('d',Returns_time,#" & DateTime_track1.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#)>=0"
         If huiyuan_text1.Text <> "" Then
             ' Quotes are doubled so an apostrophe in the input stays inside the literal. The match
             ' is exact on number or name.
