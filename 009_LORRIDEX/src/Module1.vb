@@ -29,7 +29,13 @@ Public Class Module1
             Try
                 xmlDoc.LoadXml(content)
             Catch e As Exception
+                System.Console.WriteLine("登录返回无法解析: " + e.Message)
+                Exit Sub
             End Try
+            If InStr(content, "<errorcode>0</errorcode>") = 0 Then
+                System.Console.WriteLine("登录失败: " + content)
+                Exit Sub
+            End If
 
         End If
 
@@ -52,7 +58,9 @@ Public Class Module1
             xmlDoc = New XmlDocument()
             Try
                 xmlDoc.LoadXml(content)
+                If InStr(content, "<errorcode>0</errorcode>") = 0 Then System.Console.WriteLine("发送短信失败: " + content)
             Catch e As Exception
+                System.Console.WriteLine("发送短信返回无法解析: " + e.Message)
             End Try
         End If
 
