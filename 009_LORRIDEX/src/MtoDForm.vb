@@ -105,17 +105,17 @@ Public Class MtoDForm
         ProgressBar1.Minimum = 0
         ProgressBar1.Value = 0
 
-        ' Any exception ends the loop without a message. The summary then reports only the rows
-        ' counted before it.
+        ' An exception in a row counts that row as a failure and the loop goes on with the next row.
         Try
 
             For i_row = 1 To sheet.UsedRange.Rows.Count - 1
+                Try
 
                 Dim ht As New Hashtable
                 Dim ht_group As New Hashtable
                 o_Group_id = 0
 
-                For col = 1 To sheet.UsedRange.Columns.Count
+                For col = 1 To Math.Min(sheet.UsedRange.Columns.Count, ColName.Length)
 
                     '-----如果是第一列 写入产品组
                     If col = 1 Then
@@ -199,16 +199,20 @@ Public Class MtoDForm
                 Else
                     i_error = i_error + 1
                 End If
+                Catch ex_row As Exception
+                    i_error = i_error + 1
+                End Try
 
                 '进度条
                 ProgressBar1.Value = ProgressBar1.Value + 1
 
             Next
-            book.Close()
-            app.Quit()
 
         Catch ex As Exception
 
+        Finally
+            book.Close()
+            app.Quit()
         End Try
 
         sheet = Nothing
