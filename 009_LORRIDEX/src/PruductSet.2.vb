@@ -218,9 +218,10 @@ Partial Public Class PruductSet
         '添加商沿时同时保存到服务器
 
         '这种方式是在同一台机器上面操作，可由id返回，在不同机器上则不行，所以改用GROUP_NAME
-        TmpHa.Add("PRODUCT_GROUP_ID", CALNELIA.GetFeileValue("Product_Group", "PRODUCT_GROUP_ID", "GROUP_NAME='" & Replace(GROUP_NAME.Text, "'", "''") & "'"))
+        TmpHa.Add("PRODUCT_GROUP_ID", CALNELIA.GetFeileValue("Product_Group", "PRODUCT_GROUP_ID", "GROUP_NAME='" & Replace(GROUP_NAME.Text, "'", "''") & "' AND GROUP_Type='商品'"))
         ' The server row reuses the local PRODUCT_GROUP_ID so both copies share one key. The id is
-        ' read back by GROUP_NAME, which is unique because Find rejected duplicates above. That is
+        ' read back by GROUP_NAME within the product type, which is unique there because Find
+        ' rejected duplicate product category names above. That is
         ' why mydb.Add must run before this lookup.
         CALNELIA.AddSQL("Product_Group", TmpHa, "")
         LoadVwList()
