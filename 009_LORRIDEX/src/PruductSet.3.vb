@@ -129,12 +129,16 @@ Partial Public Class PruductSet
             TextBoxX3.Focus()
             Exit Sub
         End If
-        If Find1(TextBoxX3.Text) Then
+        If CurrServericClass Is Nothing Then
+            MsgBox("    请选择要修改的服务分类！   ", MsgBoxStyle.Information, "服务管理")
+            Exit Sub
+        End If
+        If TextBoxX3.Text <> CurrServericClass("FW_Number").ToString AndAlso Find1(TextBoxX3.Text) Then
             MsgBox("  已经有该服务编号，请重新输入！   ", MsgBoxStyle.Information, "服务管理")
             TextBoxX3.Focus()
             Exit Sub
         End If
-        If Find2(NGROUP_NAME3.Text) Then
+        If NGROUP_NAME3.Text <> CurrServericClass("GROUP_NAME").ToString AndAlso Find2(NGROUP_NAME3.Text) Then
             MsgBox("  已经有该服务分类，请重新输入！   ", MsgBoxStyle.Information, "服务管理")
             NGROUP_NAME3.Focus()
             Exit Sub
@@ -155,6 +159,10 @@ Partial Public Class PruductSet
     End Sub
     '**************************************服务分类信息删除*****************************************
     Private Sub ButtonX7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX7.Click
+        If CurrServericClass Is Nothing Then
+            MsgBox("    请选择要删除的服务分类！   ", MsgBoxStyle.Information, "服务管理")
+            Exit Sub
+        End If
         ' A non-empty result means at least one product still points at this category. This check
         ' runs before the default-name check and before the confirmation.
         If MK.GetFeileValue("Product_Info", "PRODUCT_GROUP_ID ", " PRODUCT_GROUP_ID=" & CurrServericClass("PRODUCT_GROUP_ID")) <> "" Then
