@@ -234,11 +234,11 @@ Partial Public Class PruductSet1
         Content.Add("GROUP_Type", "商品")
         mydb.Add(Content)
 
-        ' The new category's ID is read back by name after mydb.Add, so the insert must come
-        ' first. Find has already rejected a name that is shown in the list, so the lookup should
-        ' hit only the new row. Content is reused, so AddSQL receives the name, the type and the
+        ' The new category's ID is read back by name and product type after mydb.Add, so the
+        ' insert must come first. Find has already rejected a name that is shown in the list, so
+        ' the lookup hits only the new row, not a service category of the same name. Content is reused, so AddSQL receives the name, the type and the
         ' ID.
-        Content.Add("PRODUCT_GROUP_ID", CALNELIA.GetFeileValue("Product_Group", "PRODUCT_GROUP_ID", "GROUP_NAME='" & GROUP_NAME.Text.Replace("'", "''") & "'"))
+        Content.Add("PRODUCT_GROUP_ID", CALNELIA.GetFeileValue("Product_Group", "PRODUCT_GROUP_ID", "GROUP_NAME='" & GROUP_NAME.Text.Replace("'", "''") & "' AND GROUP_Type='商品'"))
         CALNELIA.AddSQL("Product_Group", Content, "")
 
         LoadVwList()
