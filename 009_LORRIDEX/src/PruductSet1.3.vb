@@ -155,6 +155,10 @@ Partial Public Class PruductSet1
     End Sub
 
     Private Sub ButtonX8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX8.Click
+        If CurrServericClass Is Nothing Then
+            MsgBox("    请选择要修改的服务分类！   ", MsgBoxStyle.Information, "服务管理")
+            Exit Sub
+        End If
         ' The default group is recognised only by this exact display name.
         If SGROUP_NAME3.Text = "默认商品分类" Then
             MsgBox("    [默认分类]不能修改！   ", MsgBoxStyle.Information, "服务管理")
@@ -170,12 +174,12 @@ Partial Public Class PruductSet1
             TextBoxX3.Focus()
             Exit Sub
         End If
-        If Find1(TextBoxX3.Text) = True Then
+        If Find1(TextBoxX3.Text) = True AndAlso TextBoxX3.Text <> CurrServericClass("FW_Number").ToString Then
             MsgBox("  已经有该服务编号，请重新输入！   ", MsgBoxStyle.Information, "服务管理")
             TextBoxX3.Focus()
             Exit Sub
         End If
-        If Find2(NGROUP_NAME3.Text) = True Then
+        If Find2(NGROUP_NAME3.Text) = True AndAlso NGROUP_NAME3.Text <> CurrServericClass("GROUP_NAME").ToString Then
             MsgBox("  已经有该服务分类，请重新输入！   ", MsgBoxStyle.Information, "服务管理")
             NGROUP_NAME3.Focus()
             Exit Sub
@@ -194,6 +198,10 @@ Partial Public Class PruductSet1
     End Sub
 
     Private Sub ButtonX7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX7.Click
+        If CurrServericClass Is Nothing Then
+            MsgBox("    请选择要删除的服务分类！   ", MsgBoxStyle.Information, "服务管理")
+            Exit Sub
+        End If
         ' A group that any product still references cannot be deleted. This check runs before the
         ' default-group check and before the confirmation.
         If MK.GetFeileValue("Product_Info", "PRODUCT_GROUP_ID ", " PRODUCT_GROUP_ID=" & CurrServericClass("PRODUCT_GROUP_ID")) <> "" Then
@@ -228,7 +236,7 @@ Partial Public Class PruductSet1
             TextBoxX2.Text = sender.SelectedItems(0).tag("FW_Number").ToString
             TextBoxX1.Text = sender.SelectedItems(0).tag("FW_Number").ToString
             ' Rename and delete act on this row's PRODUCT_GROUP_ID. It is only set here, so until
-            ' a group is selected it is Nothing and those buttons fail.
+            ' a group is selected it is Nothing, and rename and delete refuse.
             CurrServericClass = sender.SelectedItems(0).tag
         End If
 
