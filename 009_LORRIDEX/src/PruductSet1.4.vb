@@ -84,6 +84,11 @@ Partial Public Class PruductSet1
 
     End Sub
     Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX11.Click
+        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+            MsgBox("    请选择要修改的服务！   ", MsgBoxStyle.Information, "服务管理")
+            Exit Sub
+        End If
+
         If PRODUCT_NO2.Text.Trim.Length = 0 Then
             MsgBox("    请输入服务编号！   ", MsgBoxStyle.Information, "服务管理")
             PRODUCT_NO2.Focus()
@@ -200,7 +205,7 @@ Partial Public Class PruductSet1
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         Label24.Text = "金额提成："
         Label25.Visible = False
-        Deduct_a_percentage.DisplayFormat = 0.0
+        Deduct_a_percentage.DisplayFormat = "0.0"
     End Sub
 
     Private Sub ProductNameOrNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ProductNameOrNo.KeyDown
