@@ -150,7 +150,9 @@ Public Class PruductStat
                 ' If a value fails to convert, the row stays in the grid, but the totals skip
                 ' whatever comes from the failing step onward.
                 Try
-                    TextBoxX3.Text += dt.Rows(i).Item("SALE_PRICE") * dt.Rows(i).Item("STOCK_NUM")
+                    If dt.Rows(i).Item("SALE_PRICE").ToString <> "" Then
+                        TextBoxX3.Text += dt.Rows(i).Item("SALE_PRICE") * dt.Rows(i).Item("STOCK_NUM")
+                    End If
                     TextBoxX1.Text += dt.Rows(i).Item("STOCK_NUM")
                     If dt.Rows(i).Item("Purchase_PRICE").ToString = "" Then
                         TextBoxX2.Text += 0 * dt.Rows(i).Item("STOCK_NUM")
@@ -209,7 +211,7 @@ Public Class PruductStat
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         If MK.gongnenquanxian("SUJUDAOCHU") = True Then
             Dim execlname As String = ""
-            SaveFileDialog1.FileName = "商品库存统计_" & Now.ToShortDateString
+            SaveFileDialog1.FileName = "商品库存统计_" & Year(Now) & "年" & Month(Now) & "月" & Microsoft.VisualBasic.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 execlname = SaveFileDialog1.FileName
                 MK.DataToExecl(DataGridViewX2, execlname)
