@@ -238,7 +238,7 @@ Public Class PruductStat1
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         If MK.gongnenquanxian("SUJUDAOCHU") Then
             Dim ReportFileName As String = ""
-            SaveFileDialog1.FileName = "商品库存统计_" & Now().ToShortDateString
+            SaveFileDialog1.FileName = "商品库存统计_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReportFileName = SaveFileDialog1.FileName
                 DataToExecl(DataGridViewX2, ReportFileName)
