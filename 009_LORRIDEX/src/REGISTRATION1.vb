@@ -230,12 +230,12 @@ Public Class REGISTRATION1
             If sender.SelectedItems(0).tag("DATE_WAGE").ToString() <> "" Then
                 DateTime_qs.Value = sender.SelectedItems(0).tag("DATE_WAGE").ToString()
             Else
-                DateTime_qs.Value = ""
+                DateTime_qs.Value = Now
             End If
             If sender.SelectedItems(0).tag("DATE_TERMINATION").ToString() <> "" Then
                 DateTime_zz.Value = sender.SelectedItems(0).tag("DATE_TERMINATION").ToString()
             Else
-                DateTime_zz.Value = ""
+                DateTime_zz.Value = Now.AddMonths(1)
             End If
             If sender.SelectedItems(0).tag("REMARKS").ToString() <> "" Then
                 REMARKS_DJ.Text = sender.SelectedItems(0).tag("REMARKS").ToString()
