@@ -63,6 +63,7 @@ Public Class Referral_Member1
 
         ' Clear first so that the index i of the new row matches row i of mytable.
         DataGridViewX1.Rows.Clear()
+        tiaosu.Text = DataGridViewX1.Rows.Count
         For i = 0 To mytable.Rows.Count - 1
             DataGridViewX1.Rows.Add()
             aRow = DataGridViewX1.Rows(i)
