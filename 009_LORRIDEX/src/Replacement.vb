@@ -10,6 +10,7 @@ Public Class Replacement
             ORIGINAL_PRICE.Text = 0
             DEAR_PRICE.Text = 0
             BUY_COUNT.Value = 1
+            CurrProdact = Nothing
         Else
             Dim Product As DataRow = GetProduct(PRODUCT_NO.Text)
             If Product Is Nothing Then
@@ -18,6 +19,7 @@ Public Class Replacement
                 ORIGINAL_PRICE.Text = 0
                 DEAR_PRICE.Text = 0
                 BUY_COUNT.Value = 1
+                CurrProdact = Nothing
             Else
                 LoadProductInfo(Product)
                 CurrProdact = Product
@@ -84,7 +86,11 @@ Public Class Replacement
         End If
 
         ' A shortfall in stock clears the whole entry, not just the quantity.
-        If (CurrProdact("STOCK_NUM") < BUY_COUNT.Value) Then
+        Dim inList As Double = 0
+        For Each row As System.Windows.Forms.ListViewItem In ListViewEx1.Items
+            If row.SubItems.Item(9).Text = CurrProdact("PRODUCT_INFO_ID").ToString() Then inList += Val(row.SubItems.Item(5).Text)
+        Next
+        If (CurrProdact("STOCK_NUM") < BUY_COUNT.Value + inList) Then
             MsgBox("   商品的库存不够！ ", MsgBoxStyle.Information, "会员换货")
             ProductClear()
             Exit Sub
@@ -135,19 +141,19 @@ Public Class Replacement
             yingcang_total.Text = yingcang_total.Text + ((DEAR_PRICE.Text * BUY_COUNT.Value) * (Product("Deduct_a_percentage") / 100))
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            yingcang_total.Text = Val(yingcang_total.Text)
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            yingcang_total.Text = Val(yingcang_total.Text)
         ElseIf Product("Way_ID").ToString = "1" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            yingcang_total.Text = Val(yingcang_total.Text)
         ElseIf Product("Way_ID").ToString = "" And Product("Deduct_a_percentage").ToString <> "" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            yingcang_total.Text = Val(yingcang_total.Text)
         ElseIf Product("Way_ID").ToString = "0" And Product("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            yingcang_total.Text = "0"
+            yingcang_total.Text = Val(yingcang_total.Text)
         End If
 
         If Product("Purchase_PRICE").ToString <> "" Then
@@ -219,6 +225,7 @@ Public Class Replacement
         item = ListViewEx1.SelectedItems.Item(0)
         yingfu1.Text = yingfu1.Text - (item.SubItems.Item(5).Text * item.SubItems.Item(3).Text)
         shifu1.Text = shifu1.Text - (item.SubItems.Item(6).Text)
+        yingcang_total.Text = Val(yingcang_total.Text) - Val(item.SubItems.Item(7).Text)
         youhui1.Text = Val(yingfu1.Text) - Val(shifu1.Text)
         If SysInfo("BONUS_RATIO") = 0 Then
             TextBoxX3.Text = 0
@@ -324,6 +331,7 @@ Public Class Replacement
                 ORIGINAL_PRICE.Text = 0
                 DEAR_PRICE.Text = 0
                 BUY_COUNT.Value = 1
+                CurrProdact = Nothing
                 Exit Sub
             End If
 
@@ -338,6 +346,7 @@ Public Class Replacement
                     DEAR_PRICE.Text = 0
                     BUY_COUNT.Value = 1
                     PRODUCT_NO.Text = ""
+                    CurrProdact = Nothing
                     Exit Sub
                 Else
                     LoadProductInfo(Product)
