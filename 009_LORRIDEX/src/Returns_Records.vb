@@ -154,11 +154,11 @@ Public Class Returns_Records
             listRow.Cells(13).Value = data.Rows(listRowIndex)("COMMENT").ToString
             listRow.Cells(14).Value = data.Rows(listRowIndex)("OPERATOR_ID").ToString
             '退货总销售价格
-            tuihuoxiao.Text = CDbl(tuihuoxiao.Text) + Val(data.Rows(listRowIndex)("Returns_the_price"))
+            tuihuoxiao.Text = CDbl(tuihuoxiao.Text) + Val(data.Rows(listRowIndex)("Returns_the_price").ToString)
             '退货实收总价格
-            tuihuoshi.Text = CDbl(tuihuoshi.Text) + Val(data.Rows(listRowIndex)("Returns_Nett"))
+            tuihuoshi.Text = CDbl(tuihuoshi.Text) + Val(data.Rows(listRowIndex)("Returns_Nett").ToString)
             '退货总价格
-            tuihuozong.Text = CDbl(tuihuozong.Text) + Val(data.Rows(listRowIndex)("Returns_Total"))
+            tuihuozong.Text = CDbl(tuihuozong.Text) + Val(data.Rows(listRowIndex)("Returns_Total").ToString)
         Next
         data = Nothing
         listRow = Nothing
@@ -192,11 +192,11 @@ Public Class Returns_Records
             listRow.Cells(12).Value = data.Rows(listRowIndex)("COMMENT").ToString
             listRow.Cells(13).Value = data.Rows(listRowIndex)("OPERATOR_ID").ToString
             '换货应收价格
-            huanhuoyingshuo.Text = CDbl(huanhuoyingshuo.Text) + Val(data.Rows(listRowIndex)("Replacement_the_price"))
+            huanhuoyingshuo.Text = CDbl(huanhuoyingshuo.Text) + Val(data.Rows(listRowIndex)("Replacement_the_price").ToString)
             '换货实收价格
-            huanhuoshishuo.Text = CDbl(huanhuoshishuo.Text) + Val(data.Rows(listRowIndex)("Replacement_Paid"))
+            huanhuoshishuo.Text = CDbl(huanhuoshishuo.Text) + Val(data.Rows(listRowIndex)("Replacement_Paid").ToString)
             '换货总价格
-            huanhuozong.Text = CDbl(huanhuozong.Text) + Val(data.Rows(listRowIndex)("Replacement_Total"))
+            huanhuozong.Text = CDbl(huanhuozong.Text) + Val(data.Rows(listRowIndex)("Replacement_Total").ToString)
         Next
         data = Nothing
         listRow = Nothing
