@@ -48,12 +48,12 @@ Public Class SelectProduct
 
             list = New ListViewItem
             list.Text = dt.Rows(l).Item("PRODUCT_NO")
-            list.SubItems.Add(dt.Rows(l).Item("Bar_Code"))
+            list.SubItems.Add(dt.Rows(l).Item("Bar_Code").ToString())
             list.SubItems.Add(dt.Rows(l).Item("PRODUCT_NAME"))
 
-            list.SubItems.Add(dt.Rows(l).Item("GROUP_NAME"))
-            list.SubItems.Add(dt.Rows(l).Item("SALE_PRICE"))
-            list.SubItems.Add(dt.Rows(l).Item("STOCK_NUM"))
+            list.SubItems.Add(dt.Rows(l).Item("GROUP_NAME").ToString())
+            list.SubItems.Add(dt.Rows(l).Item("SALE_PRICE").ToString())
+            list.SubItems.Add(dt.Rows(l).Item("STOCK_NUM").ToString())
 
             list.SubItems.Add(dt.Rows(l).Item("PRODUCT_INFO_ID"))
 
