@@ -111,7 +111,7 @@ Public Class ServiceCommission1
             xrow.Cells(15).Value = dt.Rows(rowxh)("Commission_Type").ToString
             xrow.Cells(16).Value = dt.Rows(rowxh)("OPERATOR_ID").ToString
             xrow.Cells(17).Value = dt.Rows(rowxh)("COMMENT").ToString
-            jinghuo1.Text = jinghuo1.Text + dt.Rows(rowxh).Item("SALE_PRICE") '合计数量
+            jinghuo1.Text = Val(jinghuo1.Text) + Val(dt.Rows(rowxh).Item("SALE_PRICE").ToString) * Val(dt.Rows(rowxh).Item("BUY_COUNT").ToString) '合计数量
             ' This adds to whatever the box already holds, so callers must reset it to 0 before
             ' loading.
             xiaoshuo1.Text = Val(xiaoshuo1.Text) + jinge '合计提成金额
