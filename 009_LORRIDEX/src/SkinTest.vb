@@ -39,11 +39,11 @@ Public Class SkinTest
         MK.Load_Shopping_GUIDE(SHOPPING_GUIDE_ID)
         LoadVwList()
         ' The results list is always empty right after load, so save and clear start disabled.
-        ' jieduanxuanxian runs after that, and with the permission it enables them again.
+        ' jieduanxuanxian runs before that, so save and clear stay disabled until results are added.
         If ListViewEx3.Items.Count < 1 Then
+            Call jieduanxuanxian()
             baocun.Enabled = False
             ButtonX6.Enabled = False
-            Call jieduanxuanxian()
         End If
     End Sub
     Sub LoadVwList()
@@ -158,6 +158,10 @@ Public Class SkinTest
             MsgBox("    没有选择测试分类！   ", MsgBoxStyle.Information, "选择分类")
             Exit Sub
         End If
+        If SHOPPING_GUIDE_ID.SelectedItem Is Nothing Then
+            MsgBox("    没有选择测试人员！   ", MsgBoxStyle.Information, "选择测试人员")
+            Exit Sub
+        End If
         ' This is the duplicate check: the identifier plus the selected category ID must not
         ' already exist in Skin_test_records.
         dt = mybc.Find("", "Identifier= '" & Replace(shibie, "'", "''") & "'and ID='" & Replace(ListViewEx1.SelectedItems(0).Tag("ID").ToString, "'", "''") & "'", "")
@@ -189,8 +193,8 @@ Public Class SkinTest
             hashtable.Add("OPERATOR_ID", Me.Tag("ADMIN_ID"))
             mybc.Add(hashtable)
             ' Records_ID is added after mybc.Add has used the table, so only the MK.AddSQL call
-            ' receives it. It is looked up by member number.
-            hashtable.Add("Records_ID", MK.GetFeileValue("Skin_test_records", "Records_ID", "MEMBER_NO='" & MEMBER_NO.Text.Replace("'", "''") & "'"))
+            ' receives it. It is looked up by identifier and category ID.
+            hashtable.Add("Records_ID", MK.GetFeileValue("Skin_test_records", "Records_ID", "Identifier='" & Replace(shibie, "'", "''") & "' and ID='" & Replace(ListViewEx1.SelectedItems(0).Tag("ID").ToString, "'", "''") & "'"))
             MK.AddSQL("Skin_test_records", hashtable, "")
             MsgBox("    测试添加成功！" & vbNewLine & "    点击【确定】后，可以继续为该会员添加其她测试！   ", MsgBoxStyle.Information, "测试添加")
             hashtable = Nothing
