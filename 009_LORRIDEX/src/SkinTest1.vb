@@ -128,7 +128,7 @@ Public Class SkinTest1
         caozuoyuan1 = czy              '//操作员
     End Sub
     Private Sub tianjia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tianjia.Click
-        If cheshilr.Items.Count > 0 Then
+        If cheshilr.Items.Count > 0 AndAlso ListViewEx1.SelectedItems.Count > 0 Then
             ' The result list is rebuilt from the current checks each time, so pressing add twice
             ' never lists an item twice.
             ListViewEx3.Items.Clear()
@@ -177,6 +177,9 @@ Public Class SkinTest1
         ElseIf ListViewEx1.SelectedItems.Count = 0 Then
             MsgBox("    没有选择测试分类！   ", MsgBoxStyle.Information, "选择分类")
             Exit Sub
+        ElseIf ListViewEx3.Items.Count = 0 Then
+            MsgBox("    没有添加测试内容！   ", MsgBoxStyle.Information, "测试内容")
+            Exit Sub
         Else
             ' A category counts as already saved when a record with this pick's identifier and the
             ' category's ID exists, so each category can be saved once per member pick.
@@ -212,8 +215,8 @@ Public Class SkinTest1
                 ' the lookup finds a row for the member. ht then gets the extra key and goes to
                 ' MK.AddSQL.
                 mybc.Add(ht)
-                ' Single quotes in the card number are doubled so the SQL literal stays closed.
-                ht.Add("Records_ID", MK.GetFeileValue("Skin_test_records", "Records_ID", "MEMBER_NO='" & MEMBER_NO.Text.Replace("'", "''") & "'")) ''添加记录ID
+                ' The lookup uses this pick's identifier and the category's ID, which match only the row just written.
+                ht.Add("Records_ID", MK.GetFeileValue("Skin_test_records", "Records_ID", "Identifier='" & shibie & "' and ID='" & ListViewEx1.SelectedItems(0).Tag("ID").ToString & "'")) ''添加记录ID
                 MK.AddSQL("Skin_test_records", ht, "")
                 MsgBox("    测试添加成功！" & vbCrLf & "    点击【确定】后，可以继续为该会员添加其她测试！   ", MsgBoxStyle.Information, "测试添加")
                 ht = Nothing
