@@ -86,7 +86,7 @@ Partial Public Class Staff
         ElseIf RadioButton4.Checked Then
             hs.Add("Consumption_Category", 3)
             hs.Add("Consumer_Commission", DoubleInput3.Value)
-            hs.Add("A_fixed_amount", DoubleInput2.Value)
+            hs("A_fixed_amount") = DoubleInput2.Value
         End If
         mydb.Add(hs)
         ' This lookup only works after mydb.Add has run, and it expects GUIDE_NO to match exactly
@@ -157,7 +157,7 @@ Partial Public Class Staff
         ElseIf RadioButton4.Checked Then
             hs.Add("Consumption_Category", 3)
             hs.Add("Consumer_Commission", DoubleInput3.Value)
-            hs.Add("A_fixed_amount", DoubleInput2.Value)
+            hs("A_fixed_amount") = DoubleInput2.Value
         End If
 
         ' Both writes are keyed on GUIDE_ID, so it must hold the id of the employee currently on
@@ -170,7 +170,9 @@ Partial Public Class Staff
         Me.EMPLOYEE.ReadOnly = False
         EMPLOYEE.Text = ""
         If EMPLOYEE.Focus Then
-            ButtonX2.Enabled = False And Not Me.ButtonX3.Enabled
+            ButtonX1.Enabled = True
+            ButtonX2.Enabled = False
+            Me.ButtonX3.Enabled = False
         End If
     End Sub
 #End Region
@@ -193,7 +195,9 @@ Partial Public Class Staff
         Me.EMPLOYEE.ReadOnly = False
         EMPLOYEE.Text = ""
         If EMPLOYEE.Focus Then
-            ButtonX2.Enabled = False And Not Me.ButtonX3.Enabled
+            ButtonX1.Enabled = True
+            ButtonX2.Enabled = False
+            Me.ButtonX3.Enabled = False
         End If
     End Sub
 #End Region
