@@ -87,7 +87,7 @@ Partial Public Class Staff1
         ElseIf RadioButton4.Checked = True Then
             sqlList.Add("Consumption_Category", 3)          '设置消费提成
             sqlList.Add("Consumer_Commission", DoubleInput3.Value)
-            sqlList.Add("A_fixed_amount", DoubleInput2.Value)
+            sqlList("A_fixed_amount") = DoubleInput2.Value
         End If
         mydb.Add(sqlList)
         ' GUIDE_ID is read back from Shopping_Guide by employee number only after mydb.Add, so it
@@ -154,7 +154,7 @@ Partial Public Class Staff1
         ElseIf RadioButton4.Checked = True Then
             sqlList.Add("Consumption_Category", 3)          '设置消费提成
             sqlList.Add("Consumer_Commission", DoubleInput3.Value)
-            sqlList.Add("A_fixed_amount", DoubleInput2.Value)
+            sqlList("A_fixed_amount") = DoubleInput2.Value
         End If
         ' Both stores are updated with the same GUIDE_ID condition. GUIDE_NO is in the hashtable
         ' too, so the number is rewritten from the text box; it is read-only while editing, which
