@@ -71,7 +71,7 @@ Public Class Stage_Commission
             zuizhongzhi.Focus()
             Exit Sub
         End If
-        If Me.Find1(zuizhongzhi.Value.ToString) Then
+        If Me.Find1("=" & zuizhongzhi.Value.ToString) Then
             MsgBox("  已经有该最终值，请重新输入！   ", MsgBoxStyle.Information, "分阶段提成设置")
             cushizhi1.Focus()
             Exit Sub
@@ -126,7 +126,7 @@ Public Class Stage_Commission
     End Function
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
-        If cushizhi1.Value <= 0 Then
+        If zuizhongzhi1.Value <= 0 Then
             MsgBox("    请输入提成范围！   ", MsgBoxStyle.Information, "分阶段提成设置")
             cushizhi1.Focus()
             Exit Sub
@@ -137,7 +137,7 @@ Public Class Stage_Commission
             Exit Sub
         End If
         ' The change is rejected only when all three tests hold at once.
-        If Me.Find1(zuizhongzhi.Value.ToString) And Me.Find1(cushizhi1.Value.ToString) And Mid(NGRADE_NAME.Text, 1, Len(NGRADE_NAME.Text) - 1) = NDISCOUNT_PERCENT.Value.ToString Then
+        If Me.Find1("=" & zuizhongzhi1.Value.ToString) And Me.Find1(cushizhi1.Value.ToString) And NGRADE_NAME.Text = NDISCOUNT_PERCENT.Value.ToString Then
             MsgBox("  没有修改项，请重新输入！   ", MsgBoxStyle.Information, "分阶段提成设置")
             NDISCOUNT_PERCENT.Focus()
             Exit Sub
@@ -183,7 +183,7 @@ Public Class Stage_Commission
             If CType(sender.SelectedItems(0).tag, DataRow)("Maximum").ToString <> "" Then
                 zuizhongzhi1.Value = CType(sender.SelectedItems(0).tag, DataRow)("Maximum").ToString
             Else
-                cushizhi1.Value = 0
+                zuizhongzhi1.Value = 0
             End If
         End If
     End Sub
