@@ -96,7 +96,7 @@ Partial Public Class Stage_Commission1
             zuizhongzhi.Focus()
             Exit Sub
         End If
-        If Find1(zuizhongzhi.Value.ToString) = True Then
+        If Find1("=" & zuizhongzhi.Value.ToString) = True Then
             MsgBox("  已经有该最终值，请重新输入！   ", MsgBoxStyle.Information, "分阶段提成设置")
             cushizhi1.Focus()
             Exit Sub
@@ -160,10 +160,10 @@ Partial Public Class Stage_Commission1
         End If
         If zuizhongzhi1.Value < cushizhi1.Value Then
             MsgBox("    提成范围初始值大于了最终值！   ", MsgBoxStyle.Information, "分阶段提成设置")
-            zuizhongzhi.Focus()
+            zuizhongzhi1.Focus()
             Exit Sub
         End If
-        If Find1(zuizhongzhi.Value.ToString) = True And Find1(cushizhi1.Value.ToString) = True And Mid(NGRADE_NAME.Text, 1, Len(NGRADE_NAME.Text) - 1) = NDISCOUNT_PERCENT.Value.ToString Then
+        If Find1("=" & zuizhongzhi1.Value.ToString) = True And Find1(cushizhi1.Value.ToString) = True And NGRADE_NAME.Text = NDISCOUNT_PERCENT.Value.ToString Then
             MsgBox("  没有修改项，请重新输入！   ", MsgBoxStyle.Information, "分阶段提成设置")
             NDISCOUNT_PERCENT.Focus()
             Exit Sub
@@ -182,10 +182,12 @@ Partial Public Class Stage_Commission1
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
 
+        If TextBoxX1.Text.Trim = "" Then Exit Sub
         If MsgBox("    您确定要删除该员工阶段提成！   ", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, "分阶段提成设置") = MsgBoxResult.Ok Then
             ' Stage_ID comes from TextBoxX1, which is set only when a list row is selected.
             mydb.Delete("Stage_ID=" + TextBoxX1.Text.Trim)
             DeleteSQL("Stage_Classification", "Stage_ID=" + TextBoxX1.Text.Trim, "")
+            TextBoxX1.Text = ""
             LoadVwList()
             MsgBox("    分阶段提成删除成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
         End If
