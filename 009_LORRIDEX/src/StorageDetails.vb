@@ -1,6 +1,7 @@
 Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
+Imports System.Globalization
 Public Class StorageDetails
     Dim mydb As New CallaFen.CallaFen(MK.OleConn, "View_storagelist_Record")
     ''' <summary>
@@ -28,8 +29,8 @@ Public Class StorageDetails
         Dim c As Integer
         ' Each DateDiff counts whole days, so a row passes when STORAGE_DATE falls on or after the
         ' start day and on or before the end day, ignoring time of day. The dates go into the
-        ' literals as current-culture short date text.
-        Dim filter As String = "DateDiff('d',STORAGE_DATE,#" & DateTime_track.Value.ToShortDateString() & "#)<=0  and  DateDiff('d',STORAGE_DATE,#" & DateTime_track1.Value.ToShortDateString() & "#)>=0"
+        ' literals as month/day/year text, whatever the current culture.
+        Dim filter As String = "DateDiff('d',STORAGE_DATE,#" & DateTime_track.Value.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#)<=0  and  DateDiff('d',STORAGE_DATE,#" & DateTime_track1.Value.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#)>=0"
         If shangping_text.Text <> "" Then
             ' Doubling single quotes keeps a quote typed in the box inside the LIKE literal. The
             ' text matches anywhere in GOODS_NAME or STORAGE_NO.
@@ -113,7 +114,7 @@ Public Class StorageDetails
                     ' Empty values add nothing.
                     SULIANG_MONEY.Text = SULIANG_MONEY.Text + 0
                 Else
-                    SULIANG_MONEY.Text = SULIANG_MONEY.Text + CSng(Tb.Rows(c)("GOODS_QUANTITY"))
+                    SULIANG_MONEY.Text = SULIANG_MONEY.Text + CDbl(Tb.Rows(c)("GOODS_QUANTITY"))
                 End If
                 If (Tb.Rows(c)("Purchase_PRICE").ToString = "") Then
                     jinghuo.Text = jinghuo.Text + 0
