@@ -24,6 +24,13 @@ Namespace ADODB
             Db.Close()
         End Sub
 
+        ''' <summary>adStateOpen from Open until Close, else adStateClosed.</summary>
+        Public ReadOnly Property State As Integer
+            Get
+                Return If(Db IsNot Nothing AndAlso Db.State = ConnectionState.Open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
         Friend Function Query(ByVal sql As String, ByVal ParamArray args() As Object) As DataTable
             Using cmd As New SqliteCommand(sql, Db)
                 For i = 0 To args.Length - 1
@@ -43,6 +50,11 @@ Namespace ADODB
             End Using
         End Sub
     End Class
+
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
 
     Public Class Command
         Public Property CommandText As String
