@@ -63,6 +63,8 @@ Public Class RemindersTests
         For Each m In {New With {.No = "M001", .Name = "张丽", .Born = Today.AddYears(-36)}, New With {.No = "M002", .Name = "王芳", .Born = Today.AddYears(-41)}, New With {.No = "M003", .Name = "李娜", .Born = Today.AddYears(-30).AddDays(-3)}}
             Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", m.No}, {"MEMBER_NAME", m.Name}, {"SEX", 1}, {"MOBILE_NO", "1380000000" & m.No.Last}, {"BIRTHDAY_YEAR", m.Born.ToString("yyyy-MM-dd")}, {"Calendar_Judgment", "0"}})
         Next
+        ' A solar-calendar member whose stored lunar text is today's is not a birthday today.
+        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M004"}, {"MEMBER_NAME", "赵敏"}, {"BIRTHDAY_YEAR", Today.AddDays(-40).ToString("yyyy-MM-dd")}, {"Calendar_Judgment", "0"}, {"Lunar_Calendar", New LORRIDEX.Turndate().nlgl(Now, False, False)}})
         For Each e In {New With {.Title = "回访张丽", .Day = Today}, New With {.Title = "昨天的事", .Day = Today.AddDays(-1)}}
             Db("EVENT_ALERT").Add(New Hashtable From {{"TITLE", e.Title}, {"CONTENT", "电话回访"}, {"ALERT_DATE", e.Day.ToString}, {"EVENT_STATUS", "未完成"}, {"MEMBER_ID", 1}})
         Next
@@ -81,7 +83,10 @@ Public Class RemindersTests
         For Each p In {New With {.No = "P001", .Name = "保湿霜", .Stock = 2}, New With {.No = "P002", .Name = "洁面乳", .Stock = 50}}
             Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", p.No}, {"PRODUCT_NAME", p.Name}, {"PRODUCT_GROUP_ID", 1}, {"SALE_PRICE", 128.0}, {"STOCK_NUM", p.Stock}, {"Min_STOCK_NUM", 5}, {"PRODUCT_Type", "商品"}, {"Bar_Code", "69" & p.No}, {"STORAGE_UNITS", "瓶"}})
         Next
+        ' A member who owes money, with no landline, address or grade stored.
+        Db("MEMBER").Add(New Hashtable From {{"MEMBER_NO", "M001"}, {"MEMBER_NAME", "张丽"}, {"MOBILE_NO", "13800000001"}, {"Owe_Money", 50.0}})
         Dim b As Object = Show(New WindowsApplication1.BasicRemind)
+        Assert.Equal({"M001"}, Column(F(b, "ListViewEx1"), 0))
         Assert.Equal({"P001"}, Column(F(b, "ListViewEx3"), 0))
         Assert.Equal({"保湿霜", "护肤品", "2"}, {Column(F(b, "ListViewEx3"), 2)(0), Column(F(b, "ListViewEx3"), 3)(0), Column(F(b, "ListViewEx3"), 4)(0)})
         Assert.Equal({"商品入库", "会员档案统计"}, {Opens(b, "Label3"), Opens(b, "Label1")})

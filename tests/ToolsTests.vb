@@ -174,6 +174,7 @@ Public Class ToolsTests
     Public Sub CEventSavesModifiesAndDeletesEvents()
         Dim c As Object = Open(Of LORRIDEX.CEvent1)()
         Assert.Contains("没有设置[事件提醒标题]", Click(c, "ButtonX2"))
+        F(c, "IS_SMS_ALERT").Checked = True
         For Each t In {"进货", "回访王丽"}
             F(c, "TITLE").Text = t
             F(c, "CONTENT").Text = t & "内容"
@@ -186,6 +187,17 @@ Public Class ToolsTests
         Choose(c, "ListViewEx1", 0)
         Assert.Contains("事件删除成功", Click(c, "ButtonX4"))
         Assert.Equal("回访李娜", Value("select group_concat(TITLE) from EVENT_ALERT"))
+        ' The SMS flag survives the edit; a filter that leaves fewer rows than the selected index reloads.
+        Assert.Equal(1L, Count("EVENT_ALERT", "IS_SMS_ALERT=1"))
+        For Each t In {"盘点", "对账"}
+            F(c, "TITLE").Text = t
+            F(c, "EVENT_STATUS").SelectedIndex = 1
+            Click(c, "ButtonX2")
+        Next
+        Choose(c, "ListViewEx1", 2)
+        F(c, "EVENT_STATUS1").SelectedIndex = 1
+        Click(c, "ButtonX1")
+        Assert.Equal(1, F(c, "ListViewEx1").Items.Count)
     End Sub
 
     <Fact>
