@@ -8,7 +8,7 @@ Public Class DataTests
     Public Sub CallaFenAddsFindsUpdatesAndDeletesAMember()
         Dim conn As New OleDbConnection(FreshDb())
         Dim member As New CallaFen.CallaFen(conn, "MEMBER")
-        ' Values as the member screens write them: Now.ToString text, Now.Date unquoted.
+        ' Values as the member screens write them: Now.ToString text, Now.Date a Date (CCreateSQl quotes it).
         Assert.Equal(1, member.Add(New Hashtable From {{"MEMBER_NO", "0001"}, {"MEMBER_NAME", "王丽"}, {"BALANCE", 100.5},
                                                        {"MEMBER_GRADE_ID", 1}, {"REG_DATE", Now.ToString}, {"BIRTHDAY_YEAR", Now.Date}}))
         ' MK.getLastId's SQL
@@ -21,6 +21,9 @@ Public Class DataTests
         Assert.Equal(1, member.Update(New Hashtable From {{"BALANCE", 80.5}}, "MEMBER_ID=" & id))
         Dim found As DataTable = New CallaFen.CallaFen(conn, "Member").Find("", "Member_ID=" & id & "And MEMBER_NAME like'%丽%'", "")
         Assert.Equal(80.5, found.Rows(0)("BALANCE"))
+        ' A Date with its time, and Nothing for a NULL column.
+        Assert.Equal(1, member.Update(New Hashtable From {{"VALIDITY_DATE", Today.AddHours(15)}, {"COMMENT", Nothing}}, "MEMBER_ID=" & id))
+        Assert.Equal(Today.AddHours(15), CDate(member.Find("", "MEMBER_ID=" & id, "").Rows(0)("VALIDITY_DATE")))
 
         Assert.Equal(1, member.Delete("MEMBER_ID=" & id))
         Assert.Equal(0, member.Find("", "", "").Rows.Count)
