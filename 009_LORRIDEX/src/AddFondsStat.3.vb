@@ -257,7 +257,7 @@ Partial Public Class AddFondsStat
             SaveFileDialog1.FileName = "会员服务充值明细_" & Year(Now) & "年" & Month(Now) & "月" & DateAndTime.Day(Now) & "日"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 fileName = Me.SaveFileDialog1.FileName
-                CALNELIA.DataToExecl(DataGridViewX1, fileName)
+                CALNELIA.DataToExecl(DataGridViewX3, fileName)
             End If
         Else
             MsgBox("  对不起！该功能只针对付费用户，您是免费版用户不能使用该功能！  ", MsgBoxStyle.Information, "无操作权限")
