@@ -140,13 +140,13 @@ Partial Class ArrearsDetailQuery
         '
         '会员编号
         '
-        Me.会员编号.HeaderText = "员工编号"
+        Me.会员编号.HeaderText = "会员编号"
         Me.会员编号.Name = "会员编号"
         Me.会员编号.ReadOnly = True
         '
         '会员姓名
         '
-        Me.会员姓名.HeaderText = "员工姓名"
+        Me.会员姓名.HeaderText = "会员姓名"
         Me.会员姓名.Name = "会员姓名"
         Me.会员姓名.ReadOnly = True
         '
