@@ -82,7 +82,7 @@ Public Class Birthday1
                     rowX.Cells(5).Value = mysql.Rows(i).Item("Lunar_Calendar").ToString
                 End If
                 rowX.Cells(6).Value = mysql.Rows(i).Item("ADDRESS").ToString
-                TelList = TelList & mysql.Rows(i).Item("MOBILE_NO").ToString & ","
+                If mysql.Rows(i).Item("MOBILE_NO").ToString <> "" Then TelList = TelList & mysql.Rows(i).Item("MOBILE_NO").ToString & ","
             Next
         End With
         ' Only lists longer than 10 characters lose their trailing comma. For example, one
@@ -122,7 +122,7 @@ Public Class Birthday1
                         rowX.Cells(4).Value = mysql.Rows(i).Item("EMAIL").ToString
                         rowX.Cells(5).Value = mysql.Rows(i).Item("Lunar_Calendar").ToString
                         rowX.Cells(6).Value = mysql.Rows(i).Item("ADDRESS").ToString
-                        TelList = TelList & mysql.Rows(i).Item("MOBILE_NO").ToString & ","
+                        If mysql.Rows(i).Item("MOBILE_NO").ToString <> "" Then TelList = TelList & mysql.Rows(i).Item("MOBILE_NO").ToString & ","
                     Next
                 End If
                 mysql = Nothing
