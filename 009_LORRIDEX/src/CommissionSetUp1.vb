@@ -252,17 +252,17 @@ Public Class CommissionSetUp1
             End If
             '密码
             Dim sPassword As String = aTableStruct.Rows(0)("Commission_Password").ToString
-            Jiagepssword = sPassword.Split(",")
+            Jiagepssword = sPassword.Split(New Char() {CChar(",")}, 2)
             A = ""
             B = ""
             If Jiagepssword(0) <> "" Then
                 A = Trim(Chr((Jiagepssword(0) / 15) - 5))
             End If
-            Commission_Password = sPassword.Split(",")
+            Commission_Password = sPassword.Split(New Char() {CChar(",")}, 2)
             For i = 0 To Commission_Password.Length - 1
                 If i <> 0 Then
                     If Jiagepssword(i) <> "" Then
-                        B = Trim(Jiagepssword(i))
+                        B = Jiagepssword(i)
                     End If
                 End If
             Next
@@ -319,12 +319,12 @@ Public Class CommissionSetUp1
     End Function
 
 
-    Public Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Integer) As String
+    Public Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Double) As String
         Dim aTable As DataTable
         Dim db2 As New CallaFen.CallaFen(OleConn, TableName)
         GetFeileValue1 = 0
         '取得该字段值
-        aTable = db2.Find(FieldName, "End_money=" & where, "")
+        aTable = db2.Find(FieldName, "End_money=" & where.ToString(Globalization.CultureInfo.InvariantCulture), "")
 
         If aTable.Rows.Count > 0 Then
             GetFeileValue1 = aTable.Rows(0).Item(0).ToString
@@ -352,7 +352,7 @@ Public Class CommissionSetUp1
 
 
     Private Sub Modifygai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifygai.Click
-        If cushizhi1.Value <= 0 Then
+        If zuizhongzhi1.Value <= 0 Then
             MsgBox("    请输入提成范围！   ", MsgBoxStyle.Information, "商品折扣提成设置")
             cushizhi1.Focus()
             Exit Sub
@@ -362,7 +362,7 @@ Public Class CommissionSetUp1
             zuizhongzhi.Focus()
             Exit Sub
         End If
-        If Me.Find1(zuizhongzhi.Value.ToString) And Me.Find1(cushizhi1.Value.ToString) And Mid$(NGRADE_NAME.Text, 1, Len(NGRADE_NAME.Text) - 1) = NDISCOUNT_PERCENT.Value.ToString Then
+        If Me.Find1("=" & zuizhongzhi1.Value.ToString) And Me.Find1(cushizhi1.Value.ToString) And Val(NGRADE_NAME.Text) = NDISCOUNT_PERCENT.Value Then
             MsgBox("  没有修改项，请重新输入！   ", MsgBoxStyle.Information, "商品折扣提成设置")
             NDISCOUNT_PERCENT.Focus()
             Exit Sub
