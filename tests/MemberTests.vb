@@ -49,11 +49,15 @@ Public Class MemberTests
             F(a, "MEMBER_NO").Text = m
             F(a, "MEMBER_NAME").Text = "张" & m
             F(a, "MOBILE_NO").Text = "139" & m
+            ' Only the first one has a password: the next starts with both password boxes empty.
+            If m = "M003" Then F(a, "MEMBER_PASSWORD").Text = "1" : F(a, "RMEMBER_PASSWORD").Text = "1"
             Assert.Contains("新建成功", Click(a, "ButtonX1"))
         Next
-        F(a, "MEMBER_NO").Text = "M003"
-        F(a, "MEMBER_NAME").Text = "重复"
-        Assert.Contains("会员卡号重复", Click(a, "ButtonX1"))
+        For Each m In {"M003", "Ｍ００３"}
+            F(a, "MEMBER_NO").Text = m
+            F(a, "MEMBER_NAME").Text = "重复"
+            Assert.Contains("会员卡号重复", Click(a, "ButtonX1"))
+        Next
         Assert.Equal(4L, CLng(Value("select count(*) from MEMBER")))
         Assert.Equal("张M004", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M004' and MEMBER_STATE='Y' and MEMBER_GRADE_ID=1"))
     End Sub
