@@ -138,6 +138,21 @@ Public Class StatisticsTests
         Click(c, "ButtonX4")
         Assert.Equal(Expected("C"), Ids(F(c, "DataGridViewX1"), "C"))
         Assert.Equal(400.0, Val(F(c, "SHISHOU_MONEY").Text))
+        ' The package records of the week (从 DateTimeInput12 到 DateTimeInput11) for one chosen group,
+        ' the type box left on 全部类别.
+        For Each g In {"护理", "美白"}
+            Add("Product_Group", "GROUP_NAME", g, "GROUP_Type", "服务")
+            For n As Integer = 0 To 2
+                Add("Package_Schedule", "Package_HISTORY_NO", "T" & g & n, "data", Today.AddDays(Days(n)).AddHours(9).ToString, "MEMBER_NO", "M001",
+                    "MEMBER_NAME", "王丽", "GROUP_NAME", g, "Paid_in_money", 100.0, "Package_number_of", 5, "Recharge_classification", "充套餐", "OPERATOR_ID", "admin")
+            Next
+        Next
+        c.CreateServerClassList1()
+        F(c, "PRODUCT_GROUP_ID2").SelectedIndex = 1
+        F(c, "TabControl1").SelectedTab = F(c, "TabItem3")
+        LastWeek(c, "DateTimeInput12", "DateTimeInput11")
+        Click(c, "ButtonX14")
+        Assert.Equal({"T护理0", "T护理1"}, Ids(F(c, "DataGridViewX4"), "T"))
     End Sub
 
     <Fact>
@@ -216,6 +231,11 @@ Public Class StatisticsTests
         PickMember(c, "M002")
         Assert.Equal({"C20", "C21", "C22"}, Ids(F(c, "DataGridViewX1"), "C"))
         Assert.Equal(300.0, Val(F(c, "SHISHOU_MONEY").Text))
+        ' A recharge with cents counts its cents.
+        Add("CHARGE_HISTORY", "CHARGE_HISTORY_NO", "C23", "MEMBER_NO", 2, "CHARGE_DATETIME", Today.ToString, "CHARGE_NUM", 0.5, "BONUS", 0.0,
+            "LEAVING_DEAL_TIMES", 0, "SHISHOU_MONEY", 0.5, "OPERATOR_ID", "admin")
+        PickMember(c, "M002")
+        Assert.Equal(300.5, Val(F(c, "SHISHOU_MONEY").Text))
     End Sub
 
     <Fact>
