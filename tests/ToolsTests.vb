@@ -257,6 +257,11 @@ Public Class ToolsTests
         Next
         Assert.Equal(2L, Count("sys_admin", "ADMIN_ID in ('xiaoli','xiaowang') and ADMIN_PASSWORD='1' and ADMIN_RIGHT like '%;Birthday;%' and ADMIN_RIGHT not like '%MsmSet%'"))
         Assert.Equal("admin,xiaoli,xiaowang", String.Join(",", CType(F(c, "ListViewEx1"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text)))
+        ' The admin row chosen and another ID typed over it: the delete still refuses.
+        Choose(c, "ListViewEx1", 0)
+        F(c, "ADMIN_ID").Text = "xiaoli"
+        Assert.Contains("不能删除", Click(c, "ButtonX3"))
+        Assert.Equal(1L, Count("sys_admin", "ADMIN_ID='admin'"))
         ' The new operator logs in (002's LoginForm.login) and MenuClick's rights check
         ' (Module1.isAuthorities) lets through only the screen granted.
         Dim row As DataRow = Login("xiaoli", "1")
@@ -276,17 +281,28 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub CommissionSetUpAddsDiscountRangesAndSavesTheRules()
-        Dim c As Object = Open(Of LORRIDEX.CommissionSetUp1)()
-        Assert.Contains("请输入提成范围", Click(c, "newjian"))
-        For Each r In {New With {.Low = 0.0, .High = 5.0}, New With {.Low = 6.0, .High = 9.0}}
-            F(c, "cushizhi").Value = r.Low
-            F(c, "zuizhongzhi").Value = r.High
-            F(c, "DISCOUNT_PERCENT").Value = 0.03
-            Assert.Contains("商品折扣提成添加成功", Click(c, "newjian"))
+        For Each make As Func(Of Object) In {Function() Open(Of LORRIDEX.CommissionSetUp1)(), Function() Open(Of LORRIDEX.CommissionSetUp)()}
+            Dim c As Object = make()
+            Assert.Contains("请输入提成范围", Click(c, "newjian"))
+            For Each r In {New With {.Low = 0.0, .High = 5.0}, New With {.Low = 6.0, .High = 9.0}}
+                F(c, "cushizhi").Value = r.Low
+                F(c, "zuizhongzhi").Value = r.High
+                F(c, "DISCOUNT_PERCENT").Value = 0.03
+                Assert.Contains("商品折扣提成添加成功", Click(c, "newjian"))
+            Next
+            ' A password with an inner space and a comma comes back whole after the save reloads it.
+            F(c, "xgpasssword").Text = "8 8,8"
+            Assert.Contains("员工提成设置修改成功", Click(c, "ButtonX2"))
+            Assert.Equal("8 8,8", F(c, "xgpasssword").Text)
+            Assert.Equal(2L, Count("Trade_discounts", "Discount=0.03"))
+            Assert.Equal(1L, Count("Commission_set_up"))
+            ' The range starting at 0 can be modified.
+            Choose(c, "ListViewEx1", 0)
+            F(c, "NDISCOUNT_PERCENT").Value = 0.05
+            Assert.Contains("修改成功", Click(c, "Modifygai"))
+            Assert.Equal(1L, Count("Trade_discounts", "Initial_amount=0 and Discount=0.05"))
+            CType(If(TypeOf c Is Form, c, c.Parent), Form).Close()
         Next
-        Assert.Contains("员工提成设置修改成功", Click(c, "ButtonX2"))
-        Assert.Equal(2L, Count("Trade_discounts", "Discount=0.03"))
-        Assert.Equal(1L, Count("Commission_set_up"))
     End Sub
 
     <Fact>
