@@ -138,21 +138,18 @@ Public Class StatisticsTests
         Click(c, "ButtonX4")
         Assert.Equal(Expected("C"), Ids(F(c, "DataGridViewX1"), "C"))
         Assert.Equal(400.0, Val(F(c, "SHISHOU_MONEY").Text))
-        ' The package records of the week (从 DateTimeInput12 到 DateTimeInput11) for one chosen group,
-        ' the type box left on 全部类别.
-        For Each g In {"护理", "美白"}
-            Add("Product_Group", "GROUP_NAME", g, "GROUP_Type", "服务")
-            For n As Integer = 0 To 2
-                Add("Package_Schedule", "Package_HISTORY_NO", "T" & g & n, "data", Today.AddDays(Days(n)).AddHours(9).ToString, "MEMBER_NO", "M001",
-                    "MEMBER_NAME", "王丽", "GROUP_NAME", g, "Paid_in_money", 100.0, "Package_number_of", 5, "Recharge_classification", "充套餐", "OPERATOR_ID", "admin")
+        ' The package records of the week (从 DateTimeInput12 到 DateTimeInput11) of the chosen type.
+        For n As Integer = 0 To 2
+            For Each k In {"充套餐", "赠送"}
+                Add("Package_Schedule", "Package_HISTORY_NO", "T" & k & n, "data", Today.AddDays(Days(n)).AddHours(9).ToString, "MEMBER_NO", "M001",
+                    "MEMBER_NAME", "王丽", "GROUP_NAME", "护理", "Paid_in_money", 100.0, "Package_number_of", 5, "Recharge_classification", k, "OPERATOR_ID", "admin")
             Next
         Next
-        c.CreateServerClassList1()
-        F(c, "PRODUCT_GROUP_ID2").SelectedIndex = 1
         F(c, "TabControl1").SelectedTab = F(c, "TabItem3")
+        F(c, "ComboBoxEx6").SelectedIndex = 2
         LastWeek(c, "DateTimeInput12", "DateTimeInput11")
         Click(c, "ButtonX14")
-        Assert.Equal({"T护理0", "T护理1"}, Ids(F(c, "DataGridViewX4"), "T"))
+        Assert.Equal({"T赠送0", "T赠送1"}, Ids(F(c, "DataGridViewX4"), "T"))
     End Sub
 
     <Fact>
