@@ -239,8 +239,9 @@ Partial Public Class Consume1
             Case CheckState.Checked
                 zhifufangshi()
                 If YINGSHOU_MONEY.Value <> 0 Then
-                    If (CDbl(KOUCHU_CARD_BALANCE.Text) - SHISHOU_CASH.Value) > 0 Then
-                        KOUCHU_CARD_BALANCE.Text = SHISHOU_CASH.Value : kaiqi() : delClear() : xuanzong()
+                    If CurrMember Is Nothing Then Exit Sub
+                    If CurrMember("BALANCE") - SHISHOU_MONEY.Text >= 0 Then
+                        KOUCHU_CARD_BALANCE.Text = SHISHOU_MONEY.Text : SHISHOU_CASH.Value = 0 : kaiqi() : delClear() : xuanzong()
                         SHISHOU_CASH.Focus()
                     Else
                         KOUCHU_CARD_BALANCE.Text = CurrMember("BALANCE")
