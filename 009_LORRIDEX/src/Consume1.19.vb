@@ -106,7 +106,7 @@ Partial Public Class Consume1
 
                 YOUHUI_MONEY1.Text = YINGSHOU_MONEY1.Text - SHISHOU_MONEY1.Text
                 ' A zero ratio gives no points instead of dividing by zero.
-                If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then
+                If Convert.ToString(SysInfo("BONUS_RATIO")) <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
                     ' Points are paid amount divided by the ratio, rounded by CInt to the nearest
                     ' even integer on a tie: 170 / 10 gives 17, 165 / 10 gives 16.
                     GET_BONUS1.Text = CInt(SHISHOU_MONEY1.Text / SysInfo("BONUS_RATIO"))
