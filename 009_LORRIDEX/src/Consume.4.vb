@@ -104,7 +104,7 @@ Partial Public Class Consume
         End If
         '添加以上代码2010-05-11
 
-        If SysInfo.Item("BONUS_RATIO") <> 0 And SysInfo.Item("BONUS_RATIO").ToString <> "" Then
+        If SysInfo.Item("BONUS_RATIO").ToString <> "" AndAlso SysInfo.Item("BONUS_RATIO") <> 0 Then
             '2009-03-26 修改  取整（）方法
             GET_BONUS.Text = CInt(SHISHOU_MONEY.Text / SysInfo.Item("BONUS_RATIO"))
         Else
