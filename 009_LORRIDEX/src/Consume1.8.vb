@@ -7,6 +7,7 @@ Partial Public Class Consume1
         ' Text fields convert to numbers implicitly. Cell 5 times cell 3 of the selected row comes
         ' off the amount due, e.g. 100 - 12.5 × 2 = 75.
         YINGSHOU_MONEY1.Text = YINGSHOU_MONEY1.Text - (DataGridViewX2.SelectedRows(0).Cells(5).Value * DataGridViewX2.SelectedRows(0).Cells(3).Value)
+        yingcang_total.Text = yingcang_total.Text - DataGridViewX2.SelectedRows(0).Cells(9).Value
         If sz.Rows(0)("Discount_commission").ToString = "Y" Then
             shopzhekou(YINGSHOU_MONEY1.Text)
             ' With the shop discount on, the paid amount is recomputed from the new amount due
