@@ -52,6 +52,7 @@ Partial Public Class Consume1
         Me.SHISHOU_MONEY1.Text = 0
         Me.YOUHUI_MONEY1.Text = 0
         Me.GET_BONUS1.Text = 0
+        Me.yingcang_total.Text = 0
         Me.COMMENT1.Text = ""
         Me.gudingzhekou.Text = 1
         Me.DataGridViewX2.Rows.Clear()
