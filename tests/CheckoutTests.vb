@@ -111,6 +111,8 @@ Public Class CheckoutTests
         Next
         Assert.Equal("60", F(c, "xiaoshuozong").Text)
         F(c, "DataGridViewX1").Rows(0).Cells(13).Value = "1" ' the staff picked on the first line
+        ' 小张 on 固定提成+超出部分按阶段提成: 10% (Consumer_Commission) up to 100; Amount is her recharge rate.
+        Db("SHOPPING_GUIDE").Update(New Hashtable From {{"Consumption_Category", 3}, {"A_fixed_amount", 100}, {"Amount", 5}}, "GUIDE_NO='G1'")
         PayOnShow(F(c, "myCSZhiFu"), "000")
         Assert.Contains("密码错误", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX5").PerformClick())))
         PayOnShow(F(c, "myCSZhiFu"), "123")
@@ -168,6 +170,36 @@ Public Class CheckoutTests
         Assert.Contains("支付成功", PayManually(c))
         Assert.Equal(500.0, CDbl(Value("select BALANCE from MEMBER")))
         Assert.Equal(50.0, CDbl(Value("select SHISHOU_CASH from DEAL_HISTORY where PAY_TYPE='手工结算'")))
+    End Sub
+
+    ' 重新 (ButtonX26) sets the card to pay what its balance covers.
+    <Fact>
+    Public Sub ManualSettlementAfterResetTakesItFromTheCard()
+        Dim c As LORRIDEX.Consume = Screen()
+        PickMember(c, "TabItem1", "Consume_Search1")
+        F(c, "YINGSHOU_MONEY").Value = 50
+        F(c, "ButtonX26").PerformClick()
+        F(c, "ConsumePWD").Text = "123"
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX2").PerformClick(), DialogResult.Yes)))
+        Assert.Equal(450.0, CDbl(Value("select BALANCE from MEMBER")))
+    End Sub
+
+    ' A bill's commission total keeps the lines before a product without commission, and the next
+    ' bill starts again from 0.
+    <Fact>
+    Public Sub ProductOrderStoresItsOwnCommissionTotal()
+        Dim c As LORRIDEX.Consume = Screen()
+        For Each bill As String() In {New String() {"P01", "P02"}, New String() {"P02"}}
+            PickMember(c, "TabItem2", "Consume_Search4")
+            For Each p As String In bill
+                F(c, "PRODUCT_NO").Text = p
+                F(c, "ButtonX9").PerformClick()
+                F(c, "ButtonX11").PerformClick()
+            Next
+            PayOnShow(F(c, "myZhiFu"), "123")
+            Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes)))
+        Next
+        Assert.Equal("10 0", String.Join(" ", Db("DEAL_HISTORY").Find("select TOTAL_COMMISSION from DEAL_HISTORY order by KOUCHU_CARD_BALANCE desc").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0)))))
     End Sub
 
     <Fact>
@@ -233,6 +265,7 @@ Public Class CheckoutTests
         Assert.Equal(12L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
         Assert.Equal(680.0, CDbl(Value("select BALANCE from MEMBER")))
         Assert.Equal(2L, CLng(Value("select Returns_Quantity from Return_Of_Goods where Returns_number='P01'")))
+        Assert.Equal(180L, CLng(Value("select Returns_Integral from Return_Of_Goods where Returns_number='P01'"))) ' 2 x 90 at ratio 1
         Assert.Equal(180.0, CDbl(Value("select Prepaid_Card from Return_Summary where Returns_classification='退货'")))
         Assert.Equal(-18.0, CDbl(Value("select COMMISSION_MONEY from DEAL_DETAIL where Classification='已退货'")))
     End Sub
@@ -314,6 +347,7 @@ Public Class CheckoutTests
     Public Sub Consume1ExchangeWithDealMessagesOnFinishes()
         Screen().FindForm.Close()
         Db("SYS_INFO").Update(New Hashtable From {{"IS_SEND_DEAL_SMS", "Y"}, {"SMS_Platform", "2"}}, "1=1")
+        Db("MEMBER").Update(New Hashtable From {{"MOBILE_NO", "13800000000"}}, "1=1")
         Dim w As New LORRIDEX.Consume1
         F(w, "PictureBox5").Visible = False
         w.caozuoyuan("admin")
@@ -325,5 +359,6 @@ Public Class CheckoutTests
         w.ShowDialog()
         Assert.Contains("换货成功", msgs)
         Assert.Equal("admin", Value("select OPERATOR_ID from Replacement_Of_Goods"))
+        Assert.Equal(60L, CLng(Value("select BONUS from MEMBER"))) ' 150 out less 90 back, at ratio 1
     End Sub
 End Class
