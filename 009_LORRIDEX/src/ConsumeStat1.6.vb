@@ -385,6 +385,9 @@ Partial Public Class ConsumeStat1
                         myhj.Delete("Order_No='" & idsql & "'")
                         DeleteSQL("Referral_Points", "Order_No='" & idsql & "'", "")
                     End If
+                    ' Commission rows carry the sale id as CHARGE_HISTORY_NO. They are kept only
+                    ' here and never sent to the shop server, so no DeleteSQL follows.
+                    mygc.Delete("CHARGE_HISTORY_NO='" & idsql & "'")
                     MsgBox("   删除成功！   ", 64, "删除成功")
 
                     ' Totals, grids and summary fields are reset so no figure from the deleted
