@@ -72,8 +72,8 @@ Partial Public Class HYFunds
     End Sub
 
     Public Sub chaxuncunzai()
+        chaxuncunzai1 = False
         If Me.DataGridViewX3.Rows.Count > 0 Then
-            chaxuncunzai1 = False
             For i As Integer = 0 To Me.DataGridViewX3.Rows.Count - 1 Step 1
                 ' Removal is blocked while any DataGridViewX3 row has this package name in column
                 ' 2.
@@ -251,6 +251,7 @@ Partial Public Class HYFunds
             etb.SelectAll()
             ' A failed cast is swallowed by the empty Catch, which leaves the cell without the key
             ' filter.
+            RemoveHandler etb.KeyPress, AddressOf Cells_KeyPress
             AddHandler etb.KeyPress, AddressOf Cells_KeyPress
             Dim textChangedHandler As EventHandler = AddressOf control_TextChanged
 
