@@ -87,6 +87,7 @@ Public Class StatisticsTests
             "YINGSHOU_MONEY", 200.0, "SHISHOU_MONEY", 200.0, "PAY_TYPE", "订单结算", "SHOPPING_GUIDE_ID", 1)
         Add("DEAL_DETAIL", "DEAL_HISTORY_ID", "D1", "MEMBER_NO", 1, "SHOPPING_GUIDE_ID", 1, "OPERATOR_ID", "admin", "PRODUCT_INFO_ID", "P01", "PRODUCT_NAME", "面霜",
             "ORIGINAL_PRICE", 100.0, "DEAR_PRICE", 100.0, "BUY_COUNT", 2, "TOTAL_PRICE", 200.0, "DEAL_DATE", Now.ToString, "PRODUCT_Type", "商品")
+        Add("Service_Commission", "CHARGE_HISTORY_NO", "D1", "GUIDE_NAME", "小张", "Service_Amount", 10.0) ' the sale's staff commission goes with it
         Db("Commission_set_up").Update(New Hashtable From {{"Commission_Password", "810,23"}}, "") ' 123, as 提成设置 stores it
         LastWeek(c, "StarData", "EndData")
         Click(c, "ButtonX1")
@@ -100,6 +101,7 @@ Public Class StatisticsTests
                    End Function)
         Assert.Contains("删除成功", String.Join("", AnswerDialogs(Sub() Click(c, "shanchu1"), DialogResult.Yes)))
         Assert.Equal(10, CInt(Db("PRODUCT_INFO").Find("", "PRODUCT_NO='P01'", "").Rows(0)("STOCK_NUM")))
+        Assert.Equal(0, Db("Service_Commission").Find("", "CHARGE_HISTORY_NO='D1'", "").Rows.Count)
         Assert.Contains("Update PRODUCT_INFO  set STOCK_NUM= 10 where PRODUCT_NO ='P01' and", String.Join(vbLf, Db("Sys_SendData").Find("", "", "").Rows.Cast(Of DataRow).Select(Function(r) r("SendData"))))
     End Sub
 
