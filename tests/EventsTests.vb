@@ -68,6 +68,13 @@ Public Class EventsTests
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
         Assert.Equal(700.0, CDbl(Value("select BALANCE from MEMBER where MEMBER_NO='M002'")))
         Assert.Equal(200.0, CDbl(Value("select CHARGE_NUM from CHARGE_HISTORY where MEMBER_NO='2' and OPERATOR_ID='admin'")))
+        ' Paying 10 of a debt of 30 while 100 goes on the card leaves 20 owing.
+        Call New CallaFen.CallaFen(conn, "MEMBER").Update(New Hashtable From {{"Owe_Money", 30.0}}, "MEMBER_NO='M002'")
+        PickMember(h, "M002")
+        F(h, "BALANCE1").Value = 100
+        F(h, "qiankuan_1").Value = 10
+        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+        Assert.Equal(20.0, CDbl(Value("select Owe_Money from MEMBER where MEMBER_NO='M002'")))
     End Sub
 
     <Fact>
