@@ -123,6 +123,16 @@ Public Class MemberTests
         Dim row As DataGridViewRow = F(h, "DataGridViewX4").Rows(0)
         row.Cells(4).Value = "160"
         row.Cells(6).Value = "2"
+        ' A second service added and removed again leaves the totals of the first alone.
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "S02"}, {"PRODUCT_NAME", "按摩"}, {"PRODUCT_GROUP_ID", 1}, {"Purchase_PRICE", 50.0}, {"PRODUCT_Type", "服务"}})
+        F(h, "PRODUCT_NO1").Text = "S02"
+        F(h, "ButtonX3").PerformClick()
+        Dim other As DataGridViewRow = F(h, "DataGridViewX4").Rows(1)
+        other.Cells(4).Value = "40"
+        other.Cells(6).Value = "1"
+        other.Selected = True
+        F(h, "ButtonX5").PerformClick()
+        Assert.Equal("160|2", F(h, "DEAL_TIMES_Money").Text & "|" & F(h, "LEAVING_DEAL_TIMES").Text)
         Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='按单项'")))
         Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from MEMBER where MEMBER_ID=2")))
@@ -405,16 +415,20 @@ Public Class MemberTests
     Public Sub GivingAPackageAddsItsServicesAsGifts()
         Dim h As Object = Open(Of LORRIDEX.HYFunds)()
         F(h, "TabControl1").SelectedTab = F(h, "TabItem5")
-        PickMember(h, "Consume_Search1", "M002")
-        ConfirmOnShow(F(h, "Selectfuwu1"), "ListViewEx2", "ButtonX6")
-        Handler(h, "ButtonX6_Click", DialogResult.OK)
-        ConfirmOnShow(F(h, "taocanxuanze2"), "ListViewEx1", "ButtonX1")
-        Handler(h, "ButtonX18_Click", DialogResult.OK)
-        F(h, "DataGridViewX6").Rows(0).Cells(3).Value = "2"
-        F(h, "DataGridViewX5").Rows(0).Cells(4).Value = "2"
-        Assert.Contains("没有填写任何充值信息", Click(h, "ButtonX4", DialogResult.Yes))
-        F(h, "DataGridViewX6").Rows(0).Cells(2).Value = "100"
-        Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
-        Assert.Equal(2L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='赠送'")))
+        ' A second gift of the same package adds its visits and its amount, cents kept, to the first.
+        For Each gift In {New With {.Money = "100.5", .Visits = 2L, .Total = 100.5}, New With {.Money = "50.25", .Visits = 4L, .Total = 150.75}}
+            PickMember(h, "Consume_Search1", "M002")
+            ConfirmOnShow(F(h, "Selectfuwu1"), "ListViewEx2", "ButtonX6")
+            Handler(h, "ButtonX6_Click", DialogResult.OK)
+            ConfirmOnShow(F(h, "taocanxuanze2"), "ListViewEx1", "ButtonX1")
+            Handler(h, "ButtonX18_Click", DialogResult.OK)
+            F(h, "DataGridViewX6").Rows(0).Cells(3).Value = "2"
+            F(h, "DataGridViewX5").Rows(0).Cells(4).Value = "2"
+            If gift.Visits = 2 Then Assert.Contains("没有填写任何充值信息", Click(h, "ButtonX4", DialogResult.Yes))
+            F(h, "DataGridViewX6").Rows(0).Cells(2).Value = gift.Money
+            Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+            Assert.Equal(gift.Visits, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=2 and PRODUCT_NO='S01' and Recharge_classification='赠送'")))
+            Assert.Equal(gift.Total, CDbl(Value("select Subscription_money from Package_table where Member_ID=2 and Recharge_classification='赠送'")))
+        Next
     End Sub
 End Class
