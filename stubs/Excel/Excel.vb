@@ -69,7 +69,8 @@ Namespace Microsoft.Office.Interop.Excel
             FirstSheet.Save(Filename)
         End Sub
 
-        Public Sub Close()
+        ''' <summary>Writes nothing: the cells reach a file only through SaveAs, so SaveChanges (False: discard) changes nothing here.</summary>
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
         End Sub
     End Class
 
