@@ -14,6 +14,9 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Property Visible As Boolean
 
+        ''' <summary>Whether Excel would ask (save changes, overwrite): no prompt is ever shown here.</summary>
+        Public Property DisplayAlerts As Boolean = True
+
         Public ReadOnly Property Workbooks As Workbooks
             Get
                 Return _Workbooks
