@@ -64,6 +64,10 @@ Partial Public Class PruductSet
 
     Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX11.Click
 
+        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+            MsgBox("    请选择要修改的服务！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "服务管理")
+            Exit Sub
+        End If
         If PRODUCT_NO2.Text.Trim.Length = 0 Then
             MsgBox("    请输入服务编号！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "服务管理")
             PRODUCT_NO2.Focus()
@@ -190,7 +194,7 @@ Partial Public Class PruductSet
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         Label24.Text = "金额提成："
         Label25.Visible = False
-        Deduct_a_percentage.DisplayFormat = 0.0
+        Deduct_a_percentage.DisplayFormat = "0.0"
     End Sub
 
 
