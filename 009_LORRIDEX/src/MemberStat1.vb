@@ -164,9 +164,10 @@ Public Class MemberStat1
             dgr.Cells(11).Value = Vw_ds.Rows(Vw_i)("IDENTITY_NO").ToString 'VwList
             dgr.Cells(12).Value = Vw_ds.Rows(Vw_i)("QQ").ToString 'VwList
             ' A Calendar_Judgment of "0" or empty means the birthday is shown as a date from
-            ' BIRTHDAY_YEAR. Any other value shows the stored Lunar_Calendar text instead.
+            ' BIRTHDAY_YEAR, or an empty cell when BIRTHDAY_YEAR is null. Any other value shows the
+            ' stored Lunar_Calendar text instead.
             If (Vw_ds.Rows(Vw_i)("Calendar_Judgment").ToString = "0") Or (Vw_ds.Rows(Vw_i)("Calendar_Judgment").ToString = "") Then
-                dgr.Cells(13).Value = CDate(Vw_ds.Rows(Vw_i)("BIRTHDAY_YEAR")).ToShortDateString()
+                dgr.Cells(13).Value = If(IsDBNull(Vw_ds.Rows(Vw_i)("BIRTHDAY_YEAR")), "", CDate(Vw_ds.Rows(Vw_i)("BIRTHDAY_YEAR")).ToShortDateString())
             Else
                 dgr.Cells(13).Value = Vw_ds.Rows(Vw_i)("Lunar_Calendar").ToString 'VwList
             End If
