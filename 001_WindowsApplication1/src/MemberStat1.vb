@@ -181,9 +181,9 @@ Partial Public Class MemberStat1
                     .Cells(10).Value = dt.Rows(i).Item("EMAIL").ToString
                     .Cells(11).Value = dt.Rows(i).Item("IDENTITY_NO").ToString
                     .Cells(12).Value = dt.Rows(i).Item("QQ").ToString
-                    ' BIRTHDAY_YEAR must hold a date; CDate raises an error on DBNull or text that
-                    ' is not a date.
-                    .Cells(13).Value = CDate(dt.Rows(i).Item("BIRTHDAY_YEAR")).ToShortDateString
+                    ' A null BIRTHDAY_YEAR shows an empty cell; otherwise it must hold a date, as CDate
+                    ' raises an error on text that is not a date.
+                    .Cells(13).Value = If(IsDBNull(dt.Rows(i).Item("BIRTHDAY_YEAR")), "", CDate(dt.Rows(i).Item("BIRTHDAY_YEAR")).ToShortDateString)
                     .Cells(14).Value = dt.Rows(i).Item("ADDRESS").ToString
                     .Cells(15).Value = dt.Rows(i).Item("COMPANY").ToString
                     .Cells(16).Value = dt.Rows(i).Item("CUSTOM_C1").ToString
