@@ -186,19 +186,12 @@ Public Class ProductStorage1
 
 
     ''' <summary>
-    ''' The fields are joined without zero padding, so the length varies. For example, hour 9,
-    ''' minute 5, second 7 and millisecond 30 contribute "95730".
+    ''' The fields are zero padded, so the length is fixed. For example, hour 9, minute 5, second
+    ''' 7 and millisecond 30 contribute "090507030".
     ''' </summary>
     Public Function CreateFormNo() As String
-        Dim stlength(6) As String, returnStr As String
-        stlength(0) = Now.Year.ToString
-        stlength(1) = Now.Month.ToString
-        stlength(2) = Now.Day.ToString
-        stlength(3) = Now.Hour.ToString
-        stlength(4) = Now.Minute.ToString
-        stlength(5) = Now.Second.ToString
-        stlength(6) = Now.Millisecond.ToString
-        returnStr = String.Concat(stlength)
+        Dim returnStr As String
+        returnStr = Now.ToString("yyyyMMddHHmmssfff")
         Return returnStr
     End Function
 
