@@ -211,6 +211,12 @@ Public Class MemberTests
         F(g, "Exchange_Integral1").Value = 150
         Assert.Contains("礼品信息修改成功", Click(g, "ButtonX2"))
         Assert.Equal("L01面膜1150.0|L02面膜2200.0", Value("select group_concat(GIFTS_NO || GIFTS_NAME || Exchange_Integral, '|') from (select * from Gifts_INFO order by GIFTS_NO)"))
+        ' A gift added after a selection, then 删除: the shown gift is not selected, so the selected L01 must stay.
+        F(g, "GIFTS_NO1").Text = "L03"
+        F(g, "GIFTS_NAME1").Text = "面膜3"
+        Assert.Contains("礼品信息添加成功", Click(g, "ButtonX1"))
+        Assert.Contains("选择要删除", Click(g, "ButtonX3"))
+        Assert.Equal("L01,L02,L03", Value("select group_concat(GIFTS_NO) from (select * from Gifts_INFO order by GIFTS_NO)"))
     End Sub
     ' Answers the member picker (xuanzehuiyuan) when it opens: the row of card no, then its OK button.
     Private Shared Sub PickOnShow(ByVal picker As Form, ByVal no As String)
