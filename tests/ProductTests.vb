@@ -156,6 +156,7 @@ Public Class ProductTests
     Public Sub ServiceCategoriesAreAddedWithTheirNumbers() ' job 56
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem3")
+        Assert.Contains("请选择要删除的服务分类", Click(s, "ButtonX7"))
         For Each c In {New With {.No = "F1", .Name = "面部护理"}, New With {.No = "F2", .Name = "身体护理"}}
             F(s, "GROUP_NAME3").Text = c.Name
             F(s, "TextBoxX1").Text = c.No
@@ -188,7 +189,7 @@ Public Class ProductTests
         Dim file As String = Path.Combine(Application.StartupPath, "products-import.xls")
         IO.File.WriteAllText(file, "分类	编号	名称	售价	进价	单位	库存	最低库存	条码	提成	方式" & vbCrLf &
                                    "彩妆	P11	口红	99	40	支	5	1	6901	10	0" & vbCrLf &
-                                   "护肤	P12	爽肤水	60	25	瓶	3	1	6902	5	1" & vbCrLf &
+                                   "护肤	P12	爽肤水	60	25	瓶	3	1	6902	5	1	备注" & vbCrLf &
                                    "护肤	P01	旧面霜	10	5	瓶	1	1	6903	0	0" & vbCrLf)
         Dim m As New LORRIDEX.MtoDForm With {.FileName = file}
         Dim msgs As New List(Of String)
@@ -239,6 +240,9 @@ Public Class ProductTests
         Assert.Equal("12", F(s, "TextBoxX1").Text)          ' 8 + 4 in stock
         Assert.Equal("1080", F(s, "TextBoxX2").Text)        ' 8 × 60 + 4 × 150 purchase value
         Assert.Equal("1600", F(s, "TextBoxX3").Text)        ' 8 × 100 + 4 × 200 sale value
+        Db("PRODUCT_INFO").Add(New Hashtable From {{"PRODUCT_NO", "P03"}, {"PRODUCT_NAME", "试用装"}, {"PRODUCT_GROUP_ID", 1}, {"STOCK_NUM", 3}, {"Purchase_PRICE", 20.0}, {"PRODUCT_Type", "商品"}})
+        Click(s, "ButtonX2")                                ' P03 has no sale price: its stock and purchase value still count
+        Assert.Equal("15|1140|1600", F(s, "TextBoxX1").Text & "|" & F(s, "TextBoxX2").Text & "|" & F(s, "TextBoxX3").Text)
     End Sub
 
     <Fact>
