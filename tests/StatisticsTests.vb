@@ -164,6 +164,10 @@ Public Class StatisticsTests
         Click(c, "ButtonX1")
         Assert.Equal({"M002"}, Ids(F(c, "DataGridViewX1"), "M"))
         Assert.Equal("本次搜索到会员记录：1条。", F(c, "RecordNum").Text)
+        Add("MEMBER", "MEMBER_NO", "M003", "MEMBER_NAME", "周青", "VALIDITY_DATE", Now.AddYears(1).ToString, "MEMBER_STATE", "Y", "MEMBER_GRADE_ID", 1) ' no birthday stored
+        F(c, "MEMBER_NAME").Text = "周青"
+        Click(c, "ButtonX1")
+        Assert.Equal({"M003"}, Ids(F(c, "DataGridViewX1"), "M"))
     End Sub
 
     ' Runs action and, when a dialog opens, reads it with read and closes it; returns what it read.
