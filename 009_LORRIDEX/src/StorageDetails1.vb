@@ -51,7 +51,7 @@ Public Class StorageDetails1
         ' Only whole days are compared, so the range includes both end days whatever the time of
         ' day. For example, with the 3rd to the 5th chosen, a record stamped late on the 5th still
         ' matches.
-        wherestr = "DateDiff('d',STORAGE_DATE,#" & DateTime_track.Value.ToShortDateString & "#)<=0  and  DateDiff('d',STORAGE_DATE,#" & DateTime_track1.Value.ToShortDateString & "#)>=0"
+        wherestr = "DateDiff('d',STORAGE_DATE,#" & DateTime_track.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#)<=0  and  DateDiff('d',STORAGE_DATE,#" & DateTime_track1.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#)>=0"
         If shangping_text.Text <> "" Then
             ' Single quotes are doubled so that a name containing one stays inside the SQL
             ' literal. The text is matched as a substring of either GOODS_NAME or STORAGE_NO.
@@ -138,7 +138,7 @@ Public Class StorageDetails1
             If tb.Rows(i)("GOODS_QUANTITY").ToString = "" Then
                 SULIANG_MONEY.Text = CDbl(SULIANG_MONEY.Text) + 0
             Else
-                SULIANG_MONEY.Text = CDbl(SULIANG_MONEY.Text) + CSng(tb.Rows(i)("GOODS_QUANTITY"))
+                SULIANG_MONEY.Text = CDbl(SULIANG_MONEY.Text) + CDbl(tb.Rows(i)("GOODS_QUANTITY"))
             End If
 
             If tb.Rows(i)("Purchase_PRICE").ToString = "" Then
