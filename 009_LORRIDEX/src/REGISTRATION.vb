@@ -240,13 +240,13 @@ Public Class REGISTRATION
             If sender.SelectedItems(0).tag("DATE_WAGE").ToString <> "" Then
                 DateTime_qs.Value = sender.SelectedItems(0).tag("DATE_WAGE").ToString
             Else
-                DateTime_qs.Value = ""
+                DateTime_qs.Value = Now
             End If
             '---------------终止日期-------
             If sender.SelectedItems(0).tag("DATE_TERMINATION").ToString <> "" Then
                 DateTime_zz.Value = sender.SelectedItems(0).tag("DATE_TERMINATION").ToString
             Else
-                DateTime_zz.Value = ""
+                DateTime_zz.Value = Now.AddMonths(1)
             End If
             '------------备注----
             If sender.SelectedItems(0).tag("REMARKS").ToString <> "" Then
