@@ -43,6 +43,7 @@ Public Class Referral_Member
         myDt = mydd.Find("", strWhere, "")
         '逐行读取数据并加载进DataGridView中
         Me.DataGridViewX1.Rows.Clear()
+        Me.tiaosu.Text = DataGridViewX1.Rows.Count
         ' The grid rows were cleared first, so grid row i lines up with table row i.
         For i = 0 To myDt.Rows.Count - 1
             Me.DataGridViewX1.Rows.Add()
