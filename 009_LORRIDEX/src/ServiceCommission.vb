@@ -67,7 +67,7 @@ Public Class ServiceCommission
             row.Cells(17).Value = dt.Rows(i).Item("COMMENT").ToString
             ' Adds onto whatever the box already holds, so ButtonX1_Click must reset it to 0
             ' before each load.
-            jinghuo1.Text = jinghuo1.Text + dt.Rows(i).Item("SALE_PRICE")
+            jinghuo1.Text = Val(jinghuo1.Text) + Val(dt.Rows(i).Item("SALE_PRICE").ToString) * Val(dt.Rows(i).Item("BUY_COUNT").ToString)
             xiaoshuo1.Text = Val(xiaoshuo1.Text) + jinge
         Next
         dt = Nothing
