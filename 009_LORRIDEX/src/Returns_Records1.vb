@@ -171,9 +171,9 @@ Public Class Returns_Records1
             Row.Cells(13).Value = tbList.Rows(i)("COMMENT").ToString
             Row.Cells(14).Value = tbList.Rows(i)("OPERATOR_ID").ToString
             ' These sums rely on the click handler having reset the boxes to 0.
-            tuihuoxiao.Text = tuihuoxiao.Text + Val(tbList.Rows(i)("Returns_the_price"))
-            tuihuoshi.Text = tuihuoshi.Text + Val(tbList.Rows(i)("Returns_Nett"))
-            tuihuozong.Text = tuihuozong.Text + Val(tbList.Rows(i)("Returns_Total"))
+            tuihuoxiao.Text = tuihuoxiao.Text + Val(tbList.Rows(i)("Returns_the_price").ToString)
+            tuihuoshi.Text = tuihuoshi.Text + Val(tbList.Rows(i)("Returns_Nett").ToString)
+            tuihuozong.Text = tuihuozong.Text + Val(tbList.Rows(i)("Returns_Total").ToString)
         Next
         tbList = Nothing
         Row = Nothing
@@ -204,9 +204,9 @@ Public Class Returns_Records1
             Row.Cells(11).Value = tbList.Rows(i)("SHOPPING_GUIDE_NAME").ToString
             Row.Cells(12).Value = tbList.Rows(i)("COMMENT").ToString
             Row.Cells(13).Value = tbList.Rows(i)("OPERATOR_ID").ToString
-            huanhuoyingshuo.Text = huanhuoyingshuo.Text + Val(tbList.Rows(i)("Replacement_the_price"))
-            huanhuoshishuo.Text = huanhuoshishuo.Text + Val(tbList.Rows(i)("Replacement_Paid"))
-            huanhuozong.Text = huanhuozong.Text + Val(tbList.Rows(i)("Replacement_Total"))
+            huanhuoyingshuo.Text = huanhuoyingshuo.Text + Val(tbList.Rows(i)("Replacement_the_price").ToString)
+            huanhuoshishuo.Text = huanhuoshishuo.Text + Val(tbList.Rows(i)("Replacement_Paid").ToString)
+            huanhuozong.Text = huanhuozong.Text + Val(tbList.Rows(i)("Replacement_Total").ToString)
 
         Next
         tbList = Nothing
