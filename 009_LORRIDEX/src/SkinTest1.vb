@@ -180,6 +180,9 @@ Public Class SkinTest1
         ElseIf ListViewEx3.Items.Count = 0 Then
             MsgBox("    没有添加测试内容！   ", MsgBoxStyle.Information, "测试内容")
             Exit Sub
+        ElseIf SHOPPING_GUIDE_ID.SelectedItem Is Nothing Then
+            MsgBox("    没有选择测试人员！   ", MsgBoxStyle.Information, "选择测试人员")
+            Exit Sub
         Else
             ' A category counts as already saved when a record with this pick's identifier and the
             ' category's ID exists, so each category can be saved once per member pick.
