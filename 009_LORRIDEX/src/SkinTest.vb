@@ -81,6 +81,8 @@ Public Class SkinTest
             Call fenlei(CInt(CType(sender.SelectedItems(0).tag, DataRow)("ID").ToString))
             CurrProductClass = sender.SelectedItems(0).tag
             ListViewEx3.Items.Clear()
+            baocun.Enabled = False
+            ButtonX6.Enabled = False
         End If
     End Sub
     '取消全选
