@@ -168,6 +168,7 @@ Partial Public Class Staff1
         ' Save and delete are disabled only when Focus succeeds; Focus returns False if the box
         ' cannot take focus, and the buttons then stay enabled.
         If EMPLOYEE.Focus = True Then
+            ButtonX1.Enabled = True
             ButtonX2.Enabled = False
             ButtonX3.Enabled = False
         End If
@@ -198,6 +199,7 @@ Partial Public Class Staff1
         EMPLOYEE.ReadOnly = False
         EMPLOYEE.Text = ""
         If EMPLOYEE.Focus = True Then
+            ButtonX1.Enabled = True
             ButtonX2.Enabled = False
             ButtonX3.Enabled = False
         End If
