@@ -152,8 +152,8 @@ Partial Public Class Stage_Commission1
 
     End Function
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
-        ' Unlike adding, an edited range must start above 0.
-        If cushizhi1.Value <= 0 Then
+        ' As when adding, an edited range must end above 0; a start of 0 is accepted.
+        If zuizhongzhi1.Value <= 0 Then
             MsgBox("    请输入提成范围！   ", MsgBoxStyle.Information, "分阶段提成设置")
             cushizhi1.Focus()
             Exit Sub
