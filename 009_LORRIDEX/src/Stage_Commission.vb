@@ -133,7 +133,7 @@ Public Class Stage_Commission
         End If
         If zuizhongzhi1.Value < cushizhi1.Value Then
             MsgBox("    提成范围初始值大于了最终值！   ", MsgBoxStyle.Information, "分阶段提成设置")
-            zuizhongzhi.Focus()
+            zuizhongzhi1.Focus()
             Exit Sub
         End If
         ' The change is rejected only when all three tests hold at once.
@@ -158,9 +158,11 @@ Public Class Stage_Commission
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+        If TextBoxX1.Text.Trim = "" Then Exit Sub
         If MsgBox("    您确定要删除该员工阶段提成！   ", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "分阶段提成设置") = MsgBoxResult.Ok Then
             mydb.Delete("Stage_ID=" & TextBoxX1.Text.Trim)
             CALNELIA.DeleteSQL("Stage_Classification", "Stage_ID=" & TextBoxX1.Text.Trim, "")
+            TextBoxX1.Text = ""
             LoadVwList()
             MsgBox("    分阶段提成删除成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
         End If
