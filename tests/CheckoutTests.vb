@@ -297,6 +297,28 @@ Public Class CheckoutTests
         Assert.Equal(1L, CLng(Value("select Replacement_Quantity from Replacement_Of_Goods where Replacement_Number='P02'")))
     End Sub
 
+    ' Issue 38: the exchange list counts its rows of a product against the stock, and a product
+    ' without commission keeps the commission of the rows before it (6 × 100 at 10%).
+    <Fact>
+    Public Sub ExchangeListCountsListedRowsAgainstStockAndKeepsTheirCommission()
+        Screen().FindForm.Close()
+        Dim r As New LORRIDEX.Replacement
+        r.ShowForm3(1, 0, 0)
+        r.Show()
+        Dim add = Function(no As String, count As Integer) As String
+                      F(r, "PRODUCT_NO").Text = no
+                      F(r, "ButtonX9").PerformClick()
+                      F(r, "BUY_COUNT").Value = count
+                      Return String.Join("", AnswerDialogs(Sub() F(r, "ButtonX11").PerformClick()))
+                  End Function
+        add("P01", 6)
+        Assert.Contains("库存不够", add("P01", 6))
+        add("P02", 1)
+        Assert.Equal(2, F(r, "ListViewEx1").Items.Count)
+        Assert.Equal(60.0, Val(F(r, "yingcang_total").Text))
+        r.Close()
+    End Sub
+
     <Fact>
     Public Sub ProductOrderBeyondTheBalanceWarnsAndTakesTheRestInCash()
         Dim c As LORRIDEX.Consume = Screen()

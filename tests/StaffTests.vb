@@ -69,6 +69,12 @@ Public Class StaffTests
         Assert.Equal("刘芳", F(s, "xingming").Text)
         Assert.Equal("13800000002", F(s, "tel_FIELD").Text)
         Assert.Equal(8.0, F(s, "Amount_1").Value)
+        ' Issue 38: fixed plus tiered for both commissions saves the employee.
+        F(s, "EMPLOYEE").Text = "04"
+        F(s, "RadioButton7").Checked = True
+        F(s, "RadioButton4").Checked = True
+        Click(s, "ButtonX1_Click")
+        Assert.Equal(1L, CLng(Rows("select count(*) from SHOPPING_GUIDE where GUIDE_NO='04' and Commission_type=3 and Consumption_Category=3").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -273,6 +279,12 @@ Public Class StaffTests
         F(c, "yuangong_text").Text = "02"
         Click(c, "ButtonX1_Click")
         Assert.Equal({"S2"}, Column(F(c, "DataGridViewX1"), 0))
+        ' Issue 38: 扣减总次数 is deduct count (SALE_PRICE) × BUY_COUNT; a manual commission row has neither.
+        Add("Service_Commission", "CHARGE_HISTORY_NO", "S4", "GUIDE_NAME", "张敏", "GUIDE_NO", "01", "Service_DATETIME", Now.ToString, "SALE_PRICE", 2.0, "BUY_COUNT", 3, "Service_Amount", 3.0)
+        Add("Service_Commission", "CHARGE_HISTORY_NO", "S5", "GUIDE_NAME", "张敏", "GUIDE_NO", "01", "Service_DATETIME", Now.ToString, "Service_Amount", 5.0)
+        F(c, "yuangong_text").Text = "01"
+        Click(c, "ButtonX1_Click")
+        Assert.Equal({"3", "174", "24.8"}, {F(c, "SULIANG_MONEY1").Text, F(c, "jinghuo1").Text, F(c, "xiaoshuo1").Text})
     End Sub
 
     <Fact>

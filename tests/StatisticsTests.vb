@@ -257,6 +257,15 @@ Public Class StatisticsTests
         For Each button As String In {"ButtonX4", "ButtonX3"}
             Assert.Equal(Expected("R"), ReadDialog(Sub() Click(c, button), Function(w) Ids(F(w, "DataGridViewX1"), "R")))
         Next
+        ' Issue 38: a return and an exchange line holding only their totals load, empty fields adding 0.
+        Add("Return_Of_Goods", "Returns_Order_ID", "N", "Returns_Total", 20.0)
+        Add("Replacement_Of_Goods", "Returns_Order_ID", "N", "Replacement_Total", 10.0)
+        For Each box As String In {"tuihuoxiao", "tuihuoshi", "tuihuozong", "huanhuoyingshuo", "huanhuoshishuo", "huanhuozong"}
+            F(c, box).Text = "0"
+        Next
+        c.tuihuojilu("N")
+        c.huanhuojilu("N")
+        Assert.Equal({"0", "20", "0", "10"}, {F(c, "tuihuoxiao").Text, F(c, "tuihuozong").Text, F(c, "huanhuoshishuo").Text, F(c, "huanhuozong").Text})
     End Sub
 
     <Fact>
