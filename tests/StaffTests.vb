@@ -240,6 +240,11 @@ Public Class StaffTests
         Assert.Contains("修改成功", Click(r, "ButtonX2_Click")(0))
         Dim dt As DataTable = Rows("select GUIDE_NAME, AMOUNT_WAGE, OPERATOR from WAGE_REGISTRATION order by WAGE__ID")
         Assert.Equal({"张敏|3000|admin", "刘芳|3500|admin"}, dt.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
+        ' Issue 38: a record without dates shows the default range.
+        Add("WAGE_REGISTRATION", "GUIDE_NAME", "王静", "AMOUNT_WAGE", 100.0)
+        Click(r, "ProductSearch_Click")
+        list.Items(2).Selected = True
+        Assert.Equal({Today, Today.AddMonths(1)}, {F(r, "DateTime_qs").Value.Date, F(r, "DateTime_zz").Value.Date})
     End Sub
 
     <Fact>
