@@ -187,7 +187,7 @@ Friend Module JetSql
         Return sb.ToString
     End Function
 
-    ' A CCreateSQl Date value concatenated unquoted (Now.Date gives 2026/12/14 in zh-CN,
+    ' A Date value concatenated unquoted (Now.Date gives 2026/12/14 in zh-CN,
     ' 12/14/2026 in en-US): Jet divides it; here it is taken as the date it was meant to be.
     Private ReadOnly UnquotedDate As New Regex("\G\d{1,4}/\d{1,2}/\d{1,4}(?![\d/])")
 
@@ -369,10 +369,12 @@ Friend Module JetSql
         Next
     End Sub
 
-    ' Quoted date values ('2026/12/14 10:11:12' from Now.ToString) -> 'yyyy-MM-dd HH:mm:ss'.
+    ' Quoted date values ('2026/12/14 10:11:12' from Now.ToString) -> 'yyyy-MM-dd HH:mm:ss'. A text
+    ' compared with Format(x,'fmt') stays as it is: Jet compares the two texts.
     Private Sub RewriteDateStrings(ByVal t As List(Of Tok))
-        For Each x As Tok In t
-            If x.Kind <> TokKind.Str OrElse x.Text.Length < 3 Then Continue For
+        For i As Integer = 0 To t.Count - 1
+            Dim x As Tok = t(i)
+            If x.Kind <> TokKind.Str OrElse x.Text.Length < 3 OrElse ComparedCall(t, i, "format") >= 0 Then Continue For
             Dim d As String = StringDate(x.Text.Substring(1, x.Text.Length - 2))
             If d IsNot Nothing Then x.Text = "'" & d & "'"
         Next
