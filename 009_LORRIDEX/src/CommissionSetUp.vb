@@ -237,12 +237,7 @@ Public Class CommissionSetUp
         myht.Add("End_money", Me.zuizhongzhi.Value)
         myht.Add("Discount", Me.DISCOUNT_PERCENT.Value)
         mydb.Add(myht)
-        Dim mydt As DataTable = mydb.Find("discounts_ID", "End_money=" + Me.zuizhongzhi.Value.ToString(Globalization.CultureInfo.InvariantCulture), "")
-        Dim myid As String = "0"
-        If mydt.Rows.Count > 0 Then
-            myid = mydt.Rows(0).Item(0).ToString
-        End If
-        myht.Add("discounts_ID", myid)
+        myht.Add("discounts_ID", GetFeileValue1("Trade_discounts", "discounts_ID", Me.zuizhongzhi.Value))
         CALNELIA.AddSQL("Trade_discounts", myht, "")
         LoadVwList()
         MsgBox("    商品折扣提成添加成功！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "商品折扣提成设置")
@@ -263,13 +258,13 @@ Public Class CommissionSetUp
         Next
         Return Temp
     End Function
-    Public Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Integer) As String
+    Public Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Double) As String
         Dim dt As DataTable, DB As CallaFen.CallaFen
         Dim tmpStr As String
 
         DB = New CallaFen.CallaFen(CALNELIA.OleConn, TableName)
         tmpStr = CStr(0)
-        dt = DB.Find(FieldName, "End_money=" + where.ToString, "")
+        dt = DB.Find(FieldName, "End_money=" + where.ToString(Globalization.CultureInfo.InvariantCulture), "")
         If dt.Rows.Count > 0 Then
             tmpStr = dt.Rows(0).Item(0).ToString
         End If
