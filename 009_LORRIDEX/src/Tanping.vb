@@ -17,8 +17,8 @@ Public Class TanPing
         End If
 
         MEMBER_NAME.Text = member("MEMBER_NAME")
-        TEL.Text = member("TEL")
-        MOBILE_NO.Text = member("MOBILE_NO")
+        TEL.Text = member("TEL").ToString()
+        MOBILE_NO.Text = member("MOBILE_NO").ToString()
         MemberEvent1.LoadEvent(member)
     End Sub
 End Class
