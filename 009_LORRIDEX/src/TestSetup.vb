@@ -65,6 +65,7 @@ Public Class TestSetup
         End If
     End Sub
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        If CurrProductClass Is Nothing Then MsgBox("    请选择测试分类！   ", MsgBoxStyle.Information, "测试管理") : Exit Sub
         If NGROUP_NAME.Text.Trim.Length <> 0 Then
             ' Find1 also matches the category's current name, so renaming a category to its own
             ' name is rejected as a duplicate.
@@ -85,6 +86,7 @@ Public Class TestSetup
         End If
     End Sub
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+        If CurrProductClass Is Nothing Then MsgBox("    请选择测试分类！   ", MsgBoxStyle.Information, "测试管理") : Exit Sub
         ' An empty result is taken to mean no test item uses this category's ID, so the delete may
         ' go on.
         If CALNELIA.GetFeileValue("Test_Content", "ID", "ID=" & CurrProductClass("ID")) <> "" Then
@@ -192,7 +194,7 @@ Public Class TestSetup
             TextBoxX1.Focus()
             Exit Sub
         End If
-        If FindFieldValue("Skin_Content", TextBoxX1.Text) = True And FindFieldValue1("ID", Me.PRODUCT_GROUP_ID.SelectedItem.tag) = True Then
+        If myProductdb.Find("", "Skin_Content ='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & Me.PRODUCT_GROUP_ID.SelectedItem.tag, "").Rows.Count > 0 Then
             MsgBox("  已经有该测试内容，请重新输入！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
         End If
@@ -201,7 +203,7 @@ Public Class TestSetup
         ht.Add("ID", Me.PRODUCT_GROUP_ID.SelectedItem.tag)
         ht.Add("Skin_Content", TextBoxX1.Text)
         myProductdb.Add(ht)
-        ht.Add("Test_ID", CALNELIA.GetFeileValue("Test_Content", "Skin_Content", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "'"))
+        ht.Add("Test_ID", CALNELIA.GetFeileValue("Test_Content", "Test_ID", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & Me.PRODUCT_GROUP_ID.SelectedItem.tag))
         CALNELIA.AddSQL("Test_Content", ht, "") '扩展手机版数据库中表
         ' Always reloads every category, whatever filter ComboBoxEx2 shows.
         LoadProductList()
@@ -239,6 +241,7 @@ Public Class TestSetup
     ''' is written too, so an item can be moved to another category.
     ''' </summary>
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
+        If TextBoxX2.Text.ToString() = "" Then MsgBox("    请选择要修改的测试内容！   ", MsgBoxStyle.Information, "测试管理") : Exit Sub
         If Me.PRODUCT_GROUP_ID.SelectedItem Is Nothing OrElse Me.PRODUCT_GROUP_ID.SelectedItem.ToString() = "" Then
             MsgBox("    没有设置测试分类！   ", MsgBoxStyle.Information, "测试管理")
             GROUP_NAME.Focus()
@@ -249,7 +252,7 @@ Public Class TestSetup
             TextBoxX1.Focus()
             Exit Sub
         End If
-        If FindFieldValue("Skin_Content", TextBoxX1.Text) = True And FindFieldValue1("ID", Me.PRODUCT_GROUP_ID.SelectedItem.tag) = True Then
+        If myProductdb.Find("", "Skin_Content ='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & Me.PRODUCT_GROUP_ID.SelectedItem.tag, "").Rows.Count > 0 Then
             MsgBox("  已经有该测试内容，请重新输入！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
         End If
