@@ -87,6 +87,10 @@ Public Class TestSetup1
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        If CurrProductClass Is Nothing Then
+            MsgBox("    请选择要修改的测试分类！   ", MsgBoxStyle.Information, "测试管理")
+            Exit Sub
+        End If
         If NGROUP_NAME.Text.Trim.Length = 0 Then
             MsgBox("    请输入测试分类名称！   ", MsgBoxStyle.Information, "测试管理")
             NGROUP_NAME.Focus()
@@ -111,6 +115,10 @@ Public Class TestSetup1
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+        If CurrProductClass Is Nothing Then
+            MsgBox("    请选择要删除的测试分类！   ", MsgBoxStyle.Information, "测试管理")
+            Exit Sub
+        End If
         ' Test_Content.ID holds the category ID (see ButtonX17_Click). A category with any content
         ' rows cannot be deleted.
         If MK.GetFeileValue("Test_Content", "ID", "ID=" & CurrProductClass("ID")) <> "" Then
@@ -243,7 +251,7 @@ L1:     Return IsOk
             Exit Sub
         End If
 
-        If (FindFieldValue("Skin_Content", TextBoxX1.Text) And FindFieldValue1("ID", PRODUCT_GROUP_ID.SelectedItem.tag)) Then
+        If myProductdb.Find("", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & PRODUCT_GROUP_ID.SelectedItem.tag, "").Rows.Count > 0 Then
 
             MsgBox("  已经有该测试内容，请重新输入！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
@@ -253,9 +261,9 @@ L1:     Return IsOk
         ht.Add("ID", PRODUCT_GROUP_ID.SelectedItem.tag)
         ht.Add("Skin_Content", TextBoxX1.Text)
         myProductdb.Add(ht)
-        ' Test_ID is read back by the content text alone after the insert, so the sync log entry
+        ' Test_ID is read back by the content text and category after the insert, so the sync log entry
         ' carries the new key.
-        ht.Add("Test_ID", MK.GetFeileValue("Test_Content", "Test_ID", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "'"))
+        ht.Add("Test_ID", MK.GetFeileValue("Test_Content", "Test_ID", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & PRODUCT_GROUP_ID.SelectedItem.tag))
         MK.AddSQL("Test_Content", ht, "")
         ' Reloads the full list, whatever filter ComboBoxEx2 shows.
         Me.LoadProductList()
@@ -290,6 +298,10 @@ L1:     Return IsOk
     End Sub
 
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
+        If TextBoxX2.Text.ToString = "" Then
+            MsgBox("    请选择要修改的测试内容！   ", MsgBoxStyle.Information, "测试管理")
+            Exit Sub
+        End If
         If PRODUCT_GROUP_ID.SelectedItem.ToString = "" Then
             MsgBox("    没有设置测试分类！   ", MsgBoxStyle.Information, "测试管理")
             GROUP_NAME.Focus()
@@ -301,7 +313,7 @@ L1:     Return IsOk
             Exit Sub
         End If
 
-        If (FindFieldValue("Skin_Content", TextBoxX1.Text) And FindFieldValue1("ID", PRODUCT_GROUP_ID.SelectedItem.tag)) Then
+        If myProductdb.Find("", "Skin_Content='" & Replace(TextBoxX1.Text, "'", "''") & "' AND ID=" & PRODUCT_GROUP_ID.SelectedItem.tag, "").Rows.Count > 0 Then
 
 
             MsgBox("  已经有该测试内容，请重新输入！   ", MsgBoxStyle.Information, "测试管理")
