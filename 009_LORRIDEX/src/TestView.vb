@@ -83,7 +83,7 @@ Public Class TestView
                 Next
             Next
             ' The results are rebuilt only when a saved record exists for this category and order
-            ' number; otherwise they are left as they were.
+            ' number; otherwise they are cleared.
             If cheshilr.Items.Count > 0 Then
                 ListViewEx3.Items.Clear()
                 Dim ii As Integer
@@ -104,6 +104,11 @@ Public Class TestView
                 ButtonX10.Enabled = True
                 ButtonX6.Enabled = True
             End If
+        Else
+            ListViewEx3.Items.Clear()
+            baocun.Enabled = False
+            ButtonX10.Enabled = False
+            ButtonX6.Enabled = False
         End If
         TBVli = Nothing
         TBbc = Nothing
@@ -198,7 +203,7 @@ Public Class TestView
     End Sub
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Dim TB1 As New DataTable
-        TB1 = mybc.Find("", "ID='" & ListViewEx1.SelectedItems(0).Tag("ID") & "'", "")
+        TB1 = mybc.Find("", "Identifier='" & Replace(xuhao, "'", "''") & "' and ID='" & ListViewEx1.SelectedItems(0).Tag("ID").ToString & "'", "")
         If ListViewEx3.Items.Count > 0 Then
             If MsgBox("    您是否要清除该记录？   ", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, "测试清除") = MsgBoxResult.Ok Then
                 If CheckBoxX1.Checked = True Then
@@ -244,8 +249,11 @@ Public Class TestView
             If TextBox3.Text.Trim <> "" Then
                 tj.Add("Summarize_the_contents", TextBox3.Text)
             End If
-            ' This expects a saved record for this order number and category; Rows(0) is read
-            ' without a count check.
+            ' This needs a saved record for this order number and category.
+            If TB1.Rows.Count < 1 Then
+                MsgBox("   对不起，保存记录中没有该分类的记录！  ", MsgBoxStyle.Information, "修改失败")
+                Exit Sub
+            End If
             mybc.Update(tj, "Records_ID=" & TB1.Rows(0).Item("Records_ID"))
             '插入到SQL2005中
             UpdateSQL("Skin_test_records", tj, "Records_ID=" & TB1.Rows(0).Item("Records_ID"), "", False)
@@ -275,7 +283,7 @@ Public Class TestView
                 s1 = "女"
             ElseIf TB1.Rows(0).Item("SEX").ToString = "2" Then
                 s1 = "男"
-            ElseIf TB1.Rows(0).Item("SEX").ToString = 0 Then
+            ElseIf TB1.Rows(0).Item("SEX").ToString = "0" Then
                 s1 = ""
             End If
             tj.Add("SEX", s1)
@@ -291,16 +299,19 @@ Public Class TestView
             tj.Add("Skin_Content", shanchu)
             tj.Add("Summarize_the_contents", TextBox3.Text)
             tj.Add("Test_Date", (Now.ToString))
-            ' This needs a tester chosen in the combo box; SelectedItem is read without a null
-            ' check.
+            ' This needs a tester chosen in the combo box.
+            If SHOPPING_GUIDE_ID.SelectedItem Is Nothing Then
+                MsgBox("   请选择测试人员！  ", MsgBoxStyle.Information, "测试添加")
+                Exit Sub
+            End If
             tj.Add("GUIDE_NO", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NO").ToString)
             tj.Add("Testers", SHOPPING_GUIDE_ID.SelectedItem.tag("GUIDE_NAME").ToString)
             tj.Add("Identifier", xuhao)
             ' The local insert must run first. Records_ID is added to tj only afterwards, so the
             ' local table assigns the key itself and the central row then gets the same key, read
-            ' back by Identifier.
+            ' back by Identifier and ID.
             mybc.Add(tj)
-            tj.Add("Records_ID", GetFeileValue("Skin_test_records", "Records_ID", "Identifier='" & Replace(xuhao, "'", "''") & "'"))
+            tj.Add("Records_ID", GetFeileValue("Skin_test_records", "Records_ID", "Identifier='" & Replace(xuhao, "'", "''") & "' and ID='" & ListViewEx1.SelectedItems(0).Tag("ID").ToString & "'"))
             AddSQL("Skin_test_records", tj, "")
             MsgBox("    测试添加成功！" & Chr(13) & Chr(10) & "    点击【确定】后，可以继续为该会员添加其她测试！   ", MsgBoxStyle.Information, "测试添加")
             tj = Nothing
