@@ -69,7 +69,7 @@ Public Class Test_Details
                 ' starting a new numbered entry. Only adjacent rows are compared.
                 If tempstr5 <> ddd Then
                     ' The last character of Skin_Content is dropped.
-                    naiqi = Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1)
+                    naiqi = Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
                     jiemo = temp.Rows(j).Item("Skin_Part").ToString
                     tempstr6 = temp.Rows(j).Item("Summarize_the_contents").ToString
                     If tempstr7 = "" Then
@@ -88,7 +88,7 @@ Public Class Test_Details
                     rowNo = rowNo + 1
                     tempre = tempre + 1
                 Else
-                    nqwork &= Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1)
+                    nqwork &= Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
                     tiji = temp.Rows(j).Item("Skin_Part").ToString
                     ddd = tempstr5
                     rowNo = rowNo + 1
