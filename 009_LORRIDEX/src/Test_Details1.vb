@@ -86,9 +86,8 @@ Public Class Test_Details1
                 ' Only consecutive rows with the same ID are merged, so the grouping depends on
                 ' the order in which Find returns rows.
                 If one_record_id2 <> one_record_id1 Then    '判断是否为当前合并后的列表内，如果不是，保持测试内容不重复
-                    ' Drops the last character of Skin_Content. An empty value gives a length of
-                    ' -1, which Mid rejects with an exception.
-                    Skin_Content1 = Mid(TestData1.Rows(j)("Skin_Content").ToString, 1, Len(TestData1.Rows(j)("Skin_Content").ToString) - 1)
+                    ' Drops the last character of Skin_Content. An empty value stays empty.
+                    Skin_Content1 = Mid(TestData1.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(TestData1.Rows(j)("Skin_Content").ToString) - 1))
                     Skin_Part1 = TestData1.Rows(j)("Skin_Part").ToString
                     SummarizeThecontent1 = TestData1.Rows(j)("Summarize_the_contents").ToString
                     If SummarizeThecontent = "" Then  '判断总结内容是否为空，如果为空直接赋值，不加分隔符
@@ -110,7 +109,7 @@ Public Class Test_Details1
                     xh = xh + 1
                     number = number + 1
                 Else
-                    Skin_Content2 = Skin_Content2 & Mid(TestData1.Rows(j)("Skin_Content").ToString, 1, Len(TestData1.Rows(j)("Skin_Content").ToString) - 1)
+                    Skin_Content2 = Skin_Content2 & Mid(TestData1.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(TestData1.Rows(j)("Skin_Content").ToString) - 1))
                     Skin_Part = TestData1.Rows(j)("Skin_Part").ToString
                     one_record_id1 = one_record_id2
                     xh = xh + 1
@@ -126,6 +125,7 @@ Public Class Test_Details1
             End If
             lvi = New ListViewItem
             '定义列表图片
+            If ListViewEx1.SmallImageList IsNot Nothing Then ListViewEx1.SmallImageList.Dispose()
             If xh > 0 And xh <= 5 Then
                 Dim imageList1 As New ImageList()
                 imageList1.ImageSize = New Size(1, xh * 10)
@@ -214,7 +214,7 @@ Public Class Test_Details1
     End Sub
     '查看列表内容
     Private Sub ListViewEx1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEx1.DoubleClick
-        ' Any error while opening the detail window is swallowed without a message.
+        ' Any error while opening the detail window is shown in a message.
         Try
             If sender.SelectedItems.count > 0 Then '查询所选列表中的编号，并将编号自动赋值为查询条件
                 Dim Identifier, MEMBER_NAME, Skin_part, Summarize_the_contents, Records_id, Testers As String
@@ -231,7 +231,7 @@ Public Class Test_Details1
                 testForm.ShowDialog()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
     '关闭窗体
