@@ -194,7 +194,7 @@ Public Class ZhiFuForm
                 jifendunhuan.Text = 0
                 DoubleInput5.Enabled = True
                 ' jifendunhuan starts at the full value of the member's points. The branch below
-                ' narrows it when an amount is still owed.
+                ' narrows it when an amount is still owed and clears it otherwise.
                 If jifen_1 > 0 And SysInfo("BONUSTOMONEY_RATIO") <> 0 Then '可以使用积分的情况
                     jifendunhuan.Text = Math.Round(jifen_1 * SysInfo("BONUSTOMONEY_RATIO"), 2)
                 Else
@@ -230,7 +230,7 @@ Public Class ZhiFuForm
                                 ' Label11 keeps the full points needed, while DoubleInput5 gets
                                 ' only what the member has. The later cap check therefore compares
                                 ' against the bill, not the balance.
-                                DoubleInput5.Value = Fix(Math.Round(Val(Label14.Text.Trim) / SysInfo("BONUSTOMONEY_RATIO"), 2))
+                                DoubleInput5.Value = Val(Label14.Text.Trim)
                             End If
                         Else
                             MsgBox("   对不起,积分兑换设置为0,不能进行积分支付,请在基本设置中更改兑换比率！", MsgBoxStyle.Information, "积分支付错误")
@@ -243,6 +243,7 @@ Public Class ZhiFuForm
                             Label16.Visible = True
                         End If
                     Else
+                        jifendunhuan.Text = 0
                         Label16.Visible = False
                     End If
                 Else
