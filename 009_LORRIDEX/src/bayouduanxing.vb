@@ -64,12 +64,15 @@ Public Class bayouduanxing
             xmlDoc = New XmlDocument()
             Try
                 outstr1 = content
-                xmlDoc.LoadXml(content)
                 duanxingTongji(_Tel1, _Context1, _SMS_TYPE1, _OPERATOR_ID1, zhuangtai(content))
+                xmlDoc.LoadXml(content)
                 If panduan = "Y" Then
                     MsgBox("    短信" + fansongzhuangtai(content) + vbCrLf + "    剩余短信条数为：" + duanxingtiaosu(content) + " 条！", MsgBoxStyle.Information, "发送短信")
                 End If
             Catch e As Exception
+                If panduan = "Y" Then
+                    MsgBox(e.Message, MsgBoxStyle.Exclamation, "发送短信")
+                End If
             End Try
 
         End If
@@ -132,7 +135,9 @@ Public Class bayouduanxing
     End Function
     Public Function duanxingtiaosu(ByVal outstr As String) As String
         Dim netd As String = ""
-        netd = Mid(outstr, InStr(outstr, "<msgcount>") + Len("<msgcount>"), InStr(outstr, "</msgcount>") - InStr(outstr, "<msgcount>") - Len("<msgcount>"))
+        If InStr(outstr, "<msgcount>") > 0 And InStr(outstr, "</msgcount>") > InStr(outstr, "<msgcount>") Then
+            netd = Mid(outstr, InStr(outstr, "<msgcount>") + Len("<msgcount>"), InStr(outstr, "</msgcount>") - InStr(outstr, "<msgcount>") - Len("<msgcount>"))
+        End If
         Return netd
     End Function
     Public Function zhuangtai(ByVal outstr As String) As String
@@ -144,6 +149,7 @@ Public Class bayouduanxing
                 jieguo = Mid(outstr, InStr(outstr, "<errordescription>") + Len("<errordescription>"), InStr(outstr, "</errordescription>") - InStr(outstr, "<errordescription>") - Len("<errordescription>"))
                 If Len(jieguo.Trim) <= 0 Then jieguo = "失败"
             Catch ex As Exception
+                jieguo = "失败"
 
             End Try
         End If
