@@ -206,6 +206,11 @@ Public Class frmCheck
             MessageBox.Show("请设置旷工金额！")
             Return
         End If
+        Dim myAmount As Double
+        If Not Double.TryParse(Me.cbo_belateMonery.Text.Trim, myAmount) OrElse Not Double.TryParse(Me.cbo_earlyMonery.Text.Trim, myAmount) OrElse Not Double.TryParse(Me.cbo_noWorkMonery.Text.Trim, myAmount) Then
+            MessageBox.Show("请输入有效的金额！")
+            Return
+        End If
 
         ' This returns the row count of check_calcMonery and decides between update and insert.
         myResult = Convert.ToInt32(AccessHandle.GetObject(sql, Nothing))
