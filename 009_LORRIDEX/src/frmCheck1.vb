@@ -219,6 +219,11 @@ Partial Public Class frmCheck1
             MessageBox.Show("请设置旷工金额！")
             Exit Sub
         End If
+        Dim amount As Double
+        If Not Double.TryParse(cbo_belateMonery.Text.Trim, amount) OrElse Not Double.TryParse(cbo_earlyMonery.Text.Trim, amount) OrElse Not Double.TryParse(cbo_noWorkMonery.Text.Trim, amount) Then
+            MessageBox.Show("请输入正确的金额！")
+            Exit Sub
+        End If
         ' The row count here comes from AccessHandle.GetObject, not GetDataTable as on the other
         ' tabs, but it decides update or insert the same way.
         count = Convert.ToInt32(AccessHandle.GetObject(sql, Nothing))
