@@ -38,17 +38,18 @@ Partial Public Class frmCheckStatistics
         total_monery = 0.0
         Try
             ' Month mode builds the range from the current year, the chosen month and baseBeginDay
-            ' from check_baseSet, and always ends on day 30. Month 3 with baseBeginDay 5 gives day
-            ' 5 to day 30 of month 3 of this year.
+            ' from check_baseSet, and ends on the last day of that month. Month 3 with baseBeginDay 5
+            ' gives day 5 to day 31 of month 3 of this year.
             If Me.rdo_Month.Checked = True Then
                 ' Any exception in this block, such as a missing settings row or text that does
-                ' not parse, is swallowed. The start and end dates then keep whatever values they
-                ' already had.
+                ' not parse, shows its message and ends the run.
                 Dim baseBeginDay As String = AccessHandle.GetObject("select baseBeginDay from check_baseSet", Nothing).ToString()
                 dateStartValue = Convert.ToDateTime(DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim() & "-" & baseBeginDay).Date
-                dateEndValue = Convert.ToDateTime(DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim() & "-" & "30").Date
+                dateEndValue = Convert.ToDateTime(DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim() & "-" & DateTime.DaysInMonth(DateTime.Now.Year, Convert.ToInt32(Me.cbo_Months.Text.Trim()))).Date
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End Try
 
         ' Range mode is checked after month mode and sets both dates itself. A start later than
@@ -216,6 +217,7 @@ Partial Public Class frmCheckStatistics
                                             ' check_log rows.
                                             If AccessHandle.ExeTSql(tsql, Nothing) = False Then
                                                 MessageBox.Show("添加记录失败！")
+                                                frmMain2.CtrlBioComm.Disconnect()
                                                 Me.tssl_MoneryTotal.Text = "0000"
                                                 Me.tssl_info.Text = "就绪"
                                                 Me.StatusStrip1.Refresh()
@@ -331,6 +333,7 @@ Partial Public Class frmCheckStatistics
                                                 ' already written stay in check_log.
                                                 If AccessHandle.ExeTSql(strUpdate, Nothing) = False And Not String.IsNullOrEmpty(strUpdate) Then
                                                     MessageBox.Show("更新记录失败！")
+                                                    frmMain2.CtrlBioComm.Disconnect()
                                                     Me.tssl_MoneryTotal.Text = "0000"
                                                     Me.tssl_info.Text = "就绪"
                                                     Me.StatusStrip1.Refresh()
@@ -657,6 +660,7 @@ Partial Public Class frmCheckStatistics
                             frmMain2.CtrlBioComm.Disconnect()
                         Else
                             MessageBox.Show("读取所有记录到PC缓存失败！")
+                            frmMain2.CtrlBioComm.Disconnect()
                             Me.tssl_MoneryTotal.Text = "0000"
                             Me.tssl_info.Text = "就绪"
                             Me.StatusStrip1.Refresh()
@@ -748,6 +752,7 @@ Partial Public Class frmCheckStatistics
                                             Dim tsql As String = "insert into check_log([userID],[userName],[checkType],[oneTime],[twoTime],[threeTime],[fourTime],[fiveTime],[sixTime],[state],[checkTime]) values(" & logUserId & ",'" & user_name.Replace("'", "''") & "','" & verifyMode1 & "',null,null,null,null,null,null,null,#" & date1 & "#)"
                                             If AccessHandle.ExeTSql(tsql, Nothing) = False Then
                                                 MessageBox.Show("添加记录失败！")
+                                                frmMain2.CtrlBioComm.Disconnect()
                                                 Me.tssl_MoneryTotal.Text = "0000"
                                                 Me.tssl_info.Text = "就绪"
                                                 Me.StatusStrip1.Refresh()
@@ -824,6 +829,7 @@ Partial Public Class frmCheckStatistics
                                                 ' punches, is not treated as a failure.
                                                 If AccessHandle.ExeTSql(strUpdate, Nothing) = False And Not String.IsNullOrEmpty(strUpdate) Then
                                                     MessageBox.Show("更新记录失败！")
+                                                    frmMain2.CtrlBioComm.Disconnect()
                                                     Me.tssl_MoneryTotal.Text = "0000"
                                                     Me.tssl_info.Text = "就绪"
                                                     Me.StatusStrip1.Refresh()
@@ -1115,6 +1121,7 @@ Partial Public Class frmCheckStatistics
                             frmMain2.CtrlBioComm.Disconnect()
                         Else
                             MessageBox.Show("读取所有记录到PC缓存失败！")
+                            frmMain2.CtrlBioComm.Disconnect()
                             Me.tssl_MoneryTotal.Text = "0000"
                             Me.tssl_info.Text = "就绪"
                             Me.StatusStrip1.Refresh()
@@ -1130,8 +1137,8 @@ Partial Public Class frmCheckStatistics
                 Exit Sub
             End If
             ' These lines run only after a full pass. Every early Exit Sub leaves the status and
-            ' total labels as last set. The empty Catch below also ends the run silently, with the
-            ' labels left where they were.
+            ' total labels as last set. An exception ends the run with its message shown and the
+            ' labels reset.
             Me.ToolStripProgressBar1.Visible = False
             ' The total is shown as plain number text inside the label, so a total of 35 reads
             ' "总扣款金额为：35 元(￥)".
@@ -1139,6 +1146,12 @@ Partial Public Class frmCheckStatistics
             Me.tssl_info.Text = "就绪"
             Me.StatusStrip1.Refresh()
         Catch ex As Exception
+            frmMain2.CtrlBioComm.Disconnect()
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Me.ToolStripProgressBar1.Visible = False
+            Me.tssl_MoneryTotal.Text = "0000"
+            Me.tssl_info.Text = "就绪"
+            Me.StatusStrip1.Refresh()
         End Try
     End Sub
 End Class
