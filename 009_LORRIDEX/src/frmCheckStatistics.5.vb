@@ -53,10 +53,13 @@ Partial Public Class frmCheckStatistics
         kg = HelperClass.GetStrNumber(cbo_StaticUP.Text, "旷工")
 
         ' Example: one late arrival at a late rate of 10 and one early leave at an early rate of
-        ' 20 give 30. Unlike the query, this adds all three parts and multiplies absence by kg.
-        ' The query instead charges one absence rate and drops the late and early parts when kg is
-        ' nonzero.
-        money = bf * HelperClass.BZ_earlyMonery + cd * HelperClass.BZ_belateMonery + kg * HelperClass.BZ_noWorkMonery
+        ' 20 give 30. Like the query, absence is charged once at the absence rate and replaces the
+        ' late and early parts when kg is nonzero.
+        If kg <> 0 Then
+            money = 1 * HelperClass.BZ_noWorkMonery
+        Else
+            money = bf * HelperClass.BZ_earlyMonery + cd * HelperClass.BZ_belateMonery
+        End If
         lstView_Info.SelectedItems(0).SubItems(11).Text = money.ToString
         ' Both branches add (money - oldnum) to the running total. Example: old 20, new 50 raises
         ' the total by 30; old 50, new 0 lowers it by 50.
