@@ -43,14 +43,16 @@ Partial Public Class frmCheckStatistics1
                 Dim StartDay As String = AccessHandle.GetObject(sqlStartDay, Nothing).ToString
 
                 ' Month mode uses the current year and the chosen month, starting on baseBeginDay
-                ' from check_baseSet and always ending on day 30. Month 3 with a start day of 5
-                ' runs from the 5th to the 30th of March.
+                ' from check_baseSet and ending on the month's last day. Month 3 with a start day of
+                ' 5 runs from the 5th to the 31st of March.
                 sqlStart = "" & DateTime.Now.Year & "-" & cbo_Months.Text.Trim & "-" & StartDay & ""
-                sqlEnd = "" & DateTime.Now.Year & "-" & cbo_Months.Text.Trim & "-30"
+                sqlEnd = "" & DateTime.Now.Year & "-" & cbo_Months.Text.Trim & "-" & DateTime.DaysInMonth(DateTime.Now.Year, Convert.ToInt32(cbo_Months.Text.Trim))
                 StartTime = Convert.ToDateTime(sqlStart).Date
                 EndTime = Convert.ToDateTime(sqlEnd).Date
             End If
         Catch ex
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End Try
         ' A date range whose start is after its end stops the run before any check_log row is
         ' deleted or written.
