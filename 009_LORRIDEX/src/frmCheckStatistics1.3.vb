@@ -76,7 +76,7 @@ Partial Public Class frmCheckStatistics1
     ''' status, 10 date, 11 deduction.
     ''' </summary>
     Private Sub lstView_Info_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstView_Info.Click
-        If lstView_Info.SelectedItems IsNot Nothing Then
+        If lstView_Info.SelectedItems.Count > 0 Then
             ' Copies the row's status into the edit combo so an update starts from the current
             ' value.
             cbo_StaticUP.Text = lstView_Info.SelectedItems(0).SubItems(9).Text
@@ -90,7 +90,7 @@ Partial Public Class frmCheckStatistics1
             Else
                 ' This reads the row's previous deduction before column 11 is overwritten, because
                 ' the running total is adjusted by the difference.
-                Dim oldSubMonery As Double = Convert.ToInt32(lstView_Info.SelectedItems(0).SubItems(11).Text)
+                Dim oldSubMonery As Double = Convert.ToDouble(lstView_Info.SelectedItems(0).SubItems(11).Text)
                 Dim optSQL As String
                 Dim userId As Integer = Convert.ToInt32(lstView_Info.SelectedItems(0).Text)
                 Dim checkTime As DateTime = Convert.ToDateTime(lstView_Info.SelectedItems(0).SubItems(10).Text)
@@ -119,10 +119,14 @@ Partial Public Class frmCheckStatistics1
 
                 ' A record's deduction is each count from the new status times its rate, added
                 ' together. For example, 2 late marks at a late rate of 10 and 1 early leave at an
-                ' early rate of 5 give 25. Absence here is charged per occurrence and added to
-                ' late and early. The query path charges absence once and then ignores late and
-                ' early.
-                Dim totalMonery As Double = earlyNum * HelperClass.BZ_earlyMonery + belateNum * HelperClass.BZ_belateMonery + noWorkNum * HelperClass.BZ_noWorkMonery
+                ' early rate of 5 give 25. As in the query path, absence is charged once and then
+                ' late and early are ignored.
+                Dim totalMonery As Double
+                If noWorkNum <> 0 Then
+                    totalMonery = 1 * HelperClass.BZ_noWorkMonery
+                Else
+                    totalMonery = earlyNum * HelperClass.BZ_earlyMonery + belateNum * HelperClass.BZ_belateMonery
+                End If
 
                 lstView_Info.SelectedItems(0).SubItems(11).Text = totalMonery.ToString
 
@@ -153,12 +157,12 @@ Partial Public Class frmCheckStatistics1
         If rdo_Month.Checked = True Then
             Dim baseSql As String = "select baseBeginDay from check_baseSet"
             Dim baseDay As String = AccessHandle.GetObject(baseSql, Nothing).ToString
-            ' In month mode the range runs from the configured begin day to day 30 of the chosen
-            ' month in the current year. For example, month 3 with begin day 5 gives the 5th to
-            ' the 30th of March. cbo_Months must hold a month number that Convert.ToDateTime
+            ' In month mode the range runs from the configured begin day to the last day of the
+            ' chosen month in the current year. For example, month 3 with begin day 5 gives the
+            ' 5th to the 31st of March. cbo_Months must hold a month number that Convert.ToDateTime
             ' accepts in this year-month-day text.
             Dim startDateStr As String = DateTime.Now.Year() & "-" & cbo_Months.Text.Trim & "-" & baseDay
-            Dim endDateStr As String = DateTime.Now.Year() & "-" & cbo_Months.Text.Trim & "-30"
+            Dim endDateStr As String = DateTime.Now.Year() & "-" & cbo_Months.Text.Trim & "-" & DateTime.DaysInMonth(DateTime.Now.Year, Convert.ToInt32(cbo_Months.Text.Trim))
 
 
             startDate = Convert.ToDateTime(startDateStr).Date
