@@ -29,20 +29,22 @@ Partial Public Class frmCheckStatistics1
         Dim itemState As String = Nothing
         Try
             ' Month mode starts on day baseBeginDay of the chosen month of the current year and
-            ' ends on day 30 of that month. Example: month text 5 with baseBeginDay 26 gives
-            ' "<year>-5-26" through "<year>-5-30".
+            ' ends on the last day of that month. Example: month text 5 with baseBeginDay 26 gives
+            ' "<year>-5-26" through "<year>-5-31".
             If rdo_Month.Checked = True Then
                 Dim strbaseBeginDay As String = "select baseBeginDay from check_baseSet"
                 Dim baseBeginDay As String = AccessHandle.GetObject(strbaseBeginDay, Nothing).ToString()
                 Dim beginStr As String = System.DateTime.Now.Year & "-" & cbo_Months.Text.Trim() & "-" & baseBeginDay
-                Dim endStr As String = System.DateTime.Now.Year & "-" & cbo_Months.Text.Trim() & "-30"
+                Dim endStr As String = System.DateTime.Now.Year & "-" & cbo_Months.Text.Trim() & "-" & System.DateTime.DaysInMonth(System.DateTime.Now.Year, Convert.ToInt32(cbo_Months.Text.Trim()))
 
-                ' If either string fails to convert, the exception is swallowed. The date
-                ' variables keep whatever was assigned before the failure.
+                ' If either string fails to convert, the message is shown and the run stops
+                ' before the clock is contacted.
                 beginDate = Convert.ToDateTime(beginStr).Date
                 enddDate = Convert.ToDateTime(endStr).Date
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End Try
         ' Both ends are taken as dates only, so the time shown on the pickers plays no part. A
         ' reversed range is rejected before the clock is contacted.
@@ -94,8 +96,8 @@ Partial Public Class frmCheckStatistics1
             Exit Sub
         End Try
 
-        ' Any exception from here on is caught at the end of the method and discarded. The status
-        ' bar keeps whatever text it had at that point.
+        ' Any exception from here on is caught at the end of the method and shown, and the status
+        ' bar is reset. The device session is closed on every way out.
         Try
             ' Only the first configuration row is used. Serial_Number "USB" selects the USB link,
             ' and any other value selects the serial link. No rows at all leads to the
@@ -1266,6 +1268,12 @@ Partial Public Class frmCheckStatistics1
             StatusStrip1.Refresh()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            tssl_MoneryTotal.Text = "0000"
+            tssl_info.Text = "就绪"
+            StatusStrip1.Refresh()
+        Finally
+            frmMain2.CtrlBioComm.Disconnect()
         End Try
     End Sub
 End Class
