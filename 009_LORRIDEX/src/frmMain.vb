@@ -131,6 +131,7 @@ Public Class frmMain
             regKeyCompany.SetValue("portValue", port)
             regKeyCompany.SetValue("machineValue", machine)
             regKeyCompany.SetValue("baudValue", baud)
+            regKeyCompany.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -150,6 +151,7 @@ Public Class frmMain
                 Me.cbo_PortNumber.Text = "COM" + regKeyAppRoot.GetValue("portValue").ToString()
                 Me.cbo_MachineNumber.Text = regKeyAppRoot.GetValue("machineValue").ToString()
                 Me.cbo_Baud.Text = regKeyAppRoot.GetValue("baudValue").ToString()
+                regKeyAppRoot.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -177,9 +179,17 @@ Public Class frmMain
                 Exit Sub
             End If
 
-            Dim portValue As Integer = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
-            Dim machineValue As Integer = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
-            Dim baudValue As Integer = Convert.ToInt32(cbo_Baud.Text.ToString())
+            Dim portValue As Integer
+            Dim machineValue As Integer
+            Dim baudValue As Integer
+            Try
+                portValue = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
+                machineValue = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+                baudValue = Convert.ToInt32(cbo_Baud.Text.ToString())
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End Try
 
             SaveConfigK28(portValue, machineValue, baudValue)
             Dim my As New DataTable
