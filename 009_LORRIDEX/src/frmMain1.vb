@@ -242,11 +242,15 @@ Public Class frmMain1
             ' DWORDs.
             rk = My.Computer.Registry.CurrentUser.CreateSubKey("ZKK28")
 
-            rk.SetValue("portValue", port)
+            Using rk
 
-            rk.SetValue("machineValue", machine)
+                rk.SetValue("portValue", port)
 
-            rk.SetValue("baudValue", baud)
+                rk.SetValue("machineValue", machine)
+
+                rk.SetValue("baudValue", baud)
+
+            End Using
 
         Catch ex As Exception
 
@@ -269,6 +273,8 @@ Public Class frmMain1
 
             rk = My.Computer.Registry.CurrentUser.OpenSubKey("ZKK28")
 
+            Using rk
+
             If Not rk Is Nothing Then
 
                 ' The registry keeps only the port number, so the "COM" prefix is added back; a
@@ -282,6 +288,8 @@ Public Class frmMain1
                 cbo_Baud.Text = rk.GetValue("baudValue").ToString()
 
             End If
+
+            End Using
 
         Catch ex As Exception
 
@@ -322,11 +330,27 @@ Public Class frmMain1
 
             End If
 
-            Dim portNumber As Integer = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
+            Dim portNumber As Integer
 
-            Dim MachineNumber As Integer = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+            Dim MachineNumber As Integer
 
-            Dim Baud As Integer = Convert.ToInt32(cbo_Baud.Text.ToString())
+            Dim Baud As Integer
+
+            Try
+
+                portNumber = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
+
+                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+
+                Baud = Convert.ToInt32(cbo_Baud.Text.ToString())
+
+            Catch ex As Exception
+
+                MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+
+                Exit Sub
+
+            End Try
 
             ' The registry is written before the database. A registry failure is reported inside
             ' SaveConfigK28, and the database write still runs.
