@@ -77,6 +77,7 @@ Public Class frmSetUserInfoToK28
                 portValue = Convert.ToInt32(key.GetValue("portValue"))
                 machineValue = Convert.ToInt32(key.GetValue("machineValue"))
                 baudValue = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -145,6 +146,7 @@ Public Class frmSetUserInfoToK28
                 portValue = Convert.ToInt32(key.GetValue("portValue"))
                 machineValue = Convert.ToInt32(key.GetValue("machineValue"))
                 baudValue = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -160,9 +162,9 @@ Public Class frmSetUserInfoToK28
                         UserNO = lsv_UserInfo.Items.Item(j).SubItems(1).Text
                         UserName = lsv_UserInfo.Items.Item(j).SubItems(2).Text
                         If frmMain1.CtrlBioComm.SSR_SetUserInfo(machineValue, UserNO, UserName, Nothing, 0, True) Then
-                            ' This shows the position reached, j+1, not the number of successful
-                            ' uploads.
-                            tsslab_Info.Text = "已成功上传：" + (j + 1).ToString() + "条数据!"
+                            ' This shows the number of successful uploads, the position reached
+                            ' minus the failures so far.
+                            tsslab_Info.Text = "已成功上传：" + (j + 1 - i).ToString() + "条数据!"
                             ' The loop runs on the UI thread, so the status strip is repainted
                             ' explicitly to show progress.
                             StatusStrip1.Refresh()
@@ -192,7 +194,7 @@ Public Class frmSetUserInfoToK28
                         ' This mirrors the serial loop: successes update the first label and
                         ' failures the second.
                         If frmMain1.CtrlBioComm.SSR_SetUserInfo(machineValue, UserNO, UserName, Nothing, 0, True) Then
-                            tsslab_Info.Text = "已成功上传：" + (j + 1).ToString() + "条数据!"
+                            tsslab_Info.Text = "已成功上传：" + (j + 1 - i).ToString() + "条数据!"
                             StatusStrip1.Refresh()
                         Else
                             tsslab_Info2.Text = "上传失败：" + (i + 1).ToString() + "条数据!"
@@ -221,6 +223,7 @@ Public Class frmSetUserInfoToK28
                 portValue = Convert.ToInt32(key.GetValue("portValue"))
                 machineValue = Convert.ToInt32(key.GetValue("machineValue"))
                 baudValue = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -282,13 +285,14 @@ Public Class frmSetUserInfoToK28
                 portValue = Convert.ToInt32(key.GetValue("portValue"))
                 machineValue = Convert.ToInt32(key.GetValue("machineValue"))
                 baudValue = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
-        ' dt here is a new, empty DataTable, so this branch runs only if rows have been added to
-        ' it.
+        ' Only the first configuration row is used.
+        dt = mypz.Find("", "", "")
         If dt.Rows.Count > 0 Then
             If dt.Rows(0).Item("Serial_Number") <> "USB" Then
                 frmMain1.CtrlBioComm.Disconnect()
@@ -359,7 +363,7 @@ Public Class frmSetUserInfoToK28
         Dim dt As DataTable
         ' Nothing is read or sent unless the user confirms with OK.
         If MessageBox.Show("确定要清空考勤记录吗？", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = DialogResult.OK Then
-            dt = New DataTable
+            dt = mypz.Find("", "", "")
             Try
                 Dim key As Microsoft.Win32.RegistryKey
                 key = My.Computer.Registry.CurrentUser.OpenSubKey("ZKK28")
@@ -367,13 +371,14 @@ Public Class frmSetUserInfoToK28
                     portValue = Convert.ToInt32(key.GetValue("portValue"))
                     machineValue = Convert.ToInt32(key.GetValue("machineValue"))
                     baudValue = Convert.ToInt32(key.GetValue("baudValue"))
+                    key.Close()
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End Try
 
-            ' dt is created empty above, so this branch runs only if rows have been added to it.
+            ' dt holds the saved connection configuration; with no rows nothing is sent.
             If dt.Rows.Count > 0 Then
                 If dt.Rows(0).Item("Serial_Number") <> "USB" Then
                     frmMain1.CtrlBioComm.Disconnect()
