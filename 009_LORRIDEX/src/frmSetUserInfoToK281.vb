@@ -77,6 +77,7 @@ Public Class frmSetUserInfoToK281
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
                 band = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -156,6 +157,7 @@ Public Class frmSetUserInfoToK281
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
                 band = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -175,7 +177,7 @@ Public Class frmSetUserInfoToK281
                         If (frmMain1.CtrlBioComm.SSR_SetUserInfo(MachineNO, StrUid, StrUName, Nothing, 0, True)) Then
                             ' The loop blocks the UI thread, so the status strip is repainted
                             ' explicitly to show progress.
-                            tsslab_Info.Text = "已成功上传：" & (i + 1).ToString() + "条数据!"
+                            tsslab_Info.Text = "已成功上传：" & (i + 1 - index).ToString() + "条数据!"
                             StatusStrip1.Refresh()
                         Else
                             ' index counts failures. For example, if 10 rows are sent and 2 fail,
@@ -197,7 +199,7 @@ Public Class frmSetUserInfoToK281
                         Dim StrUid As String = lsv_UserInfo.Items(i).SubItems(1).Text
                         Dim StrUName As String = lsv_UserInfo.Items(i).SubItems(2).Text
                         If (frmMain1.CtrlBioComm.SSR_SetUserInfo(MachineNO, StrUid, StrUName, Nothing, 0, True)) Then
-                            tsslab_Info.Text = "已成功上传：" & (i + 1).ToString() + "条数据!"
+                            tsslab_Info.Text = "已成功上传：" & (i + 1 - index).ToString() + "条数据!"
                             StatusStrip1.Refresh()
                         Else
                             tsslab_Info2.Text = "上传失败：" & (index + 1).ToString() + "条数据!"
@@ -225,6 +227,7 @@ Public Class frmSetUserInfoToK281
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
                 band = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -293,6 +296,7 @@ Public Class frmSetUserInfoToK281
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
                 band = Convert.ToInt32(key.GetValue("baudValue"))
+                key.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -376,6 +380,7 @@ Public Class frmSetUserInfoToK281
                     PortNo = Convert.ToInt32(key.GetValue("portValue"))
                     MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
                     band = Convert.ToInt32(key.GetValue("baudValue"))
+                    key.Close()
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -394,6 +399,7 @@ Public Class frmSetUserInfoToK281
                         Else
                             MessageBox.Show("删除记录失败！")
                         End If
+                        frmMain1.CtrlBioComm.Disconnect()
                     Else
                         MessageBox.Show("联机失败！")
                     End If
@@ -405,6 +411,7 @@ Public Class frmSetUserInfoToK281
                         Else
                             MessageBox.Show("删除记录失败！")
                         End If
+                        frmMain1.CtrlBioComm.Disconnect()
                     Else
                         MessageBox.Show("联机失败！")
                     End If
