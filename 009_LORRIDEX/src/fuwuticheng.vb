@@ -40,12 +40,14 @@ Public Class fuwuticheng
                     dv.Cells(2).Value = dt.Rows(VwRow)("GUIDE_NO").ToString
                 Else
                     MsgBox("   没有选择员工，请确认是否员工！  ", MsgBoxStyle.Information, "错误！")
+                    If VwRow = 0 Then DataGridViewX1.Rows.Remove(dv)
                     Exit Sub
                 End If
                 dv.Cells(3).Value = IntegerInput1.Value
                 dv.Cells(4).Value = beizhu1.Text
             End If
         Next
+        If dt.Rows.Count = 0 OrElse SHOPPING_GUIDE_ID.Items.Count = 0 Then DataGridViewX1.Rows.Remove(dv)
         dt = Nothing
         dv = Nothing
     End Sub
