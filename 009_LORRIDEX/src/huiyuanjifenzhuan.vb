@@ -30,9 +30,9 @@ Public Class huiyuanjifenzhuan
         Dim row As DataGridViewRow
         Dim strWhere As String
         ' Both ends are inclusive and compared by whole days, so any time of day on the start or
-        ' end date still matches. The dates are written in the current culture's short format
-        ' inside # literals.
-        strWhere = "DateDiff('d',Points_time,#" & DateTime_track.Value.ToShortDateString & "#)<=0  and  DateDiff('d',Points_time,#" & DateTime_track1.Value.ToShortDateString & "#)>=0"
+        ' end date still matches. The dates are written year first (yyyy-MM-dd) inside # literals,
+        ' which Jet and the OleDb stand-in read alike in any culture.
+        strWhere = "DateDiff('d',Points_time,#" & DateTime_track.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "#)<=0  and  DateDiff('d',Points_time,#" & DateTime_track1.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "#)>=0"
         ' Quotes are doubled so a name containing an apostrophe stays inside the string. The text
         ' must equal a member number or a member name exactly.
         If huiyuan_text1.Text <> "" Then strWhere = strWhere & " and (MEMBER_NO='" & huiyuan_text1.Text.Replace("'", "''") & "' Or MEMBER_NAME='" & huiyuan_text1.Text.Replace("'", "''") & "')" '按照条件查询出其中一个会员的信息
