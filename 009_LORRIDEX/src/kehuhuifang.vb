@@ -45,6 +45,7 @@ Public Class kehuhuifang
                 vw.Text = dtExc.Rows(i)("Customers_ID").ToString '回访ID 
                 vw.SubItems.Add(dtExc.Rows(i)("MEMBER_NO").ToString)
                 vw.SubItems.Add(dtExc.Rows(i)("MEMBER_NAME").ToString)
+                sex = ""
                 If dtExc.Rows(i)("SEX").ToString = "0" Then
                     sex = "男"
                 ElseIf dtExc.Rows(i)("SEX").ToString = "1" Then
@@ -94,6 +95,7 @@ Public Class kehuhuifang
             vw.Text = dtExc.Rows(i)("Customers_ID").ToString '回访ID 
             vw.SubItems.Add(dtExc.Rows(i)("MEMBER_NO").ToString)
             vw.SubItems.Add(dtExc.Rows(i)("MEMBER_NAME").ToString)
+            sex = ""
             If dtExc.Rows(i)("SEX").ToString = "0" Then
                 sex = "男"
             ElseIf dtExc.Rows(i)("SEX").ToString = "1" Then
@@ -131,9 +133,10 @@ Public Class kehuhuifang
         Try
             If sender.SelectedItems.count > 0 Then
                 Dim ss As Integer = CType(sender.SelectedItems(0).tag, DataRow)("Customers_ID")
-                Dim cForm = New ClientModify()
-                cForm.ceshi(ss)
-                cForm.ShowDialog()
+                Using cForm = New ClientModify()
+                    cForm.ceshi(ss)
+                    cForm.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
 
