@@ -32,7 +32,7 @@ Public Class mingxiform
             myrow.SubItems.Add(mydt.Rows(i)("PRODUCT_GROUP_NAME").ToString())
             myrow.SubItems.Add(mydt.Rows(i)("ORIGINAL_PRICE"))
             myrow.SubItems.Add(mydt.Rows(i)("BUY_COUNT").ToString())
-            myrow.SubItems.Add(mydt.Rows(i)("ORIGINAL_PRICE").ToString())
+            myrow.SubItems.Add((CDec(mydt.Rows(i)("ORIGINAL_PRICE")) * CDec(mydt.Rows(i)("BUY_COUNT"))).ToString())
             ' The discount rate is left blank when either price is zero. Otherwise it is
             ' DEAR_PRICE / ORIGINAL_PRICE to two places, e.g. 8 / 10 = 0.8.
             If mydt.Rows(i)("ORIGINAL_PRICE") = 0 And mydt.Rows(i)("DEAR_PRICE") = 0 Then
