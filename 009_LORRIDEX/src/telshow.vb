@@ -33,6 +33,9 @@ Public Class telshow
             item.SubItems.Add(dt.Rows(i).Item("TelDate"))
             Me.ListViewEx1.Items.Add(item)
         Next
+        If Me.ListViewEx1.Items.Count > 0 Then
+            ButtonX1.Enabled = True
+        End If
 
     End Sub
 
@@ -49,10 +52,13 @@ Public Class telshow
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         If ListViewEx1.SelectedItems.Count > 0 Then
             Dim n1 As String = ListViewEx1.SelectedItems(0).SubItems(1).Text
-            ' Single quotes are doubled so the number fits the SQL literal. The filter matches by
-            ' number, so every stored call with this number is deleted, while only the selected
-            ' row leaves the list.
-            myts.Delete("TelNo='" & Replace(ListViewEx1.SelectedItems(0).SubItems(1).Text, "'", "''") & "'")
+            ' The filter matches by number and call time (TelShow has no key), so only the
+            ' selected call is deleted and its row leaves the list.
+            Dim cmd As New OleDbCommand("Delete From TelShow where TelNo=? and TelDate=?", CALNELIA.OleConn)
+            cmd.Parameters.Add(New OleDbParameter).Value = n1
+            cmd.Parameters.Add(New OleDbParameter).Value = CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)
+            If CALNELIA.OleConn.State = ConnectionState.Closed Then CALNELIA.OleConn.Open()
+            cmd.ExecuteNonQuery()
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
             MsgBox("   来电记录[" & n1 & "],删除成功！  ", 64, Title:="来电提醒")
         Else
