@@ -60,10 +60,13 @@ Public Class telshow1
             ' Captured before the item is removed, because the message below still needs the
             ' number.
             no = ListViewEx1.SelectedItems(0).SubItems(1).Text
-            ' The condition matches on the number alone, so every stored call with this number is
-            ' targeted, while only the selected list row is removed. Quotes are doubled so a
-            ' number containing ' stays inside the literal.
-            myts.Delete("TelNo='" & Replace(ListViewEx1.SelectedItems(0).SubItems(1).Text, "'", "''") & "'")
+            ' The condition matches on the number and the call time (TelShow has no key), so only
+            ' the selected stored call is targeted, matching the one list row removed.
+            Dim cmd As New OleDbCommand("Delete From TelShow where TelNo=? and TelDate=?", OleConn)
+            cmd.Parameters.Add(New OleDbParameter).Value = no
+            cmd.Parameters.Add(New OleDbParameter).Value = CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)
+            If OleConn.State = ConnectionState.Closed Then OleConn.Open()
+            cmd.ExecuteNonQuery()
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
             MsgBox("   来电记录[" & no & "],删除成功！  ", MsgBoxStyle.Information, "来电提醒")
         Else
