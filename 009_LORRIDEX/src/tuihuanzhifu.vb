@@ -47,7 +47,7 @@ Public Class tuihuanzhifu
                 ' 30 gives -10, the part still owed.
                 Me.ZhaoLing_1.Text = Me.KOUCHU_CARD_BALANCE.Text - Math.Abs(Val(TuiHuan_SHISHOU))
             Else
-                Me.ZhaoLing_1.Text = TuiHuan_SHISHOU
+                Me.ZhaoLing_1.Text = Math.Round((Me.SHISHOU_CASH_1.Value - Math.Abs(Val(TuiHuan_SHISHOU))), 2)
             End If
         Else
             If Me.CheckBoxX1.Checked = False Then
