@@ -212,9 +212,9 @@ Public Class xiaofeifuwu
 			Next
 			If ListviewEx3.Items.Count > 0 Then
 				ListviewEx3.Items.Item(0).Selected = True
-                ButtonX1.Visible = True
+                ButtonX6.Visible = True
             Else
-				ButtonX1.Visible = False
+				ButtonX6.Visible = False
 			End If
 			
             dr = Nothing
@@ -243,9 +243,9 @@ Public Class xiaofeifuwu
 			Next
 			If ListviewEx3.Items.Count > 0 Then
 				ListviewEx3.Items.Item(0).Selected = True
-                ButtonX1.Visible = True
+                ButtonX6.Visible = True
             Else
-				ButtonX1.Visible = False
+				ButtonX6.Visible = False
 			End If
             dr = Nothing
 			li=Nothing
