@@ -87,6 +87,7 @@ Public Class yuangongticheng
                     row.Cells(2).Value = dt.Rows(i).Item("GUIDE_NO").ToString
 
                 Else
+                    DataGridViewX1.Rows.Remove(row)
                     MsgBox("   没有选择员工，请确认是否选择员工！  ", MsgBoxStyle.Information, "错误！")
 
                     Exit Sub
