@@ -335,6 +335,13 @@ Public Class ToolsTests
         Next
         Assert.Equal(2L, Count("Skin_Test_Table"))
         Assert.Equal(2L, Count("Test_Content", "ID=(select ID from Skin_Test_Table where Skin_Part='面部')"))
+        ' 颈部 may hold 面部's items too, once each.
+        F(t, "PRODUCT_GROUP_ID").SelectedIndex = 1
+        For Each c In {"干性", "油性"}
+            F(t, "TextBoxX1").Text = c
+            Assert.Contains("测试信息添加成功", Click(t, "ButtonX17"))
+        Next
+        Assert.Contains("已经有该测试内容", Click(t, "ButtonX17"))
     End Sub
 
     <Fact>
