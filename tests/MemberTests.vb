@@ -286,6 +286,23 @@ Public Class MemberTests
         Assert.Equal(0L, CLng(Value("select count(*) from Skin_test_records")))
     End Sub
 
+    ' TestView on a test with nothing saved: 面部's results, added, do not stay when 眼部 is picked.
+    <Fact>
+    Public Sub TestViewStartsEachUnsavedCategoryWithNoResults()
+        Admin()
+        AddSkinTests()
+        Dim v As New LORRIDEX.TestView
+        v.ceshi("T2")
+        v.Show()
+        F(v, "ListViewEx1").Items(0).Selected = True
+        F(v, "ButtonX8").PerformClick()
+        F(v, "tianjia").PerformClick()
+        Assert.Equal(2, F(v, "ListViewEx3").Items.Count)
+        F(v, "ListViewEx1").SelectedItems.Clear()
+        F(v, "ListViewEx1").Items(1).Selected = True
+        Assert.Equal(0, F(v, "ListViewEx3").Items.Count)
+    End Sub
+
     ' The save sits behind the paid feature KEHUHUIFANG (its button stays disabled): its handler runs directly.
     <Fact>
     Public Sub FollowUpVisitIsRegisteredForEachChosenMember()
