@@ -107,6 +107,7 @@ Public Class Test_Details
             ' The 1-pixel-wide image only sets the row height, which is rowNo*10 px for 1 to 5 and
             ' 50 px otherwise. The ListView has a single SmallImageList, so it applies to all
             ' rows.
+            If ListViewEx1.SmallImageList IsNot Nothing Then ListViewEx1.SmallImageList.Dispose()
             If rowNo > 0 And rowNo <= 5 Then
                 Dim imgList = New ImageList
                 imgList.ImageSize = New Size(1, rowNo * 10)
@@ -214,7 +215,7 @@ Public Class Test_Details
                 Form.ShowDialog()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
     Public Sub jieduanxuanxian()
