@@ -81,9 +81,8 @@ Public Class TestResults
                 ' after a different one starts a new numbered line.
                 FY_HY_2 = row.Rows(j)("ID").ToString
                 If FY_HY_2 <> FY_HY Then
-                    ' Skin_Content must not be empty, because Len - 1 is then -1 and Mid throws.
-                    ' "ab;" becomes "ab".
-                    ALL_TEST_C = Mid(row.Rows(j)("Skin_Content").ToString, 1, Len(row.Rows(j)("Skin_Content").ToString) - 1)
+                    ' "ab;" becomes "ab". An empty value stays empty.
+                    ALL_TEST_C = Mid(row.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(row.Rows(j)("Skin_Content").ToString) - 1))
                     ALL_TEST_Z = row.Rows(j)("Skin_Part").ToString
                     SU_ZONGJIE = row.Rows(j)("Summarize_the_contents").ToString
                     If TEST_ZONGJIE = "" Then
@@ -105,7 +104,7 @@ Public Class TestResults
                 Else
                     ' Rows that repeat the previous ID add their content to one tail entry. Only
                     ' the last Skin_Part seen here labels that entry.
-                    Skin_Content_ALL = Skin_Content_ALL & Mid(row.Rows(j)("Skin_Content").ToString, 1, Len(row.Rows(j)("Skin_Content").ToString) - 1)
+                    Skin_Content_ALL = Skin_Content_ALL & Mid(row.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(row.Rows(j)("Skin_Content").ToString) - 1))
                     Skin_Part_ALL = row.Rows(j)("Skin_Part").ToString
                     FY_HY = FY_HY_2
                     Height_CK = Height_CK + 1
@@ -200,7 +199,7 @@ Public Class TestResults
             For j = 0 To row.Rows.Count - 1
                 FY_HY_2 = row.Rows(j)("ID").ToString
                 If FY_HY_2 <> FY_HY Then
-                    ALL_TEST_C = Mid(row.Rows(j)("Skin_Content").ToString, 1, Len(row.Rows(j)("Skin_Content").ToString) - 1)
+                    ALL_TEST_C = Mid(row.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(row.Rows(j)("Skin_Content").ToString) - 1))
                     ALL_TEST_Z = row.Rows(j)("Skin_Part").ToString
                     SU_ZONGJIE = row.Rows(j)("Summarize_the_contents").ToString
                     If TEST_ZONGJIE = "" Then
@@ -218,7 +217,7 @@ Public Class TestResults
                     Height_CK = Height_CK + 1
                     TJ_Xu = TJ_Xu + 1
                 Else
-                    Skin_Content_ALL = Skin_Content_ALL & Mid(row.Rows(j)("Skin_Content").ToString, 1, Len(row.Rows(j)("Skin_Content").ToString) - 1)
+                    Skin_Content_ALL = Skin_Content_ALL & Mid(row.Rows(j)("Skin_Content").ToString, 1, Math.Max(0, Len(row.Rows(j)("Skin_Content").ToString) - 1))
                     Skin_Part_ALL = row.Rows(j)("Skin_Part").ToString
                     FY_HY = FY_HY_2
                     Height_CK = Height_CK + 1
