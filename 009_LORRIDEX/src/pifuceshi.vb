@@ -84,9 +84,8 @@ End Sub
                 ' and repeats are collected in t and w and appended once after the loop.
                 If as1 <> ID1 Then
                     ' Mid with length Len-1 drops the last character, so "abc," becomes "abc".
-                    ' Skin_Content must not be empty, because a length of -1 makes Mid raise an
-                    ' error.
-                    z = Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1)
+                    ' An empty value stays empty.
+                    z = Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Math.Max(0, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1))
 
                     y = Meb.Rows(i)("Skin_Part").ToString()
                     d = Meb.Rows(i)("Summarize_the_contents").ToString()
@@ -107,7 +106,7 @@ End Sub
                     xuhao = xuhao + 1
 
                 Else
-                    t = t & Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1)
+                    t = t & Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Math.Max(0, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1))
 
                     w = Meb.Rows(i)("Skin_Part").ToString()
                     ID1 = as1
@@ -197,7 +196,7 @@ End Sub
             For i = 0 To Meb.Rows.Count - 1
                 as1 = Meb.Rows(i)("ID").ToString()
                 If as1 <> ID1 Then
-                    z = Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1)
+                    z = Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Math.Max(0, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1))
 
                     y = Meb.Rows(i)("Skin_Part").ToString()
                     d = Meb.Rows(i)("Summarize_the_contents").ToString()
@@ -216,7 +215,7 @@ End Sub
                     xuhao = xuhao + 1
 
                 Else
-                    t = t & Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1)
+                    t = t & Mid(Meb.Rows(i)("Skin_Content").ToString(), 1, Math.Max(0, Len(Meb.Rows(i)("Skin_Content").ToString()) - 1))
 
                     w = Meb.Rows(i)("Skin_Part").ToString()
                     ID1 = as1
