@@ -404,6 +404,15 @@ Public Class MemberTests
         Assert.Equal("护理改期", Value("select group_concat(TITLE) from EVENT_ALERT where MEMBER_ID=1"))
     End Sub
 
+    ' The caller pop-up of a member with no landline (TEL null).
+    <Fact>
+    Public Sub CallerPopUpShowsAMemberWithNoLandline()
+        Admin()
+        Dim t As New LORRIDEX.TanPing
+        t.LoadData(Db("MEMBER").Find("", "MEMBER_ID=1", "").Rows(0))
+        Assert.Equal("|13800000001", F(t, "TEL").Text & "|" & F(t, "MOBILE_NO").Text)
+    End Sub
+
     ' 会员到店率 as MenuClick builds it, in the current year. 统计 sits behind the paid feature HUIYUANDAODIAN: its handler runs directly.
     <Fact>
     Public Sub MembersToShopCountsTheCurrentYear()

@@ -326,6 +326,17 @@ Public Class StatisticsTests
         Assert.Equal("1、面部[干性]", list.Items(0).SubItems(7).Text)
     End Sub
 
+    ' A test saved with no content ticked (Skin_Content empty) is listed with an empty content.
+    <Fact>
+    Public Sub TestDetailsListsATestWithNoContent()
+        Dim c As LORRIDEX.Test_Details = Screen(Of LORRIDEX.Test_Details)()
+        Add("Skin_test_records", "Identifier", "E1", "ID", "1", "MEMBER_ID", "1", "MEMBER_NO", "M001", "MEMBER_NAME", "王丽",
+            "Skin_Part", "面部", "Skin_Content", "", "Summarize_the_contents", "补水", "Test_Date", Today.ToString, "OPERATOR_ID", "admin")
+        LastWeek(c, "DateTime_track", "DateTime_track1")
+        c.LoadVwList1()
+        Assert.Equal("1、面部[]", F(c, "ListViewEx1").Items(0).SubItems(7).Text)
+    End Sub
+
     ' Visit rate is a paid feature: the trial shows the notice and disables the chart button.
     <Fact>
     Public Sub MembersToShopIsRefusedInTheTrial()
