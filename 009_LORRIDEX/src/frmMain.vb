@@ -59,13 +59,13 @@ Public Class frmMain
             End If
 
             ' The port text must be "COM" followed by digits, for example "COM12" gives 12. These
-            ' conversions sit outside the Try, so a shorter or non-numeric entry raises the
-            ' exception to the caller instead of showing the failure message.
-            Dim portValue As Integer = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
-            Dim machineValue As Integer = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
-            Dim baudValue As Integer = Convert.ToInt32(cbo_Baud.Text.ToString())
-
+            ' conversions sit inside the Try, so a shorter or non-numeric entry shows the failure
+            ' message.
             Try
+                Dim portValue As Integer = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
+                Dim machineValue As Integer = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+                Dim baudValue As Integer = Convert.ToInt32(cbo_Baud.Text.ToString())
+
                 If (frmMain.frmMain1.CtrlBioComm.Connect_Com(portValue, machineValue, baudValue)) Then
                     MessageBox.Show("考勤机连接成功！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
