@@ -112,15 +112,15 @@ Public Class frmMain1
             End If
 
             ' Port text must be "COM" followed by an integer; for example "COM3" gives port 3.
-            ' This conversion and the two below run outside the Try, so non-numeric text raises
-            ' here.
-            PortNumber = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
-
-            MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
-
-            Baud = Convert.ToInt32(cbo_Baud.Text.ToString())
-
+            ' This conversion and the two below run inside the Try, so non-numeric text is
+            ' reported as a failed connection.
             Try
+                PortNumber = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
+
+                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+
+                Baud = Convert.ToInt32(cbo_Baud.Text.ToString())
+
                 ' Connects through the shared frmMain's control, not this form's hidden
                 ' CtrlBioComm, so Disconnect and the VisibleChanged check act on the same device
                 ' object.
