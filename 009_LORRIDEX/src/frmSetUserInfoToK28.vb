@@ -383,13 +383,13 @@ Public Class frmSetUserInfoToK28
                 If dt.Rows(0).Item("Serial_Number") <> "USB" Then
                     frmMain1.CtrlBioComm.Disconnect()
                     If frmMain1.CtrlBioComm.Connect_Com(portValue, machineValue, baudValue) Then
-                        ' This clears the attendance log on the clock. The connection is not
-                        ' closed afterwards on either the success or the failure path.
+                        ' This clears the attendance log on the clock.
                         If frmMain1.CtrlBioComm.ClearGLog(machineValue) Then
                             MessageBox.Show("删除记录成功！")
                         Else
                             MessageBox.Show("删除记录失败！")
                         End If
+                        frmMain1.CtrlBioComm.Disconnect()
                     Else
                         MessageBox.Show("联机失败！")
                     End If
@@ -401,6 +401,7 @@ Public Class frmSetUserInfoToK28
                         Else
                             MessageBox.Show("删除记录失败！")
                         End If
+                        frmMain1.CtrlBioComm.Disconnect()
                     Else
                         MessageBox.Show("联机失败！")
                     End If
