@@ -343,6 +343,10 @@ Public Class StaffTests
         F(m, "cbo_PortNumber").Text = ""
         Assert.Equal({"串口号不能为空!"}, Click(m, "btn_Connection_Click"))
         F(m, "cbo_PortNumber").Text = "COM2"
+        F(m, "cbo_MachineNumber").Text = "一"
+        F(m, "cbo_Baud").Text = "115200"
+        Assert.Equal({"考勤机连接失败！"}, Click(m, "btn_Connection_Click"))
+        Assert.DoesNotContain("保存配置成功!", Click(m, "btn_SaveConfig_Click"))
         F(m, "cbo_MachineNumber").Text = "1"
         F(m, "cbo_Baud").Text = "115200"
         Assert.Equal({"考勤机连接成功！"}, Click(m, "btn_Connection_Click"))
@@ -391,6 +395,19 @@ Public Class StaffTests
         Assert.Equal({"01|张敏", "02|刘芳"}, zkemkeeper.CZKEM.Users.Values.Select(Function(u) u.EnrollNumber & "|" & u.Name))
         Assert.Equal({"删除张敏数据成功！"}, Click(s, "tsml_delUser_Click"))
         Assert.Equal({"02"}, zkemkeeper.CZKEM.Users.Keys)
+    End Sub
+
+    <Fact>
+    Public Sub SetUserInfoK28DeletesAllUsersAndClearsTheLog()
+        Dim s As LORRIDEX.frmSetUserInfoToK28 = Screen(Of LORRIDEX.frmSetUserInfoToK28)()
+        Add("check_configuration", "Serial_Number", "USB", "Machine_Number", "1")
+        Punch()
+        Click(s, "btn_Query_Click")
+        Click(s, "tsmi_UpAllUserInfo_Click")
+        Click(s, "tsml_delAllUser_Click")
+        Assert.Empty(zkemkeeper.CZKEM.Users)
+        Assert.Equal({"确定要清空考勤记录吗？", "删除记录成功！"}, Click(s, "tsslClearAll_Click"))
+        Assert.Empty(zkemkeeper.CZKEM.GeneralLogs)
     End Sub
 
     <Fact>
