@@ -17,9 +17,8 @@ Partial Public Class frmCheckStatistics
         Dim str_username As String = Nothing
         Dim date_End As Date
         Dim str_CheckStats As String = Nothing
-        ' Any failure while building the month range is swallowed, such as a missing baseBeginDay
-        ' row or a non-numeric month. Both dates then keep their default Date value, and the
-        ' queries below use that range.
+        ' Any failure while building the month range, such as a missing baseBeginDay row or a
+        ' non-numeric month, shows its message and ends the run.
         Try
             If rdo_Month.Checked = True Then
                 Dim base_sql As String = "select baseBeginDay from check_baseSet"
@@ -28,14 +27,14 @@ Partial Public Class frmCheckStatistics
                 ' A month run therefore covers the selected month of this year, from baseBeginDay
                 ' onward.
                 Dim str_date As String = Date.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & strbaseBeginDay
-                ' The month end is capped at day 30. For month 1 the range ends on the 30th, so a
-                ' 31st day is never part of a monthly run.
-                Dim str_date_E As String = Date.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & Math.Min(30, Date.DaysInMonth(Date.Now.Year, CInt(Me.cbo_Months.Text.Trim)))
+                ' The month ends on its last day. For month 1 the range ends on the 31st.
+                Dim str_date_E As String = Date.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & Date.DaysInMonth(Date.Now.Year, CInt(Me.cbo_Months.Text.Trim))
                 date_Begin = Convert.ToDateTime(str_date).Date
                 date_End = Convert.ToDateTime(str_date_E).Date
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End Try
         If rdo_SEndDate.Checked = True Then
             date_Begin = Me.dtp_StartDate.Value.Date
