@@ -181,6 +181,22 @@ Public Class StaffTests
         Dim list As ListView = F(c, "lstView_Info")
         Assert.Equal({"+迟到+早退", "+正常+正常"}, list.Items.Cast(Of ListViewItem).Select(Function(it) it.SubItems(9).Text))
     End Sub
+
+    <Fact>
+    Public Sub CheckStatisticsMonthRunsToItsLastDayAndUpdatesAsTheQueryCharges() ' issue 40
+        Dim c As LORRIDEX.frmCheckStatistics1 = Screen(Of LORRIDEX.frmCheckStatistics1)()
+        AddAttendanceRules()
+        Add("check_log", "userID", 2, "userName", "刘芳", "checkType", "指纹验证", "state", "+迟到+正常", "checkTime", New Date(Today.Year, 1, 31).ToString)
+        F(c, "cbo_Months").Text = "2"
+        Assert.Contains("未找到", Click(c, "btn_speedyQuery_Click")(0))
+        F(c, "cbo_Months").Text = "1"
+        Click(c, "btn_speedyQuery_Click")
+        Dim list As ListView = F(c, "lstView_Info")
+        list.Items(0).Selected = True
+        F(c, "cbo_StaticUP").Text = "+迟到+旷工"
+        Click(c, "btn_UP_Click")
+        Assert.Equal({"50", "总扣款金额为：50 元(￥)"}, {list.Items(0).SubItems(11).Text, F(c, "tssl_MoneryTotal").Text})
+    End Sub
     ' Sales today of 张敏 (GUIDE_ID 1) and 刘芳 (2), and one of 张敏 two months ago, outside the range.
     Private Sub AddDeals()
         For Each d As Object() In {New Object() {"D1", 1, Now.ToString, 100.0, 90.0, 9.0}, New Object() {"D2", 2, Now.ToString, 200.0, 180.0, 14.4}, New Object() {"D3", 1, Now.AddMonths(-2).ToString, 50.0, 50.0, 5.0}}
@@ -376,6 +392,8 @@ Public Class StaffTests
         Assert.Equal({"保存信息成功！"}, Click(c, "btn_Sure_Click"))
         F(c, "cbo_belateMonery").Text = "20"
         Assert.Equal({"修改信息成功！"}, Click(c, "btn_Sure_Click"))
+        F(c, "cbo_earlyMonery").Text = "五元"
+        Assert.Equal({"请输入正确的金额！"}, Click(c, "btn_Sure_Click"))
         Assert.Equal("20|5|50", String.Join("|", Rows("select * from check_calcMonery").Rows.Cast(Of DataRow).Single.ItemArray))
         Assert.Equal("2|2|旷工|旷工|40|40|40", String.Join("|", Rows("select * from check_calc").Rows(0).ItemArray))
     End Sub
