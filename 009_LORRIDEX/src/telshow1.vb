@@ -40,6 +40,9 @@ Public Class telshow1
             lvitems.SubItems.Add(dt.Rows(i)("TelDate"))
             ListViewEx1.Items.Add(lvitems)
         Next
+        If ListViewEx1.Items.Count > 0 Then
+            ButtonX1.Enabled = True
+        End If
 
 
     End Sub
