@@ -216,6 +216,21 @@ Public Class ToolsTests
         Assert.Equal(1L, Count("TelShow"))
     End Sub
 
+    ' Issue 40: deleting one of two calls from the same number keeps the other call.
+    <Fact>
+    Public Sub TelshowDeletesOnlyTheSelectedCallOfANumber()
+        Admin()
+        For Each d In {Now.AddHours(-1), Now}
+            Db("TelShow").Add(New Hashtable From {{"MEMBER_NAME", "王丽"}, {"TelNo", "13800000001"}, {"TelDate", d.ToString}})
+        Next
+        Dim t1 As New LORRIDEX.telshow1
+        t1.Show()
+        Application.DoEvents()
+        Choose(t1, "ListViewEx1", 0)
+        Assert.Contains("13800000001", Click(t1, "ButtonX1"))
+        Assert.Equal(1L, Count("TelShow"))
+    End Sub
+
     <Fact>
     Public Sub MemberTypeSetAddsCategoriesAndRefusesADuplicate()
         Dim m As Object = Open(Of LORRIDEX.MemberTypeSet1)()
