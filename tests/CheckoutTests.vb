@@ -383,4 +383,24 @@ Public Class CheckoutTests
         Assert.Equal("admin", Value("select OPERATOR_ID from Replacement_Of_Goods"))
         Assert.Equal(60L, CLng(Value("select BONUS from MEMBER"))) ' 150 out less 90 back, at ratio 1
     End Sub
+
+    ' Issue 40: 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
+    <Fact>
+    Public Sub PointsTickedOnAPaidBillRedeemNothing()
+        Dim c As LORRIDEX.Consume = Screen()
+        Db("MEMBER").Update(New Hashtable From {{"BONUS", 20}}, "1=1")
+        PickMember(c, "TabItem2", "Consume_Search4")
+        F(c, "PRODUCT_NO").Text = "P01"
+        F(c, "ButtonX9").PerformClick()
+        F(c, "ButtonX11").PerformClick()
+        OnShow(F(c, "myZhiFu"), Sub(d)
+                                    F(d, "SHISHOU_CASH").Value = 50
+                                    F(d, "jifen").Checked = True
+                                    F(d, "ConsumePWD").Text = "123"
+                                    F(d, "CheckPrint").Checked = False
+                                    F(d, "ButtonX1").PerformClick()
+                                End Sub)
+        Assert.Contains("支付成功", String.Join("", AnswerDialogs(Sub() F(c, "ButtonX12").PerformClick(), DialogResult.Yes)))
+        Assert.Equal("0 0", String.Join(" ", CDbl(Value("select BONUS from DEAL_HISTORY")), CDbl(Value("select Redeemable_For_Cash from DEAL_HISTORY"))))
+    End Sub
 End Class
