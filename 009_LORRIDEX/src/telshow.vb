@@ -54,11 +54,7 @@ Public Class telshow
             Dim n1 As String = ListViewEx1.SelectedItems(0).SubItems(1).Text
             ' The filter matches by number and call time (TelShow has no key), so only the
             ' selected call is deleted and its row leaves the list.
-            Dim cmd As New OleDbCommand("Delete From TelShow where TelNo=? and TelDate=?", CALNELIA.OleConn)
-            cmd.Parameters.Add(New OleDbParameter).Value = n1
-            cmd.Parameters.Add(New OleDbParameter).Value = CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)
-            If CALNELIA.OleConn.State = ConnectionState.Closed Then CALNELIA.OleConn.Open()
-            cmd.ExecuteNonQuery()
+            AccessHandle.ExeTSql("Delete From TelShow where TelNo=? and TelDate=?", New Object() {n1, CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)})
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
             MsgBox("   来电记录[" & n1 & "],删除成功！  ", 64, Title:="来电提醒")
         Else

@@ -65,11 +65,7 @@ Public Class telshow1
             no = ListViewEx1.SelectedItems(0).SubItems(1).Text
             ' The condition matches on the number and the call time (TelShow has no key), so only
             ' the selected stored call is targeted, matching the one list row removed.
-            Dim cmd As New OleDbCommand("Delete From TelShow where TelNo=? and TelDate=?", OleConn)
-            cmd.Parameters.Add(New OleDbParameter).Value = no
-            cmd.Parameters.Add(New OleDbParameter).Value = CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)
-            If OleConn.State = ConnectionState.Closed Then OleConn.Open()
-            cmd.ExecuteNonQuery()
+            AccessHandle.ExeTSql("Delete From TelShow where TelNo=? and TelDate=?", New Object() {no, CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)})
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
             MsgBox("   来电记录[" & no & "],删除成功！  ", MsgBoxStyle.Information, "来电提醒")
         Else
