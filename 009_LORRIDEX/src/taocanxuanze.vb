@@ -9,7 +9,6 @@ Public Class taocanxuanze
     Public Event taocanzengsong(ByVal Product2 As String)
     Dim shaixuanchongfu As Boolean = False
     Dim bianhao As String = ""
-    Dim leijia As Boolean = False
     ''' <summary>
     ''' This field is the loop counter in ButtonX1_Click and chazhao; loadlv declares its own local.
     ''' </summary>
@@ -26,7 +25,6 @@ Public Class taocanxuanze
         ' taocanID is an Integer, so only a number is placed into this filter text.
         mytable = mydb.Find("", "PRODUCT_GROUP_ID=" & taocanID & " and PRODUCT_Type='服务'", "")
         If mytable.Rows.Count > 0 Then
-            If Not leijia Then ListViewEx1.Items.Clear()
             For i = 0 To mytable.Rows.Count - 1
                 itm = New ListViewItem
                 itm.Text = mytable.Rows(i)("PRODUCT_NO").ToString
@@ -73,17 +71,13 @@ Public Class taocanxuanze
         Dim sShow1 As String = taocanID1
         Dim displayValue As String
         Dim displayValues() As String = sShow1.Split(","c)
+        ' The list is cleared once here, so every group's services stay listed.
         ListViewEx1.Items.Clear()
-        leijia = True
-        Try
-            For Each displayValue In displayValues
-                ' Val reads the leading number of each piece, so "12abc" gives 12 and a non-numeric
-                ' piece gives 0.
-                loadlv(CInt(Val(displayValue)), taocanNO1)
-            Next
-        Finally
-            leijia = False
-        End Try
+        For Each displayValue In displayValues
+            ' Val reads the leading number of each piece, so "12abc" gives 12 and a non-numeric
+            ' piece gives 0.
+            loadlv(CInt(Val(displayValue)), taocanNO1)
+        Next
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
