@@ -217,7 +217,6 @@ Partial Public Class frmCheckStatistics
                                             ' check_log rows.
                                             If AccessHandle.ExeTSql(tsql, Nothing) = False Then
                                                 MessageBox.Show("添加记录失败！")
-                                                frmMain2.CtrlBioComm.Disconnect()
                                                 Me.tssl_MoneryTotal.Text = "0000"
                                                 Me.tssl_info.Text = "就绪"
                                                 Me.StatusStrip1.Refresh()
@@ -333,7 +332,6 @@ Partial Public Class frmCheckStatistics
                                                 ' already written stay in check_log.
                                                 If AccessHandle.ExeTSql(strUpdate, Nothing) = False And Not String.IsNullOrEmpty(strUpdate) Then
                                                     MessageBox.Show("更新记录失败！")
-                                                    frmMain2.CtrlBioComm.Disconnect()
                                                     Me.tssl_MoneryTotal.Text = "0000"
                                                     Me.tssl_info.Text = "就绪"
                                                     Me.StatusStrip1.Refresh()
@@ -660,7 +658,6 @@ Partial Public Class frmCheckStatistics
                             frmMain2.CtrlBioComm.Disconnect()
                         Else
                             MessageBox.Show("读取所有记录到PC缓存失败！")
-                            frmMain2.CtrlBioComm.Disconnect()
                             Me.tssl_MoneryTotal.Text = "0000"
                             Me.tssl_info.Text = "就绪"
                             Me.StatusStrip1.Refresh()
@@ -752,7 +749,6 @@ Partial Public Class frmCheckStatistics
                                             Dim tsql As String = "insert into check_log([userID],[userName],[checkType],[oneTime],[twoTime],[threeTime],[fourTime],[fiveTime],[sixTime],[state],[checkTime]) values(" & logUserId & ",'" & user_name.Replace("'", "''") & "','" & verifyMode1 & "',null,null,null,null,null,null,null,#" & date1 & "#)"
                                             If AccessHandle.ExeTSql(tsql, Nothing) = False Then
                                                 MessageBox.Show("添加记录失败！")
-                                                frmMain2.CtrlBioComm.Disconnect()
                                                 Me.tssl_MoneryTotal.Text = "0000"
                                                 Me.tssl_info.Text = "就绪"
                                                 Me.StatusStrip1.Refresh()
@@ -829,7 +825,6 @@ Partial Public Class frmCheckStatistics
                                                 ' punches, is not treated as a failure.
                                                 If AccessHandle.ExeTSql(strUpdate, Nothing) = False And Not String.IsNullOrEmpty(strUpdate) Then
                                                     MessageBox.Show("更新记录失败！")
-                                                    frmMain2.CtrlBioComm.Disconnect()
                                                     Me.tssl_MoneryTotal.Text = "0000"
                                                     Me.tssl_info.Text = "就绪"
                                                     Me.StatusStrip1.Refresh()
@@ -1121,7 +1116,6 @@ Partial Public Class frmCheckStatistics
                             frmMain2.CtrlBioComm.Disconnect()
                         Else
                             MessageBox.Show("读取所有记录到PC缓存失败！")
-                            frmMain2.CtrlBioComm.Disconnect()
                             Me.tssl_MoneryTotal.Text = "0000"
                             Me.tssl_info.Text = "就绪"
                             Me.StatusStrip1.Refresh()
@@ -1146,12 +1140,13 @@ Partial Public Class frmCheckStatistics
             Me.tssl_info.Text = "就绪"
             Me.StatusStrip1.Refresh()
         Catch ex As Exception
-            frmMain2.CtrlBioComm.Disconnect()
             MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.ToolStripProgressBar1.Visible = False
             Me.tssl_MoneryTotal.Text = "0000"
             Me.tssl_info.Text = "就绪"
             Me.StatusStrip1.Refresh()
+        Finally
+            frmMain2.CtrlBioComm.Disconnect()
         End Try
     End Sub
 End Class
