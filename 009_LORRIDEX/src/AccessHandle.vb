@@ -53,11 +53,11 @@ Public Class AccessHandle
                 Next
             End If
             con.Open() '打开连接
-            Dim tv As Object = command.ExecuteScalar() '得到结果
+            Dim scalar As Object = command.ExecuteScalar() '得到结果
             ' A DBNull result becomes Nothing, so Nothing covers a null value, no row and an error
             ' alike.
-            If tv Is DBNull.Value = False Then
-                val = tv
+            If scalar Is DBNull.Value = False Then
+                val = scalar
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString) '显示异常消息
@@ -89,10 +89,10 @@ Public Class AccessHandle
                 Next
             End If
             con.Open()
-            Dim tv As Integer = command.ExecuteNonQuery()
+            Dim rowsAffected As Integer = command.ExecuteNonQuery()
             ' Returns True only when rows were affected. An UPDATE matching 0 rows returns False,
             ' the same as an error.
-            If tv <> 0 Then
+            If rowsAffected <> 0 Then
                 res = True
             End If
         Catch ex As Exception
