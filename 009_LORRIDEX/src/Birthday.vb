@@ -90,15 +90,15 @@ Public Class Birthday
         '日期判断
         Dim shuju As String = ""
         Dim GLnl As New Turndate
-        Dim bbb As Integer = 1
+        Dim dayOfMonth As Integer = 1
         Dim dbt1 As New DataTable
 
         shouji = ""
         ' Runs one query for every day of the chosen month in the current year; for example,
         ' February 2024 gives 29 queries.
-        For bbb = 1 To DateTime.DaysInMonth(Now.Year, CInt(DateMonth.SelectedItem.ToString))
+        For dayOfMonth = 1 To DateTime.DaysInMonth(Now.Year, CInt(DateMonth.SelectedItem.ToString))
 
-            shuju = Now.Year.ToString + "-" + DateMonth.SelectedItem.ToString + "" + "-" + bbb.ToString
+            shuju = Now.Year.ToString + "-" + DateMonth.SelectedItem.ToString + "" + "-" + dayOfMonth.ToString
             dt1 = mydb.Find("", " Lunar_Calendar='" & GLnl.nlgl(shuju, False, False) & "'", "")
 
             If dt1.Rows.Count > 0 Then
