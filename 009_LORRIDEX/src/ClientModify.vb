@@ -39,28 +39,28 @@ Public Class ClientModify
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        Dim yhkId As New Collections.Hashtable
+        Dim visitFields As New Collections.Hashtable
         ' A blank or whitespace-only title is saved as "<空>", the dropdowns' empty entry.
         If Me.huifang.Text.Trim = "" Then
-            yhkId.Add("Theme", "<空>")
+            visitFields.Add("Theme", "<空>")
         Else
-            yhkId.Add("Theme", Me.huifang.Text)
+            visitFields.Add("Theme", Me.huifang.Text)
         End If
 
         ' Throws if nothing is selected, e.g. when the loaded text matched no list item.
-        yhkId.Add("Type_Of_Task", Me.renwu.SelectedItem.ToString)
+        visitFields.Add("Type_Of_Task", Me.renwu.SelectedItem.ToString)
         ' The selected employee item's Tag must answer a "GUIDE_ID" lookup.
-        yhkId.Add("Staff", Me.renyuan.SelectedItem.tag("GUIDE_ID"))
+        visitFields.Add("Staff", Me.renyuan.SelectedItem.tag("GUIDE_ID"))
 
-        yhkId.Add("Revisiting_Time", Me.HUIFANG_DATE.Value.ToString)
+        visitFields.Add("Revisiting_Time", Me.HUIFANG_DATE.Value.ToString)
 
-        yhkId.Add("Detailed", Me.COMMENT.Text)
-        yhkId.Add("Return_Visit_Results", Me.jieguo.Text)
+        visitFields.Add("Detailed", Me.COMMENT.Text)
+        visitFields.Add("Return_Visit_Results", Me.jieguo.Text)
 
-        yhkId.Add("Status", Me.zhuangtai.SelectedItem.ToString)
-        yhkId.Add("OPERATOR_ID", Me.TextBoxX4.Text)
-        myts.Update(yhkId, "Customers_ID=" & CustomersID)
-        CALNELIA.UpdateSQL("Customers_New", yhkId, "Customers_ID=" & CustomersID, "", False)
+        visitFields.Add("Status", Me.zhuangtai.SelectedItem.ToString)
+        visitFields.Add("OPERATOR_ID", Me.TextBoxX4.Text)
+        myts.Update(visitFields, "Customers_ID=" & CustomersID)
+        CALNELIA.UpdateSQL("Customers_New", visitFields, "Customers_ID=" & CustomersID, "", False)
         MsgBox("    客户回访修改成功！   ", MsgBoxStyle.Information, "修改成功")
 
 
