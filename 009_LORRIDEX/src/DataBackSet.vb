@@ -70,39 +70,39 @@ Public Class DataBackSet
 
     End Sub
     Sub LoadVwList()
-        Dim into As New DataTable
+        Dim memberTable As New DataTable
         Dim i, mId As Integer
 
         Dim str As String = ("select * from MEMBER ")
-        into = mydb.Find(str)
-        If into.Rows.Count > 0 Then
-            For i = 0 To into.Rows.Count - 1
+        memberTable = mydb.Find(str)
+        If memberTable.Rows.Count > 0 Then
+            For i = 0 To memberTable.Rows.Count - 1
                 Dim hs As New Hashtable
                 ' ToString turns DBNull columns into empty strings before upload.
-                hs.Add("MEMBER_NO", into.Rows(i)("MEMBER_NO").ToString())
-                hs.Add("BONUS", into.Rows(i)("BONUS").ToString())
-                hs.Add("MEMBER_GRADE_ID", into.Rows(i)("MEMBER_GRADE_ID").ToString())
-                hs.Add("LEAVING_DEAL_TIMES", into.Rows(i)("LEAVING_DEAL_TIMES").ToString())
-                hs.Add("BALANCE", into.Rows(i)("BALANCE").ToString())
-                hs.Add("SEX", into.Rows(i)("SEX").ToString())
-                hs.Add("MEMBER_NAME", into.Rows(i)("MEMBER_NAME").ToString())
-                hs.Add("MEMBER_PASSWORD", into.Rows(i)("MEMBER_PASSWORD").ToString())
-                hs.Add("IDENTITY_NO", into.Rows(i)("IDENTITY_NO").ToString())
-                hs.Add("IDENTITY_TYPE", into.Rows(i)("IDENTITY_TYPE").ToString())
-                hs.Add("MOBILE_NO", into.Rows(i)("MOBILE_NO").ToString())
-                hs.Add("TEL", into.Rows(i)("TEL").ToString())
-                hs.Add("EMAIL", into.Rows(i)("EMAIL").ToString())
-                hs.Add("QQ", into.Rows(i)("QQ").ToString())
-                hs.Add("BIRTHDAY_YEAR", into.Rows(i)("BIRTHDAY_YEAR").ToString())
-                hs.Add("COMPANY", into.Rows(i)("COMPANY").ToString())
-                hs.Add("ADDRESS", into.Rows(i)("ADDRESS").ToString())
-                hs.Add("VALIDITY_DATE", into.Rows(i)("VALIDITY_DATE").ToString())
-                hs.Add("CUSTOM_C1", into.Rows(i)("CUSTOM_C1").ToString())
-                hs.Add("CUSTOM_C2", into.Rows(i)("CUSTOM_C2").ToString())
-                hs.Add("CUSTOM_C3", into.Rows(i)("CUSTOM_C3").ToString())
-                hs.Add("CUSTOM_C4", into.Rows(i)("CUSTOM_C4").ToString())
-                hs.Add("COMMENT", into.Rows(i)("COMMENT").ToString())
-                hs.Add("REG_DATE", into.Rows(i)("REG_DATE").ToString())
+                hs.Add("MEMBER_NO", memberTable.Rows(i)("MEMBER_NO").ToString())
+                hs.Add("BONUS", memberTable.Rows(i)("BONUS").ToString())
+                hs.Add("MEMBER_GRADE_ID", memberTable.Rows(i)("MEMBER_GRADE_ID").ToString())
+                hs.Add("LEAVING_DEAL_TIMES", memberTable.Rows(i)("LEAVING_DEAL_TIMES").ToString())
+                hs.Add("BALANCE", memberTable.Rows(i)("BALANCE").ToString())
+                hs.Add("SEX", memberTable.Rows(i)("SEX").ToString())
+                hs.Add("MEMBER_NAME", memberTable.Rows(i)("MEMBER_NAME").ToString())
+                hs.Add("MEMBER_PASSWORD", memberTable.Rows(i)("MEMBER_PASSWORD").ToString())
+                hs.Add("IDENTITY_NO", memberTable.Rows(i)("IDENTITY_NO").ToString())
+                hs.Add("IDENTITY_TYPE", memberTable.Rows(i)("IDENTITY_TYPE").ToString())
+                hs.Add("MOBILE_NO", memberTable.Rows(i)("MOBILE_NO").ToString())
+                hs.Add("TEL", memberTable.Rows(i)("TEL").ToString())
+                hs.Add("EMAIL", memberTable.Rows(i)("EMAIL").ToString())
+                hs.Add("QQ", memberTable.Rows(i)("QQ").ToString())
+                hs.Add("BIRTHDAY_YEAR", memberTable.Rows(i)("BIRTHDAY_YEAR").ToString())
+                hs.Add("COMPANY", memberTable.Rows(i)("COMPANY").ToString())
+                hs.Add("ADDRESS", memberTable.Rows(i)("ADDRESS").ToString())
+                hs.Add("VALIDITY_DATE", memberTable.Rows(i)("VALIDITY_DATE").ToString())
+                hs.Add("CUSTOM_C1", memberTable.Rows(i)("CUSTOM_C1").ToString())
+                hs.Add("CUSTOM_C2", memberTable.Rows(i)("CUSTOM_C2").ToString())
+                hs.Add("CUSTOM_C3", memberTable.Rows(i)("CUSTOM_C3").ToString())
+                hs.Add("CUSTOM_C4", memberTable.Rows(i)("CUSTOM_C4").ToString())
+                hs.Add("COMMENT", memberTable.Rows(i)("COMMENT").ToString())
+                hs.Add("REG_DATE", memberTable.Rows(i)("REG_DATE").ToString())
                 ' Every uploaded member is sent with state "Y", whatever the local row holds.
                 hs.Add("MEMBER_STATE", "Y")
                 ' Single quotes are doubled so a name like O'Neil stays inside its SQL literal.
@@ -111,7 +111,7 @@ Public Class DataBackSet
                 hs.Add("MEMBER_ID", mId)
                 Call AddSQL("MEMBER", hs, "")
             Next
-            into = Nothing
+            memberTable = Nothing
             ' After the For loop ends, i equals Rows.Count, so the message shows the row count.
             ' For example, 3 rows run i through 0..2, and i ends at 3.
             MsgBox("   会员上传数据成功，您目前上传的数据为：" & i & " 条    ", MsgBoxStyle.Information, "会员数据上传")

@@ -77,7 +77,7 @@ Public Class DataBackSet1
     Public Sub LoadVwList()
         Dim myTable As New DataTable
         Dim mySQL As String
-        Dim i, j As Integer
+        Dim i, memberId As Integer
         Dim objHash As Hashtable
         mySQL = "select * from MEMBER "
         myTable = mydb.Find(mySQL)
@@ -114,8 +114,8 @@ Public Class DataBackSet1
                 ' The MEMBER_ID is looked up by matching both the name and the number. Single
                 ' quotes are doubled so they stay inside the SQL literals, so O'Neil becomes
                 ' O''Neil.
-                j = MK.GetFeileValue("MEMBER", "MEMBER_ID", "MEMBER_NAME='" & Replace(objHash("MEMBER_NAME"), "'", "''") & "' and MEMBER_NO='" & Replace(objHash("MEMBER_NO"), "'", "''") & "'")
-                objHash.Add("MEMBER_ID", j)
+                memberId = MK.GetFeileValue("MEMBER", "MEMBER_ID", "MEMBER_NAME='" & Replace(objHash("MEMBER_NAME"), "'", "''") & "' and MEMBER_NO='" & Replace(objHash("MEMBER_NO"), "'", "''") & "'")
+                objHash.Add("MEMBER_ID", memberId)
                 MK.AddSQL("MEMBER", objHash, "")
             Next
             myTable = Nothing
