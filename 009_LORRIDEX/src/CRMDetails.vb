@@ -32,46 +32,46 @@ Public Class CRMDetails
         ' is always refused.
         caozeyuan.Text = czy
         Dim j As Integer = 1
-        Dim dtGoods As DataTable = New DataTable
+        Dim dtVisits As DataTable = New DataTable
         Dim i As Integer
         Dim LvItem As ListViewItem
         Dim leibie As String = ""
         If huiyuan_text1.Text <> "" Then
-            dtGoods = myts.Find("", "Member_ID=" & Long.Parse(IDNO).ToString(), "")
+            dtVisits = myts.Find("", "Member_ID=" & Long.Parse(IDNO).ToString(), "")
             ListViewEx2.Items.Clear()
-            For i = 0 To dtGoods.Rows.Count - 1
+            For i = 0 To dtVisits.Rows.Count - 1
                 LvItem = New ListViewItem
                 ' Customers_ID goes into the zero-width MEMBER_ID column. Delete reads it back
                 ' from SubItems(0).
-                LvItem.Text = dtGoods.Rows(i).Item("Customers_ID").ToString
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("MEMBER_NO").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("MEMBER_NAME").ToString)
+                LvItem.Text = dtVisits.Rows(i).Item("Customers_ID").ToString
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("MEMBER_NO").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("MEMBER_NAME").ToString)
                 ' SEX codes map 0 to 男, 1 to 女 and 2 to blank. Any other code keeps leibie from
                 ' the previous row.
-                If dtGoods.Rows(i).Item("SEX").ToString = "0" Then
+                If dtVisits.Rows(i).Item("SEX").ToString = "0" Then
                     leibie = "男"
-                ElseIf dtGoods.Rows(i).Item("SEX").ToString = "1" Then
+                ElseIf dtVisits.Rows(i).Item("SEX").ToString = "1" Then
                     leibie = "女"
-                ElseIf dtGoods.Rows(i).Item("SEX").ToString = "2" Then
+                ElseIf dtVisits.Rows(i).Item("SEX").ToString = "2" Then
                     leibie = ""
                 End If
                 LvItem.SubItems.Add(leibie)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("MOBILE_NO").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("TEL").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Theme").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Type_Of_Task").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Detailed").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Return_Visit_Results").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Status").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("Revisiting_Time").ToString)
-                LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtGoods.Rows(i).Item("Staff").ToString)))
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("ADDRESS").ToString)
-                LvItem.SubItems.Add(dtGoods.Rows(i).Item("OPERATOR_ID").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("MOBILE_NO").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("TEL").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Theme").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Type_Of_Task").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Detailed").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Return_Visit_Results").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Status").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("Revisiting_Time").ToString)
+                LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtVisits.Rows(i).Item("Staff").ToString)))
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("ADDRESS").ToString)
+                LvItem.SubItems.Add(dtVisits.Rows(i).Item("OPERATOR_ID").ToString)
                 ' The DataRow is kept so the double-click handler can read Customers_ID from it.
-                LvItem.Tag = dtGoods.Rows(i)
+                LvItem.Tag = dtVisits.Rows(i)
                 ListViewEx2.Items.Add(LvItem)
             Next
-            dtGoods = Nothing
+            dtVisits = Nothing
             LvItem = Nothing
             huiyuan_text1.Focus()
         Else
@@ -81,7 +81,7 @@ Public Class CRMDetails
     Public Sub LoadVwList1()
         Dim i As Integer
         Dim j As Integer = 1
-        Dim dtGoods As DataTable = New DataTable
+        Dim dtVisits As DataTable = New DataTable
         Dim LvItem As ListViewItem
         Dim leibie As String = ""
         ' Both bounds compare whole days, so the range includes the full start and end days. A
@@ -93,39 +93,39 @@ Public Class CRMDetails
             ' stays literal inside the string.
             rq = rq & " and (" & "MEMBER_NO='" & huiyuan_text1.Text.Replace("'", "''") & "' Or MEMBER_NAME='" & huiyuan_text1.Text.Replace("'", "''") & "')"
         End If
-        dtGoods = myts.Find("", rq, "")
+        dtVisits = myts.Find("", rq, "")
         ListViewEx2.Items.Clear()
-        For i = 0 To dtGoods.Rows.Count - 1
+        For i = 0 To dtVisits.Rows.Count - 1
             LvItem = New ListViewItem
             ' Customers_ID goes into the zero-width MEMBER_ID column. Delete reads it back from
             ' SubItems(0).
-            LvItem.Text = dtGoods.Rows(i).Item("Customers_ID").ToString
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("MEMBER_NO").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("MEMBER_NAME").ToString)
-            If dtGoods.Rows(i).Item("SEX").ToString = "0" Then
+            LvItem.Text = dtVisits.Rows(i).Item("Customers_ID").ToString
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("MEMBER_NO").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("MEMBER_NAME").ToString)
+            If dtVisits.Rows(i).Item("SEX").ToString = "0" Then
                 leibie = "男"
-            ElseIf dtGoods.Rows(i).Item("SEX").ToString = "1" Then
+            ElseIf dtVisits.Rows(i).Item("SEX").ToString = "1" Then
                 leibie = "女"
-            ElseIf dtGoods.Rows(i).Item("SEX").ToString = "2" Then
+            ElseIf dtVisits.Rows(i).Item("SEX").ToString = "2" Then
                 leibie = ""
             End If
             LvItem.SubItems.Add(leibie)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("MOBILE_NO").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("TEL").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Theme").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Type_Of_Task").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Detailed").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Return_Visit_Results").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Status").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("Revisiting_Time").ToString)
-            LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtGoods.Rows(i).Item("Staff").ToString)))
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("ADDRESS").ToString)
-            LvItem.SubItems.Add(dtGoods.Rows(i).Item("OPERATOR_ID").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("MOBILE_NO").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("TEL").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Theme").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Type_Of_Task").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Detailed").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Return_Visit_Results").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Status").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("Revisiting_Time").ToString)
+            LvItem.SubItems.Add(MK.GetFeileValue("Shopping_GUIDE", "GUIDE_NAME", "GUIDE_ID=" & Val(dtVisits.Rows(i).Item("Staff").ToString)))
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("ADDRESS").ToString)
+            LvItem.SubItems.Add(dtVisits.Rows(i).Item("OPERATOR_ID").ToString)
             ' The DataRow is kept so the double-click handler can read Customers_ID from it.
-            LvItem.Tag = dtGoods.Rows(i)
+            LvItem.Tag = dtVisits.Rows(i)
             ListViewEx2.Items.Add(LvItem)
         Next
-        dtGoods = Nothing
+        dtVisits = Nothing
         LvItem = Nothing
         huiyuan_text1.Focus()
     End Sub
@@ -133,16 +133,16 @@ Public Class CRMDetails
         Me.Close()
     End Sub
     Private Sub ListViewEx2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEx2.DoubleClick
-        Dim RytInput As ClientModify
-        Dim intRet As Integer
+        Dim modifyForm As ClientModify
+        Dim customersId As Integer
         Try
             If sender.SelectedItems.count > 0 Then
                 ' The list is not reloaded after the dialog closes, so edits show only after the
                 ' next query.
-                intRet = CType(sender.SelectedItems(0).tag, DataRow).Item("Customers_ID")
-                RytInput = New ClientModify
-                RytInput.ceshi(intRet)
-                RytInput.ShowDialog()
+                customersId = CType(sender.SelectedItems(0).tag, DataRow).Item("Customers_ID")
+                modifyForm = New ClientModify
+                modifyForm.ceshi(customersId)
+                modifyForm.ShowDialog()
             End If
         Catch ex As Exception
 
