@@ -158,31 +158,31 @@ Public Class bayouduanxing
     End Function
 
     Public Sub duanxingTongji(ByVal RECEIVE_MOBILE_NO As String, ByVal SMS_CONTENT As String, ByVal SMS_TYPE As String, ByVal OPERATOR_ID As String, ByVal zhuangtai As String)
-        Dim xx6 As CallaFen.CallaFen, Data6 As Hashtable
-        xx6 = New CallaFen.CallaFen(MK.OleConn, "SMS_SEND_HISTORY")
-        Data6 = New Hashtable
-        Data6.Add("RECEIVE_MOBILE_NO", RECEIVE_MOBILE_NO)
-        Data6.Add("SEND_DATETIME", Now.ToString)
+        Dim mysms As CallaFen.CallaFen, smsht As Hashtable
+        mysms = New CallaFen.CallaFen(MK.OleConn, "SMS_SEND_HISTORY")
+        smsht = New Hashtable
+        smsht.Add("RECEIVE_MOBILE_NO", RECEIVE_MOBILE_NO)
+        smsht.Add("SEND_DATETIME", Now.ToString)
         If RECEIVE_MOBILE_NO.Split(",").Length > 1 Then
-            Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+            smsht.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
         Else
             If RECEIVE_MOBILE_NO.Split("，").Length > 1 Then
-                Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split("，").Length)
+                smsht.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split("，").Length)
             Else
-                Data6.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+                smsht.Add("MOBILE_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
             End If
         End If
-        Data6.Add("SEND_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
-        Data6.Add("SMS_CONTENT", SMS_CONTENT)
-        Data6.Add("SMS_CONTENT_LENGTH", SMS_CONTENT.Length)
-        Data6.Add("SMS_TYPE", SMS_TYPE)
-        Data6.Add("OPERATOR_ID", OPERATOR_ID)
-        Data6.Add("Platform_Classification", "通过平台2(8)发送")
-        Data6.Add("Send_Status", zhuangtai)
-        xx6.Add(Data6)
-        MK.AddSQL("SMS_SEND_HISTORY", Data6, "")
-        Data6 = Nothing
-        xx6 = Nothing
+        smsht.Add("SEND_NUM", RECEIVE_MOBILE_NO.Split(",").Length)
+        smsht.Add("SMS_CONTENT", SMS_CONTENT)
+        smsht.Add("SMS_CONTENT_LENGTH", SMS_CONTENT.Length)
+        smsht.Add("SMS_TYPE", SMS_TYPE)
+        smsht.Add("OPERATOR_ID", OPERATOR_ID)
+        smsht.Add("Platform_Classification", "通过平台2(8)发送")
+        smsht.Add("Send_Status", zhuangtai)
+        mysms.Add(smsht)
+        MK.AddSQL("SMS_SEND_HISTORY", smsht, "")
+        smsht = Nothing
+        mysms = Nothing
     End Sub
 
 End Class
