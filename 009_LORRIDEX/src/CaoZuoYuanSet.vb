@@ -76,10 +76,10 @@ Public Class CaoZuoYuanSet
     End Function
 
     Public Function FindOp(ByVal OpID As String) As Boolean
-        Dim member As ListViewItem
+        Dim opItem As ListViewItem
         FindOp = False
-        For Each member In ListViewEx1.Items
-            If member.Text = OpID Then
+        For Each opItem In ListViewEx1.Items
+            If opItem.Text = OpID Then
                 FindOp = True
                 Exit For
             End If
