@@ -92,11 +92,11 @@ Public Class ConsumeSearch
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        Dim strl As String
+        Dim dealId As String
         ' Cell 0 holds DEAL_HISTORY_ID; MultiSelect is off, so this is the one selected record.
-        strl = DataGridViewX1.SelectedRows(0).Cells(0).Value
+        dealId = DataGridViewX1.SelectedRows(0).Cells(0).Value
         Dim form As New mingxiform
-        form.mingxilv(strl)
+        form.mingxilv(dealId)
         form.ShowDialog()
     End Sub
 
@@ -104,10 +104,10 @@ Public Class ConsumeSearch
         If DataGridViewX1.SelectedRows.Count = 0 Then
             Exit Sub
         End If
-        Dim strl As String
-        strl = DataGridViewX1.SelectedRows(0).Cells(0).Value
+        Dim dealId As String
+        dealId = DataGridViewX1.SelectedRows(0).Cells(0).Value
         Dim form As New mingxiform
-        form.mingxilv(strl)
+        form.mingxilv(dealId)
         form.ShowDialog()
     End Sub
 
