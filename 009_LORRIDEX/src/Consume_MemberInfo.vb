@@ -52,14 +52,14 @@ Public Class Consume_MemberInfo
         MEMBER_GRADE_ID.Text = GetMemberGrade(CInt(Member("MEMBER_GRADE_ID")))
         Me.MEMBER_ID1.Text = Member("MEMBER_ID")
         LEAVING_DEAL_TIMES.Items.Clear()
-        Dim temp As Object
+        Dim chargeEntry As Object
         Dim total As Integer = 0
         ' Hashtable enumeration order is not fixed, so product lines can appear in any order. The
         ' total line is always added last and selected. For example, counts 3 and 5 give "总次数：8".
         ' An empty table leaves only "总次数：0" and reports 0.
-        For Each temp In ChargeCount
-            LEAVING_DEAL_TIMES.Items.Add("[" & temp.key & "]" & GetFeileValue("PRODUCT_INFO", "PRODUCT_NAME", "PRODUCT_NO='" & temp.key & "'") & " " & temp.value & "次")
-            total = total + temp.value
+        For Each chargeEntry In ChargeCount
+            LEAVING_DEAL_TIMES.Items.Add("[" & chargeEntry.key & "]" & GetFeileValue("PRODUCT_INFO", "PRODUCT_NAME", "PRODUCT_NO='" & chargeEntry.key & "'") & " " & chargeEntry.value & "次")
+            total = total + chargeEntry.value
         Next
         LEAVING_DEAL_TIMES.Items.Add("总次数：" & total)
         LEAVING_DEAL_TIMES.SelectedIndex = LEAVING_DEAL_TIMES.Items.Count - 1
