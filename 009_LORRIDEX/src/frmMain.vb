@@ -192,34 +192,34 @@ Public Class frmMain
             End Try
 
             SaveConfigK28(portValue, machineValue, baudValue)
-            Dim my As New DataTable
-            Dim myfa As New Hashtable
-            my = mypz.Find("", "", "")
+            Dim configTable As New DataTable
+            Dim configFields As New Hashtable
+            configTable = mypz.Find("", "", "")
             ' The database holds one configuration row. The first save inserts it and later saves
             ' update it.
-            If my.Rows.Count <= 0 Then
-                myfa.Add("Serial_Number", Me.cbo_PortNumber.Text)
-                myfa.Add("Machine_Number", Me.cbo_MachineNumber.Text)
-                myfa.Add("Baud_Rate", Me.cbo_Baud.Text)
-                mypz.Add(myfa)
+            If configTable.Rows.Count <= 0 Then
+                configFields.Add("Serial_Number", Me.cbo_PortNumber.Text)
+                configFields.Add("Machine_Number", Me.cbo_MachineNumber.Text)
+                configFields.Add("Baud_Rate", Me.cbo_Baud.Text)
+                mypz.Add(configFields)
             Else
-                myfa.Add("Serial_Number", Me.cbo_PortNumber.Text)
-                myfa.Add("Machine_Number", Me.cbo_MachineNumber.Text)
-                myfa.Add("Baud_Rate", Me.cbo_Baud.Text)
-                mypz.Update(myfa, "")
+                configFields.Add("Serial_Number", Me.cbo_PortNumber.Text)
+                configFields.Add("Machine_Number", Me.cbo_MachineNumber.Text)
+                configFields.Add("Baud_Rate", Me.cbo_Baud.Text)
+                mypz.Update(configFields, "")
             End If
         Else
-            Dim my As New DataTable
-            Dim myfa As New Hashtable
-            my = mypz.Find("", "", "")
-            If my.Rows.Count <= 0 Then
-                myfa.Add("Serial_Number", Me.cbo_PortNumber.Text)
-                myfa.Add("Machine_Number", Me.cbo_MachineNumber.Text)
-                mypz.Add(myfa)
+            Dim configTable As New DataTable
+            Dim configFields As New Hashtable
+            configTable = mypz.Find("", "", "")
+            If configTable.Rows.Count <= 0 Then
+                configFields.Add("Serial_Number", Me.cbo_PortNumber.Text)
+                configFields.Add("Machine_Number", Me.cbo_MachineNumber.Text)
+                mypz.Add(configFields)
             Else
-                myfa.Add("Serial_Number", Me.cbo_PortNumber.Text)
-                myfa.Add("Machine_Number", Me.cbo_MachineNumber.Text)
-                mypz.Update(myfa, "")
+                configFields.Add("Serial_Number", Me.cbo_PortNumber.Text)
+                configFields.Add("Machine_Number", Me.cbo_MachineNumber.Text)
+                mypz.Update(configFields, "")
             End If
             MessageBox.Show("保存成功！")
         End If
@@ -270,20 +270,20 @@ Public Class frmMain
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        Dim my As New DataTable
-        Dim myfa As New Hashtable
-        my = mypz.Find("", "", "")
-        If my.Rows.Count > 0 Then
+        Dim configTable As New DataTable
+        Dim configFields As New Hashtable
+        configTable = mypz.Find("", "", "")
+        If configTable.Rows.Count > 0 Then
             ' For a USB row the baud box is left unchanged and is disabled.
-            If my.Rows(0)("Serial_Number") = "USB" Then
-                Me.cbo_PortNumber.Text = my.Rows(0)("Serial_Number").ToString()
-                Me.cbo_MachineNumber.Text = my.Rows(0)("Machine_Number").ToString()
+            If configTable.Rows(0)("Serial_Number") = "USB" Then
+                Me.cbo_PortNumber.Text = configTable.Rows(0)("Serial_Number").ToString()
+                Me.cbo_MachineNumber.Text = configTable.Rows(0)("Machine_Number").ToString()
                 Me.cbo_Baud.Enabled = False
             Else
                 Me.cbo_Baud.Enabled = True
-                Me.cbo_PortNumber.Text = my.Rows(0)("Serial_Number").ToString()
-                Me.cbo_MachineNumber.Text = my.Rows(0)("Machine_Number").ToString()
-                Me.cbo_Baud.Text = my.Rows(0)("Baud_Rate").ToString()
+                Me.cbo_PortNumber.Text = configTable.Rows(0)("Serial_Number").ToString()
+                Me.cbo_MachineNumber.Text = configTable.Rows(0)("Machine_Number").ToString()
+                Me.cbo_Baud.Text = configTable.Rows(0)("Baud_Rate").ToString()
             End If
         End If
     End Sub
