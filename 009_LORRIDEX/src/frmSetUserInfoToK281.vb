@@ -64,7 +64,7 @@ Public Class frmSetUserInfoToK281
 
     '上传单个员工基本信息
     Private Sub tsmi_UPUserInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi_UPUserInfo.Click
-        Dim band As Integer
+        Dim baud As Integer
         Dim dt As New DataTable()
         Dim MachineNO As Integer
         Dim PortNo As Integer
@@ -76,7 +76,7 @@ Public Class frmSetUserInfoToK281
             If key IsNot Nothing Then
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
-                band = Convert.ToInt32(key.GetValue("baudValue"))
+                baud = Convert.ToInt32(key.GetValue("baudValue"))
                 key.Close()
             End If
         Catch ex As Exception
@@ -103,7 +103,7 @@ Public Class frmSetUserInfoToK281
                     ' The link object is shared through frmMain1, so any session left open by
                     ' another action is closed before a new one is opened.
                     frmMain1.CtrlBioComm.Disconnect()
-                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, band)) Then
+                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, baud)) Then
                         ' The arguments ask the terminal to store the user with no password,
                         ' privilege 0 and the account enabled. Only the number and name come from
                         ' this form.
@@ -145,7 +145,7 @@ Public Class frmSetUserInfoToK281
 
     '将所有员工基本信息上传至考勤机
     Private Sub tsmi_UpAllUserInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi_UpAllUserInfo.Click
-        Dim band As Integer
+        Dim baud As Integer
         Dim dt As DataTable
         Dim index As Integer = 0
         dt = New DataTable()
@@ -156,7 +156,7 @@ Public Class frmSetUserInfoToK281
             If key IsNot Nothing Then
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
-                band = Convert.ToInt32(key.GetValue("baudValue"))
+                baud = Convert.ToInt32(key.GetValue("baudValue"))
                 key.Close()
             End If
         Catch ex As Exception
@@ -168,7 +168,7 @@ Public Class frmSetUserInfoToK281
             If (dt.Rows(0).Item("Serial_Number") <> "USB") Then
 
                 frmMain1.CtrlBioComm.Disconnect()
-                If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, band)) Then
+                If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, baud)) Then
                     ' "All" means every row currently in the list, that is, the last query result,
                     ' not the whole employee table.
                     For i As Integer = 0 To lsv_UserInfo.Items.Count - 1
@@ -217,7 +217,7 @@ Public Class frmSetUserInfoToK281
 
     '将列表中选中员工基本信息从考勤机中删除
     Private Sub tsml_delUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsml_delUser.Click
-        Dim band As Integer
+        Dim baud As Integer
         Dim dt As New DataTable()
         Dim MachineNO As Integer
         Dim PortNo As Integer
@@ -226,7 +226,7 @@ Public Class frmSetUserInfoToK281
             If key IsNot Nothing Then
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
-                band = Convert.ToInt32(key.GetValue("baudValue"))
+                baud = Convert.ToInt32(key.GetValue("baudValue"))
                 key.Close()
             End If
         Catch ex As Exception
@@ -244,7 +244,7 @@ Public Class frmSetUserInfoToK281
             If (dt.Rows.Count > 0) Then
                 If (dt.Rows(0).Item("Serial_Number") <> "USB") Then
                     frmMain1.CtrlBioComm.Disconnect()
-                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, band)) Then
+                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, baud)) Then
 
                         ' Backup number 12 asks the terminal to delete the enrollment itself along
                         ' with its enrolled data, not a single fingerprint.
@@ -285,7 +285,7 @@ Public Class frmSetUserInfoToK281
 
     '将所有员工信息全部从考勤机中删除
     Private Sub tsml_delAllUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsml_delAllUser.Click
-        Dim band As Integer
+        Dim baud As Integer
         Dim index As Integer = 0
         Dim dt As New DataTable()
         Dim MachineNO As Integer
@@ -295,7 +295,7 @@ Public Class frmSetUserInfoToK281
             If key IsNot Nothing Then
                 PortNo = Convert.ToInt32(key.GetValue("portValue"))
                 MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
-                band = Convert.ToInt32(key.GetValue("baudValue"))
+                baud = Convert.ToInt32(key.GetValue("baudValue"))
                 key.Close()
             End If
         Catch ex As Exception
@@ -306,7 +306,7 @@ Public Class frmSetUserInfoToK281
         If dt.Rows.Count > 0 Then
             If (dt.Rows(0).Item("Serial_Number") <> "USB") Then
                 frmMain1.CtrlBioComm.Disconnect()
-                If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, band)) Then
+                If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, baud)) Then
                     Dim len As Integer = lsv_UserInfo.Items.Count
                     Dim j As Integer = 0
                     Dim InI As Integer = 0
@@ -366,7 +366,7 @@ Public Class frmSetUserInfoToK281
 
     '清除所有数据
     Private Sub tsslClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsslClearAll.Click
-        Dim band As Integer
+        Dim baud As Integer
         Dim dt As DataTable
         Dim MachineNO As Integer
         Dim PortNo As Integer
@@ -379,7 +379,7 @@ Public Class frmSetUserInfoToK281
                 If key IsNot Nothing Then
                     PortNo = Convert.ToInt32(key.GetValue("portValue"))
                     MachineNO = Convert.ToInt32(key.GetValue("machineValue"))
-                    band = Convert.ToInt32(key.GetValue("baudValue"))
+                    baud = Convert.ToInt32(key.GetValue("baudValue"))
                     key.Close()
                 End If
             Catch ex As Exception
@@ -391,7 +391,7 @@ Public Class frmSetUserInfoToK281
             If dt.Rows.Count > 0 Then
                 If (dt.Rows(0).Item("Serial_Number") <> "USB") Then
                     frmMain1.CtrlBioComm.Disconnect()
-                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, band)) Then
+                    If (frmMain1.CtrlBioComm.Connect_Com(PortNo, MachineNO, baud)) Then
                         ' ClearGLog removes the terminal's attendance records, not the enrolled
                         ' users.
                         If frmMain1.CtrlBioComm.ClearGLog(MachineNO) Then
