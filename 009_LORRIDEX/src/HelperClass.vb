@@ -580,27 +580,27 @@ Public Class HelperClass
 
     End Function
     Public Shared Sub SaveDataToExcel(ByVal list As ListView, ByVal path As String)
-        Dim ex As New Excel.Application
-        Dim work As Excel.Workbook = ex.Workbooks.Add(True)
+        Dim excelApp As New Excel.Application
+        Dim work As Excel.Workbook = excelApp.Workbooks.Add(True)
         Try
         Dim i, j, k As Integer
-        ex.Visible = False
+        excelApp.Visible = False
         Dim columns As Integer
         For i = 1 To list.Columns.Count
             ' Excel cells are 1-based. Row 1 holds the headers, so data rows start at row 2.
-            ex.Cells(1, i) = list.Columns(i - 1).Text
+            excelApp.Cells(1, i) = list.Columns(i - 1).Text
 
         Next
         For j = 1 To list.Items.Count
             columns = list.Columns.Count
             For k = 1 To columns
                 If k = 1 Then
-                    ex.Cells(j + 1, k) = list.Items(j - 1).Text
+                    excelApp.Cells(j + 1, k) = list.Items(j - 1).Text
                 Else
                     ' SubItems(0) is the item's own text, so SubItems(k - 1) lines up with list
                     ' column k. Every item needs at least as many subitems as the list has
                     ' columns, or this throws.
-                    ex.Cells(j + 1, k) = list.Items(j - 1).SubItems(k - 1).Text
+                    excelApp.Cells(j + 1, k) = list.Items(j - 1).SubItems(k - 1).Text
                 End If
             Next
 
@@ -610,7 +610,7 @@ Public Class HelperClass
         ' The workbook is closed, saved or not, and Quit then ends the Excel instance this method
         ' started.
         work.Close(False)
-        ex.Quit()
+        excelApp.Quit()
         End Try
         MessageBox.Show("保存成功!")
 
