@@ -25,7 +25,7 @@ Public Class AccessHandle
                 dt = ds.Tables(0)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
         Return dt
     End Function
@@ -60,7 +60,7 @@ Public Class AccessHandle
                 val = scalar
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString) '显示异常消息
+            MessageBox.Show(ex.Message) '显示异常消息
         Finally
             con.Close()
             con.Dispose()
@@ -96,7 +96,7 @@ Public Class AccessHandle
                 res = True
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         Finally
             con.Close()
             con.Dispose()

@@ -101,8 +101,8 @@ Public Class AddMember01
             End Try
         End If
         If CALNELIA.loadSysInfo("IS_SEND_NEWMEMBER_SMS") = "Y" Then '提醒用户发送新建会员短信
-            Dim SmsContent = Me.MEMBER_NAME.Text.ToString & "：您好！欢迎您的惠顾，您的卡号是：" & Me.MEMBER_NO.Text.ToString.Trim & "  密码是：" & Me.MEMBER_PASSWORD.Text.ToString & "   " & CALNELIA.loadSysInfo("SMS_SEND_NAME").ToString
-            Dim Msm As New Cmsm(CALNELIA.loadSysInfo("SMS_ACCOUT").ToString, CALNELIA.loadSysInfo("SMS_PASSWORD").ToString, Me.MOBILE_NO.Text.ToString, SmsContent, "新建会员提示短信", Me.Tag("ADMIN_ID")) '实例化Cmsm类
+            Dim SmsContent = Me.MEMBER_NAME.Text & "：您好！欢迎您的惠顾，您的卡号是：" & Me.MEMBER_NO.Text.Trim & "  密码是：" & Me.MEMBER_PASSWORD.Text & "   " & CALNELIA.loadSysInfo("SMS_SEND_NAME").ToString
+            Dim Msm As New Cmsm(CALNELIA.loadSysInfo("SMS_ACCOUT").ToString, CALNELIA.loadSysInfo("SMS_PASSWORD").ToString, Me.MOBILE_NO.Text, SmsContent, "新建会员提示短信", Me.Tag("ADMIN_ID")) '实例化Cmsm类
             Dim ts As New Threading.Thread(AddressOf Msm.Send) '实例化线程
             ts.Start() '启动线程
         End If

@@ -132,15 +132,15 @@ Public Class AddMember1
         End If
         Dim duanxinglr As String
         If MK.loadSysInfo()("IS_SEND_NEWMEMBER_SMS") = "Y" Then '开关开启才发送
-            duanxinglr = MEMBER_NAME.Text.ToString + "：您好！欢迎您的惠顾，您的卡号是：" + MEMBER_NO.Text.ToString.Trim + "  密码是：" + MEMBER_PASSWORD.Text.ToString + "   " + MK.loadSysInfo()("SMS_SEND_NAME").ToString
+            duanxinglr = MEMBER_NAME.Text + "：您好！欢迎您的惠顾，您的卡号是：" + MEMBER_NO.Text.Trim + "  密码是：" + MEMBER_PASSWORD.Text + "   " + MK.loadSysInfo()("SMS_SEND_NAME").ToString
             If MK.loadSysInfo()("SMS_Platform").ToString = "1" Or MK.loadSysInfo()("SMS_Platform").ToString = "" Then
-                Dim csms As Cmsm = New Cmsm(MK.loadSysInfo()("SMS_ACCOUT").ToString, MK.loadSysInfo()("SMS_PASSWORD").ToString, MOBILE_NO.Text.ToString, duanxinglr, "新建会员提示短信", caozuoyuan1)
+                Dim csms As Cmsm = New Cmsm(MK.loadSysInfo()("SMS_ACCOUT").ToString, MK.loadSysInfo()("SMS_PASSWORD").ToString, MOBILE_NO.Text, duanxinglr, "新建会员提示短信", caozuoyuan1)
                 Dim thd As New System.Threading.Thread(AddressOf csms.Send)
                 thd.Start()
             ElseIf MK.loadSysInfo()("SMS_Platform").ToString = "2" Then
                 Dim bayouduanxing1 As New bayouduanxing
-                bayouduanxing1.duanxinglr(MOBILE_NO.Text.ToString, duanxinglr, "新建会员提示短信", caozuoyuan1)
-                bayouduanxing1.bayoudx(MK.loadSysInfo()("SMS_ACCOUT").ToString, MK.loadSysInfo()("SMS_PASSWORD").ToString, duanxinglr, MOBILE_NO.Text.ToString, "N")
+                bayouduanxing1.duanxinglr(MOBILE_NO.Text, duanxinglr, "新建会员提示短信", caozuoyuan1)
+                bayouduanxing1.bayoudx(MK.loadSysInfo()("SMS_ACCOUT").ToString, MK.loadSysInfo()("SMS_PASSWORD").ToString, duanxinglr, MOBILE_NO.Text, "N")
             End If
         End If
         ClearFrom()
@@ -207,7 +207,7 @@ Public Class AddMember1
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
-        If caozuoyuan1.ToString.ToLower.Trim <> "admin" Then
+        If caozuoyuan1.ToLower.Trim <> "admin" Then
             MsgBox("    对不起!您不是[admin]帐户不能使用该功能！   ", MsgBoxStyle.Information, "错误提醒")
             Exit Sub
         End If

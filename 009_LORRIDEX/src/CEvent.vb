@@ -17,12 +17,12 @@ Public Class CEvent
 
         Dim Vw As New CallaFen.CallaFen(MK.OleConn, "EVENT_ALERT")
         Dim Col As Hashtable = New Hashtable
-        Col.Add("TITLE", TITLE.Text.ToString())
-        Col.Add("CONTENT", CONTENT.Text.ToString())
+        Col.Add("TITLE", TITLE.Text)
+        Col.Add("CONTENT", CONTENT.Text)
         Col.Add("ALERT_DATE", ALERT_DATE.Value.ToString())
         Col.Add("EVENT_STATUS", EVENT_STATUS.SelectedItem.ToString())
         Col.Add("IS_SMS_ALERT", IS_SMS_ALERT.Checked())
-        Col.Add("ALERT_MOBILE", ALERT_MOBILE.Text.ToString())
+        Col.Add("ALERT_MOBILE", ALERT_MOBILE.Text)
         Vw.Add(Col)
         LoadVwList()
         MsgBox("   事件保存成功！   ", MsgBoxStyle.Information, "事件提醒")
@@ -45,12 +45,12 @@ Public Class CEvent
 
         Dim Vw As New CallaFen.CallaFen(MK.OleConn, "EVENT_ALERT")
         Dim Col As Hashtable = New Hashtable
-        Col.Add("TITLE", TITLE.Text.ToString())
-        Col.Add("CONTENT", CONTENT.Text.ToString())
+        Col.Add("TITLE", TITLE.Text)
+        Col.Add("CONTENT", CONTENT.Text)
         Col.Add("ALERT_DATE", ALERT_DATE.Value.ToString())
         Col.Add("EVENT_STATUS", EVENT_STATUS.SelectedItem.ToString())
         Col.Add("IS_SMS_ALERT", IS_SMS_ALERT.Checked())
-        Col.Add("ALERT_MOBILE", ALERT_MOBILE.Text.ToString())
+        Col.Add("ALERT_MOBILE", ALERT_MOBILE.Text)
         ' Only the selected row's EVENT_ID limits the update.
         Vw.Update(Col, " EVENT_ID=" & ListViewEx1.Items(CurrIndex).Tag("EVENT_ID")) ' 修改数据.
         LoadVwList()
@@ -104,7 +104,7 @@ Public Class CEvent
         Me.ListViewEx1.Items.Clear()
         For i As Integer = 0 To Tbl.Rows.Count - 1
             Item = New ListViewItem
-            Item.Text = Tbl.Rows(i)("TITLE".ToString)
+            Item.Text = Tbl.Rows(i)("TITLE")
             Item.SubItems.Add(Tbl.Rows(i)("CONTENT").ToString)
             Item.SubItems.Add(Tbl.Rows(i)("ALERT_DATE").ToString)
             Item.SubItems.Add(Tbl.Rows(i)("EVENT_STATUS").ToString)

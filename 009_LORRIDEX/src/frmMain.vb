@@ -38,22 +38,22 @@ Public Class frmMain
     Private Sub btn_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Connection.Click
         ' An empty port is rejected before the USB check. The USB branch then uses only the
         ' machine number.
-        If cbo_PortNumber.Text.ToString() = "" Then
+        If cbo_PortNumber.Text = "" Then
             MessageBox.Show("串口号不能为空!")
             Exit Sub
         End If
-        If cbo_PortNumber.Text.ToString() <> "USB" Then
-            If String.IsNullOrEmpty(cbo_PortNumber.Text.ToString()) Then
+        If cbo_PortNumber.Text <> "USB" Then
+            If String.IsNullOrEmpty(cbo_PortNumber.Text) Then
                 MessageBox.Show("串口号不能为空!")
                 Exit Sub
             End If
 
-            If String.IsNullOrEmpty(cbo_MachineNumber.Text.ToString()) Then
+            If String.IsNullOrEmpty(cbo_MachineNumber.Text) Then
                 MessageBox.Show("机器号不能为空!")
                 Exit Sub
             End If
 
-            If String.IsNullOrEmpty(cbo_Baud.Text.ToString()) Then
+            If String.IsNullOrEmpty(cbo_Baud.Text) Then
                 MessageBox.Show("波特率不能为空!")
                 Exit Sub
             End If
@@ -62,9 +62,9 @@ Public Class frmMain
             ' conversions sit inside the Try, so a shorter or non-numeric entry shows the failure
             ' message.
             Try
-                Dim portValue As Integer = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
-                Dim machineValue As Integer = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
-                Dim baudValue As Integer = Convert.ToInt32(cbo_Baud.Text.ToString())
+                Dim portValue As Integer = Convert.ToInt32(cbo_PortNumber.Text.Substring(3))
+                Dim machineValue As Integer = Convert.ToInt32(cbo_MachineNumber.Text)
+                Dim baudValue As Integer = Convert.ToInt32(cbo_Baud.Text)
 
                 If (frmMain.frmMain1.CtrlBioComm.Connect_Com(portValue, machineValue, baudValue)) Then
                     MessageBox.Show("考勤机连接成功！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -133,7 +133,7 @@ Public Class frmMain
             regKeyCompany.SetValue("baudValue", baud)
             regKeyCompany.Close()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         MessageBox.Show("保存配置成功!", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -154,7 +154,7 @@ Public Class frmMain
                 regKeyAppRoot.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
     End Sub
@@ -164,17 +164,17 @@ Public Class frmMain
         ' database. The USB branch writes only the database, so its success message is separate,
         ' and Baud_Rate is not written.
         If cbo_PortNumber.Text <> "USB" Then
-            If String.IsNullOrEmpty(cbo_PortNumber.Text.ToString()) Then
+            If String.IsNullOrEmpty(cbo_PortNumber.Text) Then
                 MessageBox.Show("串口号不能为空!")
                 Exit Sub
             End If
 
-            If String.IsNullOrEmpty(cbo_MachineNumber.Text.ToString()) Then
+            If String.IsNullOrEmpty(cbo_MachineNumber.Text) Then
                 MessageBox.Show("机器号不能为空!")
                 Exit Sub
             End If
 
-            If String.IsNullOrEmpty(cbo_Baud.Text.ToString()) Then
+            If String.IsNullOrEmpty(cbo_Baud.Text) Then
                 MessageBox.Show("波特率不能为空!")
                 Exit Sub
             End If
@@ -183,11 +183,11 @@ Public Class frmMain
             Dim machineValue As Integer
             Dim baudValue As Integer
             Try
-                portValue = Convert.ToInt32(cbo_PortNumber.Text.ToString().Substring(3))
-                machineValue = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
-                baudValue = Convert.ToInt32(cbo_Baud.Text.ToString())
+                portValue = Convert.ToInt32(cbo_PortNumber.Text.Substring(3))
+                machineValue = Convert.ToInt32(cbo_MachineNumber.Text)
+                baudValue = Convert.ToInt32(cbo_Baud.Text)
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End Try
 

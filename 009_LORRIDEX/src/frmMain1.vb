@@ -75,7 +75,7 @@ Public Class frmMain1
         Dim MachineNumber As Integer
         Dim Baud As Integer
 
-        If (cbo_PortNumber.Text.ToString() = "") Then
+        If (cbo_PortNumber.Text = "") Then
 
             MessageBox.Show("串口号不能为空!")
 
@@ -83,11 +83,11 @@ Public Class frmMain1
 
         End If
 
-        Dim portstring As String = cbo_PortNumber.Text.ToString()
+        Dim portstring As String = cbo_PortNumber.Text
 
         If (portstring <> "USB") Then
 
-            If (String.IsNullOrEmpty(cbo_PortNumber.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_PortNumber.Text)) Then
 
                 MessageBox.Show("串口号不能为空!")
 
@@ -95,7 +95,7 @@ Public Class frmMain1
 
             End If
 
-            If (String.IsNullOrEmpty(cbo_MachineNumber.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_MachineNumber.Text)) Then
 
                 MessageBox.Show("机器号不能为空!")
 
@@ -103,7 +103,7 @@ Public Class frmMain1
 
             End If
 
-            If (String.IsNullOrEmpty(cbo_Baud.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_Baud.Text)) Then
 
                 MessageBox.Show("波特率不能为空!")
 
@@ -115,11 +115,11 @@ Public Class frmMain1
             ' This conversion and the two below run inside the Try, so non-numeric text is
             ' reported as a failed connection.
             Try
-                PortNumber = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
+                PortNumber = Convert.ToInt32(cbo_PortNumber.Text.Substring(3))
 
-                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text)
 
-                Baud = Convert.ToInt32(cbo_Baud.Text.ToString())
+                Baud = Convert.ToInt32(cbo_Baud.Text)
 
                 ' Connects through the shared frmMain's control, not this form's hidden
                 ' CtrlBioComm, so Disconnect and the VisibleChanged check act on the same device
@@ -254,7 +254,7 @@ Public Class frmMain1
 
         Catch ex As Exception
 
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             Exit Sub
 
@@ -293,7 +293,7 @@ Public Class frmMain1
 
         Catch ex As Exception
 
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             Exit Sub
 
@@ -306,7 +306,7 @@ Public Class frmMain1
         Dim portstring As String = cbo_PortNumber.Text
         If (portstring <> "USB") Then
 
-            If (String.IsNullOrEmpty(cbo_PortNumber.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_PortNumber.Text)) Then
 
                 MessageBox.Show("串口号不能为空!")
 
@@ -314,7 +314,7 @@ Public Class frmMain1
 
             End If
 
-            If (String.IsNullOrEmpty(cbo_MachineNumber.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_MachineNumber.Text)) Then
 
                 MessageBox.Show("机器号不能为空!")
 
@@ -322,7 +322,7 @@ Public Class frmMain1
 
             End If
 
-            If (String.IsNullOrEmpty(cbo_Baud.Text.ToString())) Then
+            If (String.IsNullOrEmpty(cbo_Baud.Text)) Then
 
                 MessageBox.Show("波特率不能为空!")
 
@@ -338,15 +338,15 @@ Public Class frmMain1
 
             Try
 
-                portNumber = Convert.ToInt32(cbo_PortNumber.Text.ToString.Substring(3))
+                portNumber = Convert.ToInt32(cbo_PortNumber.Text.Substring(3))
 
-                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text.ToString())
+                MachineNumber = Convert.ToInt32(cbo_MachineNumber.Text)
 
-                Baud = Convert.ToInt32(cbo_Baud.Text.ToString())
+                Baud = Convert.ToInt32(cbo_Baud.Text)
 
             Catch ex As Exception
 
-                MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
                 Exit Sub
 

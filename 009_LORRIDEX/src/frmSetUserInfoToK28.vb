@@ -80,7 +80,7 @@ Public Class frmSetUserInfoToK28
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -149,7 +149,7 @@ Public Class frmSetUserInfoToK28
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -226,7 +226,7 @@ Public Class frmSetUserInfoToK28
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -288,7 +288,7 @@ Public Class frmSetUserInfoToK28
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         ' Only the first configuration row is used.
@@ -374,7 +374,7 @@ Public Class frmSetUserInfoToK28
                     key.Close()
                 End If
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End Try
 

@@ -80,7 +80,7 @@ Public Class frmSetUserInfoToK281
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -160,7 +160,7 @@ Public Class frmSetUserInfoToK281
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         dt = mypz.Find("", "", "")
@@ -230,7 +230,7 @@ Public Class frmSetUserInfoToK281
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         If lsv_UserInfo.SelectedItems.Count = 0 Then
@@ -299,7 +299,7 @@ Public Class frmSetUserInfoToK281
                 key.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         dt = mypz.Find("", "", "")
@@ -383,7 +383,7 @@ Public Class frmSetUserInfoToK281
                     key.Close()
                 End If
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End Try
 
