@@ -247,7 +247,7 @@ Public Class CommissionSetUp
         Dim Temp As Boolean = False
         For Each mLVI As ListViewItem In Me.ListViewEx1.Items
             Dim Tempvector() As String
-            Tempvector = mLVI.Text.Split(CChar("<"))
+            Tempvector = mLVI.Text.Split("<"c)
 
             For Each Tempvector1 As String In Tempvector
                 If Tempvector1 = FieldName Then
@@ -263,7 +263,7 @@ Public Class CommissionSetUp
         Dim tmpStr As String
 
         DB = New CallaFen.CallaFen(CALNELIA.OleConn, TableName)
-        tmpStr = CStr(0)
+        tmpStr = "0"
         dt = DB.Find(FieldName, "End_money=" + where.ToString(Globalization.CultureInfo.InvariantCulture), "")
         If dt.Rows.Count > 0 Then
             tmpStr = dt.Rows(0).Item(0).ToString
