@@ -96,7 +96,6 @@ Public Class frmMain
         frmMain.frmMain1.CtrlBioComm.Disconnect()
     End Sub
     Private Function GetWeekDay(ByVal dateTime As Date) As String
-        Dim weekDayStr As String = ""
         Dim weekDayInt As Integer = -1
         ' With Sunday as the first day, Weekday returns 1 for Sunday through 7 for Saturday. Case
         ' Else returns the number as text.
@@ -117,8 +116,7 @@ Public Class frmMain
             Case 7
                 Return "星期六"
             Case Else
-                weekDayStr = CStr(weekDayInt)
-                Return weekDayStr
+                Return CStr(weekDayInt)
         End Select
     End Function
 

@@ -186,8 +186,6 @@ Public Class frmMain1
         'Friday
         'Saturday
 
-        Dim weekDayStr As String = ""
-
         ' With Sunday as first day, Weekday returns 1 for Sunday through 7 for Saturday; a
         ' Wednesday gives 4.
         Dim dayNumber As Integer = Weekday(dateTime, FirstDayOfWeek.Sunday)
@@ -224,9 +222,7 @@ Public Class frmMain1
 
             Case Else
 
-                weekDayStr = CStr(dayNumber)
-
-                Return weekDayStr
+                Return CStr(dayNumber)
 
         End Select
 
