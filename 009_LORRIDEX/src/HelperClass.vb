@@ -557,10 +557,10 @@ Public Class HelperClass
     Public Shared Function GetCountByTable(ByVal table As DataTable, ByVal scopeTime As Integer) As Integer
         Dim result As Integer = 0
         If Not table Is Nothing Then
-            Dim tempt As Date
+            Dim lastCounted As Date
             For index As Integer = 0 To table.Rows.Count - 1
                 If index = 0 Then
-                    tempt = Convert.ToDateTime(table.Rows(index).Item(0))
+                    lastCounted = Convert.ToDateTime(table.Rows(index).Item(0))
                     result += 1
                 Else
                     Dim t As Date = Convert.ToDateTime(table.Rows(index).Item(0))
@@ -568,9 +568,9 @@ Public Class HelperClass
                     ' scopeTime minutes after the last counted row, not after the row just before
                     ' it. Example with scopeTime 5: 08:00 counts, 08:03 merges (3), 08:07 counts
                     ' (7 after 08:00). Result 2.
-                    If (t.Subtract(t.Date) - tempt.Subtract(tempt.Date)).TotalMinutes > scopeTime Then
+                    If (t.Subtract(t.Date) - lastCounted.Subtract(lastCounted.Date)).TotalMinutes > scopeTime Then
                         result += 1
-                        tempt = t
+                        lastCounted = t
                     End If
                 End If
             Next
