@@ -29,11 +29,11 @@ Public Class MSM
         ' Only the combined length is checked, so the individual comma-separated numbers are not
         ' validated here.
         If TextBoxX1.Text.Length < 11 Then
-            MsgBox("   请录入手机号！    ", 64, "群发手机短信")
+            MsgBox("   请录入手机号！    ", MsgBoxStyle.Information, "群发手机短信")
             Exit Sub
         End If
         If msg.Text.Length < 3 Then
-            MsgBox("   请录入发送的短信内容，不得低于3个字，多于65个字时自动转为两条以上内容！    ", 64, "群发手机短信")
+            MsgBox("   请录入发送的短信内容，不得低于3个字，多于65个字时自动转为两条以上内容！    ", MsgBoxStyle.Information, "群发手机短信")
             Exit Sub
         End If
         ' Empty SMS_Platform falls back to provider 1; any value other than "1", "" or "2" sends
@@ -45,7 +45,7 @@ Public Class MSM
             Fselec.BatchSend()
             ' A non-empty Err marks a failed batch.
             If Fselec.Err <> "" Then
-                MsgBox("   短信群发失败！    ", 64, "群发手机短信")
+                MsgBox("   短信群发失败！    ", MsgBoxStyle.Information, "群发手机短信")
             End If
         ElseIf MK.loadSysInfo().Item("SMS_Platform").ToString = "2" Then
             Dim aa As New bayouduanxing

@@ -80,7 +80,7 @@ Partial Public Class MsmSet1
         End If
         mydt.Add("SMS_SEND_NAME", SMS_SEND_NAME.Text)
         mydb.Update(mydt, "")
-        MsgBox("    数据更新成功！   ", 64, "短信设置")
+        MsgBox("    数据更新成功！   ", MsgBoxStyle.Information, "短信设置")
     End Sub
 
     Public Sub LoadSet()
@@ -135,9 +135,9 @@ Partial Public Class MsmSet1
                 ' balance.
                 ip = link.SelSum(SMS_ACCOUT.Text.ToString, SMS_PASSWORD.Text.ToString)
                 If ip > 0 Then
-                    MsgBox("   该账号还有" & ip & "条短信  ", 64, "短信设置")
+                    MsgBox("   该账号还有" & ip & "条短信  ", MsgBoxStyle.Information, "短信设置")
                 Else
-                    MsgBox("   您设置的账号可能存在以下问题： " & vbCrLf & vbCrLf & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbCrLf & "   4、其他未知错误", 64, "短信设置")
+                    MsgBox("   您设置的账号可能存在以下问题： " & vbCrLf & vbCrLf & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbCrLf & "   4、其他未知错误", MsgBoxStyle.Information, "短信设置")
                 End If
             ElseIf pingtai2.Checked = True Then
                 Dim sms As New bayouduanxing
@@ -146,14 +146,14 @@ Partial Public Class MsmSet1
                 ' If the reply is not numeric, CDbl throws, and the user sees the network message
                 ' below.
                 If CDbl(remain) > 0 Then
-                    MsgBox("   该账号还有" & remain & "条短信  ", 64, "短信设置")
+                    MsgBox("   该账号还有" & remain & "条短信  ", MsgBoxStyle.Information, "短信设置")
                 Else
-                    MsgBox("   您设置的账号可能存在以下问题： " & vbCrLf & vbCrLf & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbCrLf & "   4、其他未知错误", 64, "短信设置")
+                    MsgBox("   您设置的账号可能存在以下问题： " & vbCrLf & vbCrLf & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbCrLf & "   4、其他未知错误", MsgBoxStyle.Information, "短信设置")
                 End If
             End If
 
         Catch ex As Exception
-            MsgBox("   可能存在以下问题： " & vbCrLf & vbCrLf & "   1、您没有连上互联网 " & vbCrLf & vbCrLf & "   2、没有连上短信网网关，请与我们联系    " & vbCrLf & vbCrLf & "   3、已经没有可发送短信，请联系软件服务商    ", 64, "短信设置")
+            MsgBox("   可能存在以下问题： " & vbCrLf & vbCrLf & "   1、您没有连上互联网 " & vbCrLf & vbCrLf & "   2、没有连上短信网网关，请与我们联系    " & vbCrLf & vbCrLf & "   3、已经没有可发送短信，请联系软件服务商    ", MsgBoxStyle.Information, "短信设置")
         End Try
     End Sub
 
