@@ -14,12 +14,12 @@ Public Class MemberEvent
         Dim DB As New CallaFen.CallaFen(OleConn, "EVENT_ALERT")
         Dim value As Hashtable
         value = New Hashtable
-        value.Add("TITLE", TITLE.Text.ToString)
-        value.Add("CONTENT", CONTENT.Text.ToString)
+        value.Add("TITLE", TITLE.Text)
+        value.Add("CONTENT", CONTENT.Text)
         value.Add("ALERT_DATE", ALERT_DATE.Value.ToString)
         value.Add("EVENT_STATUS", EVENT_STATUS.SelectedItem.ToString)
         value.Add("IS_SMS_ALERT", IS_SMS_ALERT.Checked)
-        value.Add("ALERT_MOBILE", ALERT_MOBILE.Text.ToString)
+        value.Add("ALERT_MOBILE", ALERT_MOBILE.Text)
         value.Add("MEMBER_ID", CurrMember("MEMBER_ID"))
         DB.Add(value)
         LoadVwList()
@@ -46,12 +46,12 @@ Public Class MemberEvent
         Dim DB As New CallaFen.CallaFen(OleConn, "EVENT_ALERT")
         Dim value As Hashtable
         value = New Hashtable
-        value.Add("TITLE", TITLE.Text.ToString)
-        value.Add("CONTENT", CONTENT.Text.ToString)
+        value.Add("TITLE", TITLE.Text)
+        value.Add("CONTENT", CONTENT.Text)
         value.Add("ALERT_DATE", ALERT_DATE.Value.ToString)
         value.Add("EVENT_STATUS", EVENT_STATUS.SelectedItem.ToString)
         value.Add("IS_SMS_ALERT", IS_SMS_ALERT.Checked)
-        value.Add("ALERT_MOBILE", ALERT_MOBILE.Text.ToString)
+        value.Add("ALERT_MOBILE", ALERT_MOBILE.Text)
         DB.Update(value, " EVENT_ID=" & ListViewEx1.Items(CurrIndex).Tag("EVENT_ID"))
         LoadVwList()
         MsgBox("   事件修改成功！   ", MsgBoxStyle.Information, "事件提醒")

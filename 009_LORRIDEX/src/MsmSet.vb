@@ -96,7 +96,7 @@ Public Class MsmSet
         Try
             If pingtai1.Checked = True Then
                 Dim Myws As New LORRIDEX.com.mb345.LinkWS
-                Dim smsCount As Integer = Myws.SelSum(SMS_ACCOUT.Text.ToString, SMS_PASSWORD.Text.ToString)
+                Dim smsCount As Integer = Myws.SelSum(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
                 ' Zero or a negative count means the check failed, so the problem list is shown.
                 If smsCount > 0 Then
                     MsgBox("   该账号还有" & smsCount & "条短信  ", MsgBoxStyle.Information, "短信设置")
@@ -106,7 +106,7 @@ Public Class MsmSet
             ElseIf pingtai2.Checked = True Then
                 Dim obj As New bayouduanxing
                 Dim str As String = "0"
-                str = obj.tiaosu(SMS_ACCOUT.Text.ToString, SMS_PASSWORD.Text.ToString)
+                str = obj.tiaosu(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
                 ' str is a String, so VB converts it to a number here; non-numeric text throws and
                 ' falls to the Catch below, which reports a network problem.
                 If str > 0 Then

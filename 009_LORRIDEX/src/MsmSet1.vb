@@ -133,7 +133,7 @@ Partial Public Class MsmSet1
                 Dim ip As Integer = 0
                 ' A result of zero or less is treated as a failed account, not as an empty
                 ' balance.
-                ip = link.SelSum(SMS_ACCOUT.Text.ToString, SMS_PASSWORD.Text.ToString)
+                ip = link.SelSum(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
                 If ip > 0 Then
                     MsgBox("   该账号还有" & ip & "条短信  ", MsgBoxStyle.Information, "短信设置")
                 Else
@@ -142,7 +142,7 @@ Partial Public Class MsmSet1
             ElseIf pingtai2.Checked = True Then
                 Dim sms As New bayouduanxing
                 Dim remain As String = "0"
-                remain = sms.tiaosu(SMS_ACCOUT.Text.ToString, SMS_PASSWORD.Text.ToString)
+                remain = sms.tiaosu(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
                 ' If the reply is not numeric, CDbl throws, and the user sees the network message
                 ' below.
                 If CDbl(remain) > 0 Then
