@@ -105,12 +105,12 @@ Public Class MsmSet
                 End If
             ElseIf pingtai2.Checked = True Then
                 Dim obj As New bayouduanxing
-                Dim str As String = "0"
-                str = obj.tiaosu(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
-                ' str is a String, so VB converts it to a number here; non-numeric text throws and
+                Dim remain As String = "0"
+                remain = obj.tiaosu(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
+                ' remain is a String, so VB converts it to a number here; non-numeric text throws and
                 ' falls to the Catch below, which reports a network problem.
-                If str > 0 Then
-                    MsgBox("   该账号还有" & str & "条短信  ", MsgBoxStyle.Information, "短信设置")
+                If remain > 0 Then
+                    MsgBox("   该账号还有" & remain & "条短信  ", MsgBoxStyle.Information, "短信设置")
                 Else
                     MsgBox("   您设置的账号可能存在以下问题： " & vbNewLine & vbNewLine & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbNewLine & "   4、其他未知错误", MsgBoxStyle.Information, "短信设置")
                 End If

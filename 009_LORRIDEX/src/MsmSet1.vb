@@ -130,12 +130,12 @@ Partial Public Class MsmSet1
         Try
             If pingtai1.Checked = True Then
                 Dim link As New com.mb345.LinkWS
-                Dim ip As Integer = 0
+                Dim smsCount As Integer = 0
                 ' A result of zero or less is treated as a failed account, not as an empty
                 ' balance.
-                ip = link.SelSum(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
-                If ip > 0 Then
-                    MsgBox("   该账号还有" & ip & "条短信  ", MsgBoxStyle.Information, "短信设置")
+                smsCount = link.SelSum(SMS_ACCOUT.Text, SMS_PASSWORD.Text)
+                If smsCount > 0 Then
+                    MsgBox("   该账号还有" & smsCount & "条短信  ", MsgBoxStyle.Information, "短信设置")
                 Else
                     MsgBox("   您设置的账号可能存在以下问题： " & vbCrLf & vbCrLf & "   1、账号没有注册  2、账号或密码错误  3、已经没有可发送短信 " & vbCrLf & "   4、其他未知错误", MsgBoxStyle.Information, "短信设置")
                 End If
