@@ -146,14 +146,14 @@ Public Class Return_Customers
 
     Private Sub ListViewEx2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEx2.DoubleClick
 
-        Dim str As Integer
-        Dim CheckSelect As ClientModify
+        Dim customerId As Integer
+        Dim cForm As ClientModify
         Try
             If sender.SelectedItems.count > 0 Then
-                str = CType(sender.SelectedItems(0).tag, DataRow).Item("Customers_ID")
-                CheckSelect = New ClientModify()
-                CheckSelect.ceshi(str)
-                CheckSelect.ShowDialog()
+                customerId = CType(sender.SelectedItems(0).tag, DataRow).Item("Customers_ID")
+                cForm = New ClientModify()
+                cForm.ceshi(customerId)
+                cForm.ShowDialog()
             End If
         Catch ex As Exception
 

@@ -160,11 +160,11 @@ Public Class Return_Customers1
     Private Sub ListViewEx2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEx2.DoubleClick
         Try
             If sender.SelectedItems.count > 0 Then
-                Dim mmm As Integer = CInt(CType(sender.SelectedItems(0).tag, DataRow)("Customers_ID"))
+                Dim customerId As Integer = CInt(CType(sender.SelectedItems(0).tag, DataRow)("Customers_ID"))
 
-                Dim aaa As New ClientModify
-                aaa.ceshi(mmm)
-                aaa.ShowDialog()
+                Dim cForm As New ClientModify
+                cForm.ceshi(customerId)
+                cForm.ShowDialog()
             End If
         Catch ex As Exception
 

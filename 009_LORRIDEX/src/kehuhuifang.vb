@@ -132,9 +132,9 @@ Public Class kehuhuifang
         ' and no dialog opens.
         Try
             If sender.SelectedItems.count > 0 Then
-                Dim ss As Integer = CType(sender.SelectedItems(0).tag, DataRow)("Customers_ID")
+                Dim customerId As Integer = CType(sender.SelectedItems(0).tag, DataRow)("Customers_ID")
                 Using cForm = New ClientModify()
-                    cForm.ceshi(ss)
+                    cForm.ceshi(customerId)
                     cForm.ShowDialog()
                 End Using
             End If

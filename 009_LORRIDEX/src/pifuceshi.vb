@@ -302,10 +302,10 @@ End Sub
             jilupath = ListViewEx1.SelectedItems(0).SubItems(0).Text
             Test_Date = ListViewEx1.SelectedItems(0).SubItems(10).Text
 
-            Dim mm As New TestView
-            mm.ceshi(id)
-            mm.xianshi(name, IDNO, Summarize_text, jilupath, Test_Date)
-            mm.ShowDialog()
+            Dim testViewForm As New TestView
+            testViewForm.ceshi(id)
+            testViewForm.xianshi(name, IDNO, Summarize_text, jilupath, Test_Date)
+            testViewForm.ShowDialog()
 
         End If
     End Sub
