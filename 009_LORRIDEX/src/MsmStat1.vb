@@ -49,25 +49,25 @@ Public Class MsmStat1
         Dim myrow As DataGridViewRow
         Dim i As Integer
         Dim conditions As String = ""
-        Dim t0 As String
+        Dim whereStr As String
         Dim kfbzs As Integer
         ' DateDiff counts whole days, so the time of day is ignored. A record passes if its send
         ' date falls on or between the start and end days. For example, a range of the 1st to the
         ' 5th keeps a message sent late on the 5th.
-        t0 = "DateDiff('d',SEND_DATETIME,#" & EndData.Value.ToShortDateString & "#)>=0  and  DateDiff('d',SEND_DATETIME,#" & StarData.Value.ToShortDateString & "#)<=0"
+        whereStr = "DateDiff('d',SEND_DATETIME,#" & EndData.Value.ToShortDateString & "#)>=0  and  DateDiff('d',SEND_DATETIME,#" & StarData.Value.ToShortDateString & "#)<=0"
         If OPERATOR_ID.Text <> "" Then
             ' Doubling single quotes keeps the value inside the SQL string literal.
-            t0 = t0 & " and  OPERATOR_ID='" & OPERATOR_ID.Text.Replace("'", "''") & "'  "
+            whereStr = whereStr & " and  OPERATOR_ID='" & OPERATOR_ID.Text.Replace("'", "''") & "'  "
         End If
         ' Load selects index 0, which is the type item with no Text, so by default no type filter
         ' is meant.
         If SMS_TYPE.SelectedItem.ToString <> "" Then
-            t0 = t0 & " and  SMS_TYPE='" & SMS_TYPE.SelectedItem.ToString.Replace("'", "''") & "'  "
+            whereStr = whereStr & " and  SMS_TYPE='" & SMS_TYPE.SelectedItem.ToString.Replace("'", "''") & "'  "
         End If
 
 
         ' Newest records are listed first.
-        dt = mydb.Find("", t0, "SEND_DATETIME desc")
+        dt = mydb.Find("", whereStr, "SEND_DATETIME desc")
         DataGridViewX1.Rows.Clear()
         For i = 0 To dt.Rows.Count - 1
             DataGridViewX1.Rows.Add()

@@ -23,16 +23,16 @@ Public Class RechargeCommission
         Dim Db As New DataTable
         Dim i As Integer
         Dim la As DataGridViewRow
-        Dim test As String
+        Dim whereStr As String
         ' Both bounds are inclusive whole days: a record at 18:00 on the end date still passes,
         ' because DateDiff('d') ignores the time of day.
-        test = "DateDiff('d',Staff_DATETIME,#" + DateTime_track.Value.ToShortDateString + "#)<=0  and  DateDiff('d',Staff_DATETIME,#" + DateTime_track1.Value.ToShortDateString + "#)>=0"
+        whereStr = "DateDiff('d',Staff_DATETIME,#" + DateTime_track.Value.ToShortDateString + "#)<=0  and  DateDiff('d',Staff_DATETIME,#" + DateTime_track1.Value.ToShortDateString + "#)>=0"
         If yuangong_text.Text <> "" Then
             ' Doubling apostrophes keeps a name such as O'Neil inside the SQL literal. The text
             ' must match the name or the number exactly.
-            test = test & " and (Staff_name='" & yuangong_text.Text.Replace("'", "''") & "' Or GUIDE_NO='" & yuangong_text.Text.Replace("'", "''") & "')"
+            whereStr = whereStr & " and (Staff_name='" & yuangong_text.Text.Replace("'", "''") & "' Or GUIDE_NO='" & yuangong_text.Text.Replace("'", "''") & "')"
         End If
-        Db = mydb.Find("", test, "")
+        Db = mydb.Find("", whereStr, "")
         ' Clearing first keeps grid row i lined up with table row i. Rows(i) is then the row just
         ' added, since users cannot add rows.
         Me.DataGridViewX1.Rows.Clear()
