@@ -78,14 +78,14 @@ Public Class MemberTypeSet1
     ''' </summary>
     Public Function Find(ByVal FieldName As String) As Boolean
         Dim vwItem As ListViewItem
-        Dim aa As Boolean = False
+        Dim found As Boolean = False
         For Each vwItem In ListViewEx1.Items
             If vwItem.Text = FieldName Then
-                aa = True
+                found = True
                 Exit For
             End If
         Next
-        Return (aa)
+        Return (found)
     End Function
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click

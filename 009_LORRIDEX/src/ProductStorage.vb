@@ -22,18 +22,18 @@ Public Class ProductStorage
     End Sub
     '判断商品是否重复
     Function checkname(ByVal productid As String) As Boolean
-        Dim x As Boolean = False
+        Dim found As Boolean = False
         Dim myrow As DataGridViewRow
 
         For Each myrow In DataGridViewX1.Rows
             ' Column 1 holds the product number. Each product may appear only once, so saving adds
             ' its quantity to stock once.
             If productid = myrow.Cells(1).Value Then
-                x = True
+                found = True
                 Exit For
             End If
         Next
-        Return x
+        Return found
     End Function
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Dim SqlData As Data.DataTable = New Data.DataTable
