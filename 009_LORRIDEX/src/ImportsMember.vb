@@ -107,21 +107,21 @@ Public Class ImportsMember
                 ' Column j maps to OutValues(j - 1); with 16 used columns, j runs 1 to 15 and
                 ' covers all 15 field names.
                 For j = 1 To sheet.UsedRange.Columns.Count - 1
-                    Dim JobTitle As Object
+                    Dim cellValue As Object
                     If sheet.Cells(i + 1, j) Is Nothing Then
-                        JobTitle = ""
+                        cellValue = ""
                     Else
-                        JobTitle = sheet.Cells(i + 1, j).Value   '把该单元格的值赋给JobTitle
+                        cellValue = sheet.Cells(i + 1, j).Value   '把该单元格的值赋给cellValue
                     End If
                     If j = 2 Then
                         ' A grade name not found in MEMBER_GRADE returns "", which creates the
                         ' grade; single quotes are doubled before going into the filter.
-                        Grade = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GRADE_NAME='" & Replace(CStr(JobTitle), "'", "''") & "'")
+                        Grade = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GRADE_NAME='" & Replace(CStr(cellValue), "'", "''") & "'")
                         If Grade = "" Then
-                            g.Add("GRADE_NAME", JobTitle)
+                            g.Add("GRADE_NAME", cellValue)
                             g.Add("DISCOUNT_PERCENT", 1)
                             conn1.Add(g)
-                            GradeName = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GRADE_NAME='" & Replace(CStr(JobTitle), "'", "''") & "'")
+                            GradeName = CALNELIA.GetFeileValue("MEMBER_GRADE", "MEMBER_GRADE_ID", "GRADE_NAME='" & Replace(CStr(cellValue), "'", "''") & "'")
                             g.Add("MEMBER_GRADE_ID", CLng(GradeName))
                             Grade = GradeName
                             CALNELIA.AddSQL("MEMBER_GRADE", g, "")
@@ -131,18 +131,18 @@ Public Class ImportsMember
                         a.Add(OutValues(j - 1), Grade)
                         isok = True
                     ElseIf j = 4 Then
-                        a.Add(OutValues(j - 1), getSexIndex(JobTitle))
+                        a.Add(OutValues(j - 1), getSexIndex(cellValue))
                     ElseIf j = 8 Then
-                        a.Add(OutValues(j - 1), getIdentityTypeIndex(JobTitle))
+                        a.Add(OutValues(j - 1), getIdentityTypeIndex(cellValue))
                     ElseIf j = 11 Or j = 14 Then
                         ' Birth year and validity date are kept as text.
-                        a.Add(OutValues(j - 1), JobTitle.ToString)
+                        a.Add(OutValues(j - 1), cellValue.ToString)
                     Else
                         If j = 1 Then
                             ' Column 1 is read first, so a member number already in MEMBER stops
                             ' the row before any other column is read, and the row counts as a
                             ' failure.
-                            FindID = CALNELIA.GetFeileValue("MEMBER", "MEMBER_NO", "MEMBER_NO='" & Replace(CStr(JobTitle), "'", "''") & "'")
+                            FindID = CALNELIA.GetFeileValue("MEMBER", "MEMBER_NO", "MEMBER_NO='" & Replace(CStr(cellValue), "'", "''") & "'")
                             If FindID <> "" Then
                                 isok = False
                                 Exit For
@@ -151,7 +151,7 @@ Public Class ImportsMember
                             End If
 
                         End If
-                        a.Add(OutValues(j - 1), JobTitle)
+                        a.Add(OutValues(j - 1), cellValue)
                     End If
                 Next
                 ' Fields not present in the sheet get fixed defaults.
