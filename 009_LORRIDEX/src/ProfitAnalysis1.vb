@@ -175,12 +175,10 @@ Partial Public Class ProfitAnalysis1
     Public Function GetProductClass() As DataTable
         ' GROUP_Type splits product categories ('商品') from service categories ('服务'). Both lists
         ' filter on the same PRODUCT_GROUP_NAME column.
-        Dim rs As DataTable = mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return rs
+        Return mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
     Public Function GetServerClass() As DataTable
-        Dim rs As DataTable = mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return rs
+        Return mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
 
 

@@ -248,7 +248,6 @@ Public Class PruductStat
     End Sub
 
     Public Function GetProductClass() As DataTable
-        Dim ProductClass As DataTable = mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return ProductClass
+        Return mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
 End Class

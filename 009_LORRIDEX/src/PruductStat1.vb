@@ -276,8 +276,7 @@ Public Class PruductStat1
         End If
     End Sub
     Public Function GetProductClass() As DataTable
-        Dim da As DataTable = mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return da
+        Return mybb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
         AnimateWindow(Me.Handle, 100, AW_BLEND Or AW_HIDE)
