@@ -940,9 +940,7 @@ Public Module MK
 #End Region
 #Region "生成自定义订单号---返回订单号字符串"
     Public Function CreateFormNo() As String
-        Dim returnstr As String
-        returnstr = Now.ToString("yyyyMMddHHmmssfff")
-        Return returnstr
+        Return Now.ToString("yyyyMMddHHmmssfff")
     End Function
 #End Region
 #Region "加载等级到下拉框"
@@ -1245,10 +1243,8 @@ Public Module MK
     Public Function GetMinProduct() As DataTable
         Dim PRODUCT_INFO As New CallaFen.CallaFen(OleConn, "PRODUCT_INFO")
         Dim where As String
-        Dim dt As DataTable
         where = " Min_STOCK_NUM>STOCK_NUM  and PRODUCT_Type='商品'"
-        dt = PRODUCT_INFO.Find("", where, " ")
-        Return dt
+        Return PRODUCT_INFO.Find("", where, " ")
     End Function
 #End Region
 
@@ -1257,10 +1253,8 @@ Public Module MK
         Dim Tday As New Turndate
         Dim MEMBER As New CallaFen.CallaFen(OleConn, "MEMBER")
         Dim where As String
-        Dim dt As DataTable
         where = "  Day(BIRTHDAY_YEAR)=day(date()) and month(BIRTHDAY_YEAR)=month(date()) and (Calendar_Judgment is null or Calendar_Judgment='0') "
-        dt = MEMBER.Find("", where & "Or (Lunar_Calendar='" & Tday.nlgl(Now, False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", " ")
-        Return dt
+        Return MEMBER.Find("", where & "Or (Lunar_Calendar='" & Tday.nlgl(Now, False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", " ")
     End Function
 #End Region
 
@@ -1300,10 +1294,8 @@ Public Module MK
     Public Function GetExpireyuyue() As DataTable
         Dim EVENT_ALERT As New CallaFen.CallaFen(OleConn, "Member_Reservation")
         Dim where As String
-        Dim dt As DataTable
         where = "  DateDiff('d',ALERT_DATE,date())<=0 and EVENT_STATUS = '预约' "
-        dt = EVENT_ALERT.Find("", where, " ")
-        Return dt
+        Return EVENT_ALERT.Find("", where, " ")
 
 
     End Function
