@@ -133,21 +133,21 @@ Public Module MK
     Private ac As String = dt.Rows(0)("Reg_No").ToString
 
     Public Function OpenMoneyBox() As Boolean
-        Dim MRptr, MOChar, PrtPtr As IntPtr
-        MRptr = CreateFile("LPT1", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
-        MOChar = CreateFile("LPT2", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
-        PrtPtr = CreateFile("LPT3", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
+        Dim lpt1Ptr, lpt2Ptr, lpt3Ptr As IntPtr
+        lpt1Ptr = CreateFile("LPT1", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
+        lpt2Ptr = CreateFile("LPT2", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
+        lpt3Ptr = CreateFile("LPT3", GENERIC_READ Or GENERIC_WRITE, 0, 0, OPEN_EXISTING, 0, 0)
         Try
 
 
             If myloadSysInfo("Openthebox").ToString = "Y" Then
 
-                If MRptr.ToInt32 = -1 Then
-                    If MOChar.ToInt32 = -1 Then
-                        If PrtPtr.ToInt32 = -1 Then
+                If lpt1Ptr.ToInt32 = -1 Then
+                    If lpt2Ptr.ToInt32 = -1 Then
+                        If lpt3Ptr.ToInt32 = -1 Then
                             MsgBox("没有打开钱箱,没有连接打印机或者打印机端口不对,请检查设置！")
                         Else
-                            Dim MyIOStream As FileStream = New FileStream(PrtPtr, FileAccess.ReadWrite, False)
+                            Dim MyIOStream As FileStream = New FileStream(lpt3Ptr, FileAccess.ReadWrite, False)
                             Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                             Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                             MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -155,7 +155,7 @@ Public Module MK
                             MyIOStream.Close()
                         End If
                     Else
-                        Dim MyIOStream As FileStream = New FileStream(MOChar, FileAccess.ReadWrite, False)
+                        Dim MyIOStream As FileStream = New FileStream(lpt2Ptr, FileAccess.ReadWrite, False)
                         Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                         Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                         MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -163,7 +163,7 @@ Public Module MK
                         MyIOStream.Close()
                     End If
                 Else
-                    Dim MyIOStream As FileStream = New FileStream(MRptr, FileAccess.ReadWrite, False)
+                    Dim MyIOStream As FileStream = New FileStream(lpt1Ptr, FileAccess.ReadWrite, False)
                     Dim MySReader As StreamReader = New StreamReader(MyIOStream)
                     Dim MySWriter As StreamWriter = New StreamWriter(MyIOStream, System.Text.Encoding.Default)
                     MySWriter.Write(Chr(&H1B) & Chr(&H70) & Chr(&H0) & Chr(&H3C) & Chr(&HFF))
@@ -180,9 +180,9 @@ Public Module MK
         Catch
             MsgBox("没有打开钱箱,没有连接打印机或者打印机端口不对,请检查设置！")
         Finally
-            If MRptr.ToInt32 <> -1 Then CloseHandle(MRptr)
-            If MOChar.ToInt32 <> -1 Then CloseHandle(MOChar)
-            If PrtPtr.ToInt32 <> -1 Then CloseHandle(PrtPtr)
+            If lpt1Ptr.ToInt32 <> -1 Then CloseHandle(lpt1Ptr)
+            If lpt2Ptr.ToInt32 <> -1 Then CloseHandle(lpt2Ptr)
+            If lpt3Ptr.ToInt32 <> -1 Then CloseHandle(lpt3Ptr)
         End Try
 
     End Function
