@@ -1022,18 +1022,18 @@ Public Module MK
 #End Region
 
 #Region "加载职务分类到下拉框"
-    Public Sub Load_zhiwu(ByVal GUIDE As ComboBoxEx)
+    Public Sub Load_zhiwu(ByVal ClassifiedBox As ComboBoxEx)
         Dim myid As New CallaFen.CallaFen(OleConn, "Employees_Classified")
         Dim dt As New DataTable
         dt = myid.Find("", "", "")
-        GUIDE.Items.Clear()
+        ClassifiedBox.Items.Clear()
         For Each row As DataRow In dt.Rows
             Dim item As New DevComponents.Editors.ComboItem
             item.Text = row("Classified").ToString
             item.Tag = row
-            GUIDE.Items.Add(item)
+            ClassifiedBox.Items.Add(item)
         Next
-        If GUIDE.Items.Count > 0 Then GUIDE.SelectedIndex = 0
+        If ClassifiedBox.Items.Count > 0 Then ClassifiedBox.SelectedIndex = 0
         myid = Nothing
         dt = Nothing
     End Sub
