@@ -40,17 +40,17 @@ Public Class MSM
         ' nothing and shows no message.
         If MK.loadSysInfo().Item("SMS_Platform").ToString = "1" Or MK.loadSysInfo().Item("SMS_Platform").ToString = "" Then
             ' SMS_SEND_NAME is appended after the count, so the sent text can exceed 300.
-            Dim Fselec As New Cmsm(MK.loadSysInfo().Item("SMS_ACCOUT").ToString, MK.loadSysInfo().Item("SMS_PASSWORD").ToString, TextBoxX1.Text, _
+            Dim SMS As New Cmsm(MK.loadSysInfo().Item("SMS_ACCOUT").ToString, MK.loadSysInfo().Item("SMS_PASSWORD").ToString, TextBoxX1.Text, _
                                    msg.Text & MK.loadSysInfo().Item("SMS_SEND_NAME").ToString, "群发手机短信", Me.Tag("ADMIN_ID"))
-            Fselec.BatchSend()
+            SMS.BatchSend()
             ' A non-empty Err marks a failed batch.
-            If Fselec.Err <> "" Then
+            If SMS.Err <> "" Then
                 MsgBox("   短信群发失败！    ", MsgBoxStyle.Information, "群发手机短信")
             End If
         ElseIf MK.loadSysInfo().Item("SMS_Platform").ToString = "2" Then
-            Dim aa As New bayouduanxing
-            aa.duanxinglr(TextBoxX1.Text, msg.Text, "群发手机短信", Me.Tag("ADMIN_ID"))
-            aa.bayoudx(MK.loadSysInfo().Item("SMS_ACCOUT").ToString, MK.loadSysInfo().Item("SMS_PASSWORD").ToString, msg.Text & MK.loadSysInfo().Item("SMS_SEND_NAME").ToString, TextBoxX1.Text, "Y")
+            Dim sms2 As New bayouduanxing
+            sms2.duanxinglr(TextBoxX1.Text, msg.Text, "群发手机短信", Me.Tag("ADMIN_ID"))
+            sms2.bayoudx(MK.loadSysInfo().Item("SMS_ACCOUT").ToString, MK.loadSysInfo().Item("SMS_PASSWORD").ToString, msg.Text & MK.loadSysInfo().Item("SMS_SEND_NAME").ToString, TextBoxX1.Text, "Y")
         End If
     End Sub
 End Class
