@@ -42,8 +42,8 @@ Partial Public Class MsmSet1
         End If
     End Sub
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Flags &H20000 Or &H80000 are AW_ACTIVATE Or AW_BLEND, giving a 200 ms fade-in.
-        AnimateWindow(Me.Handle, 200, &H20000 Or &H80000)  '窗口淡入效果
+        ' AW_ACTIVATE Or AW_BLEND gives a 200 ms fade-in.
+        AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)  '窗口淡入效果
         Me.UpdateStyles()
         If MK.OleConn.State = ConnectionState.Closed Then
             MK.OleConn.Open()
@@ -167,7 +167,7 @@ Partial Public Class MsmSet1
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
         ' AW_HIDE Or AW_BLEND fades the window out over 100 ms before it closes.
-        AnimateWindow(Me.Handle, 100, &H10000 Or &H80000)
+        AnimateWindow(Me.Handle, 100, AW_HIDE Or AW_BLEND)
         Me.Close()
     End Sub
 
