@@ -22,26 +22,26 @@ Public Class ReturnChoice
 
     Public Sub LoadProductList()
         Dim _pro As CallaFen.CallaFen = New CallaFen.CallaFen(OleConn, "View_PRODUCT_INFO")
-        Dim dr As DataTable
+        Dim dt As DataTable
         Dim li As ListViewItem
         ' Single quotes are doubled so a quote typed in the search box stays inside the SQL
         ' literal. Empty input makes both LIKE patterns match everything, so all goods are listed;
         ' the barcode must match exactly.
-        dr = _pro.Find("", " (PRODUCT_NO like '%" & PRODUCT_NO.Text.Replace("'", "''") & "%' or PRODUCT_NAME like  '%" & PRODUCT_NO.Text.Replace("'", "''") & "%' or Bar_Code= '" & PRODUCT_NO.Text.Replace("'", "''") & "') and  PRODUCT_Type='商品'", "")
+        dt = _pro.Find("", " (PRODUCT_NO like '%" & PRODUCT_NO.Text.Replace("'", "''") & "%' or PRODUCT_NAME like  '%" & PRODUCT_NO.Text.Replace("'", "''") & "%' or Bar_Code= '" & PRODUCT_NO.Text.Replace("'", "''") & "') and  PRODUCT_Type='商品'", "")
         ListViewEx1.Items.Clear()
-        For i As Integer = 0 To dr.Rows.Count - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             li = New ListViewItem
-            li.Text = dr.Rows(i)("PRODUCT_NO")
-            li.SubItems.Add(dr.Rows(i)("Bar_Code"))
-            li.SubItems.Add(dr.Rows(i)("PRODUCT_NAME"))
-            li.SubItems.Add(dr.Rows(i)("GROUP_NAME"))
-            li.SubItems.Add(dr.Rows(i)("SALE_PRICE"))
-            li.SubItems.Add(dr.Rows(i)("STOCK_NUM"))
+            li.Text = dt.Rows(i)("PRODUCT_NO")
+            li.SubItems.Add(dt.Rows(i)("Bar_Code"))
+            li.SubItems.Add(dt.Rows(i)("PRODUCT_NAME"))
+            li.SubItems.Add(dt.Rows(i)("GROUP_NAME"))
+            li.SubItems.Add(dt.Rows(i)("SALE_PRICE"))
+            li.SubItems.Add(dt.Rows(i)("STOCK_NUM"))
             ' This value sits in the zero-width last column, so it is kept but not shown.
-            li.SubItems.Add(dr.Rows(i)("PRODUCT_INFO_ID"))
+            li.SubItems.Add(dt.Rows(i)("PRODUCT_INFO_ID"))
             ' The whole DataRow is kept in Tag, and this is what ReturnChoiceEvent hands back to
             ' the caller.
-            li.Tag = dr.Rows(i)
+            li.Tag = dt.Rows(i)
             Me.ListViewEx1.Items.Add(li)
         Next
         ' Preselecting the first row lets the OK button act on it at once. With no rows the button
@@ -52,7 +52,7 @@ Public Class ReturnChoice
         Else
             ButtonX1.Visible = False
         End If
-        dr = Nothing
+        dt = Nothing
         li = Nothing
     End Sub
 
