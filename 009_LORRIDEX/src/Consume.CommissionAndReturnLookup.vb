@@ -10,14 +10,14 @@ Partial Public Class Consume
     ''' </summary>
     Sub danxiang()
         Dim i As Integer
-        Dim plan_name As String
+        Dim guideId As String
         Dim sc As New CallaFen.CallaFen(OleConn, "Service_Commission")
         Dim sg As New CallaFen.CallaFen(OleConn, "SHOPPING_GUIDE")
         Dim mydt As New DataTable
         Dim myArray() As String
         For i = 0 To Me.DataGridViewX1.Rows.Count - 1
             Dim GgObj As New Hashtable
-            plan_name = ""
+            guideId = ""
             Dim Myitm As String
             Myitm = DataGridViewX1(13, i).Value
             ' A VB string compared with Nothing also matches "", so an empty cell takes the Else
@@ -25,15 +25,15 @@ Partial Public Class Consume
             If Not Myitm = Nothing Then
                 myArray = Myitm.Split(",")
 
-                For Each matrixInt As String In myArray
+                For Each guideIdText As String In myArray
                     Dim GgObj1 As New Hashtable
-                    plan_name = matrixInt
+                    guideId = guideIdText
                     ' The ID must match a SHOPPING_GUIDE row, because Rows(0) is read without a
                     ' count check. Val turns non-numeric text into 0.
-                    mydt = sg.Find("", "GUIDE_ID=" & Val(plan_name), "")
+                    mydt = sg.Find("", "GUIDE_ID=" & Val(guideId), "")
                     GgObj1.Add("CHARGE_HISTORY_NO", CurrFormNo)
                     GgObj1.Add("Service_No", Service_No2.Text)
-                    GgObj1.Add("Staff_ID", plan_name)
+                    GgObj1.Add("Staff_ID", guideId)
                     GgObj1.Add("GUIDE_NAME", mydt.Rows(0)("GUIDE_NAME").ToString)
                     GgObj1.Add("GUIDE_NO", mydt.Rows(0)("GUIDE_NO").ToString)
                     GgObj1.Add("PRODUCT_NO", DataGridViewX1(2, i).Value)
