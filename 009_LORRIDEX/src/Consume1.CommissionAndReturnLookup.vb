@@ -9,16 +9,16 @@ Partial Public Class Consume1
     ''' with no IDs gets one zero-commission record for the selected shopping guide.
     ''' </summary>
     Sub danxiang()
-        Dim tuihuanj As DataTable
+        Dim guideRows As DataTable
         Dim i As Integer
         Dim ticheng As New CallaFen.CallaFen(OleConn, "Service_Commission")
-        Dim tuanji As New CallaFen.CallaFen(OleConn, "SHOPPING_GUIDE")
-        Dim raw As String
+        Dim guides As New CallaFen.CallaFen(OleConn, "SHOPPING_GUIDE")
+        Dim guideId As String
         Dim param As Hashtable
-        tuihuanj = New DataTable
+        guideRows = New DataTable
         For i = 0 To DataGridViewX1.Rows.Count - 1
             param = New Hashtable
-            raw = ""
+            guideId = ""
             Dim shuju As String = DataGridViewX1.Item(13, i).Value
             ' In VB an empty string equals Nothing, so a blank column 13 also takes the
             ' shopping-guide branch.
@@ -28,15 +28,15 @@ Partial Public Class Consume1
                 For Each Staff_ID In Staff_IDs
                     Dim param1 As Hashtable
                     param1 = New Hashtable
-                    raw = Staff_ID
+                    guideId = Staff_ID
                     ' Val turns a non-numeric ID into 0. Each ID must match a SHOPPING_GUIDE row,
                     ' because Rows(0) is read without a count check.
-                    tuihuanj = tuanji.Find("", "GUIDE_ID=" & Val(raw), "")
+                    guideRows = guides.Find("", "GUIDE_ID=" & Val(guideId), "")
                     param1.Add("CHARGE_HISTORY_NO", CurrFormNo)
                     param1.Add("Service_No", Service_No2.Text)
-                    param1.Add("Staff_ID", raw)
-                    param1.Add("GUIDE_NAME", tuihuanj.Rows(0).Item("GUIDE_NAME").ToString)
-                    param1.Add("GUIDE_NO", tuihuanj.Rows(0).Item("GUIDE_NO").ToString)
+                    param1.Add("Staff_ID", guideId)
+                    param1.Add("GUIDE_NAME", guideRows.Rows(0).Item("GUIDE_NAME").ToString)
+                    param1.Add("GUIDE_NO", guideRows.Rows(0).Item("GUIDE_NO").ToString)
                     param1.Add("PRODUCT_NO", DataGridViewX1.Item(2, i).Value)
                     param1.Add("PRODUCT_NAME", DataGridViewX1.Item(3, i).Value)
                     param1.Add("GROUP_NAME", DataGridViewX1.Item(4, i).Value)
@@ -44,52 +44,52 @@ Partial Public Class Consume1
                     param1.Add("BUY_COUNT", DataGridViewX1.Item(6, i).Value)
                     param1.Add("Total_Amount", DataGridViewX1.Item(12, i).Value)
                     If DataGridViewX1.Item(12, i).Value.ToString <> "" Then
-                        If tuihuanj.Rows(0).Item("Consumption_Category").ToString = "0" Then
+                        If guideRows.Rows(0).Item("Consumption_Category").ToString = "0" Then
                             '按实际消费提成
-                            If tuihuanj.Rows(0).Item("Consumer_Commission").ToString <> "" Then
+                            If guideRows.Rows(0).Item("Consumer_Commission").ToString <> "" Then
                                 ' Percentage rule. With a total of 200 and Consumer_Commission 5,
                                 ' Service_Amount is 200 * 0.05 = 10.
-                                param1.Add("Service_Amount", DataGridViewX1.Item(12, i).Value * (tuihuanj.Rows(0).Item("Consumer_Commission") / 100))
-                                param1.Add("Commission_percentage", tuihuanj.Rows(0).Item("Consumer_Commission").ToString & "%")
+                                param1.Add("Service_Amount", DataGridViewX1.Item(12, i).Value * (guideRows.Rows(0).Item("Consumer_Commission") / 100))
+                                param1.Add("Commission_percentage", guideRows.Rows(0).Item("Consumer_Commission").ToString & "%")
                             Else
                                 param1.Add("Service_Amount", 0)
                                 param1.Add("Commission_percentage", "0%")
                             End If
 
-                        ElseIf tuihuanj.Rows(0).Item("Consumption_Category").ToString = "1" Then
+                        ElseIf guideRows.Rows(0).Item("Consumption_Category").ToString = "1" Then
                             '固定提成
-                            If tuihuanj.Rows(0).Item("Consumer_Commission").ToString <> "" Then
+                            If guideRows.Rows(0).Item("Consumer_Commission").ToString <> "" Then
                                 ' Fixed rule: the stored value is the amount itself, so it is
                                 ' written without a % sign.
-                                param1.Add("Service_Amount", tuihuanj.Rows(0).Item("Consumer_Commission"))
-                                param1.Add("Commission_percentage", tuihuanj.Rows(0).Item("Consumer_Commission"))
+                                param1.Add("Service_Amount", guideRows.Rows(0).Item("Consumer_Commission"))
+                                param1.Add("Commission_percentage", guideRows.Rows(0).Item("Consumer_Commission"))
                             Else
                                 param1.Add("Service_Amount", 0)
                                 param1.Add("Commission_percentage", 0)
                             End If
 
-                        ElseIf tuihuanj.Rows(0).Item("Consumption_Category").ToString = "2" Then
+                        ElseIf guideRows.Rows(0).Item("Consumption_Category").ToString = "2" Then
                             '分阶段提成
                             tichebili = 0
                             fenjieduan(DataGridViewX1.Item(12, i).Value)
                             param1.Add("Service_Amount", DataGridViewX1.Item(12, i).Value * (tichebili / 100))
                             param1.Add("Commission_percentage", tichebili.ToString & "%")
-                        ElseIf tuihuanj.Rows(0).Item("Consumption_Category").ToString = "3" Then
+                        ElseIf guideRows.Rows(0).Item("Consumption_Category").ToString = "3" Then
                             '固定和分阶段提成
-                            If tuihuanj.Rows(0).Item("Consumer_Commission").ToString <> "" And tuihuanj.Rows(0).Item("A_fixed_amount").ToString <> "" Then
-                                If tuihuanj.Rows(0).Item("A_fixed_amount") < (DataGridViewX1.Item(12, i).Value) Then
-                                    fenjieduan(DataGridViewX1.Item(12, i).Value - tuihuanj.Rows(0).Item("A_fixed_amount"))
+                            If guideRows.Rows(0).Item("Consumer_Commission").ToString <> "" And guideRows.Rows(0).Item("A_fixed_amount").ToString <> "" Then
+                                If guideRows.Rows(0).Item("A_fixed_amount") < (DataGridViewX1.Item(12, i).Value) Then
+                                    fenjieduan(DataGridViewX1.Item(12, i).Value - guideRows.Rows(0).Item("A_fixed_amount"))
                                     ' Mixed rule: the part up to A_fixed_amount earns the
                                     ' Consumer_Commission percentage, and only the excess is priced
                                     ' by the band table. With A_fixed_amount 100,
                                     ' Consumer_Commission 10, a line total of 300 and
                                     ' a band rate of 5 for the 200 excess, this gives 100*0.10 +
                                     ' 0.05*200 = 20.
-                                    param1.Add("Service_Amount", (tuihuanj.Rows(0).Item("A_fixed_amount") * (tuihuanj.Rows(0).Item("Consumer_Commission") / 100)) + ((tichebili / 100) * ((DataGridViewX1.Item(12, i).Value - tuihuanj.Rows(0).Item("A_fixed_amount")))))
-                                    param1.Add("Commission_percentage", "固定提成：" & tuihuanj.Rows(0).Item("Consumer_Commission").ToString & "%")
+                                    param1.Add("Service_Amount", (guideRows.Rows(0).Item("A_fixed_amount") * (guideRows.Rows(0).Item("Consumer_Commission") / 100)) + ((tichebili / 100) * ((DataGridViewX1.Item(12, i).Value - guideRows.Rows(0).Item("A_fixed_amount")))))
+                                    param1.Add("Commission_percentage", "固定提成：" & guideRows.Rows(0).Item("Consumer_Commission").ToString & "%")
                                 Else
-                                    param1.Add("Service_Amount", (DataGridViewX1.Item(12, i).Value * (tuihuanj.Rows(0).Item("Consumer_Commission") / 100)))
-                                    param1.Add("Commission_percentage", tuihuanj.Rows(0).Item("Consumer_Commission").ToString & "%")
+                                    param1.Add("Service_Amount", (DataGridViewX1.Item(12, i).Value * (guideRows.Rows(0).Item("Consumer_Commission") / 100)))
+                                    param1.Add("Commission_percentage", guideRows.Rows(0).Item("Consumer_Commission").ToString & "%")
                                 End If
                                 ' Clears the shared band rate after the mixed rule.
                                 tichebili = 0
@@ -111,16 +111,16 @@ Partial Public Class Consume1
                     param1 = Nothing
                 Next
             Else
-                tuihuanj = tuanji.Find("", "GUIDE_ID=" & SHOPPING_GUIDE_ID1.SelectedItem.tag("GUIDE_ID"), "")
+                guideRows = guides.Find("", "GUIDE_ID=" & SHOPPING_GUIDE_ID1.SelectedItem.tag("GUIDE_ID"), "")
                 param.Add("CHARGE_HISTORY_NO", CurrFormNo)
                 param.Add("Service_No", Service_No2.Text)
-                If tuihuanj.Rows(0).Item("Staff_ID").ToString <> "" Then
-                    param.Add("Staff_ID", tuihuanj.Rows(0).Item("Staff_ID"))
+                If guideRows.Rows(0).Item("Staff_ID").ToString <> "" Then
+                    param.Add("Staff_ID", guideRows.Rows(0).Item("Staff_ID"))
                 Else
                     param.Add("Staff_ID", 0)
                 End If
                 param.Add("GUIDE_NAME", SHOPPING_GUIDE_ID1.SelectedItem.tag("GUIDE_NAME"))
-                param.Add("GUIDE_NO", tuihuanj.Rows(0).Item("GUIDE_NO").ToString)
+                param.Add("GUIDE_NO", guideRows.Rows(0).Item("GUIDE_NO").ToString)
                 param.Add("PRODUCT_NO", DataGridViewX1.Item(2, i).Value)
                 param.Add("PRODUCT_NAME", DataGridViewX1.Item(3, i).Value)
                 param.Add("GROUP_NAME", DataGridViewX1.Item(4, i).Value)
