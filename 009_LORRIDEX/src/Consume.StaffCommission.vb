@@ -60,13 +60,13 @@ Partial Public Class Consume
 
     'Event
     Private Sub DataGridViewX2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellContentClick
-        ' shophang holds the clicked column and shoplie the row; both are kept as strings and
+        ' shopColumn holds the clicked column and shopRow the row; both are kept as strings and
         ' compared as numbers.
-        shophang = e.ColumnIndex
-        shoplie = e.RowIndex
+        shopColumn = e.ColumnIndex
+        shopRow = e.RowIndex
 
         ' Column 8 opens the staff picker; row -1 is the header.
-        If shophang = 8 And shoplie <> -1 Then
+        If shopColumn = 8 And shopRow <> -1 Then
 
             Me.myyuangong.TextBoxX1.Text = "按商品"  '给选择窗体传送信息
             Me.myyuangong.ShowDialog()
@@ -77,14 +77,14 @@ Partial Public Class Consume
 
     Private Sub myyuangong_Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String) Handles myyuangong.Selectxiaofei
 
-        If shophang = 8 And shoplie <> -1 Then  '此if语句增设的目的是为了禁止所有其他格式的双击
+        If shopColumn = 8 And shopRow <> -1 Then  '此if语句增设的目的是为了禁止所有其他格式的双击
 
             Dim Iix As Integer = 0
             Dim Icc As Integer = Me.DataGridViewX2.Rows.Count
 
             ' The chosen name goes to column 7 and the staff ID to column 12 of the row clicked
             ' last.
-            Dim Iiz As Integer = Val(shoplie)
+            Dim Iiz As Integer = Val(shopRow)
             Me.DataGridViewX2.Item(7, Iiz).Value = huiyuanname1 '获取人员信息 
             Me.DataGridViewX2.Item(12, Iiz).Value = huiyuanID1
 
@@ -94,11 +94,11 @@ Partial Public Class Consume
     'Event 员工选择时的确定按钮 ====按单标准
     Private Sub myyuangong_Selectxiaofeidan(ByVal Product As System.Data.DataRow) Handles myyuangong.Selectxiaofeidan
 
-        If shophang = 8 And shoplie <> -1 Then
+        If shopColumn = 8 And shopRow <> -1 Then
 
             Dim Iix As Integer = 0
             Dim Icc As Integer = Me.DataGridViewX2.Rows.Count
-            Dim Iiz As Integer = Val(shoplie)
+            Dim Iiz As Integer = Val(shopRow)
             Me.DataGridViewX2.Item(7, Iiz).Value = Product("GUIDE_NAME") '获取人员信息 
             Me.DataGridViewX2.Item(12, Iiz).Value = Product("GUIDE_ID")
 

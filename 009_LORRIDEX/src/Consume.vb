@@ -127,6 +127,6 @@ Partial Public Class Consume
     Dim sumxs As String
     Dim zongcisu_1 As Integer
     Dim anliu, anliubb As String
-    Dim shophang, shoplie As String
+    Dim shopColumn, shopRow As String
 
 End Class

@@ -43,12 +43,12 @@ Partial Public Class Consume1
         BCMDS = Nothing
     End Sub
     Private Sub DataGridViewX2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellContentClick
-        ' Column index goes into shophang and row index into shoplie, both held as strings and
+        ' Column index goes into shopColumn and row index into shopRow, both held as strings and
         ' converted back when compared.
-        shophang = e.ColumnIndex
-        shoplie = e.RowIndex
+        shopColumn = e.ColumnIndex
+        shopRow = e.RowIndex
         ' Only column 8 of a data row opens staff selection; row -1 is the header.
-        If shophang = 8 And shoplie <> -1 Then
+        If shopColumn = 8 And shopRow <> -1 Then
             myyuangong.TextBoxX1.Text = "按商品"
             myyuangong.ShowDialog()
         End If
@@ -56,19 +56,19 @@ Partial Public Class Consume1
     Private Sub myyuangong_Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String) Handles myyuangong.Selectxiaofei
         ' The dialog's selection is applied only if the last click was on column 8 of a data row;
         ' the name goes to column 7 and the ID to column 12.
-        If shophang = 8 And shoplie <> -1 Then
+        If shopColumn = 8 And shopRow <> -1 Then
             Dim i As Integer
             Dim Items_Row As Integer = 0: Dim My_Max_Row As Integer = Me.DataGridViewX2.Rows.Count
-            i = Val(shoplie)
+            i = Val(shopRow)
             DataGridViewX2.Item(7, i).Value = huiyuanname1
             DataGridViewX2.Item(12, i).Value = huiyuanID1
         End If
     End Sub
     Private Sub myyuangong_Selectxiaofeidan(ByVal Product As System.Data.DataRow) Handles myyuangong.Selectxiaofeidan
-        If shophang = 8 And shoplie <> -1 Then
+        If shopColumn = 8 And shopRow <> -1 Then
             Dim i As Integer
             Dim Items_Row As Integer = 0: Dim My_Max_Row As Integer = Me.DataGridViewX2.Rows.Count
-            i = Val(shoplie)
+            i = Val(shopRow)
             DataGridViewX2.Item(7, i).Value = Product("GUIDE_NAME")
             DataGridViewX2.Item(12, i).Value = Product("GUIDE_ID")
         End If

@@ -171,8 +171,8 @@ Partial Public Class Consume1
     Private anliu As String
     Private anliubb As String
 
-    Private shophang As String
-    Private shoplie As String
+    Private shopColumn As String
+    Private shopRow As String
 
     '微调、放大、缩小
     Private oOriginalRegion As System.Drawing.Region
