@@ -30,7 +30,7 @@ Partial Public Class Consume1
         End If
         Dim msg As String = ""
 
-        Dim Printss As String = ""
+        Dim smsText As String = ""
 
         msg += "服务单号：" & Service_No1.Text & vbCrLf
         msg += "-----------------------------" & vbCrLf
@@ -50,7 +50,7 @@ Partial Public Class Consume1
         msg += "卡内余额：" & Math.Round(CurrMember("BALANCE"), 2) & "元  " & vbCrLf
         ' The SMS text is captured here, so it has the summary but neither the item list nor the
         ' confirmation question.
-        Printss = msg
+        smsText = msg
         ' The item list comes first, followed by the same summary without the confirmation line.
         Me.tuihuomsg = CreatePrnList1(ListViewEx3) & msg
         msg += "请确认以上退货信息，确定要退货请点[是]，放弃退货请点[否]" & vbCrLf
@@ -111,18 +111,18 @@ Partial Public Class Consume1
             ' characters.
             If loadSysInfo()("IS_SEND_DEAL_SMS") = "Y" AndAlso Not CurrMember("MOBILE_NO").ToString = "" And CurrMember("MOBILE_NO").ToString.Length = 11 Then
 
-                Printss = (CurrMember("MEMBER_NAME").ToString & "：您好！您的") & Printss & loadSysInfo()("SMS_SEND_NAME").ToString
+                smsText = (CurrMember("MEMBER_NAME").ToString & "：您好！您的") & smsText & loadSysInfo()("SMS_SEND_NAME").ToString
 
                 ' Platform "1" or empty sends on a background thread. Platform "2" sends on this
                 ' thread, and any other value sends nothing.
                 If loadSysInfo()("SMS_Platform").ToString = "1" Or loadSysInfo()("SMS_Platform").ToString = "" Then
-                    Dim mysms As Cmsm = New Cmsm(loadSysInfo()("SMS_ACCOUT").ToString, loadSysInfo()("SMS_PASSWORD").ToString, CurrMember("MOBILE_NO").ToString, Printss, "退货提示短信", Me.caozuoyuan1)
+                    Dim mysms As Cmsm = New Cmsm(loadSysInfo()("SMS_ACCOUT").ToString, loadSysInfo()("SMS_PASSWORD").ToString, CurrMember("MOBILE_NO").ToString, smsText, "退货提示短信", Me.caozuoyuan1)
                     Dim mythread As Thread = New System.Threading.Thread(AddressOf mysms.Send)
                     mythread.Start()
                 ElseIf loadSysInfo()("SMS_Platform").ToString = "2" Then
                     Dim mysms As bayouduanxing = New bayouduanxing
-                    mysms.duanxinglr(CurrMember("MOBILE_NO").ToString, Printss, "退换货提示短信", Me.caozuoyuan1)
-                    mysms.bayoudx(loadSysInfo()("SMS_ACCOUT").ToString, loadSysInfo()("SMS_PASSWORD").ToString, Printss, CurrMember("MOBILE_NO").ToString, "N")
+                    mysms.duanxinglr(CurrMember("MOBILE_NO").ToString, smsText, "退换货提示短信", Me.caozuoyuan1)
+                    mysms.bayoudx(loadSysInfo()("SMS_ACCOUT").ToString, loadSysInfo()("SMS_PASSWORD").ToString, smsText, CurrMember("MOBILE_NO").ToString, "N")
                 End If
             End If
 
@@ -133,13 +133,13 @@ Partial Public Class Consume1
         End If
     End Sub
     Sub biaojituihuo()
-        Dim Deal_History_ID As ListViewItem = New ListViewItem
+        Dim li As ListViewItem = New ListViewItem
         Dim dh As Hashtable = New Hashtable
         ' savedeal2 runs before any detail line is written, and every line uses CurrFormNo2 as its
         ' DEAL_HISTORY_ID.
         savedeal2()
-        For Each Deal_History_ID In ListViewEx3.Items
-            SaveProductItemD(Deal_History_ID)
+        For Each li In ListViewEx3.Items
+            SaveProductItemD(li)
         Next
         dh = Nothing
     End Sub
@@ -150,20 +150,20 @@ Partial Public Class Consume1
     ''' </summary>
     Function CreatePrnList1(ByVal lv As ListView) As String
         Dim str As String = ""
-        Dim count As ListViewItem
+        Dim li As ListViewItem
         Dim alltotal As Double
-        For Each count In lv.Items
+        For Each li In lv.Items
             ' vbCrLf adds two characters, so any name of 8 or more characters puts the quantity
             ' and total on a new indented line. For example, an 8-character name gives a length of
             ' 10.
-            If Len(vbCrLf & count.SubItems(1).Text) >= 10 Then
-                str = str & vbCrLf & count.SubItems(1).Text & vbCrLf & "                " & count.SubItems(5).Text & "    " & count.SubItems(6).Text & "元"
+            If Len(vbCrLf & li.SubItems(1).Text) >= 10 Then
+                str = str & vbCrLf & li.SubItems(1).Text & vbCrLf & "                " & li.SubItems(5).Text & "    " & li.SubItems(6).Text & "元"
             Else
-                str = str & vbCrLf & count.SubItems(1).Text & "    " & count.SubItems(5).Text & "    " & count.SubItems(6).Text & "元"
+                str = str & vbCrLf & li.SubItems(1).Text & "    " & li.SubItems(5).Text & "    " & li.SubItems(6).Text & "元"
             End If
 
             ' Column 6 must contain a number; it is converted implicitly when added up.
-            alltotal = alltotal + count.SubItems(6).Text
+            alltotal = alltotal + li.SubItems(6).Text
         Next
         str += vbCrLf
         str += vbCrLf & "合计：" & alltotal & " 元"
