@@ -109,10 +109,10 @@ Partial Public Class Consume
     End Sub
 
     Private Sub Delete_Enter_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Delete_Enter.Click
-        Dim ssi As String
+        Dim productName As String
         If ListViewEx3.SelectedItems.Count > 0 Then
             ' The name is read here because the row no longer exists after Deletetuihuan.
-            ssi = Me.ListViewEx3.SelectedItems(0).SubItems(1).Text
+            productName = Me.ListViewEx3.SelectedItems(0).SubItems(1).Text
             Deletetuihuan()
             TextBoxX15.Text = 0
             TextBoxX11.Text = 0
@@ -120,7 +120,7 @@ Partial Public Class Consume
             ' these points minus the exchange points. Both come from the last kuochutuihuan event.
             TextBoxX15.Text = shifu1.Text - tuih1
             TextBoxX11.Text = TextBoxX3.Text - thjf1
-            MsgBox("   商品[" & ssi & "],删除成功！  ", MsgBoxStyle.Information, "会员退货")
+            MsgBox("   商品[" & productName & "],删除成功！  ", MsgBoxStyle.Information, "会员退货")
             If ListViewEx3.Items.Count > 0 Then
                 If Replacementshop.ListViewEx1.Items.Count > 0 Then
                     jisu_huanhuo.Text = Replacementshop.ListViewEx1.Items.Count & " 件"

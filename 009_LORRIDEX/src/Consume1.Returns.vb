@@ -108,7 +108,7 @@ Partial Public Class Consume1
     Private Sub Delete_Enter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Enter.Click
         If ListViewEx3.SelectedItems.Count > 0 Then
             ' The name is read now because Deletetuihuan removes the selected row.
-            Dim ts_pi3 As String = ListViewEx3.SelectedItems(0).SubItems(1).Text
+            Dim productName As String = ListViewEx3.SelectedItems(0).SubItems(1).Text
             Deletetuihuan()
             TextBoxX15.Text = 0
             TextBoxX11.Text = 0
@@ -117,7 +117,7 @@ Partial Public Class Consume1
             TextBoxX15.Text = shifu1.Text - tuih1
 
             TextBoxX11.Text = TextBoxX3.Text - thjf1
-            MsgBox("   商品[" & ts_pi3 & "],删除成功！  ", MsgBoxStyle.Information, "会员退货")
+            MsgBox("   商品[" & productName & "],删除成功！  ", MsgBoxStyle.Information, "会员退货")
             If ListViewEx3.Items.Count > 0 Then
                 If Replacementshop.ListViewEx1.Items.Count > 0 Then jisu_huanhuo.Text = Replacementshop.ListViewEx1.Items.Count & " 件" Else jisu_huanhuo.Text = "0 件"
             Else : jisu_huanhuo.Text = "0 件"
@@ -168,22 +168,22 @@ Partial Public Class Consume1
         ' Enter is handled only while zhufuquere is True.
         If e.KeyCode = Keys.Enter AndAlso zhufuquere Then
             Dim dt1 As DataTable
-            Dim kc1 As DataRow
+            Dim product As DataRow
 
             ' A blank number resets the price fields and stops before any lookup.
             If Trim(TextBoxX20.Text) = "" Then MsgBox("   没有找到商品，请确认商品编号是否正确！   ", MsgBoxStyle.Information, "会员退货") : TextBoxX19.Text = "" : TextBoxX18.Text = 0 : TextBoxX16.Text = 0 : IntegerInput1.Value = 1 : Return
 
-            kc1 = GetProduct(TextBoxX20.Text) '通过编号得到商品信息
+            product = GetProduct(TextBoxX20.Text) '通过编号得到商品信息
 
-            If kc1 Is Nothing Then
+            If product Is Nothing Then
                 MsgBox("   没有找到商品，请确认商品编号是否正确！  ", MsgBoxStyle.Information, "会员退货")
                 TextBoxX19.Text = ""
                 TextBoxX18.Text = 0
                 TextBoxX16.Text = 0
                 IntegerInput1.Value = 1
             Else
-                LoadReturnChoice(kc1)
-                CurrProdact1 = kc1 '加到当前商品
+                LoadReturnChoice(product)
+                CurrProdact1 = product '加到当前商品
                 ' The box is overwritten with MyProductNO1 here, and the purchase-record query
                 ' below reads the box after this change.
                 TextBoxX20.Text = MyProductNO1
@@ -192,12 +192,12 @@ Partial Public Class Consume1
 
 
             dt1 = New DataTable
-            Dim kj0 As String = ""
+            Dim sql As String = ""
 
             '查找最后一次该会员消费这个商品的对应信息是否一致
 
-            kj0 = "select * from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & "and ORIGINAL_PRICE>= 0 and DEAL_DATETIME=(select max(DEAL_DATETIME) from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & "and ORIGINAL_PRICE>= 0) "
-            dt1 = mydd.Find(kj0)
+            sql = "select * from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & "and ORIGINAL_PRICE>= 0 and DEAL_DATETIME=(select max(DEAL_DATETIME) from View_Deal_Detail where PRODUCT_INFO_ID='" & TextBoxX20.Text.Trim.Replace("'", "''") & "'and DEAL_DETAIL.MEMBER_NO =" & CurrMember("MEMBER_ID") & "and ORIGINAL_PRICE>= 0) "
+            dt1 = mydd.Find(sql)
 
             If dt1.Rows.Count > 0 Then
                 tuihuoshop()
