@@ -182,9 +182,9 @@ Partial Public Class Consume
     End Sub
     Private Sub PRODUCT_NO_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PRODUCT_NO.KeyDown
         Dim MyPName As DataTable
-        Dim myMenber As New CallaFen.CallaFen(OleConn, "View_PRODUCT_INFO")
+        Dim productView As New CallaFen.CallaFen(OleConn, "View_PRODUCT_INFO")
         ' Matches either the product code or the barcode. Quotes are removed, not escaped.
-        MyPName = myMenber.Find("", "(PRODUCT_NO='" & PRODUCT_NO.Text.Replace("'", "") & "' or Bar_Code='" & PRODUCT_NO.Text.Replace("'", "") & "' ) and PRODUCT_Type='商品'", "")
+        MyPName = productView.Find("", "(PRODUCT_NO='" & PRODUCT_NO.Text.Replace("'", "") & "' or Bar_Code='" & PRODUCT_NO.Text.Replace("'", "") & "' ) and PRODUCT_Type='商品'", "")
         If e.KeyCode = Keys.Enter Then
             ' A member must be chosen first. If not, the input is cleared and the flag is reset.
             If zhufuquere Then
@@ -378,14 +378,14 @@ Partial Public Class Consume
     ''' </summary>
     Public Function huoqushop(ByVal ProudctNo As String) As DataRow
         Dim MyProduct As DataTable
-        Dim myMenber As New CallaFen.CallaFen(OleConn, "View_PRODUCT_INFO")
-        MyProduct = myMenber.Find("", "(PRODUCT_NO='" & ProudctNo.Replace("'", "") & "' or Bar_Code='" & ProudctNo.Replace("'", "") & "' ) and PRODUCT_Type='商品'", "")
+        Dim productView As New CallaFen.CallaFen(OleConn, "View_PRODUCT_INFO")
+        MyProduct = productView.Find("", "(PRODUCT_NO='" & ProudctNo.Replace("'", "") & "' or Bar_Code='" & ProudctNo.Replace("'", "") & "' ) and PRODUCT_Type='商品'", "")
         If MyProduct.Rows.Count > 0 Then
             huoqushop = MyProduct.Rows(0)
         Else
             huoqushop = Nothing
         End If
-        myMenber = Nothing
+        productView = Nothing
 
     End Function
 End Class
