@@ -131,30 +131,30 @@ Partial Public Class Consume1
                 End Try
             End If
 
-            Dim Title As String = ""
+            Dim smsSummary As String = ""
             Dim ConsumeMsg1 As String = ""
-            Title &= "服务单号：" & Service_No1.Text & vbCrLf
-            Title &= "应收金额：" & SHISHOU_MONEY & "元;"
-            Title &= "扣卡金额：" & KOUCHU_CARD_BALANCE & "元;"
-            If zhifuleixing(1) > 0 Then Title &= "代金券：" & zhifuleixing(1) & "元;"
-            If zhifuleixing(2) > 0 Then Title &= "银行卡：" & zhifuleixing(2) & "元;"
-            If zhifuleixing(3) > 0 Then Title &= "积分支付：" & zhifuleixing(3) & "分;"
-            If zhifuleixing(8) > 0 Then Title &= "积分兑现金：" & zhifuleixing(8) & "元;"
-            If zhifuleixing(4) > 0 Then Title &= "支票支付：" & zhifuleixing(4) & "元;"
-            If zhifuleixing(5) > 0 Then Title &= "订金支付：" & zhifuleixing(5) & "元;"
-            If zhifuleixing(6) > 0 Then Title &= "免单：" & zhifuleixing(6) & "元;"
-            If zhifuleixing(7) > 0 Then Title &= "其它支付：" & zhifuleixing(7) & "元;"
-            Title &= "实收现金：" & SHISHOU_CASH & "元;"
-            Title &= "应付：" & Me.YINGSHOU_MONEY1.Text & "元;实收：" & Me.SHISHOU_MONEY1.Text & "元;"
-            Title &= "找零：" & ZhaoLing & "元;优惠：" & Me.YOUHUI_MONEY1.Text & "元;"
-            Title &= "获得积分：" & Me.GET_BONUS1.Text & ";"
+            smsSummary &= "服务单号：" & Service_No1.Text & vbCrLf
+            smsSummary &= "应收金额：" & SHISHOU_MONEY & "元;"
+            smsSummary &= "扣卡金额：" & KOUCHU_CARD_BALANCE & "元;"
+            If zhifuleixing(1) > 0 Then smsSummary &= "代金券：" & zhifuleixing(1) & "元;"
+            If zhifuleixing(2) > 0 Then smsSummary &= "银行卡：" & zhifuleixing(2) & "元;"
+            If zhifuleixing(3) > 0 Then smsSummary &= "积分支付：" & zhifuleixing(3) & "分;"
+            If zhifuleixing(8) > 0 Then smsSummary &= "积分兑现金：" & zhifuleixing(8) & "元;"
+            If zhifuleixing(4) > 0 Then smsSummary &= "支票支付：" & zhifuleixing(4) & "元;"
+            If zhifuleixing(5) > 0 Then smsSummary &= "订金支付：" & zhifuleixing(5) & "元;"
+            If zhifuleixing(6) > 0 Then smsSummary &= "免单：" & zhifuleixing(6) & "元;"
+            If zhifuleixing(7) > 0 Then smsSummary &= "其它支付：" & zhifuleixing(7) & "元;"
+            smsSummary &= "实收现金：" & SHISHOU_CASH & "元;"
+            smsSummary &= "应付：" & Me.YINGSHOU_MONEY1.Text & "元;实收：" & Me.SHISHOU_MONEY1.Text & "元;"
+            smsSummary &= "找零：" & ZhaoLing & "元;优惠：" & Me.YOUHUI_MONEY1.Text & "元;"
+            smsSummary &= "获得积分：" & Me.GET_BONUS1.Text & ";"
             If ZhaoLing < 0 Then
-                Title &= "欠款：" & Math.Abs(ZhaoLing) & "元;"
+                smsSummary &= "欠款：" & Math.Abs(ZhaoLing) & "元;"
             Else
-                Title &= "欠款：0 元;"
+                smsSummary &= "欠款：0 元;"
             End If
-            Title &= "卡内余额：" & Math.Round(CurrMember.Item("BALANCE"), 2) - Math.Round(KOUCHU_CARD_BALANCE, 2) & "元;"
-            ConsumeMsg1 = Title
+            smsSummary &= "卡内余额：" & Math.Round(CurrMember.Item("BALANCE"), 2) - Math.Round(KOUCHU_CARD_BALANCE, 2) & "元;"
+            ConsumeMsg1 = smsSummary
 
             ' True means the SMS was skipped because the mobile number is not 11 characters long.
             ' It selects the second message below.
@@ -201,8 +201,8 @@ Partial Public Class Consume1
     ''' for both.
     ''' </summary>
     Public Sub AddRecord1()
-        Dim objCWxDB As CallaFen.CallaFen
-        objCWxDB = New CallaFen.CallaFen(MK.OleConn, "BONUS_EXCHANGE_HISTORY")
+        Dim exchangeHistory As CallaFen.CallaFen
+        exchangeHistory = New CallaFen.CallaFen(MK.OleConn, "BONUS_EXCHANGE_HISTORY")
         Dim htRecord As New Hashtable
         ' The MEMBER_NO column receives the member's MEMBER_ID.
         htRecord.Add("MEMBER_NO", CurrMember("MEMBER_ID"))
@@ -214,7 +214,7 @@ Partial Public Class Consume1
         ' Only cross-store members carry their branch. Everyone else passes an empty branch to
         ' AddSQL.
         If myMemberType = "跨店会员" Then htRecord.Add("Branch_Office1", CurrMember.Item("Branch_Office"))
-        objCWxDB.Add(htRecord)
+        exchangeHistory.Add(htRecord)
         If myMemberType = "跨店会员" Then
             AddSQL("BONUS_EXCHANGE_HISTORY", htRecord, CurrMember.Item("Branch_Office"))
         Else
@@ -222,7 +222,7 @@ Partial Public Class Consume1
         End If
         htRecord = Nothing
 
-        objCWxDB = Nothing
+        exchangeHistory = Nothing
     End Sub
 
 End Class
