@@ -28,17 +28,17 @@ Partial Public Class Consume
         CheckBoxX_3 = CheckBoxX3
         '验证密码
         If CurrMember("MEMBER_PASSWORD") <> ConsumePWD_1 Then
-            MsgBox("    密码错误，请重新输入！   ", 64, "会员退货")
+            MsgBox("    密码错误，请重新输入！   ", MsgBoxStyle.Information, "会员退货")
             Return
         End If
 
         If CheckPrint_1 = True And ZhaoLing_1 < 0 And SHISHOU_MONEY_1 = 0 Then
-            MsgBox("   卡内金额不足！   ", 64, "会员消费")
+            MsgBox("   卡内金额不足！   ", MsgBoxStyle.Information, "会员消费")
             Return
         End If
 
         If ZhaoLing_1 < 0 Then
-            If MsgBox("   [实收现金]小于[应收金额]！是否继续？", 36, "会员退货") = MsgBoxResult.No Then
+            If MsgBox("   [实收现金]小于[应收金额]！是否继续？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "会员退货") = MsgBoxResult.No Then
                 Return
             End If
         End If
@@ -100,7 +100,7 @@ Partial Public Class Consume
         End If
 
         Msg_1 = Msg_1 & "请确认以上换货信息，确定要换货请点[是]，放弃支付请点[否]" & vbCrLf
-        If MsgBox(Msg_1, 36, "会员换货") = MsgBoxResult.Yes Then
+        If MsgBox(Msg_1, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "会员换货") = MsgBoxResult.Yes Then
             '保存交易记录
             If CurrMember("BONUS") - TextBoxX11.Text >= 0 Then
                 If chajia_money < 0 Then
@@ -226,7 +226,7 @@ Partial Public Class Consume
                 Try
                     Me.PrintDocument2.Print()
                 Catch ex As Exception
-                    MsgBox("  没有安装票据打印机！    ", 64, "新建会员")
+                    MsgBox("  没有安装票据打印机！    ", MsgBoxStyle.Information, "新建会员")
                 End Try
                 '***********************打印小票结束**************************
 
@@ -254,7 +254,7 @@ Partial Public Class Consume
                 End If
             End If
 
-            MsgBox("会员[" & CurrMember("MEMBER_NO") & "]换货成功！" & vbCrLf & "点击[确定],操作下一位会员！", 64, "会员换货")
+            MsgBox("会员[" & CurrMember("MEMBER_NO") & "]换货成功！" & vbCrLf & "点击[确定],操作下一位会员！", MsgBoxStyle.Information, "会员换货")
             Me.tuihuanzhifu.Close()
             Consume_Search5.Rselect()
 
