@@ -7,7 +7,7 @@ Partial Class Consume1
     Inherits System.Windows.Forms.Form
 
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AnimateWindow(Me.Handle, 200, &HA0000)
+        AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)
         Me.UpdateStyles()
 
         If OleConn.State = ConnectionState.Closed Then
