@@ -119,7 +119,7 @@ Partial Public Class Consume1
     End Sub
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles PictureBox5.Click, PictureBox4.Click
         ' Fades the window out over 100 ms before it closes.
-        AnimateWindow(Me.Handle, 100, CInt(AW_BLEND Or AW_HIDE))
+        AnimateWindow(Me.Handle, 100, AW_BLEND Or AW_HIDE)
         Close()
     End Sub
     '窗体拖动
