@@ -90,7 +90,6 @@ Partial Public Class Consume
     Public Function taocangoumaicisu(ByVal minchen As String) As Integer
         Dim rows As DataGridViewRow
         Dim num As Integer = 0
-        Dim srnum As Integer = 0
         For Each rows In DataGridViewX1.Rows
             ' Matches on cells(2) only, so rows in any cells(14) state are summed. Returns 0 when
             ' nothing matches.
@@ -98,21 +97,18 @@ Partial Public Class Consume
                 num = num + rows.Cells(8).Value
             End If
         Next
-        srnum = num
-        Return srnum
+        Return num
     End Function
     Public Function taocanweichongcisu(ByVal minchen As String) As Integer
         Dim rows As DataGridViewRow
         Dim num As Integer = 0
-        Dim srnum As Integer = 0
         For Each rows In DataGridViewX1.Rows
             ' Only rows still marked 未充值 are summed here.
             If minchen = rows.Cells(2).Value And rows.Cells(14).Value = "未充值" Then
                 num = num + rows.Cells(8).Value
             End If
         Next
-        srnum = num
-        Return srnum
+        Return num
     End Function
     Public Function taocanfuwucisu(ByVal huiyuanIDhao As Integer, ByVal leibieID As String, ByVal feil As String) As Integer
         Dim Package_table As New CallaFen.CallaFen(MK.OleConn, "Package_table")

@@ -84,7 +84,6 @@ Partial Public Class Consume1
         Dim dagr As DataGridViewRow
 
         Dim idd As Integer = 0
-        Dim zidd As Integer = 0
         For Each dagr In DataGridViewX1.Rows
             ' This matches every row type, not only package rows, so all times for this key in the
             ' grid are summed.
@@ -92,8 +91,7 @@ Partial Public Class Consume1
                 idd = idd + dagr.Cells(8).Value     '套餐的次数
             End If
         Next
-        zidd = idd
-        Return zidd
+        Return idd
     End Function
     '统计未充值套餐每个服务的次数  PRODUCT_NAME 产品名称
     Function taocanweichongcisu(ByVal minchen As String) As Integer
@@ -101,15 +99,13 @@ Partial Public Class Consume1
         Dim dagr As DataGridViewRow
 
         Dim idd As Integer = 0
-        Dim zidd As Integer = 0
         For Each dagr In DataGridViewX1.Rows
             ' And evaluates both sides. Only rows marked 未充值 are counted.
             If (minchen = dagr.Cells(2).Value And dagr.Cells(14).Value = "未充值") Then
                 idd = idd + dagr.Cells(8).Value   '未充值套餐的次数
             End If
         Next
-        zidd = idd
-        Return zidd
+        Return idd
     End Function
     Function taocanfuwucisu(ByVal huiyuanIDhao As Integer, ByVal leibieID As String, ByVal feil As String) As Integer
         '查询Package_table表数据，获取第一个套餐包含每个服务的第一个次数
@@ -123,8 +119,7 @@ Partial Public Class Consume1
         If table.Rows.Count > 0 Then
             ' Only the first matching row is read. Further rows for the same member, group and
             ' classification are ignored.
-            Dim S As Integer = table.Rows(0)("Package_number_of")  '获取单个套餐服务的次数
-            Return S
+            Return table.Rows(0)("Package_number_of")  '获取单个套餐服务的次数
         End If
     End Function
 End Class
