@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 10: the checkout screen (LORRIDEX.Consume) built as MenuClick builds it, on a fresh
+' The checkout screen (LORRIDEX.Consume) built as MenuClick builds it, on a fresh
 ' MkData.mdb holding one guide, one product (stock 10, 10% commission), one service (as 服务设置 keeps
 ' it: deduct count 2 in SALE_PRICE, 5 points in STOCK_NUM, price 30 in Purchase_PRICE) and a member
 ' (balance 500, password 123) with 5 recharged visits of that service.
@@ -125,7 +125,7 @@ Public Class CheckoutTests
         Assert.Equal(3.0, CDbl(Value("select sum(Service_Amount) from Service_Commission")))
     End Sub
 
-    ' Issue 34.1: with Multi_commission "Y", the staff added in 员工服务提成设置 (ButtonX14) are paid
+    ' With Multi_commission "Y", the staff added in 员工服务提成设置 (ButtonX14) are paid
     ' at a by-count checkout as at 手工结算, which shares the dialog (ButtonX27), each once.
     <Fact>
     Public Sub PayByVisitCountWritesTheStaffSetInTheCommissionDialog()
@@ -297,7 +297,7 @@ Public Class CheckoutTests
         Assert.Equal(1L, CLng(Value("select Replacement_Quantity from Replacement_Of_Goods where Replacement_Number='P02'")))
     End Sub
 
-    ' Issue 38: the exchange list counts its rows of a product against the stock, and a product
+    ' The exchange list counts its rows of a product against the stock, and a product
     ' without commission keeps the commission of the rows before it (6 × 100 at 10%).
     <Fact>
     Public Sub ExchangeListCountsListedRowsAgainstStockAndKeepsTheirCommission()
@@ -384,7 +384,7 @@ Public Class CheckoutTests
         Assert.Equal(60L, CLng(Value("select BONUS from MEMBER"))) ' 150 out less 90 back, at ratio 1
     End Sub
 
-    ' Issue 40: 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
+    ' 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
     <Fact>
     Public Sub PointsTickedOnAPaidBillRedeemNothing()
         Dim c As LORRIDEX.Consume = Screen()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
-' Issue 12: the tray companion CRMUpdate.exe (008 MainForm), built and shown as the program starts it,
+' The tray companion CRMUpdate.exe (008 MainForm), built and shown as the program starts it,
 ' on a fresh MkData.mdb with its switches (sys_info Is_*) set, and the shop server on the local
 ' MariaDB (.ci/mariadb.sh). The shop's number is what BaseSet stores when the shop types it (Reg_No:
 ' Head_Office, Branch_Office, Site_No, 18 characters each); a fresh one each test keeps the server

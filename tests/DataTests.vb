@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue 3: MkData.mdb (SQLite behind the OleDb stand-in) through the program's own data class
+' MkData.mdb (SQLite behind the OleDb stand-in) through the program's own data class
 ' CallaFen, on a connection built as MK.OleConn is, and the screens' own SQL.
 Public Class DataTests
 

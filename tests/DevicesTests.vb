@@ -1,6 +1,6 @@
 Imports Xunit
 
-' The Windows DLLs and devices through the project's own classes (issue 6): Cini's INI reading
+' The Windows DLLs and devices through the project's own classes: Cini's INI reading
 ' (kernel32 stand-in), USBKey's licence key (NuDisk21 stand-in), QualaLixTel's caller ID.
 Public Class DevicesTests
     <Fact>

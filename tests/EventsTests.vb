@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 11: events that no code handled. Each screen is built as MenuClick (the UserControl with
+' Events that no code handled. Each screen is built as MenuClick (the UserControl with
 ' the operator's row as Tag, docked in a shown Form) or a section panel (the Form twin, caozuoyuan
 ' set, shown) builds it, on a fresh MkData.mdb with two members. The skin test is a paid feature
 ' (PIFUCESHI) that the trial refuses: its member button is run through its handler.

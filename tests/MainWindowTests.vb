@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 9: LanlaLin's login and main window (LoginForm; MainForm's ribbon joined to
+' LanlaLin's login and main window (LoginForm; MainForm's ribbon joined to
 ' Module1.MenuClick, which docks the screens in MainPanel), on a fresh MkData.mdb, with the program's
-' own instances (My.Forms) and Module1's fields; and 001's MemberReservation1 (issue 7), built in
+' own instances (My.Forms) and Module1's fields; and 001's MemberReservation1, built in
 ' LORRIDEX, opened as MemberManagement opens it.
 Public Class MainWindowTests
     Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
@@ -167,7 +167,7 @@ Public Class MainWindowTests
         Assert.Equal({"HYFunds", "UserRull"}, seen)
     End Sub
 
-    ' Job 7: 退出 backs up MkData.mdb into DataBak and ends CRMUpdate (started from the program's folder,
+    ' 退出 backs up MkData.mdb into DataBak and ends CRMUpdate (started from the program's folder,
     ' as the login starts it). Its Application.Exit closes every form: the main window runs on a thread
     ' of its own (My.Forms are per thread), in its own message loop, which the exit ends.
     <Fact>

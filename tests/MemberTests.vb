@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Issue 16: the member screens (jobs 17-21, 30-40 of jobs.md §5) built as MenuClick builds them
+' The member screens built as MenuClick builds them
 ' (the UserControl with the operator's row as Tag, docked in a shown Form) or as the section
 ' panels do (the Form twin, caozuoyuan set, then shown), on a fresh MkData.mdb.
 Public Class MemberTests
@@ -345,7 +345,7 @@ Public Class MemberTests
         Assert.Equal(#12/1/2026 11:23:29 PM#, CDate(Value("select Revisiting_Time from Customers_New")))
     End Sub
 
-    ' Issue 33: 回访明细 opened by the flow panel MemberManagement (built as MenuClick builds it) gets the
+    ' 回访明细 opened by the flow panel MemberManagement (built as MenuClick builds it) gets the
     ' panel's operator for its 删除. 查询 and 删除 sit behind the paid feature HUIFANGMINGXI: they run directly.
     <Fact>
     Public Sub FollowUpDetailsFromTheMemberPanelDeletesAVisit()

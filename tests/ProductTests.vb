@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Issue 18: the product jobs 53-63, each screen built as MenuClick (UserControl, Tag = the
+' The product screens, each built as MenuClick (UserControl, Tag = the
 ' operator's sys_admin row, docked in a shown Form) or as CommodityManagement (the Form twin,
 ' ShowDialog) builds it, on a fresh MkData.mdb holding the category 护肤 with the products
 ' P01 面霜 (sale 100, 10% commission) and P02 精华 (sale 200), both out of stock.
@@ -102,7 +102,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProductCategoriesAreAddedRenamedAndDeleted() ' job 54
+    Public Sub ProductCategoriesAreAddedRenamedAndDeleted()
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         For Each name In {"彩妆", "香水"}
             F(s, "GROUP_NAME").Text = name
@@ -120,7 +120,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProductsAreAddedWithCommissionAndModified() ' job 53
+    Public Sub ProductsAreAddedWithCommissionAndModified()
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem2")
         F(s, "PRODUCT_NO").Text = "P03"
@@ -141,7 +141,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub FixedCommissionKeepsItsDecimals() ' issue 26.3: DisplayFormat "0" shows 9, PRODUCT_INFO keeps 8.5
+    Public Sub FixedCommissionKeepsItsDecimals() ' DisplayFormat "0" shows 9, PRODUCT_INFO keeps 8.5
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem2")
         F(s, "PRODUCT_NO").Text = "P05"
@@ -153,7 +153,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ServiceCategoriesAreAddedWithTheirNumbers() ' job 56
+    Public Sub ServiceCategoriesAreAddedWithTheirNumbers()
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem3")
         Assert.Contains("请选择要删除的服务分类", Click(s, "ButtonX7"))
@@ -169,7 +169,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ServiceItemsAreAddedInTheirCategory() ' job 55
+    Public Sub ServiceItemsAreAddedInTheirCategory()
         Db("Product_Group").Add(New Hashtable From {{"GROUP_NAME", "面部护理"}, {"FW_Number", "F1"}, {"GROUP_Type", "服务"}})
         Dim s As LORRIDEX.PruductSet = Dock(New LORRIDEX.PruductSet)
         F(s, "TabControl1").SelectedTab = F(s, "TabItem4")
@@ -185,7 +185,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProductsAreImportedFromASpreadsheet() ' job 57
+    Public Sub ProductsAreImportedFromASpreadsheet()
         Dim file As String = Path.Combine(Application.StartupPath, "products-import.xls")
         IO.File.WriteAllText(file, "分类	编号	名称	售价	进价	单位	库存	最低库存	条码	提成	方式" & vbCrLf &
                                    "彩妆	P11	口红	99	40	支	5	1	6901	10	0" & vbCrLf &
@@ -206,7 +206,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub StockInRaisesStockAndRecordsTheBill() ' job 58
+    Public Sub StockInRaisesStockAndRecordsTheBill()
         Dim s As LORRIDEX.ProductStorage = Dock(New LORRIDEX.ProductStorage)
         Assert.Contains("请添加商品", Click(s, "ButtonX6"))
         Dim msgs As String = StockIn(s, "P01", 10, 60.0, "P01", 3, 60.0, "P02", 4, 150.0)
@@ -218,7 +218,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub StockInFromTheSectionPanelFormTwin() ' job 58, ProductStorage1 (001's form, as CommodityManagement shows it)
+    Public Sub StockInFromTheSectionPanelFormTwin() ' ProductStorage1 (001's form, as CommodityManagement shows it)
         Dim s As New LORRIDEX.ProductStorage1
         F(s, "PictureBox5").Visible = False
         s.Show()    ' CommodityManagement uses ShowDialog; shown modeless here so that the answerer leaves it open
@@ -229,7 +229,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub StockStatisticsShowStockAndItsValue() ' job 59: after stock in and a sale
+    Public Sub StockStatisticsShowStockAndItsValue() ' after stock in and a sale
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
         SellAtCheckout(2)
         Dim s As LORRIDEX.PruductStat = Dock(New LORRIDEX.PruductStat)
@@ -246,7 +246,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProductSalesStatisticsSumTheDay() ' job 60
+    Public Sub ProductSalesStatisticsSumTheDay()
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0)
         SellAtCheckout(3)
         Dim s As LORRIDEX.PruductStat = Dock(New LORRIDEX.PruductStat)
@@ -258,7 +258,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub StockInDetailsListTheBills() ' job 61
+    Public Sub StockInDetailsListTheBills()
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
         Dim s As LORRIDEX.StorageDetails = Dock(New LORRIDEX.StorageDetails)
         F(s, "shangping_text").Text = "精华"
@@ -274,7 +274,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProfitAfterStockInAndCheckout() ' job 62: a paid feature; the test starts behind its check
+    Public Sub ProfitAfterStockInAndCheckout() ' a paid feature; the test starts behind its check
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0)
         SellAtCheckout(2)
         Assert.Equal(8L, CLng(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")))
@@ -289,7 +289,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub SalesSummaryGroupsByDay() ' job 63
+    Public Sub SalesSummaryGroupsByDay()
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0)
         SellAtCheckout(2)
         Dim s As LORRIDEX.SaleStat = Dock(New LORRIDEX.SaleStat)
@@ -305,7 +305,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub StockInDetailsTwinTotalsPriceTimesQuantity() ' issue 29: StorageDetails1, as CommodityManagement shows it
+    Public Sub StockInDetailsTwinTotalsPriceTimesQuantity() ' StorageDetails1, as CommodityManagement shows it
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
         Dim s As Object = ShowScreen(New LORRIDEX.StorageDetails1, admin)
         Click(s, "ButtonX1")
@@ -314,7 +314,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub ProfitTakesAReturnOffTheTotals() ' issue 29: P01 × 2 sold, one returned (its price, count, total and commission stored negative)
+    Public Sub ProfitTakesAReturnOffTheTotals() ' P01 × 2 sold, one returned (its price, count, total and commission stored negative)
         For Each d In {New With {.Id = "D1", .Count = 2}, New With {.Id = "D2", .Count = -1}}
             Db("DEAL_HISTORY").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"MEMBER_NO", 1}, {"DEAL_DATETIME", Now.ToString}})
             Db("DEAL_DETAIL").Add(New Hashtable From {{"DEAL_HISTORY_ID", d.Id}, {"PRODUCT_INFO_ID", "P01"}, {"BUY_COUNT", d.Count}, {"TOTAL_PRICE", 100.0 * d.Count},

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Issue 14: Help.exe's tips window (007 Form1) on out/Prompt.dll, and TANCHUANG.exe's reminder
+' Help.exe's tips window (007 Form1) on out/Prompt.dll, and TANCHUANG.exe's reminder
 ' controls (001 RoutineRemind, BasicRemind, as MiniWindow puts them in its panel) on a fresh
 ' MkData.mdb, with the screens their labels open (answered and closed by AnswerDialogs).
 Public Class RemindersTests

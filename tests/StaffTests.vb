@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 19 (jobs 64-79): the staff, pay and attendance screens built as MenuClick (UserControls)
+' The staff, pay and attendance screens built as MenuClick (UserControls)
 ' or PersonnelManagement (Form twins) builds them, on a fresh MkData.mdb. In the trial the paid
 ' features (YUANGONGJIANDANG, KAOQINGGUANLI, ...) stay refused: the screens are built directly and
 ' a button the check disabled is run through its handler, as once the check has passed.
@@ -69,7 +69,7 @@ Public Class StaffTests
         Assert.Equal("刘芳", F(s, "xingming").Text)
         Assert.Equal("13800000002", F(s, "tel_FIELD").Text)
         Assert.Equal(8.0, F(s, "Amount_1").Value)
-        ' Issue 38: fixed plus tiered for both commissions saves the employee.
+        ' Fixed plus tiered for both commissions saves the employee.
         F(s, "EMPLOYEE").Text = "04"
         F(s, "RadioButton7").Checked = True
         F(s, "RadioButton4").Checked = True
@@ -183,7 +183,7 @@ Public Class StaffTests
     End Sub
 
     <Fact>
-    Public Sub CheckStatisticsMonthRunsToItsLastDayAndUpdatesAsTheQueryCharges() ' issue 40
+    Public Sub CheckStatisticsMonthRunsToItsLastDayAndUpdatesAsTheQueryCharges()
         Dim c As LORRIDEX.frmCheckStatistics1 = Screen(Of LORRIDEX.frmCheckStatistics1)()
         AddAttendanceRules()
         Add("check_log", "userID", 2, "userName", "刘芳", "checkType", "指纹验证", "state", "+迟到+正常", "checkTime", New Date(Today.Year, 1, 31).ToString)
@@ -256,7 +256,7 @@ Public Class StaffTests
         Assert.Contains("修改成功", Click(r, "ButtonX2_Click")(0))
         Dim dt As DataTable = Rows("select GUIDE_NAME, AMOUNT_WAGE, OPERATOR from WAGE_REGISTRATION order by WAGE__ID")
         Assert.Equal({"张敏|3000|admin", "刘芳|3500|admin"}, dt.Rows.Cast(Of DataRow).Select(Function(x) String.Join("|", x.ItemArray)))
-        ' Issue 38: a record without dates shows the default range.
+        ' A record without dates shows the default range.
         Add("WAGE_REGISTRATION", "GUIDE_NAME", "王静", "AMOUNT_WAGE", 100.0)
         Click(r, "ProductSearch_Click")
         list.Items(2).Selected = True
@@ -300,7 +300,7 @@ Public Class StaffTests
         F(c, "yuangong_text").Text = "02"
         Click(c, "ButtonX1_Click")
         Assert.Equal({"S2"}, Column(F(c, "DataGridViewX1"), 0))
-        ' Issue 38: 扣减总次数 is deduct count (SALE_PRICE) × BUY_COUNT; a manual commission row has neither.
+        ' 扣减总次数 is deduct count (SALE_PRICE) × BUY_COUNT; a manual commission row has neither.
         Add("Service_Commission", "CHARGE_HISTORY_NO", "S4", "GUIDE_NAME", "张敏", "GUIDE_NO", "01", "Service_DATETIME", Now.ToString, "SALE_PRICE", 2.0, "BUY_COUNT", 3, "Service_Amount", 3.0)
         Add("Service_Commission", "CHARGE_HISTORY_NO", "S5", "GUIDE_NAME", "张敏", "GUIDE_NO", "01", "Service_DATETIME", Now.ToString, "Service_Amount", 5.0)
         F(c, "yuangong_text").Text = "01"
@@ -429,7 +429,7 @@ Public Class StaffTests
     End Sub
 
     <Fact>
-    Public Sub ClassMangerOpensAgainFromFrmMainWithTheSavedShifts() ' issue 29: four punches a day saved, then 班次管理 again
+    Public Sub ClassMangerOpensAgainFromFrmMainWithTheSavedShifts() ' four punches a day saved, then 班次管理 again
         Dim m As LORRIDEX.frmMain1 = Screen(Of LORRIDEX.frmMain1)(False)
         Dim c As New LORRIDEX.frmClassManger1
         c.Show()

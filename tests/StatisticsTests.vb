@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Issue 17: the member statistics screens (jobs 41-52) built as MenuClick builds them, on a fresh
+' The member statistics screens built as MenuClick builds them, on a fresh
 ' MkData.mdb holding two members, each with records 3 days ago and today (inside a week) and one
 ' 40 days ago (outside it).
 Public Class StatisticsTests
@@ -76,7 +76,7 @@ Public Class StatisticsTests
         Assert.Equal(400.0, Val(F(c, "YINGSHOU_MONEY").Text))
     End Sub
 
-    ' Issue 33.2: deleting a sale of P01 × 2 puts the 2 back on its stock of 8, in MkData.mdb and in the
+    ' Deleting a sale of P01 × 2 puts the 2 back on its stock of 8, in MkData.mdb and in the
     ' statement queued for the server (queued for a shop with its number, as BaseSet stores it).
     <Fact>
     Public Sub ConsumeStatDeletingASalePutsItsCountBackOnTheStock()
@@ -257,7 +257,7 @@ Public Class StatisticsTests
         For Each button As String In {"ButtonX4", "ButtonX3"}
             Assert.Equal(Expected("R"), ReadDialog(Sub() Click(c, button), Function(w) Ids(F(w, "DataGridViewX1"), "R")))
         Next
-        ' Issue 38: a return and an exchange line holding only their totals load, empty fields adding 0.
+        ' A return and an exchange line holding only their totals load, empty fields adding 0.
         Add("Return_Of_Goods", "Returns_Order_ID", "N", "Returns_Total", 20.0)
         Add("Replacement_Of_Goods", "Returns_Order_ID", "N", "Replacement_Total", 10.0)
         For Each box As String In {"tuihuoxiao", "tuihuoshi", "tuihuozong", "huanhuoyingshuo", "huanhuoshishuo", "huanhuozong"}

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Issues 20 and 15: the tools and system settings jobs (jobs 80-98 of jobs.md §5) and the SMS they
+' The tools and system settings screens and the SMS they
 ' send, built as MenuClick builds them (the UserControl with the operator's row as Tag, docked in a
 ' shown Form) or as the section panels do (the Form twin, caozuoyuan set, then shown), on a fresh
 ' MkData.mdb. The SMS goes to out/SmsGateway.exe (.ci/servers.sh), which keeps what it is sent in
@@ -216,7 +216,7 @@ Public Class ToolsTests
         Assert.Equal(1L, Count("TelShow"))
     End Sub
 
-    ' Issue 40: deleting one of two calls from the same number keeps the other call.
+    ' Deleting one of two calls from the same number keeps the other call.
     <Fact>
     Public Sub TelshowDeletesOnlyTheSelectedCallOfANumber()
         Admin()

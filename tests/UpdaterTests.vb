@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports Xunit
 
-' Issue 13: updater.exe (006 Form1) in out/ on a fresh MkData.mdb, against the update server
+' updater.exe (006 Form1) in out/ on a fresh MkData.mdb, against the update server
 ' replacement (stubs/UpdateServer served for update.example by out/SmsGateway.exe, .ci/servers.sh),
 ' whose Files/MkData.mdb is the schema plus MEMBER.WEIXIN_NO.
 Public Class UpdaterTests
