@@ -1,4 +1,4 @@
--- The shop server's database mksytem_manager (MariaDB), read off the code (shared/inventory/schema.md section 2).
+-- The shop server's database mksytem_manager (MariaDB), read off the code.
 -- Loaded by .ci/mariadb.sh; safe to load again (IF NOT EXISTS everywhere).
 -- The server must run with lower_case_table_names=1 (the code spells member/MEMBER/Member ...) and a non-strict sql_mode.
 -- shop_quanxian (the licence per shop) is created empty: no row for this shop, so MK.isRegUser gives the trial result.
