@@ -424,9 +424,9 @@ Public Class ToolsTests
     Public Sub CalculatorAndNotepadStartTheirStandIns()
         Dim tools As Object = Open(Of LORRIDEX.CommonTools)()
         Dim menuClick As MethodInfo = LanlaLin.GetType("LanlaLin.Module1").GetMethod("MenuClick")
-        For Each host In {New With {.Exe = "calc.exe", .Ribbon = "Calc", .Item = "jisuanqi_1"}, New With {.Exe = "notepad.exe", .Ribbon = "CNotepad", .Item = "jishiben_1"}}
-            Assert.True(Starts(host.Exe, Sub() menuClick.Invoke(Nothing, {New DevComponents.DotNetBar.ButtonItem With {.Name = host.Ribbon, .Tag = "class"}, EventArgs.Empty})))
-            Assert.True(Starts(host.Exe, Sub() Press(F(tools, host.Item))))
+        For Each standIn In {New With {.Exe = "calc.exe", .Ribbon = "Calc", .Item = "jisuanqi_1"}, New With {.Exe = "notepad.exe", .Ribbon = "CNotepad", .Item = "jishiben_1"}}
+            Assert.True(Starts(standIn.Exe, Sub() menuClick.Invoke(Nothing, {New DevComponents.DotNetBar.ButtonItem With {.Name = standIn.Ribbon, .Tag = "class"}, EventArgs.Empty})))
+            Assert.True(Starts(standIn.Exe, Sub() Press(F(tools, standIn.Item))))
         Next
     End Sub
 
