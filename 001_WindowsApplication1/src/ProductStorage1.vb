@@ -98,7 +98,7 @@ Public Class ProductStorage1
             Next
             ffhs = Nothing
         Else
-            MsgBox("    请添加商品！   ", 64, "入库提醒")
+            MsgBox("    请添加商品！   ", MsgBoxStyle.Information, "入库提醒")
             Exit Sub
         End If
         Dim shps As New DataTable
@@ -135,7 +135,7 @@ Public Class ProductStorage1
         bfs.Add("REMARKS", Me.PRODUCT_DJ.Text)
         mybf.Add(bfs)
         Me.AddSQL("RecordStorage", bfs, "")
-        MsgBox("    商品(" & Me.shangping.Text & ")入库成功！" & vbCrLf & vbCrLf & "    点击【确定】后，可以继续添加商品入库信息！   ", 64, "商品入库")
+        MsgBox("    商品(" & Me.shangping.Text & ")入库成功！" & vbCrLf & vbCrLf & "    点击【确定】后，可以继续添加商品入库信息！   ", MsgBoxStyle.Information, "商品入库")
         DataGridViewX1.Rows.Clear()
         ' A new number is taken only after saving. Every line added since the previous save
         ' carries the old number, which matches the header just written.
@@ -219,17 +219,17 @@ Public Class ProductStorage1
 
     Private Sub ButtonX8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX8.Click
         If shangping.Text.Trim.Length = 0 Then
-            MsgBox("    请选择商品！   ", 64, "入库提醒")
+            MsgBox("    请选择商品！   ", MsgBoxStyle.Information, "入库提醒")
             shangping.Focus()
             Exit Sub
         End If
         If checkname(ProductNoBox.Text.Trim) Then
-            MsgBox("    添加商品重复,请重新选择！   ", 64, "错误提示")
+            MsgBox("    添加商品重复,请重新选择！   ", MsgBoxStyle.Information, "错误提示")
             Exit Sub
         End If
         '判断出库单中添加的数量是否超出库存数
         If Math.Sign(Me.STOCK_NUM.Value) < 0 AndAlso Math.Abs(Me.STOCK_NUM.Value) > Me.STOCK_NUM1.Value Then
-            MsgBox("    对不起，您输入的扣减商品数量超出库存范围！   ", 64, "错误提醒！")
+            MsgBox("    对不起，您输入的扣减商品数量超出库存范围！   ", MsgBoxStyle.Information, "错误提醒！")
             Me.STOCK_NUM.Value = 0
             Exit Sub
         End If
@@ -240,7 +240,7 @@ Public Class ProductStorage1
         If DataGridViewX1.SelectedRows.Count > 0 Then
             DataGridViewX1.Rows.Remove(DataGridViewX1.SelectedRows(0))
         Else
-            MsgBox("    没有要删除的项！   ", 64, "删除提醒")
+            MsgBox("    没有要删除的项！   ", MsgBoxStyle.Information, "删除提醒")
             Exit Sub
         End If
     End Sub
