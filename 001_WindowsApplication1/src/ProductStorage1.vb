@@ -61,8 +61,8 @@ Public Class ProductStorage1
     ''' </summary>
     Public Function checkname(ByVal productid As String) As Boolean
         Dim bl As Boolean = False
-        For Each cell As DataGridViewRow In DataGridViewX1.Rows
-            If productid = cell.Cells(1).Value Then
+        For Each row As DataGridViewRow In DataGridViewX1.Rows
+            If productid = row.Cells(1).Value Then
                 bl = True
                 Exit For
             End If
@@ -81,16 +81,16 @@ Public Class ProductStorage1
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Dim ffhs As Hashtable
         If DataGridViewX1.Rows.Count > 0 Then
-            For Each cell As DataGridViewRow In DataGridViewX1.Rows   '保存入库商品信息
+            For Each row As DataGridViewRow In DataGridViewX1.Rows   '保存入库商品信息
                 ffhs = New Hashtable
-                ffhs.Add("NO_SINGEL_STORAGE", cell.Cells(0).Value)
-                ffhs.Add("STORAGE_NO", cell.Cells(1).Value)
-                ffhs.Add("GOODS_NAME", cell.Cells(2).Value)
-                ffhs.Add("GOODS_CATEGORIES", cell.Cells(3).Value)
-                ffhs.Add("STORAGE_PRICE", cell.Cells(4).Value)
-                ffhs.Add("STORAGE_UNITS", cell.Cells(5).Value)
-                ffhs.Add("GOODS_QUANTITY", cell.Cells(6).Value)
-                ffhs.Add("Purchase_PRICE", cell.Cells(7).Value)
+                ffhs.Add("NO_SINGEL_STORAGE", row.Cells(0).Value)
+                ffhs.Add("STORAGE_NO", row.Cells(1).Value)
+                ffhs.Add("GOODS_NAME", row.Cells(2).Value)
+                ffhs.Add("GOODS_CATEGORIES", row.Cells(3).Value)
+                ffhs.Add("STORAGE_PRICE", row.Cells(4).Value)
+                ffhs.Add("STORAGE_UNITS", row.Cells(5).Value)
+                ffhs.Add("GOODS_QUANTITY", row.Cells(6).Value)
+                ffhs.Add("Purchase_PRICE", row.Cells(7).Value)
                 ' The local insert runs before AddSQL, because AddSQL adds office keys to the same
                 ' hashtable and those keys must not reach the local table.
                 myff.Add(ffhs)
@@ -104,19 +104,19 @@ Public Class ProductStorage1
         Dim shps As New DataTable
         Dim pis As Hashtable
         If DataGridViewX1.Rows.Count > 0 Then
-            For Each cell As DataGridViewRow In DataGridViewX1.Rows
+            For Each row As DataGridViewRow In DataGridViewX1.Rows
                 ' Single quotes are doubled so a product number containing an apostrophe cannot
                 ' break the filter. Rows(0) assumes the product still exists locally.
-                shps = mypi.Find("", "PRODUCT_NO ='" & Replace(CStr(cell.Cells(1).Value), "'", "''") & "'", "")
+                shps = mypi.Find("", "PRODUCT_NO ='" & Replace(CStr(row.Cells(1).Value), "'", "''") & "'", "")
                 pis = New Hashtable
                 ' The line quantity is added to the stored stock, so a negative quantity reduces
                 ' it. For example, stock 10 with a line of -3 saves 7. The line's purchase price
                 ' replaces the stored one.
-                Dim stockn As Integer = cell.Cells(6).Value + shps.Rows(0)("STOCK_NUM")
-                Dim dj As Double = cell.Cells(7).Value
+                Dim stockn As Integer = row.Cells(6).Value + shps.Rows(0)("STOCK_NUM")
+                Dim dj As Double = row.Cells(7).Value
                 pis.Add("STOCK_NUM", stockn)
                 pis.Add("Purchase_PRICE", dj)
-                mypi.Update(pis, "PRODUCT_NO ='" & Replace(CStr(cell.Cells(1).Value), "'", "''") & "'")
+                mypi.Update(pis, "PRODUCT_NO ='" & Replace(CStr(row.Cells(1).Value), "'", "''") & "'")
                 Me.AddSQL("PRODUCT_INFO", pis, "")
             Next
             pis = Nothing
