@@ -119,7 +119,7 @@ Public Class CEvent1
         Me.ListViewEx1.Items.Clear()
         For i = 0 To da.Rows.Count - 1
             lvi = New ListViewItem
-            lvi.Text = da.Rows(i)("TITLE".ToString)
+            lvi.Text = da.Rows(i)("TITLE")
             lvi.SubItems.Add(da.Rows(i)("CONTENT").ToString)
             lvi.SubItems.Add(da.Rows(i)("ALERT_DATE").ToString)
             lvi.SubItems.Add(da.Rows(i)("EVENT_STATUS").ToString)

@@ -53,7 +53,7 @@ Public Class MemberReservation1
         ListViewEx1.Items.Clear()
         For dtCount = 0 To dt.Rows.Count - 1
             mylistItem = New ListViewItem
-            mylistItem.Text = dt.Rows(dtCount)("MEMBER_NAME".ToString)
+            mylistItem.Text = dt.Rows(dtCount)("MEMBER_NAME")
             mylistItem.SubItems.Add(dt.Rows(dtCount)("MOBILE_NO").ToString)
             mylistItem.SubItems.Add(dt.Rows(dtCount)("ALERT_DATE").ToString)
             mylistItem.Tag = dt.Rows(dtCount)
@@ -319,7 +319,7 @@ Public Class MemberReservation1
         ListViewEx1.Items.Clear()
         For dtCount = 0 To dt.Rows.Count - 1
             mylistItem = New ListViewItem
-            mylistItem.Text = dt.Rows(dtCount)("MEMBER_NAME".ToString)
+            mylistItem.Text = dt.Rows(dtCount)("MEMBER_NAME")
             mylistItem.SubItems.Add(dt.Rows(dtCount)("MOBILE_NO").ToString)
             mylistItem.SubItems.Add(dt.Rows(dtCount)("ALERT_DATE").ToString)
             mylistItem.Tag = dt.Rows(dtCount)
