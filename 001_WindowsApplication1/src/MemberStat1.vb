@@ -39,8 +39,8 @@ Partial Public Class MemberStat1
 
   
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' 655360 is AW_BLEND (524288) + AW_ACTIVATE (131072), so the window fades in over 200 ms.
-        AnimateWindow(Me.Handle, 200, 655360)
+        ' The window fades in over 200 ms.
+        AnimateWindow(Me.Handle, 200, AW_BLEND Or AW_ACTIVATE)
         Me.UpdateStyles()
         ' The connection is opened once here and stays open for the form's life; Disposed closes
         ' it.
@@ -265,8 +265,7 @@ Partial Public Class MemberStat1
 #Region "窗体关闭事件"
     Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
 
-        ' 589824 is AW_BLEND (524288) + AW_HIDE (65536).
-        AnimateWindow(Me.Handle, 100, 589824) '淡出
+        AnimateWindow(Me.Handle, 100, AW_BLEND Or AW_HIDE) '淡出
         Me.Close()
     End Sub
     Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
