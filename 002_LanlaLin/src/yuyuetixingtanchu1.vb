@@ -2,15 +2,14 @@ Option Explicit On
 Public Class yuyuetixingtanchu1
     Dim mydb As New CallaFen.CallaFen(OleConn, "Member_Reservation")
     Private Sub yuyuetixingtanchu_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        If OleConn.State = 1 Then
+        If OleConn.State = ConnectionState.Open Then
             OleConn.Close()
         End If
     End Sub
 
     Private Sub yuyuetixingtanchu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' 0 is ConnectionState.Closed. Only a closed connection is reopened here; any other state
-        ' is left as it is.
-        If OleConn.State = 0 Then
+        ' Only a closed connection is reopened here; any other state is left as it is.
+        If OleConn.State = ConnectionState.Closed Then
             OleConn.Open()
         End If
         yytx1()
