@@ -24,18 +24,18 @@ Public Class yuyuetixingtanchu1
         Dim item1 As String = ""
         Dim dataRow As Data.DataRow
         Dim row As DataGridViewRow
-        Dim life As Integer = 0
+        Dim rowIndex As Integer = 0
         datatable = LORRIDEX.MK.GetExpireyuyue
         For Each dataRow In datatable.Rows
 
             ' Both bounds are exclusive. At 09:00, a 12:59 appointment is listed, but 09:00 and
             ' 13:00 are not. CDate throws on a null or unparseable ALERT_DATE.
             If CDate(dataRow("ALERT_DATE")) < Now.AddMinutes(240) And CDate(dataRow("ALERT_DATE")) > Now Then
-                item1 = item1 + "   " + CStr(life) + "、" + dataRow("MEMBER_NAME").ToString + vbCrLf
+                item1 = item1 + "   " + CStr(rowIndex) + "、" + dataRow("MEMBER_NAME").ToString + vbCrLf
                 Me.DataGridViewX1.Rows.Add()
-                ' life equals the index of the row just added only while the grid starts empty and
+                ' rowIndex equals the index of the row just added only while the grid starts empty and
                 ' AllowUserToAddRows stays False.
-                row = Me.DataGridViewX1.Rows(life)
+                row = Me.DataGridViewX1.Rows(rowIndex)
                 ' Cell indexes follow the designer's column order, so reordering the columns
                 ' requires changing these.
                 row.Cells(0).Value = dataRow("MEMBER_NO").ToString
@@ -47,7 +47,7 @@ Public Class yuyuetixingtanchu1
                 row.Cells(6).Value = dataRow("OPERATOR_ID").ToString
                 row.Cells(7).Value = dataRow("PRODUCT_NAME").ToString
                 row.Cells(8).Value = dataRow("COMMENT").ToString
-                life = life + 1
+                rowIndex = rowIndex + 1
             End If
         Next
 
