@@ -259,7 +259,7 @@ Public Class Form1
         For Each s As String In FileNames
             Currfile = s
             count += 1
-            If getFileExName(s).ToLower <> "mdb".ToLower Then
+            If getFileExName(s).ToLower <> "mdb" Then
                 File.Copy(ResolveInside(LocalPath, s), ResolveInside(CurrPath, s), True)
             End If
             Invoke(New dChangeTitle(AddressOf ChangeText), Label1, "正在更新" + s, "")
