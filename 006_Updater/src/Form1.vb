@@ -27,14 +27,14 @@ Public Class Form1
         Label3.Visible = True
         Label4.Visible = False
     End Sub
-    Public Function UpdateTable(ByVal TableName1 As String, ByVal TableName2 As String) As Boolean
+    Public Function UpdateTable(ByVal FromDbFile As String, ByVal ToDbFile As String) As Boolean
         Dim FromConn As ADODB.Connection = Nothing    '声明一个Connection，用于连接源数据库
         Dim ToConn As ADODB.Connection = Nothing
         Try
             Dim FromConnString As String
-            FromConnString = CreateConnString(TableName1)    '创建源数据库字符串
+            FromConnString = CreateConnString(FromDbFile)    '创建源数据库字符串
             Dim ToConnString As String
-            ToConnString = CreateConnString(TableName2)     '创建目标数据库字符串
+            ToConnString = CreateConnString(ToDbFile)     '创建目标数据库字符串
             FromConn = New ADODB.Connection    '实例化一个Connection，用于连接源数据库
             FromConn.ConnectionString = FromConnString      '设置连接数据库的字符串
             FromConn.Open()      '打开源数据库
@@ -126,9 +126,9 @@ Public Class Form1
         Next view
         Return False
     End Function  '创建连接字符串
-    Public Function CreateConnString(ByVal TableName As String) As String
+    Public Function CreateConnString(ByVal DbFile As String) As String
         Dim ConnString As String  '声明连接字符串
-        ConnString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TableName & ";Jet OLEDB:Engine Type=5"     '设置连接字符串
+        ConnString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DbFile & ";Jet OLEDB:Engine Type=5"     '设置连接字符串
         Return ConnString    '返回连接字符串
     End Function
 
