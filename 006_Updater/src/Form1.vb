@@ -325,21 +325,15 @@ Public Class Form1
 
 
     Public Function FindLocalVerFile() As Boolean '查找本地版本文件是否存在
-        Dim l As Boolean
-        l = File.Exists(CurrPath & "\LocalVer.ini")
-        Return l
+        Return File.Exists(CurrPath & "\LocalVer.ini")
     End Function
 
     Public Function FindServerVerFile() As Boolean '查找服务版本文件是否存在
-        Dim l As Boolean
-        l = File.Exists(CurrPath & "\ServerVer.ini")
-        Return l
+        Return File.Exists(CurrPath & "\ServerVer.ini")
     End Function
 
     Public Function FindUpdate() As Boolean '查找更新目录
-        Dim l As Boolean
-        l = Directory.Exists(LocalPath)
-        Return l
+        Return Directory.Exists(LocalPath)
     End Function
 
     Public Sub DeleteDirectory(ByVal Path As String) '删除更新目录
