@@ -75,19 +75,19 @@ Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Visible = True
         NotifyIcon1.ContextMenuStrip = ContextMenuStrip1
-        Dim myMember As DataRow
+        Dim sysInfoRow As DataRow
         Dim mycb As New CallaFen.CallaFen(OleConn, "sys_info")
         ' sys_info must hold at least one row. Its fields are converted to Boolean, so a DBNull
         ' flag throws.
-        myMember = mycb.Find("", "", "").Rows(0)
-        ShuJuGengXin.Checked = myMember("Is_updata")
-        LaiDianTanPin.Checked = myMember("Is_AutoFrom")
-        ZuiDiKuCun.Checked = myMember("Is_STOCK")
-        ShengRiTiXing.Checked = myMember("Is_Birthday")
-        ShiJIanTiXin.Checked = myMember("Is_Event")
-        ShuJuBeiFen.Checked = myMember("Is_Bark")
-        ZaiXianShenJi.Checked = myMember("Is_OnLine")
-        huiyuanyuyuetixing.Checked = myMember("Is_Reservation")
+        sysInfoRow = mycb.Find("", "", "").Rows(0)
+        ShuJuGengXin.Checked = sysInfoRow("Is_updata")
+        LaiDianTanPin.Checked = sysInfoRow("Is_AutoFrom")
+        ZuiDiKuCun.Checked = sysInfoRow("Is_STOCK")
+        ShengRiTiXing.Checked = sysInfoRow("Is_Birthday")
+        ShiJIanTiXin.Checked = sysInfoRow("Is_Event")
+        ShuJuBeiFen.Checked = sysInfoRow("Is_Bark")
+        ZaiXianShenJi.Checked = sysInfoRow("Is_OnLine")
+        huiyuanyuyuetixing.Checked = sysInfoRow("Is_Reservation")
         mycb = Nothing
     End Sub
 
