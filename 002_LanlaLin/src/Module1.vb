@@ -189,29 +189,29 @@ Module Module1
     ''' <summary>
     ''' Stores the tab that MenuClick should open in place of the clicked one.
     ''' </summary>
-    Public Function qiehuan_chuangkou1(ByVal Num As String) As String
-        ckqh = Num
-        ckqh1 = Num
+    Public Function qiehuan_chuangkou1(ByVal pageName As String) As String
+        ckqh = pageName
+        ckqh1 = pageName
         Return ckqh
     End Function
     ''' <summary>
     ''' Maps tab button names to section names. Unknown names give "".
     ''' </summary>
-    Public Function anniu_qiehuan(ByVal Num As String) As String
+    Public Function anniu_qiehuan(ByVal buttonName As String) As String
         Dim qiehuanmingn As String = ""
-        If Num = "shouye_1" Then
+        If buttonName = "shouye_1" Then
             qiehuanmingn = "SystemHome"
-        ElseIf Num = "huiyuan_guanli" Then
+        ElseIf buttonName = "huiyuan_guanli" Then
             qiehuanmingn = "MemberManagement"
-        ElseIf Num = "shangping_guanli" Then
+        ElseIf buttonName = "shangping_guanli" Then
             qiehuanmingn = "CommodityManagement"
-        ElseIf Num = "renshi_guanli" Then
+        ElseIf buttonName = "renshi_guanli" Then
             qiehuanmingn = "PersonnelManagement"
-        ElseIf Num = "caiwu_guanli" Then
+        ElseIf buttonName = "caiwu_guanli" Then
             qiehuanmingn = "FinancialManagement"
-        ElseIf Num = "changyong_gongju" Then
+        ElseIf buttonName = "changyong_gongju" Then
             qiehuanmingn = "CommonTools"
-        ElseIf Num = "xitong_shezhi" Then
+        ElseIf buttonName = "xitong_shezhi" Then
             qiehuanmingn = "SystemSettings"
         End If
         Return qiehuanmingn
