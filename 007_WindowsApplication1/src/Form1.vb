@@ -45,8 +45,8 @@ Public Class Form1
             Dim SbText As String = File.ReadAllText(sPath, System.Text.Encoding.GetEncoding("gb2312"))
             ' The header line written by tianjia and cc is 15 characters plus CrLf, 17 in all, so
             ' the help text starts at character 18.
-            Dim aa As String = Mid(SbText, 18, Len(SbText))
-            RichTextBox1.Text = aa
+            Dim helpText As String = Mid(SbText, 18, Len(SbText))
+            RichTextBox1.Text = helpText
         Catch ex As Exception
             bangzhuCuowu = True
             MsgBox("    对不起，没有找到程序帮助文件！   ", MsgBoxStyle.Information, "帮助文件错误")
