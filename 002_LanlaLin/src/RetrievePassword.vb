@@ -62,7 +62,6 @@ Public Class RetrievePassword
     End Sub
 
     Function chazhao() As DataTable
-        Dim dt As DataTable = mysa.Find("ADMIN_ID", "", "")
-        Return dt
+        Return mysa.Find("ADMIN_ID", "", "")
     End Function
 End Class
