@@ -190,9 +190,7 @@ Public Class ProductStorage1
     ''' 7 and millisecond 30 contribute "090507030".
     ''' </summary>
     Public Function CreateFormNo() As String
-        Dim returnStr As String
-        returnStr = Now.ToString("yyyyMMddHHmmssfff")
-        Return returnStr
+        Return Now.ToString("yyyyMMddHHmmssfff")
     End Function
 
 
