@@ -18,8 +18,6 @@ Public Class Cini
     End Function
 
     Public Function WriteINI(ByVal Section As String, ByVal AppName As String, ByVal WriteString As String, ByVal FileName As String) As Long
-        Dim iRet As Long
-        iRet = WritePrivateProfileString(Section, AppName, WriteString, FileName)
-        Return iRet
+        Return WritePrivateProfileString(Section, AppName, WriteString, FileName)
     End Function
 End Class
