@@ -41,7 +41,7 @@ Public Class RoutineRemind
     For i = 0 To dt.Rows.Count - 1
       lvitem = New ListViewItem '创建新的项目
       lvitem.Text = dt.Rows(i).Item("MEMBER_ID")
-      lvitem.SubItems.Add(dt.Rows(i).Item("MEMBER_NAME")).ToString() '访客姓名
+      lvitem.SubItems.Add(dt.Rows(i).Item("MEMBER_NAME")) '访客姓名
       If dt.Rows(i).Item("SEX").ToString = "0" Then
         lvitem.SubItems.Add("男")
       ElseIf dt.Rows(i).Item("SEX").ToString = "1" Then
@@ -54,9 +54,9 @@ Public Class RoutineRemind
       ' A null Calendar_Judgment reads as "" here, so it shows the solar date just like "0". Any
       ' other value shows the lunar text.
       If dt.Rows(i).Item("Calendar_Judgment").ToString = "0" Or dt.Rows(i).Item("Calendar_Judgment").ToString = "" Then
-        lvitem.SubItems.Add(dt.Rows(i).Item("BIRTHDAY_YEAR")).ToString() '生日
+        lvitem.SubItems.Add(dt.Rows(i).Item("BIRTHDAY_YEAR")) '生日
       Else
-        lvitem.SubItems.Add(dt.Rows(i).Item("Lunar_Calendar")).ToString() '生日
+        lvitem.SubItems.Add(dt.Rows(i).Item("Lunar_Calendar")) '生日
       End If
 
 
@@ -95,9 +95,9 @@ Public Class RoutineRemind
     For i = 0 To dt.Rows.Count - 1
       lvitem = New ListViewItem '创建新的项目
       lvitem.Text = dt.Rows(i).Item("TITLE").ToString
-      lvitem.SubItems.Add(dt.Rows(i).Item("CONTENT")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("ALERT_DATE")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("EVENT_STATUS")).ToString()
+      lvitem.SubItems.Add(dt.Rows(i).Item("CONTENT"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("ALERT_DATE"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("EVENT_STATUS"))
       lvitem.Tag = dt.Rows(i)
       ListViewEx1.Items.Add(lvitem)
     Next
@@ -122,12 +122,12 @@ Public Class RoutineRemind
     For i = 0 To dt.Rows.Count - 1
       lvitem = New ListViewItem '创建新的项目
       lvitem.Text = dt.Rows(i).Item("MEMBER_NAME").ToString
-      lvitem.SubItems.Add(dt.Rows(i).Item("MOBILE_NO")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("PRODUCT_NAME")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("GUIDE_NAME")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("ALERT_DATE")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("EVENT_STATUS")).ToString()
-      lvitem.SubItems.Add(dt.Rows(i).Item("COMMENT")).ToString()
+      lvitem.SubItems.Add(dt.Rows(i).Item("MOBILE_NO"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("PRODUCT_NAME"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("GUIDE_NAME"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("ALERT_DATE"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("EVENT_STATUS"))
+      lvitem.SubItems.Add(dt.Rows(i).Item("COMMENT"))
       lvitem.Tag = dt.Rows(i)
       ListViewEx3.Items.Add(lvitem)
     Next
