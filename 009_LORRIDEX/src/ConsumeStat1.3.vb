@@ -1,4 +1,0 @@
-Partial Public Class ConsumeStat1
-    Inherits System.Windows.Forms.Form
-
-End Class
