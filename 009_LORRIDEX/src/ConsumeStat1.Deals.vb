@@ -19,7 +19,7 @@ Partial Public Class ConsumeStat1
     End Sub
 
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AnimateWindow(Me.Handle, 200, &HA0000)
+        AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)
         Me.UpdateStyles()
         ' The connection stays open for the form's lifetime, because the list and picker queries
         ' below run on it.
