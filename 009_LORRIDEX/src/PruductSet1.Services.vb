@@ -228,7 +228,7 @@ Partial Public Class PruductSet1
     ''' </summary>
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click, PictureBox4.Click
         'AW_HIDE Or AW_BLEND
-        AnimateWindow(Me.Handle, 100, &H10000 Or &H80000)
+        AnimateWindow(Me.Handle, 100, AW_HIDE Or AW_BLEND)
         Me.Close()
     End Sub
 
