@@ -375,8 +375,8 @@ Partial Public Class Staff1
 
     '退出
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click, PictureBox4.Click
-        ' 0x90000 is AW_HIDE combined with AW_BLEND, a 100 ms fade-out before the form closes.
-        AnimateWindow(Me.Handle, 100, &H90000)
+        ' AW_HIDE combined with AW_BLEND, a 100 ms fade-out before the form closes.
+        AnimateWindow(Me.Handle, 100, AW_HIDE Or AW_BLEND)
         Me.Close()
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class Staff1
     End Sub
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Fades the window in over 200 milliseconds while activating it.
-        AnimateWindow(Me.Handle, 200, &H80000 Or &H20000)
+        AnimateWindow(Me.Handle, 200, AW_BLEND Or AW_ACTIVATE)
         Me.UpdateStyles()
 
         ' Opens only when closed, so the load does not fail on a connection that is already open;
