@@ -41,7 +41,7 @@ Partial Public Class frmCheckStatistics
             cbo_Names.Items.Add("全部用户")
             For i2 = 0 To table.Rows.Count - 1
 
-                Me.cbo_Names.Items.Add(CStr(table.Rows(i2)(0).ToString))
+                Me.cbo_Names.Items.Add(table.Rows(i2)(0).ToString)
             Next
         End If
     End Sub

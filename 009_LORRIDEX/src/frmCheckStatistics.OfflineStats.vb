@@ -33,7 +33,7 @@ Partial Public Class frmCheckStatistics
                 date_End = Convert.ToDateTime(str_date_E).Date
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         If rdo_SEndDate.Checked = True Then

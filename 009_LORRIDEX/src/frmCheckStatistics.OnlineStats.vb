@@ -48,7 +48,7 @@ Partial Public Class frmCheckStatistics
                 dateEndValue = Convert.ToDateTime(DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim() & "-" & DateTime.DaysInMonth(DateTime.Now.Year, Convert.ToInt32(Me.cbo_Months.Text.Trim()))).Date
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -97,7 +97,7 @@ Partial Public Class frmCheckStatistics
                 baudValue = Convert.ToInt32(rkl.GetValue("baudValue"))
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         'get checklog
@@ -1140,7 +1140,7 @@ Partial Public Class frmCheckStatistics
             Me.tssl_info.Text = "就绪"
             Me.StatusStrip1.Refresh()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.ToolStripProgressBar1.Visible = False
             Me.tssl_MoneryTotal.Text = "0000"
             Me.tssl_info.Text = "就绪"
