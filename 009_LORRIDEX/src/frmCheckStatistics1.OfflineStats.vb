@@ -51,7 +51,7 @@ Partial Public Class frmCheckStatistics1
                 EndTime = Convert.ToDateTime(sqlEnd).Date
             End If
         Catch ex
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         ' A date range whose start is after its end stops the run before any check_log row is

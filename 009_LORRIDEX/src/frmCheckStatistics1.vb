@@ -43,7 +43,7 @@ Partial Public Class frmCheckStatistics1
                 enddDate = Convert.ToDateTime(endStr).Date
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
         ' Both ends are taken as dates only, so the time shown on the pickers plays no part. A
@@ -92,7 +92,7 @@ Partial Public Class frmCheckStatistics1
                 baudValue = Convert.ToInt32(Key.GetValue("baudValue"))
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
 
@@ -1268,7 +1268,7 @@ Partial Public Class frmCheckStatistics1
             StatusStrip1.Refresh()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             tssl_MoneryTotal.Text = "0000"
             tssl_info.Text = "就绪"
             StatusStrip1.Refresh()
