@@ -50,7 +50,7 @@ Partial Public Class PruductSet
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Dim productInfoId As Long
         ' Delete is refused when the id box is empty or does not parse as a Long.
-        If PRODUCT_INFO_ID.Text.ToString() = "" OrElse Not Long.TryParse(PRODUCT_INFO_ID.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, productInfoId) Then
+        If PRODUCT_INFO_ID.Text = "" OrElse Not Long.TryParse(PRODUCT_INFO_ID.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, productInfoId) Then
             MsgBox("    请请选择要删除的产品！   ", MsgBoxStyle.Information, "商品管理")
         Else
             If MsgBox("    您确定要删除该商品！   ", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "商品管理") = MsgBoxResult.Ok Then

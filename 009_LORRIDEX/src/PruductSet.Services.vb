@@ -64,7 +64,7 @@ Partial Public Class PruductSet
 
     Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX11.Click
 
-        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+        If PRODUCT_INFO_ID2.Text = "" Then
             MsgBox("    请选择要修改的服务！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "服务管理")
             Exit Sub
         End If
@@ -117,7 +117,7 @@ Partial Public Class PruductSet
 
         ' An empty id would leave the delete condition without a value, so nothing is sent until a
         ' service is selected.
-        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+        If PRODUCT_INFO_ID2.Text = "" Then
             MsgBox("    请请选择要删除的服务！   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "服务管理")
             Exit Sub
         End If
