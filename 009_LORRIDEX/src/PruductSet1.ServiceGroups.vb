@@ -95,7 +95,7 @@ Partial Public Class PruductSet1
     End Sub
 
     Private Sub ButtonX6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
-        If PRODUCT_INFO_ID.Text.ToString = "" Then
+        If PRODUCT_INFO_ID.Text = "" Then
             MsgBox("    请请选择要删除的产品！   ", MsgBoxStyle.Information, "商品管理")
             Exit Sub
         End If

@@ -84,7 +84,7 @@ Partial Public Class PruductSet1
 
     End Sub
     Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX11.Click
-        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+        If PRODUCT_INFO_ID2.Text = "" Then
             MsgBox("    请选择要修改的服务！   ", MsgBoxStyle.Information, "服务管理")
             Exit Sub
         End If
@@ -141,7 +141,7 @@ Partial Public Class PruductSet1
 
     Private Sub ButtonX10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX10.Click
         ' An ID appears here only after a list row has been selected.
-        If PRODUCT_INFO_ID2.Text.ToString = "" Then
+        If PRODUCT_INFO_ID2.Text = "" Then
             MsgBox("    请请选择要删除的服务！   ", MsgBoxStyle.Information, "服务管理")
             Exit Sub
         End If
