@@ -114,16 +114,12 @@ Partial Public Class ConsumeStat
         If PRODUCT_GROUP_ID2.Items.Count > 0 Then PRODUCT_GROUP_ID2.SelectedIndex = 0
     End Sub
     Function GetProductClass() As DataTable
-        Dim mydt2 As DataTable
         ' Product groups are the rows whose GROUP_Type is '商品'. GetServerClass uses '服务' for
         ' service groups.
-        mydt2 = mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return mydt2
+        Return mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
     Function GetServerClass() As DataTable
-        Dim mydt2 As DataTable
-        mydt2 = mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return mydt2
+        Return mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
 
     ''' <summary>
