@@ -130,15 +130,11 @@ Partial Public Class ConsumeStat1
 
     End Sub
     Public Function GetProductClass() As DataTable
-        Dim dt As DataTable
-        dt = mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return dt
+        Return mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
 
     Public Function GetServerClass() As DataTable
-        Dim dt As DataTable
-        dt = mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return dt
+        Return mytt.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
 
     ''' <summary>
