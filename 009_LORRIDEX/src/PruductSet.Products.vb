@@ -28,15 +28,11 @@ Partial Public Class PruductSet
     End Sub
 
     Public Function GetProductClass() As DataTable
-        Dim TmpTable As DataTable
-        TmpTable = mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return TmpTable
+        Return mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
 
     Public Function GetServerClass() As DataTable
-        Dim TmpTable As DataTable
-        TmpTable = mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return TmpTable
+        Return mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
 
     Public Function GetProductClassName(ByVal ProductClassID As Integer) As String
