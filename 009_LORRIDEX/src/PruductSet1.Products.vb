@@ -49,12 +49,10 @@ Partial Public Class PruductSet1
     ''' </summary>
     Public Function GetProductClass() As DataTable
         ' Products and services share one category table and are told apart by GROUP_Type.
-        Dim Tab = mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
-        Return Tab
+        Return mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='商品'", "")
     End Function
     Public Function GetServerClass() As DataTable
-        Dim Tab = mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return Tab
+        Return mydb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
 
     ''' <summary>
