@@ -91,10 +91,10 @@ Partial Public Class ConsumeStat
         ' code reading Tag has to skip it.
         PRODUCT_GROUP_ID.Items.Add("全部")
         For Each row As DataRow In ProductClass.Rows
-            Dim ci_pc_STORAGE_WAY As New DevComponents.Editors.ComboItem
-            ci_pc_STORAGE_WAY.Text = CType(row("GROUP_NAME"), String)
-            ci_pc_STORAGE_WAY.Tag = row("PRODUCT_GROUP_ID")
-            PRODUCT_GROUP_ID.Items.Add(ci_pc_STORAGE_WAY)
+            Dim groupItem As New DevComponents.Editors.ComboItem
+            groupItem.Text = CType(row("GROUP_NAME"), String)
+            groupItem.Tag = row("PRODUCT_GROUP_ID")
+            PRODUCT_GROUP_ID.Items.Add(groupItem)
         Next
         ' The count is at least 1 after "全部" is added, so the first item is always selected.
         If PRODUCT_GROUP_ID.Items.Count > 0 Then PRODUCT_GROUP_ID.SelectedIndex = 0
@@ -106,10 +106,10 @@ Partial Public Class ConsumeStat
         PRODUCT_GROUP_ID2.Items.Clear()
         PRODUCT_GROUP_ID2.Items.Add("全部")
         For Each row As DataRow In ProductClass.Rows
-            Dim ci_pc_STORAGE_WAY As New DevComponents.Editors.ComboItem
-            ci_pc_STORAGE_WAY.Text = CType(row("GROUP_NAME"), String)
-            ci_pc_STORAGE_WAY.Tag = row("PRODUCT_GROUP_ID")
-            PRODUCT_GROUP_ID2.Items.Add(ci_pc_STORAGE_WAY)
+            Dim groupItem As New DevComponents.Editors.ComboItem
+            groupItem.Text = CType(row("GROUP_NAME"), String)
+            groupItem.Tag = row("PRODUCT_GROUP_ID")
+            PRODUCT_GROUP_ID2.Items.Add(groupItem)
         Next
         If PRODUCT_GROUP_ID2.Items.Count > 0 Then PRODUCT_GROUP_ID2.SelectedIndex = 0
     End Sub
@@ -171,18 +171,18 @@ Partial Public Class ConsumeStat
         ' into doing nothing.
         Try
             If DataGridViewX1.Columns.Count > 0 Then
-                Dim kahao As String = DataGridViewX1.SelectedRows(0).Cells(0).Value '订单号
-                xiaofeiminxi(kahao)
+                Dim orderno As String = DataGridViewX1.SelectedRows(0).Cells(0).Value '订单号
+                xiaofeiminxi(orderno)
             End If
         Catch ex As Exception
 
         End Try
     End Sub
-    Public Sub xiaofeiminxi(ByVal kahao As String)
+    Public Sub xiaofeiminxi(ByVal orderno As String)
         Dim dt6 As New DataTable
         Dim jilu As String
         ' A Nothing order number becomes an empty filter value, and embedded quotes are doubled.
-        jilu = "DEAL_HISTORY_ID='" & If(kahao, "").Replace("'", "''") & "'"
+        jilu = "DEAL_HISTORY_ID='" & If(orderno, "").Replace("'", "''") & "'"
         dt6 = mybb.Find("", jilu, "")
         DataGridViewX4.Rows.Clear()
         For i As Integer = 0 To dt6.Rows.Count - 1
@@ -255,7 +255,7 @@ Partial Public Class ConsumeStat
                     Dim dtmx As New DataTable
                     Dim dtsc As New DataTable
                     Dim ponits As New DataTable
-                    Dim dtstock As New DataTable
+                    Dim dtreferral As New DataTable
                     Dim dt6 As New DataTable
 
                     ' This loop only checks, and it runs before anything is changed. If any item's
@@ -304,8 +304,8 @@ Partial Public Class ConsumeStat
                         DeleteSQL("Points_Referral_Summary", "Order_No='" & orderno & "'", "")
                     End If
 
-                    dtstock = referralPoints.Find("", "Order_No='" & orderno & "'", "")
-                    If dtstock.Rows.Count > 0 Then
+                    dtreferral = referralPoints.Find("", "Order_No='" & orderno & "'", "")
+                    If dtreferral.Rows.Count > 0 Then
                         referralPoints.Delete("Order_No='" & orderno & "'")
                         DeleteSQL("Referral_Points", "Order_No='" & orderno & "'", "")
                     End If
@@ -349,9 +349,9 @@ Partial Public Class ConsumeStat
             End If
         End If
     End Sub
-    Public Sub rukumingxi(ByVal orderon6 As String)
+    Public Sub rukumingxi(ByVal orderno As String)
         Dim dtmx As New DataTable
-        dtmx = mymx.Find("", "DEAL_HISTORY_ID='" & orderon6 & "'", "")
+        dtmx = mymx.Find("", "DEAL_HISTORY_ID='" & orderno & "'", "")
         For i As Integer = 0 To dtmx.Rows.Count - 1
             ht = New Hashtable
             ' The item rows here and the header written by rukufangshi share ordno. They stay
