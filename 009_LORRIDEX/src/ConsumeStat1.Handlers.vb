@@ -194,17 +194,17 @@ Partial Public Class ConsumeStat1
         Try
             If DataGridViewX1.Columns.Count > 0 Then
 
-                Dim varkahao As String
-                varkahao = CType(DataGridViewX1.SelectedRows(0).Cells(0).Value, String)
-                xiaofeiminxi(varkahao)
+                Dim orderno As String
+                orderno = CType(DataGridViewX1.SelectedRows(0).Cells(0).Value, String)
+                xiaofeiminxi(orderno)
             End If
         Catch ex As Exception
 
         End Try
     End Sub
-    Public Sub xiaofeiminxi(ByVal kahao As String)
+    Public Sub xiaofeiminxi(ByVal orderno As String)
         Dim dt As New DataTable
-        Dim mywhere As String = "DEAL_HISTORY_ID='" & Replace(kahao, "'", "''") & "'"
+        Dim mywhere As String = "DEAL_HISTORY_ID='" & Replace(orderno, "'", "''") & "'"
         dt = mybb.Find("", mywhere, "")
         Dim i As Integer
         Dim row As DataGridViewRow
@@ -310,17 +310,17 @@ Partial Public Class ConsumeStat1
             ' Columns.Count > 0 does not ensure a selected row; with none, SelectedRows(0) throws
             ' and the Catch shows the failure message before anything is deleted.
             If DataGridViewX1.Columns.Count > 0 Then
-                Dim varbianhao, bb As String
+                Dim varbianhao, payType As String
                 varbianhao = CType(DataGridViewX1.SelectedRows(0).Cells(0).Value, String)
                 ' Cell 21 holds the settlement type; return/exchange and per-visit service records
                 ' are refused before any query runs.
-                bb = CType(DataGridViewX1.SelectedRows(0).Cells(21).Value, String)
-                If bb = "退货/换货" Then
+                payType = CType(DataGridViewX1.SelectedRows(0).Cells(21).Value, String)
+                If payType = "退货/换货" Then
 
                     MsgBox("   对不起，退换货记录不能删除！   ", 64, "删除失败")
                     Exit Sub
                 End If
-                If bb = "按次结算" Then
+                If payType = "按次结算" Then
 
                     MsgBox("   对不起，消费服务不能删除！   ", 64, "删除失败")
                     Exit Sub
@@ -353,7 +353,7 @@ Partial Public Class ConsumeStat1
                         ' These three calls read the sale's detail rows through mymx and the
                         ' selected grid row, so they must run before mymx.Delete below and before
                         ' the grids are cleared.
-                        If bb = "订单结算" Then
+                        If payType = "订单结算" Then
                             Call tjkuchu(varbianhao)
                             Call rukumingxi(varbianhao)
                             Call rukufangshi()
