@@ -317,19 +317,19 @@ Partial Public Class ConsumeStat1
                 payType = CType(DataGridViewX1.SelectedRows(0).Cells(21).Value, String)
                 If payType = "退货/换货" Then
 
-                    MsgBox("   对不起，退换货记录不能删除！   ", 64, "删除失败")
+                    MsgBox("   对不起，退换货记录不能删除！   ", MsgBoxStyle.Information, "删除失败")
                     Exit Sub
                 End If
                 If payType = "按次结算" Then
 
-                    MsgBox("   对不起，消费服务不能删除！   ", 64, "删除失败")
+                    MsgBox("   对不起，消费服务不能删除！   ", MsgBoxStyle.Information, "删除失败")
                     Exit Sub
                 End If
                 If varbianhao Is Nothing Then
-                    MsgBox("   所选项无删除内容，请重新选择！   ", 64, "无删除内容")
+                    MsgBox("   所选项无删除内容，请重新选择！   ", MsgBoxStyle.Information, "无删除内容")
                 Else
                     If MsgBox("  该消费记录被删除后，该记录下关联的所有产品消费记录、员工" & vbCrLf & _
-                                "  消费提成将一同被删除！是否继续？" & vbCr, 64 + MsgBoxStyle.YesNo, _
+                                "  消费提成将一同被删除！是否继续？" & vbCr, MsgBoxStyle.Information + MsgBoxStyle.YesNo, _
                       "消费记录删除") = MsgBoxResult.No Then Exit Sub
                     Dim dtproduckucun, dt, dtgc, dtpr, dthj, dtkucun As New DataTable
                     ' Quotes are doubled so the id can sit inside the quoted filter strings below.
@@ -344,7 +344,7 @@ Partial Public Class ConsumeStat1
                             dtkucun = mypi.Find("", "PRODUCT_NO='" & Replace(dt.Rows(ij).Item("PRODUCT_INFO_ID").ToString, "'", "''") & "'", "")
                             If dtkucun.Rows.Count <= 0 Then
                                 '不存在
-                                MsgBox("   对不起，商品库存中其中一项已经没有该产品，不能被删除！   ", 64, "删除失败")
+                                MsgBox("   对不起，商品库存中其中一项已经没有该产品，不能被删除！   ", MsgBoxStyle.Information, "删除失败")
                                 Exit Sub
                             End If
                         Next
@@ -384,7 +384,7 @@ Partial Public Class ConsumeStat1
                     ' Commission rows carry the sale id as CHARGE_HISTORY_NO. They are kept only
                     ' here and never sent to the shop server, so no DeleteSQL follows.
                     mygc.Delete("CHARGE_HISTORY_NO='" & idsql & "'")
-                    MsgBox("   删除成功！   ", 64, "删除成功")
+                    MsgBox("   删除成功！   ", MsgBoxStyle.Information, "删除成功")
 
                     ' Totals, grids and summary fields are reset so no figure from the deleted
                     ' sale stays on screen.
@@ -399,7 +399,7 @@ Partial Public Class ConsumeStat1
                 End If
             End If
         Catch ex As Exception
-            MsgBox("   删除失败，请重试！   ", 64, "删除失败")
+            MsgBox("   删除失败，请重试！   ", MsgBoxStyle.Information, "删除失败")
         End Try
 
     End Sub
