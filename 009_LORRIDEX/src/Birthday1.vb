@@ -51,15 +51,15 @@ Public Class Birthday1
     Public Sub LoadVwList(ByVal StrWhere As String, ByVal feilei As String)
         Dim datalist As New DataTable
         Dim DataGridViewRowX As System.Windows.Forms.DataGridViewRow
-        Dim i As Integer, DataGridViewRowXbirthday As String = ""
+        Dim i As Integer, birthdayText As String = ""
         Dim clndr1 As Turndate = New Turndate() ' 获取农历日期
-        DataGridViewRowXbirthday = ""
+        birthdayText = ""
         If feilei = "1" Then
-            DataGridViewRowXbirthday = Now.Year.ToString + "-" & DateMonth.SelectedItem.ToString + "-" & DateDay.SelectedItem.ToString
+            birthdayText = Now.Year.ToString + "-" & DateMonth.SelectedItem.ToString + "-" & DateDay.SelectedItem.ToString
             ' "Or" follows StrWhere with no space, so StrWhere must end in ")" or a space. A
             ' member whose Calendar_Judgment selects the lunar calendar and whose Lunar_Calendar
             ' equals this year's lunar form of the chosen date matches too.
-            datalist = mydb.Find("", StrWhere + "Or (Lunar_Calendar='" & clndr1.nlgl(CDate(DataGridViewRowXbirthday), False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", "")
+            datalist = mydb.Find("", StrWhere + "Or (Lunar_Calendar='" & clndr1.nlgl(CDate(birthdayText), False, False) & "' and not (Calendar_Judgment is null or Calendar_Judgment='0'))", "")
         Else
             datalist = mydb.Find("", StrWhere, "")
         End If
@@ -100,17 +100,17 @@ Public Class Birthday1
         Dim datalist As DataTable
         datalist = Nothing
         Dim i1 As Integer = 0
-        Dim i As Integer, j As Integer, DataGridViewRowXbirthday As String = ""
+        Dim i As Integer, j As Integer, birthdayText As String = ""
         Dim clndr1 As Turndate = New Turndate() ' 获取农历日期
         Dim DataGridViewRowX As System.Windows.Forms.DataGridViewRow
-        DataGridViewRowXbirthday = ""
+        birthdayText = ""
         datalist = New DataTable()
         shouji = ""
         ' Each solar day of the chosen month in the current year is converted to its lunar form,
         ' with one query per day. For example, 31 days means 31 queries.
         For j = 1 To System.DateTime.DaysInMonth(Now.Year, CInt(DateMonth.SelectedItem.ToString))
-            DataGridViewRowXbirthday = Now.Year.ToString & "-" & DateMonth.SelectedItem.ToString & "-" & j
-            datalist = mydb.Find("", " Lunar_Calendar='" & clndr1.nlgl(CDate(DataGridViewRowXbirthday), False, False) & "'", "")
+            birthdayText = Now.Year.ToString & "-" & DateMonth.SelectedItem.ToString & "-" & j
+            datalist = mydb.Find("", " Lunar_Calendar='" & clndr1.nlgl(CDate(birthdayText), False, False) & "'", "")
             If datalist.Rows.Count > 0 Then
 
                 For i = 0 To datalist.Rows.Count - 1
