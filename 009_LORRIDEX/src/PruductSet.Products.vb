@@ -251,12 +251,12 @@ Partial Public Class PruductSet
         CreateProductClassList()
 
     End Sub
-    Public Function Find(ByVal FieldName As String) As Boolean
+    Public Function Find(ByVal groupName As String) As Boolean
         Dim temBoolean As Boolean
         temBoolean = False
         For Each tmpItem As ListViewItem In ListViewEx1.Items()
 
-            If tmpItem.Text = FieldName Then
+            If tmpItem.Text = groupName Then
                 temBoolean = True
                 Exit For
             End If
@@ -267,12 +267,12 @@ Partial Public Class PruductSet
     ''' Find2 matches the category name in sub-item 1 of ListViewEx3. Find1 below matches the item
     ''' text, which holds FW_Number.
     ''' </summary>
-    Public Function Find2(ByVal FieldName As String) As Boolean
+    Public Function Find2(ByVal groupName As String) As Boolean
         Dim temBoolean As Boolean
         temBoolean = False
         For Each tmpItem As ListViewItem In ListViewEx3.Items()
 
-            If tmpItem.SubItems(1).Text = FieldName Then
+            If tmpItem.SubItems(1).Text = groupName Then
                 temBoolean = True
                 Exit For
             End If
@@ -280,12 +280,12 @@ Partial Public Class PruductSet
         Find2 = temBoolean
     End Function
 
-    Public Function Find1(ByVal FieldName As String) As Boolean
+    Public Function Find1(ByVal fwNumber As String) As Boolean
         Dim temBoolean As Boolean
         temBoolean = False
         For Each tmpItem As ListViewItem In ListViewEx3.Items()
 
-            If tmpItem.Text = FieldName Then
+            If tmpItem.Text = fwNumber Then
                 temBoolean = True
                 Exit For
             End If
