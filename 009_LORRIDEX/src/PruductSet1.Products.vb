@@ -271,33 +271,33 @@ Partial Public Class PruductSet1
         CreateProductClassList()
     End Sub
 
-    Public Function Find(ByVal FieldName As String) As Boolean
+    Public Function Find(ByVal groupName As String) As Boolean
         Dim bolFound As Boolean = False
         Dim itmX As ListViewItem
         For Each itmX In ListViewEx1.Items
-            If itmX.Text = FieldName Then
+            If itmX.Text = groupName Then
                 bolFound = True
                 Exit For
             End If
         Next
         Return bolFound
     End Function
-    Public Function Find2(ByVal FieldName As String) As Boolean
+    Public Function Find2(ByVal groupName As String) As Boolean
         Dim bolFound As Boolean = False
         Dim itmX As ListViewItem
         For Each itmX In ListViewEx3.Items
-            If itmX.SubItems.Item(1).Text = FieldName Then
+            If itmX.SubItems.Item(1).Text = groupName Then
                 bolFound = True
                 Exit For
             End If
         Next
         Return bolFound
     End Function
-    Public Function Find1(ByVal FieldName As String) As Boolean
+    Public Function Find1(ByVal fwNumber As String) As Boolean
         Dim bolFound As Boolean = False
         Dim itmX As ListViewItem
         For Each itmX In ListViewEx3.Items
-            If itmX.Text = FieldName Then
+            If itmX.Text = fwNumber Then
                 bolFound = True
                 Exit For
             End If
@@ -375,11 +375,11 @@ Partial Public Class PruductSet1
 
     Public Function FindFieldValue(ByVal FieldName As String, ByVal Value As String) As Boolean
         Dim bolFound As Boolean = False
-        Dim Order As DataTable
+        Dim productRows As DataTable
         ' Single quotes in Value are doubled, but FieldName is inserted as is, so it must be a
         ' column name fixed in code.
-        Order = myProductdb.Find("", FieldName & " ='" & Value.Replace("'", "''") & "'", "")
-        If Order.Rows.Count > 0 Then
+        productRows = myProductdb.Find("", FieldName & " ='" & Value.Replace("'", "''") & "'", "")
+        If productRows.Rows.Count > 0 Then
             bolFound = True
         End If
         Return bolFound
