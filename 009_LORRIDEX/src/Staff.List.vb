@@ -51,12 +51,12 @@ Partial Public Class Staff
         tb = Nothing
         vw = Nothing
     End Sub
-    Public Function Find(ByVal FieldName As String) As Boolean
+    Public Function Find(ByVal guideNo As String) As Boolean
         Find = False
         For Each Tmp As ListViewItem In ListViewEx1.Items
             ' Exact, case-sensitive match on the item text, which holds GUIDE_NO. An empty list
             ' returns False.
-            If Tmp.Text = FieldName Then
+            If Tmp.Text = guideNo Then
                 Find = True : Exit Function
             End If
         Next
