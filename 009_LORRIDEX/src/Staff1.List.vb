@@ -60,13 +60,13 @@ Partial Public Class Staff1
     End Sub
 #End Region
 #Region "是否包含"
-    Public Function Find(ByVal FieldName As String) As Boolean
+    Public Function Find(ByVal guideNo As String) As Boolean
         Dim bFound As Boolean = False
         Dim LItem As ListViewItem
 
         ' Matches employee numbers exactly, case-sensitive; an empty list returns False.
         For Each LItem In Me.ListViewEx1.Items
-            If LItem.Text = FieldName Then
+            If LItem.Text = guideNo Then
                 bFound = True
                 Exit For
             End If
