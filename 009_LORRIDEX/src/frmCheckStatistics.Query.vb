@@ -93,12 +93,12 @@ Partial Public Class frmCheckStatistics
         If rdo_Month.Checked = True Then
             Dim sqlstr As String = "select baseBeginDay from check_baseSet"
             Dim beginDay As String = AccessHandle.GetObject(sqlstr, Nothing).ToString
-            Dim a As String
-            Dim b As String
-            a = DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & beginDay
-            b = DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & DateTime.DaysInMonth(DateTime.Now.Year, CInt(Me.cbo_Months.Text.Trim))
-            SDate = Convert.ToDateTime(a).Date
-            EDate = Convert.ToDateTime(b).Date
+            Dim startDateText As String
+            Dim endDateText As String
+            startDateText = DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & beginDay
+            endDateText = DateTime.Now.Year & "-" & Me.cbo_Months.Text.Trim & "-" & DateTime.DaysInMonth(DateTime.Now.Year, CInt(Me.cbo_Months.Text.Trim))
+            SDate = Convert.ToDateTime(startDateText).Date
+            EDate = Convert.ToDateTime(endDateText).Date
         End If
 
         ' If neither radio button is checked, SDate and EDate keep their default values.
@@ -147,7 +147,7 @@ Partial Public Class frmCheckStatistics
             sql = "select * from check_log" & " where checkTime between #" & SDate.Date & "# and #" & EDate.Date & "# order by checkTime"
         End If
 
-        Dim oledr As DataTable
+        Dim checkLogs As DataTable
 
         '初始化
         If HelperClass.H_IsInit = False Then
@@ -157,10 +157,10 @@ Partial Public Class frmCheckStatistics
 
         Dim tempState As String
         Dim i As Integer
-        oledr = AccessHandle.GetDataTable(sql)
+        checkLogs = AccessHandle.GetDataTable(sql)
         ' Only a missing table stops here. An empty table still clears the list, skips the loop
         ' and reports a total of 0.
-        If oledr Is Nothing Then
+        If checkLogs Is Nothing Then
             MessageBox.Show("未找到你要的记录!")
             Me.tssl_MoneryTotal.Text = "0000"
             Me.tssl_info.Text = "就绪"
@@ -171,14 +171,14 @@ Partial Public Class frmCheckStatistics
         '放置进度条
         ToolStripProgressBar1.Visible = True
         ' Value goes up to i + 1 on each row, so it reaches exactly Rows.Count after the last one.
-        ToolStripProgressBar1.Maximum = oledr.Rows.Count
+        ToolStripProgressBar1.Maximum = checkLogs.Rows.Count
         Me.tssl_info.Text = "统计中......"
         StatusStrip1.Refresh()
-        For i = 0 To oledr.Rows.Count - 1
+        For i = 0 To checkLogs.Rows.Count - 1
             Dim bf, cd, kg As Integer
             ' These starting values are replaced straight away by GetStrNumber for every row.
             bf = -1 : cd = -1 : kg = -1  '状态用 没有考勤设置
-            tempState = oledr.Rows(i).Item("state").ToString
+            tempState = checkLogs.Rows(i).Item("state").ToString
 
             bf = HelperClass.GetStrNumber(tempState, "早退")
             cd = HelperClass.GetStrNumber(tempState, "迟到")
@@ -190,48 +190,48 @@ Partial Public Class frmCheckStatistics
                 If bf = 0 And cd = 0 And kg = 0 Then
                     '正常考勤
                     Dim lvitem As ListViewItem
-                    lvitem = New ListViewItem(oledr.Rows(i).Item("userID").ToString)
-                    If oledr.Rows(i).Item("userName") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("userName").ToString)
+                    lvitem = New ListViewItem(checkLogs.Rows(i).Item("userID").ToString)
+                    If checkLogs.Rows(i).Item("userName") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("userName").ToString)
                     Else
                         lvitem.SubItems.Add("")
                     End If
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkType").ToString)
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkType").ToString)
                     '时间
-                    If oledr.Rows(i).Item("oneTime") IsNot DBNull.Value Then
+                    If checkLogs.Rows(i).Item("oneTime") IsNot DBNull.Value Then
                         ' Keeps only the text after the first space, which is the time of day.
                         ' With no space, IndexOf gives -1 and the whole text is kept.
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("oneTime").ToString.Substring(oledr.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("oneTime").ToString.Substring(checkLogs.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("twoTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("twoTime").ToString.Substring(oledr.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("twoTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("twoTime").ToString.Substring(checkLogs.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("threeTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("threeTime").ToString.Substring(oledr.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("threeTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("threeTime").ToString.Substring(checkLogs.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fourTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fourTime").ToString.Substring(oledr.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fourTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fourTime").ToString.Substring(checkLogs.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fiveTime").ToString.Substring(oledr.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fiveTime").ToString.Substring(checkLogs.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("sixTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("sixTime").ToString.Substring(oledr.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("sixTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("sixTime").ToString.Substring(checkLogs.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
@@ -239,7 +239,7 @@ Partial Public Class frmCheckStatistics
                     lvitem.SubItems.Add("正常考勤")
                     ' The text of checkTime must contain a space. The part before it becomes
                     ' column 10, which btn_UP parses back into a date.
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkTime").ToString.Substring(0, oledr.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkTime").ToString.Substring(0, checkLogs.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
                     lvitem.SubItems.Add("0.00")
                     total_monery = total_monery + 0
                     lstView_Info.Items.Add(lvitem)
@@ -249,52 +249,52 @@ Partial Public Class frmCheckStatistics
                 '这里是迟到的情况
                 If cd <> 0 And kg = 0 Then
                     Dim lvitem As ListViewItem
-                    lvitem = New ListViewItem(oledr.Rows(i).Item("userID").ToString)
-                    If oledr.Rows(i).Item("userName") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("userName").ToString)
+                    lvitem = New ListViewItem(checkLogs.Rows(i).Item("userID").ToString)
+                    If checkLogs.Rows(i).Item("userName") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("userName").ToString)
                     Else
                         lvitem.SubItems.Add("")
                     End If
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkType").ToString)
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkType").ToString)
                     '时间
-                    If oledr.Rows(i).Item("oneTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("oneTime").ToString.Substring(oledr.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("oneTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("oneTime").ToString.Substring(checkLogs.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("twoTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("twoTime").ToString.Substring(oledr.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("twoTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("twoTime").ToString.Substring(checkLogs.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("threeTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("threeTime").ToString.Substring(oledr.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("threeTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("threeTime").ToString.Substring(checkLogs.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fourTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fourTime").ToString.Substring(oledr.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fourTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fourTime").ToString.Substring(checkLogs.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fiveTime").ToString.Substring(oledr.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fiveTime").ToString.Substring(checkLogs.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("sixTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("sixTime").ToString.Substring(oledr.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("sixTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("sixTime").ToString.Substring(checkLogs.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
                     lvitem.SubItems.Add("迟到")
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkTime").ToString.Substring(0, oledr.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkTime").ToString.Substring(0, checkLogs.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
                     lvitem.SubItems.Add((cd * HelperClass.BZ_belateMonery).ToString)  '分值
                     total_monery = total_monery + cd * HelperClass.BZ_belateMonery
                     lstView_Info.Items.Add(lvitem)
@@ -305,52 +305,52 @@ Partial Public Class frmCheckStatistics
                 ' only its own part.
                 If bf <> 0 And kg = 0 Then
                     Dim lvitem As ListViewItem
-                    lvitem = New ListViewItem(oledr.Rows(i).Item("userID").ToString)
-                    If oledr.Rows(i).Item("userName") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("userName").ToString)
+                    lvitem = New ListViewItem(checkLogs.Rows(i).Item("userID").ToString)
+                    If checkLogs.Rows(i).Item("userName") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("userName").ToString)
                     Else
                         lvitem.SubItems.Add("")
                     End If
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkType").ToString)
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkType").ToString)
                     '时间
-                    If oledr.Rows(i).Item("oneTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("oneTime").ToString.Substring(oledr.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("oneTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("oneTime").ToString.Substring(checkLogs.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("twoTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("twoTime").ToString.Substring(oledr.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("twoTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("twoTime").ToString.Substring(checkLogs.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("threeTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("threeTime").ToString.Substring(oledr.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("threeTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("threeTime").ToString.Substring(checkLogs.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fourTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fourTime").ToString.Substring(oledr.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fourTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fourTime").ToString.Substring(checkLogs.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fiveTime").ToString.Substring(oledr.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fiveTime").ToString.Substring(checkLogs.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("sixTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("sixTime").ToString.Substring(oledr.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("sixTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("sixTime").ToString.Substring(checkLogs.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
                     lvitem.SubItems.Add("早退")
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkTime").ToString.Substring(0, oledr.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkTime").ToString.Substring(0, checkLogs.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
                     lvitem.SubItems.Add((bf * HelperClass.BZ_earlyMonery).ToString) '分值
                     total_monery = total_monery + bf * HelperClass.BZ_earlyMonery
                     lstView_Info.Items.Add(lvitem)
@@ -361,52 +361,52 @@ Partial Public Class frmCheckStatistics
                 ' late or early marks on the record are ignored.
                 If kg <> 0 Then
                     Dim lvitem As ListViewItem
-                    lvitem = New ListViewItem(oledr.Rows(i).Item("userID").ToString)
-                    If oledr.Rows(i).Item("userName") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("userName").ToString)
+                    lvitem = New ListViewItem(checkLogs.Rows(i).Item("userID").ToString)
+                    If checkLogs.Rows(i).Item("userName") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("userName").ToString)
                     Else
                         lvitem.SubItems.Add("")
                     End If
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkType").ToString)
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkType").ToString)
                     '时间
-                    If oledr.Rows(i).Item("oneTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("oneTime").ToString.Substring(oledr.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("oneTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("oneTime").ToString.Substring(checkLogs.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("twoTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("twoTime").ToString.Substring(oledr.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("twoTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("twoTime").ToString.Substring(checkLogs.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("threeTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("threeTime").ToString.Substring(oledr.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("threeTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("threeTime").ToString.Substring(checkLogs.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fourTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fourTime").ToString.Substring(oledr.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fourTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fourTime").ToString.Substring(checkLogs.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("fiveTime").ToString.Substring(oledr.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("fiveTime").ToString.Substring(checkLogs.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
-                    If oledr.Rows(i).Item("sixTime") IsNot DBNull.Value Then
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("sixTime").ToString.Substring(oledr.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
+                    If checkLogs.Rows(i).Item("sixTime") IsNot DBNull.Value Then
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("sixTime").ToString.Substring(checkLogs.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
                     Else
                         lvitem.SubItems.Add("")
                     End If
 
                     lvitem.SubItems.Add("旷工")
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("checkTime").ToString.Substring(0, oledr.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkTime").ToString.Substring(0, checkLogs.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
                     lvitem.SubItems.Add((1 * HelperClass.BZ_noWorkMonery).ToString) '分值
                     total_monery = total_monery + 1 * HelperClass.BZ_noWorkMonery
                     lstView_Info.Items.Add(lvitem)
@@ -417,61 +417,61 @@ Partial Public Class frmCheckStatistics
 
                 '不存在于上面的情况  全部考勤
                 Dim lvitem As ListViewItem
-                lvitem = New ListViewItem(oledr.Rows(i).Item("userID").ToString)
-                If oledr.Rows(i).Item("userName") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("userName").ToString)
+                lvitem = New ListViewItem(checkLogs.Rows(i).Item("userID").ToString)
+                If checkLogs.Rows(i).Item("userName") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("userName").ToString)
                 Else
                     lvitem.SubItems.Add("")
                 End If
-                lvitem.SubItems.Add(oledr.Rows(i).Item("checkType").ToString)
+                lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkType").ToString)
                 '时间
-                If oledr.Rows(i).Item("oneTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("oneTime").ToString.Substring(oledr.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("oneTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("oneTime").ToString.Substring(checkLogs.Rows(i).Item("oneTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
 
-                If oledr.Rows(i).Item("twoTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("twoTime").ToString.Substring(oledr.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("twoTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("twoTime").ToString.Substring(checkLogs.Rows(i).Item("twoTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
 
-                If oledr.Rows(i).Item("threeTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("threeTime").ToString.Substring(oledr.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("threeTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("threeTime").ToString.Substring(checkLogs.Rows(i).Item("threeTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
 
-                If oledr.Rows(i).Item("fourTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("fourTime").ToString.Substring(oledr.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("fourTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("fourTime").ToString.Substring(checkLogs.Rows(i).Item("fourTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
 
-                If oledr.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("fiveTime").ToString.Substring(oledr.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("fiveTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("fiveTime").ToString.Substring(checkLogs.Rows(i).Item("fiveTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
 
-                If oledr.Rows(i).Item("sixTime") IsNot DBNull.Value Then
-                    lvitem.SubItems.Add(oledr.Rows(i).Item("sixTime").ToString.Substring(oledr.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
+                If checkLogs.Rows(i).Item("sixTime") IsNot DBNull.Value Then
+                    lvitem.SubItems.Add(checkLogs.Rows(i).Item("sixTime").ToString.Substring(checkLogs.Rows(i).Item("sixTime").ToString.IndexOf(" ") + 1))
                 Else
                     lvitem.SubItems.Add("")
                 End If
                 ' An absent record is always shown as absent, hiding any other marks in its state
                 ' text. A null state shows blank, and its counts come from an empty string.
-                If oledr.Rows(i).Item("state") IsNot DBNull.Value Then
+                If checkLogs.Rows(i).Item("state") IsNot DBNull.Value Then
                     If kg <> 0 Then
                         lvitem.SubItems.Add("旷工")
                     Else
-                        lvitem.SubItems.Add(oledr.Rows(i).Item("state").ToString)
+                        lvitem.SubItems.Add(checkLogs.Rows(i).Item("state").ToString)
                     End If
                 Else
                     lvitem.SubItems.Add("")
                 End If
-                lvitem.SubItems.Add(oledr.Rows(i).Item("checkTime").ToString.Substring(0, oledr.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
+                lvitem.SubItems.Add(checkLogs.Rows(i).Item("checkTime").ToString.Substring(0, checkLogs.Rows(i).Item("checkTime").ToString.IndexOf(" ")))
                 ' Same charging rule as the absence filter: one absence rate replaces the late and
                 ' early charges.
                 If kg <> 0 Then
