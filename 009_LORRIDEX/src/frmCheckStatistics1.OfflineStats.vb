@@ -285,53 +285,53 @@ Partial Public Class frmCheckStatistics1
                     If index = 0 And drIndex1 = 0 And drIndex2 = 0 Then
                         ' Column order is user id, name, check type, six punch times, status, date
                         ' and deduction. Every branch must add them in this order.
-                        Dim listView_Info As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
+                        Dim newItem As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
                         If dt.Rows(i1).Item("userName") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
+                            newItem.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
                         If dt.Rows(i1).Item("oneTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("twoTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("threeTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fourTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fiveTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("sixTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add("正常考勤")
+                        newItem.SubItems.Add("正常考勤")
                         ' Keeps the date part of checkTime before the first space.
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
 
 
                         ' Normal days add nothing to the total.
-                        listView_Info.SubItems.Add("0.00")
+                        newItem.SubItems.Add("0.00")
 
                         total_monery = total_monery + 0
-                        lstView_Info.Items.Add(listView_Info)
+                        lstView_Info.Items.Add(newItem)
                         lstView_Info.Refresh()
 
                     End If
@@ -340,101 +340,101 @@ Partial Public Class frmCheckStatistics1
                     ' Lateness and early-leave filters skip days that also hold an absence, so
                     ' such a day is listed and charged only under the absence filter.
                     If Not drIndex1 = 0 And drIndex2 = 0 Then
-                        Dim listView_Info As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
+                        Dim newItem As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
                         If dt.Rows(i1).Item("userName") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
+                            newItem.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
 
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
                         If dt.Rows(i1).Item("oneTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("twoTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("threeTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fourTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fiveTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("sixTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add("迟到")
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
+                        newItem.SubItems.Add("迟到")
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
 
 
                         ' Lateness costs count × BZ_belateMonery, so 2 late punches at 50 give
                         ' 100.
-                        listView_Info.SubItems.Add((drIndex1 * HelperClass.BZ_belateMonery).ToString)
+                        newItem.SubItems.Add((drIndex1 * HelperClass.BZ_belateMonery).ToString)
 
                         total_monery = total_monery + (drIndex1 * HelperClass.BZ_belateMonery)
-                        lstView_Info.Items.Add(listView_Info)
+                        lstView_Info.Items.Add(newItem)
                         lstView_Info.Refresh()
                     End If
                 ElseIf cbo_CheckStats.Text.Trim = "早退" And chbox_checkStats.Checked = True Then
                     If Not index = 0 And drIndex2 = 0 Then
-                        Dim listView_Info As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
+                        Dim newItem As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
                         If dt.Rows(i1).Item("userName") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
+                            newItem.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
                         If dt.Rows(i1).Item("oneTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("twoTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("threeTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fourTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fiveTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("sixTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add("早退")
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
-                        listView_Info.SubItems.Add((index * HelperClass.BZ_earlyMonery).ToString)
+                        newItem.SubItems.Add("早退")
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
+                        newItem.SubItems.Add((index * HelperClass.BZ_earlyMonery).ToString)
 
                         total_monery = total_monery + (index * HelperClass.BZ_earlyMonery)
-                        lstView_Info.Items.Add(listView_Info)
+                        lstView_Info.Items.Add(newItem)
                         lstView_Info.Refresh()
                     End If
 
@@ -443,115 +443,115 @@ Partial Public Class frmCheckStatistics1
                     ' An absent day is charged once, however many absence labels its state holds.
                     ' Two labels still cost 1 × BZ_noWorkMonery.
                     If Not drIndex2 = 0 Then
-                        Dim listView_Info As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
+                        Dim newItem As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
                         If dt.Rows(i1).Item("userName") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
+                            newItem.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
                         If dt.Rows(i1).Item("oneTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("twoTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("threeTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fourTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("fiveTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
                         If dt.Rows(i1).Item("sixTime") IsNot DBNull.Value Then
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
+                            newItem.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
                         Else
-                            listView_Info.SubItems.Add("")
+                            newItem.SubItems.Add("")
                         End If
-                        listView_Info.SubItems.Add("旷工")
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
+                        newItem.SubItems.Add("旷工")
+                        newItem.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
 
-                        listView_Info.SubItems.Add((1 * HelperClass.BZ_noWorkMonery).ToString)
+                        newItem.SubItems.Add((1 * HelperClass.BZ_noWorkMonery).ToString)
                         total_monery = total_monery + (1 * HelperClass.BZ_noWorkMonery)
-                        lstView_Info.Items.Add(listView_Info)
+                        lstView_Info.Items.Add(newItem)
                         lstView_Info.Refresh()
                     End If
                 Else
 
-                    Dim listView_Info As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
+                    Dim newItem As New ListViewItem(dt.Rows(i1).Item("userID").ToString)
                     If dt.Rows(i1).Item("userName") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
+                        newItem.SubItems.Add(dt.Rows(i1).Item("userName").ToString)
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
-                    listView_Info.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
+                    newItem.SubItems.Add(dt.Rows(i1).Item("checkType").ToString)
                     If dt.Rows(i1).Item("oneTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("oneTime").ToString.Substring(dt.Rows(i1).Item("oneTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     If dt.Rows(i1).Item("twoTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("twoTime").ToString.Substring(dt.Rows(i1).Item("twoTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     If dt.Rows(i1).Item("threeTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("threeTime").ToString.Substring(dt.Rows(i1).Item("threeTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     If dt.Rows(i1).Item("fourTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("fourTime").ToString.Substring(dt.Rows(i1).Item("fourTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     If dt.Rows(i1).Item("fiveTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("fiveTime").ToString.Substring(dt.Rows(i1).Item("fiveTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     If dt.Rows(i1).Item("sixTime") IsNot DBNull.Value Then
-                        listView_Info.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
+                        newItem.SubItems.Add(dt.Rows(i1).Item("sixTime").ToString.Substring(dt.Rows(i1).Item("sixTime").ToString.IndexOf(" ") + 1))
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
                     ' A day with any absence shows only "旷工" as its status. Other days show the
                     ' stored state chain as is.
                     If dt.Rows(i1).Item("state") IsNot DBNull.Value Then
                         If Not drIndex2 = 0 Then
-                            listView_Info.SubItems.Add("旷工")
+                            newItem.SubItems.Add("旷工")
                         Else
-                            listView_Info.SubItems.Add(dt.Rows(i1).Item("state").ToString)
+                            newItem.SubItems.Add(dt.Rows(i1).Item("state").ToString)
                         End If
                     Else
-                        listView_Info.SubItems.Add("")
+                        newItem.SubItems.Add("")
                     End If
 
-                    listView_Info.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
+                    newItem.SubItems.Add(dt.Rows(i1).Item("checkTime").ToString.Substring(0, dt.Rows(i1).Item("checkTime").ToString.IndexOf(" ")))
 
 
                     ' Absence replaces the lateness and early-leave charges for the day. Otherwise
                     ' both are added, so 1 late at 20 and 2 early at 30 give 20 + 60 = 80.
                     If Not drIndex2 = 0 Then
-                        listView_Info.SubItems.Add((1 * HelperClass.BZ_noWorkMonery).ToString)
+                        newItem.SubItems.Add((1 * HelperClass.BZ_noWorkMonery).ToString)
                         total_monery = total_monery + (1 * HelperClass.BZ_noWorkMonery)
                     Else
-                        listView_Info.SubItems.Add(((drIndex1 * HelperClass.BZ_belateMonery) + (index * HelperClass.BZ_earlyMonery)).ToString)
+                        newItem.SubItems.Add(((drIndex1 * HelperClass.BZ_belateMonery) + (index * HelperClass.BZ_earlyMonery)).ToString)
                         total_monery = total_monery + ((drIndex1 * HelperClass.BZ_belateMonery) + (index * HelperClass.BZ_earlyMonery))
                     End If
-                    lstView_Info.Items.Add(listView_Info)
+                    lstView_Info.Items.Add(newItem)
                     lstView_Info.Refresh()
 
                 End If
