@@ -216,8 +216,7 @@ Partial Public Class Stage_Commission1
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
-        ' &H90000 is AW_HIDE Or AW_BLEND (&H10000 Or &H80000).
-        AnimateWindow(Me.Handle, 100, &H90000)  '将窗体关闭时有半透明的效果 
+        AnimateWindow(Me.Handle, 100, AW_HIDE Or AW_BLEND)  '将窗体关闭时有半透明的效果 
         Me.Close()
     End Sub
     Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove

@@ -104,9 +104,8 @@ Public Class TrackRecord1
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
 
-        ' &H90000 is AW_HIDE Or AW_BLEND (&H10000 + &H80000), fading the window out before it
-        ' closes.
-        Me.AnimateWindow(Me.Handle, 100, &H90000)
+        ' Fades the window out before it closes.
+        Me.AnimateWindow(Me.Handle, 100, AW_HIDE Or AW_BLEND)
         Me.Close()
     End Sub
 
