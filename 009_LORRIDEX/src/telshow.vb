@@ -56,9 +56,9 @@ Public Class telshow
             ' selected call is deleted and its row leaves the list.
             AccessHandle.ExeTSql("Delete From TelShow where TelNo=? and TelDate=?", New Object() {n1, CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)})
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
-            MsgBox("   来电记录[" & n1 & "],删除成功！  ", 64, Title:="来电提醒")
+            MsgBox("   来电记录[" & n1 & "],删除成功！  ", MsgBoxStyle.Information, Title:="来电提醒")
         Else
-            MsgBox("   请选中来电记录后，再移除该记录！ ", 64, Title:="来电提醒")
+            MsgBox("   请选中来电记录后，再移除该记录！ ", MsgBoxStyle.Information, Title:="来电提醒")
         End If
         If ListViewEx1.Items.Count < 1 Then
             ButtonX1.Enabled = False
@@ -86,7 +86,7 @@ Public Class telshow
         Else
             ' The list is not cleared here, and loading the empty table keeps the previous results
             ' on screen.
-            MsgBox("请输入您要查询的记录！", 64, Title:="查询提醒")
+            MsgBox("请输入您要查询的记录！", MsgBoxStyle.Information, Title:="查询提醒")
         End If
         loadlv(al)
     End Sub
