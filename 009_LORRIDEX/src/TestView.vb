@@ -313,7 +313,7 @@ Public Class TestView
             mybc.Add(tj)
             tj.Add("Records_ID", GetFeileValue("Skin_test_records", "Records_ID", "Identifier='" & Replace(xuhao, "'", "''") & "' and ID='" & ListViewEx1.SelectedItems(0).Tag("ID").ToString & "'"))
             AddSQL("Skin_test_records", tj, "")
-            MsgBox("    测试添加成功！" & Chr(13) & Chr(10) & "    点击【确定】后，可以继续为该会员添加其她测试！   ", MsgBoxStyle.Information, "测试添加")
+            MsgBox("    测试添加成功！" & vbCrLf & "    点击【确定】后，可以继续为该会员添加其她测试！   ", MsgBoxStyle.Information, "测试添加")
             tj = Nothing
             TB1 = Nothing
         Else
