@@ -144,8 +144,7 @@ Public Class TestSetup
         End If
     End Sub
     Public Function GetProductClass1() As DataTable
-        Dim temp As DataTable = mydb.Find("ID,Skin_Part", " ", "")
-        Return temp
+        Return mydb.Find("ID,Skin_Part", " ", "")
     End Function
     ''' <summary>
     ''' Exact, untrimmed text match, so " 面部" and "面部" count as different names.

@@ -181,9 +181,7 @@ Public Class TestSetup1
     End Sub
 
     Function GetProductClass1() As DataTable
-        Dim ProductClass As DataTable
-        ProductClass = mydb.Find("ID,Skin_Part", " ", "") '取商品分类数据
-        Return ProductClass
+        Return mydb.Find("ID,Skin_Part", " ", "") '取商品分类数据
 
 
     End Function

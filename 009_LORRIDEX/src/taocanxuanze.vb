@@ -51,11 +51,10 @@ Public Class taocanxuanze
 
     Public Sub shaixuan(ByVal shaixuan1 As String, ByVal taocanNO2 As String)
         If taocanNO2 <> "" Then
-            Dim sShow1 As String = taocanNO2
             Dim displayValue As String
             ' Each package code is compared exactly against each comma-separated entry, with no
             ' trimming, so " A01" does not match "A01".
-            Dim displayValues() As String = sShow1.Split(","c)
+            Dim displayValues() As String = taocanNO2.Split(","c)
             ' The result goes into shaixuanchongfu for the caller to read, not as a return value.
             shaixuanchongfu = False
             For Each displayValue In displayValues
@@ -68,9 +67,8 @@ Public Class taocanxuanze
     End Sub
 
     Public Sub Showtaocan(ByVal taocanID1 As String, ByVal taocanNO1 As String)
-        Dim sShow1 As String = taocanID1
         Dim displayValue As String
-        Dim displayValues() As String = sShow1.Split(","c)
+        Dim displayValues() As String = taocanID1.Split(","c)
         ' The list is cleared once here, so every group's services stay listed.
         ListViewEx1.Items.Clear()
         For Each displayValue In displayValues
