@@ -17,18 +17,18 @@ Public Class SelectMember
         End If
 
         ' Single quotes are doubled for the SQL literal, so a'b becomes a''b.
-        If MOBILE_NO.Text.ToString <> "" Then
+        If MOBILE_NO.Text <> "" Then
             If where <> "" Then
-                where &= " and MOBILE_NO like'%" & MOBILE_NO.Text.ToString.Replace("'", "''") & "%' "
+                where &= " and MOBILE_NO like'%" & MOBILE_NO.Text.Replace("'", "''") & "%' "
             Else
-                where &= "  MOBILE_NO like'%" & MOBILE_NO.Text.ToString.Replace("'", "''") & "%' "
+                where &= "  MOBILE_NO like'%" & MOBILE_NO.Text.Replace("'", "''") & "%' "
             End If
         End If
-        If MEMBER_NO.Text.ToString <> "" Then
+        If MEMBER_NO.Text <> "" Then
             If where <> "" Then
-                where &= " and MEMBER_NO like'%" & MEMBER_NO.Text.ToString.Replace("'", "''") & "%' "
+                where &= " and MEMBER_NO like'%" & MEMBER_NO.Text.Replace("'", "''") & "%' "
             Else
-                where &= "  MEMBER_NO like'%" & MEMBER_NO.Text.ToString.Replace("'", "''") & "%' "
+                where &= "  MEMBER_NO like'%" & MEMBER_NO.Text.Replace("'", "''") & "%' "
             End If
         End If
         ' The non-empty phone condition is always added, so members without a phone never appear.

@@ -240,7 +240,7 @@ Public Class TestSetup
     ''' is written too, so an item can be moved to another category.
     ''' </summary>
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
-        If TextBoxX2.Text.ToString() = "" Then MsgBox("    请选择要修改的测试内容！   ", MsgBoxStyle.Information, "测试管理") : Exit Sub
+        If TextBoxX2.Text = "" Then MsgBox("    请选择要修改的测试内容！   ", MsgBoxStyle.Information, "测试管理") : Exit Sub
         If Me.PRODUCT_GROUP_ID.SelectedItem Is Nothing OrElse Me.PRODUCT_GROUP_ID.SelectedItem.ToString() = "" Then
             MsgBox("    没有设置测试分类！   ", MsgBoxStyle.Information, "测试管理")
             GROUP_NAME.Focus()
@@ -267,7 +267,7 @@ Public Class TestSetup
 
     Private Sub ButtonX15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX15.Click
         ' TextBoxX2 stays empty until an item is picked in ListViewEx5.
-        If TextBoxX2.Text.ToString() = "" Then
+        If TextBoxX2.Text = "" Then
             MsgBox("    请请选择要删除的测试内容！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
         End If

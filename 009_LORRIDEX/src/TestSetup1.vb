@@ -296,7 +296,7 @@ L1:     Return IsOk
     End Sub
 
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
-        If TextBoxX2.Text.ToString = "" Then
+        If TextBoxX2.Text = "" Then
             MsgBox("    请选择要修改的测试内容！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
         End If
@@ -333,7 +333,7 @@ L1:     Return IsOk
 
     Private Sub ButtonX15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX15.Click
         ' An empty TextBoxX2 means no content item has been picked yet.
-        If TextBoxX2.Text.ToString = "" Then
+        If TextBoxX2.Text = "" Then
             MsgBox("    请请选择要删除的测试内容！   ", MsgBoxStyle.Information, "测试管理")
             Exit Sub
         End If

@@ -104,9 +104,9 @@ Public Class xiaofeiyuyue
         If DataGridViewX2.Rows.Count > 0 Then
             For Each row In DataGridViewX2.Rows
                 ht = New Hashtable
-                ht.Add("MEMBER_NO", bianhao.Text.ToString())
-                ht.Add("MEMBER_NAME", TextBoxX1.Text.ToString())
-                ht.Add("MOBILE_NO", TextBoxX8.Text.ToString())
+                ht.Add("MEMBER_NO", bianhao.Text)
+                ht.Add("MEMBER_NAME", TextBoxX1.Text)
+                ht.Add("MOBILE_NO", TextBoxX8.Text)
                 ht.Add("PRODUCT_NAME", row.Cells(1).Value)
                 ht.Add("GUIDE_NAME", SHOPPING_GUIDE_ID1.SelectedItem.tag("GUIDE_NAME").ToString())
                 ht.Add("ALERT_DATE", ALERT_DATE.Value.ToString())
@@ -115,7 +115,7 @@ Public Class xiaofeiyuyue
                 Else
                     ht.Add("EVENT_STATUS", "预约")
                 End If
-                ht.Add("COMMENT", CONTENT.Text.ToString())
+                ht.Add("COMMENT", CONTENT.Text)
                 mytt.Add(ht)
                 ht.Add("Member_Reservation_ID", GetFeileValue("Member_Reservation", "Member_Reservation_ID", "MEMBER_NO='" & bianhao.Text.Replace("'", "''") & "'"))
                 AddSQL("Member_Reservation", ht, "")
