@@ -8,8 +8,8 @@ Public Class yuangong
     Public Event SelectServerduo(ByVal huiyuanname As String, ByVal huiyuanID As String)
     Public Event Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String)
     Public Event Selectxiaofeidan(ByVal Product As DataRow)
-    Dim huiyuanming As String = ""
-    Dim huiyuanID As String = ""
+    Dim guideNames As String = ""
+    Dim guideIds As String = ""
     Dim i As Int32
     Private Sub yuangongxuanze_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dt As DataTable = New DataTable
@@ -56,9 +56,9 @@ Public Class yuangong
             ' The hidden TextBoxX1 selects the mode. Any text other than "按服务" or "按商品" raises no
             ' event, but the form still closes.
             If TextBoxX1.Text.Trim() = "按服务" Then
-                RaiseEvent SelectServerduo(huiyuanming, huiyuanID)
+                RaiseEvent SelectServerduo(guideNames, guideIds)
             ElseIf TextBoxX1.Text.Trim() = "按商品" Then
-                RaiseEvent Selectxiaofei(huiyuanming, huiyuanID)
+                RaiseEvent Selectxiaofei(guideNames, guideIds)
             End If
             Me.Close()
         ElseIf ListViewEx1.SelectedItems.Count > 0 Then
@@ -74,18 +74,18 @@ Public Class yuangong
     End Sub
     Sub chazhao()
 
-        Dim huiyuanname As String = ""
-        Dim huiyuanIDs As String = ""
+        Dim names As String = ""
+        Dim ids As String = ""
         For i = 0 To ListViewEx1.Items.Count - 1
             If ListViewEx1.Items(i).Checked = True Then
-                huiyuanname = huiyuanname & "," & ListViewEx1.Items(i).SubItems(1).Text
-                huiyuanIDs = huiyuanIDs & "," & ListViewEx1.Items(i).SubItems(3).Text
+                names = names & "," & ListViewEx1.Items(i).SubItems(1).Text
+                ids = ids & "," & ListViewEx1.Items(i).SubItems(3).Text
             End If
         Next
         ' Mid from position 2 drops the leading comma, so ",Alice,Bob" becomes "Alice,Bob". Names
         ' and IDs are built in the same order, so the two lists line up position by position.
-        huiyuanming = Mid(huiyuanname, 2, Len(huiyuanname))
-        huiyuanID = Mid(huiyuanIDs, 2, Len(huiyuanIDs))
+        guideNames = Mid(names, 2, Len(names))
+        guideIds = Mid(ids, 2, Len(ids))
     End Sub
     Private Sub ListViewEx1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListViewEx1.MouseDoubleClick
         If ListViewEx1.SelectedItems.Count > 0 Then
