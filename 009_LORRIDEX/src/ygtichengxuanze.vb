@@ -13,8 +13,8 @@ Public Class ygtichengxuanze
     Dim CurrServericClass As DataRow
     Public Event ticheng(ByVal Product As String)
     Dim shaixuanchongfu As Boolean
-    Dim huiyuanming As String = ""
-    Dim huiyuanID As String = ""
+    Dim guideNames As String = ""
+    Dim guideIds As String = ""
     Dim i As Integer
     Dim ygNO1 As String = ""
     Private Sub yuangongxuanze_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -68,11 +68,11 @@ Public Class ygtichengxuanze
         ' The chosen list is comma-separated GUIDE_NO values matched exactly, with no trimming, so
         ' "A01, A02" does not match "A02".
         If cf <> "" Then
-            Dim AllFile() As String = cf.Split(",")
+            Dim chosenNos() As String = cf.Split(",")
             '为真则表示重复
             shaixuanchongfu = False
             Dim item As String
-            For Each item In AllFile
+            For Each item In chosenNos
                 '存在则为真
                 If ygNO = item Then
                     shaixuanchongfu = True
@@ -110,7 +110,7 @@ Public Class ygtichengxuanze
                 Exit Sub
             Else
                 chazhao()
-                RaiseEvent ticheng(huiyuanID)
+                RaiseEvent ticheng(guideIds)
                 Me.Close()
             End If
         Else
@@ -130,8 +130,8 @@ Public Class ygtichengxuanze
         Next
         ' Each name and ID is joined with a leading comma, and Mid drops the first character: IDs
         ' 5 and 9 give ",5,9", then "5,9".
-        huiyuanming = Mid(mingcheng, 2, Len(mingcheng))
-        huiyuanID = Mid(bianhao, 2, Len(bianhao))
+        guideNames = Mid(mingcheng, 2, Len(mingcheng))
+        guideIds = Mid(bianhao, 2, Len(bianhao))
 
     End Sub
 #End Region
@@ -164,7 +164,7 @@ Public Class ygtichengxuanze
     ''' <summary>
     ''' Call this before the form loads, because Load reads ygNO1 to mark rows.
     ''' </summary>
-    Sub yuangongNO(ByVal taocanNO1 As String)
-        ygNO1 = taocanNO1
+    Sub yuangongNO(ByVal ygNO As String)
+        ygNO1 = ygNO
     End Sub
 End Class
