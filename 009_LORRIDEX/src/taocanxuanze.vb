@@ -51,14 +51,14 @@ Public Class taocanxuanze
 
     Public Sub shaixuan(ByVal shaixuan1 As String, ByVal taocanNO2 As String)
         If taocanNO2 <> "" Then
-            Dim displayValue As String
+            Dim chosenNo As String
             ' Each package code is compared exactly against each comma-separated entry, with no
             ' trimming, so " A01" does not match "A01".
-            Dim displayValues() As String = taocanNO2.Split(","c)
+            Dim chosenNos() As String = taocanNO2.Split(","c)
             ' The result goes into shaixuanchongfu for the caller to read, not as a return value.
             shaixuanchongfu = False
-            For Each displayValue In displayValues
-                If shaixuan1 = displayValue Then
+            For Each chosenNo In chosenNos
+                If shaixuan1 = chosenNo Then
                     shaixuanchongfu = True
                     Exit Sub
                 End If
@@ -67,14 +67,14 @@ Public Class taocanxuanze
     End Sub
 
     Public Sub Showtaocan(ByVal taocanID1 As String, ByVal taocanNO1 As String)
-        Dim displayValue As String
-        Dim displayValues() As String = taocanID1.Split(","c)
+        Dim groupIdText As String
+        Dim groupIdTexts() As String = taocanID1.Split(","c)
         ' The list is cleared once here, so every group's services stay listed.
         ListViewEx1.Items.Clear()
-        For Each displayValue In displayValues
+        For Each groupIdText In groupIdTexts
             ' Val reads the leading number of each piece, so "12abc" gives 12 and a non-numeric
             ' piece gives 0.
-            loadlv(CInt(Val(displayValue)), taocanNO1)
+            loadlv(CInt(Val(groupIdText)), taocanNO1)
         Next
     End Sub
 
