@@ -46,14 +46,14 @@ Public Class SaleStat1
         Dim i As Integer
         Dim Row As DataGridViewRow
         Dim s As String = "SELECT DEAL_DATE, sum(YINGSHOU_MONEY) as  YINGSHOU_MONEY1,sum(SHISHOU_MONEY) as SHISHOU_MONEY1, sum(YOUHUI_MONEY) as YOUHUI_MONEY1, sum(SHISHOU_CASH) as SHISHOU_CASH1, sum(KOUCHU_CARD_BALANCE) as KOUCHU_CARD_BALANCE1, sum(KOUCHU_DEALTIME) as KOUCHU_DEALTIME1, sum(GET_BONUS) as GET_BONUS1 FROM View_DEAL_HISTORY "
-        Dim wShere2 As String
+        Dim whereClause As String
         ' Both ends of the range are inclusive and counted in whole days, so the time of day on
         ' either picker has no effect.
-        wShere2 = "Where DateDiff('d',DEAL_DATE,#" & EndData.Value.ToShortDateString & "#)>=0  and  DateDiff('d',DEAL_DATE,#" & StarData.Value.ToShortDateString & "#)<=0"
+        whereClause = "Where DateDiff('d',DEAL_DATE,#" & EndData.Value.ToShortDateString & "#)>=0  and  DateDiff('d',DEAL_DATE,#" & StarData.Value.ToShortDateString & "#)<=0"
         ' A blank operator means all operators, which is why Load puts an empty first item in the
         ' list. Single quotes are doubled so a name can sit inside the SQL literal.
-        If Me.OPERATOR_ID.Text <> "" Then wShere2 = wShere2 & " and  OPERATOR_ID='" & Replace(Me.OPERATOR_ID.Text, "'", "''") & "'  "
-        s = s & wShere2 & " group by DEAL_DATE"
+        If Me.OPERATOR_ID.Text <> "" Then whereClause = whereClause & " and  OPERATOR_ID='" & Replace(Me.OPERATOR_ID.Text, "'", "''") & "'  "
+        s = s & whereClause & " group by DEAL_DATE"
         DT = mydb.Find(s)
         ' The grid is emptied first so that grid row i lines up with DT row i in the loop below.
         Me.DataGridViewX1.Rows.Clear()
