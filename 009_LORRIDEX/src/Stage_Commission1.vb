@@ -101,16 +101,16 @@ Partial Public Class Stage_Commission1
             cushizhi1.Focus()
             Exit Sub
         End If
-        Dim nahasht As New Hashtable
-        nahasht.Add("Starting_Vlue", cushizhi.Value)
-        nahasht.Add("Maximum", zuizhongzhi.Value)
-        nahasht.Add("Commission_Percentage", DISCOUNT_PERCENT.Value)
-        mydb.Add(nahasht)
+        Dim fields As New Hashtable
+        fields.Add("Starting_Vlue", cushizhi.Value)
+        fields.Add("Maximum", zuizhongzhi.Value)
+        fields.Add("Commission_Percentage", DISCOUNT_PERCENT.Value)
+        mydb.Add(fields)
         ' The Stage_ID lookup runs after mydb.Add, so the new row can be found by its Maximum. The
         ' maximum is rounded by CInt first (5000.6 becomes 5001). The first matching row wins, and
         ' "0" comes back when none matches.
-        nahasht.Add("Stage_ID", GetFeileValue1("Stage_Classification", "Stage_ID", CInt(zuizhongzhi.Value)))
-        AddSQL("Stage_Classification", nahasht, "")
+        fields.Add("Stage_ID", GetFeileValue1("Stage_Classification", "Stage_ID", CInt(zuizhongzhi.Value)))
+        AddSQL("Stage_Classification", fields, "")
         LoadVwList()
         MsgBox("    分阶段提成添加成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
     End Sub
@@ -168,14 +168,14 @@ Partial Public Class Stage_Commission1
             NDISCOUNT_PERCENT.Focus()
             Exit Sub
         End If
-        Dim nahasht As New Hashtable
-        nahasht.Add("Starting_Vlue", cushizhi1.Value)
-        nahasht.Add("Maximum", zuizhongzhi1.Value)
-        nahasht.Add("Commission_Percentage", NDISCOUNT_PERCENT.Value)
+        Dim fields As New Hashtable
+        fields.Add("Starting_Vlue", cushizhi1.Value)
+        fields.Add("Maximum", zuizhongzhi1.Value)
+        fields.Add("Commission_Percentage", NDISCOUNT_PERCENT.Value)
         ' The same values and Stage_ID filter go to both mydb and UpdateSQL, so both stores
         ' receive the same change.
-        mydb.Update(nahasht, "Stage_ID=" + TextBoxX1.Text.Trim)
-        UpdateSQL("Stage_Classification", nahasht, "Stage_ID=" + TextBoxX1.Text.Trim, "", False)
+        mydb.Update(fields, "Stage_ID=" + TextBoxX1.Text.Trim)
+        UpdateSQL("Stage_Classification", fields, "Stage_ID=" + TextBoxX1.Text.Trim, "", False)
         LoadVwList()
         MsgBox("    员工阶段提成信息修改成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
     End Sub
