@@ -214,15 +214,15 @@ Public Class TestSetup
     Public Sub LoadProductList()
         LoadProductList(0)
     End Sub
-    Public Sub LoadProductList(ByVal strWhere As Integer)
+    Public Sub LoadProductList(ByVal categoryId As Integer)
         Dim Dt As New DataTable
         Dim ListItem As ListViewItem
 
-        If strWhere = 0 Then
+        If categoryId = 0 Then
             ' Rows are sorted by Skin_Content in both branches.
             Dt = View_Skin_Test.Find("", "", "Skin_Content")
         Else
-            Dt = View_Skin_Test.Find("", "ID=" & strWhere & "", "Skin_Content")
+            Dt = View_Skin_Test.Find("", "ID=" & categoryId & "", "Skin_Content")
         End If
 
         Me.ListViewEx5.Items.Clear()

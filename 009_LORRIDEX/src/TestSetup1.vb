@@ -271,14 +271,14 @@ L1:     Return IsOk
     Public Sub LoadProductList()
         Me.LoadProductList(0)
     End Sub
-    Public Sub LoadProductList(ByVal strWhere As Integer)
+    Public Sub LoadProductList(ByVal categoryId As Integer)
 
         Dim Tab As New DataTable
         ' Zero means no filter, so every test item is listed, ordered by Skin_Content.
-        If strWhere = 0 Then
+        If categoryId = 0 Then
             Tab = View_Skin_Test.Find("", "", "Skin_Content")
         Else
-            Tab = View_Skin_Test.Find("", "ID=" & strWhere & "", "Skin_Content")
+            Tab = View_Skin_Test.Find("", "ID=" & categoryId & "", "Skin_Content")
         End If
         ListViewEx5.Items.Clear()
         Dim lvw As ListViewItem
