@@ -296,16 +296,16 @@ Public Class TestResults
         If sender.SelectedItems.count > 0 Then
             ' These SubItems indexes depend on the order built in LoadVwList1 and Memeber_CX.
             ' Reordering columns there changes what TestView receives.
-            Dim Records_ID As String = sender.SelectedItems(0).tag("Identifier").ToString
+            Dim identifier As String = sender.SelectedItems(0).tag("Identifier").ToString
             Dim Member_Name As String = Me.ListViewEx1.SelectedItems(0).SubItems(3).Text
-            Dim [Operator] As String = Me.ListViewEx1.SelectedItems(0).SubItems(7).Text
-            Dim Testers As String = Me.ListViewEx1.SelectedItems(0).SubItems(8).Text
-            Dim member_no As String = Me.ListViewEx1.SelectedItems(0).SubItems(0).Text
-            Dim DateCreated As String = Me.ListViewEx1.SelectedItems(0).SubItems(10).Text
+            Dim contents As String = Me.ListViewEx1.SelectedItems(0).SubItems(7).Text
+            Dim summary As String = Me.ListViewEx1.SelectedItems(0).SubItems(8).Text
+            Dim memberId As String = Me.ListViewEx1.SelectedItems(0).SubItems(0).Text
+            Dim testers As String = Me.ListViewEx1.SelectedItems(0).SubItems(10).Text
 
             Dim testViewForm As TestView = New TestView
-            testViewForm.ceshi(Records_ID)
-            testViewForm.xianshi(Member_Name, [Operator], Testers, member_no, DateCreated)
+            testViewForm.ceshi(identifier)
+            testViewForm.xianshi(Member_Name, contents, summary, memberId, testers)
             testViewForm.ShowDialog()
         End If
     End Sub
