@@ -25,14 +25,14 @@ Public Class Test_Details
         LoadVwList1()
     End Sub
     Sub LoadVwList1()
-        Dim strMC As String
+        Dim identifier As String
         Dim rowNo As Integer = 1
-        Dim tempstr5 As String = ""
+        Dim categoryId As String = ""
         Dim SQL_where, SQL_Where1 As String
         Dim temp, temp1 As New DataTable
         Dim i, j As Integer
-        Dim ddd As String = ""
-        Dim tempre As Integer = 1
+        Dim lastCategoryId As String = ""
+        Dim number As Integer = 1
         Dim thisitem As ListViewItem
         ' The subquery keeps one row per Identifier, the one with the highest Records_ID, so each
         ' test appears once in the list.
@@ -51,57 +51,57 @@ Public Class Test_Details
 
         ListViewEx1.Items.Clear()
         For i = 0 To temp1.Rows.Count - 1
-            strMC = temp1.Rows(i).Item("Identifier").ToString
+            identifier = temp1.Rows(i).Item("Identifier").ToString
             temp = New DataTable
-            Dim nqwork As String = ""
-            Dim naiqi As String = ""
-            Dim huanchen As String = ""
-            Dim jiemo As String = ""
-            Dim tiji As String = ""
-            Dim tempstr6 As String = ""
-            Dim tempstr7 As String = ""
+            Dim mergedContent As String = ""
+            Dim content As String = ""
+            Dim contents As String = ""
+            Dim part As String = ""
+            Dim mergedPart As String = ""
+            Dim summary As String = ""
+            Dim summaries As String = ""
             ' This loads every row of the test so the tested areas and summaries can be listed
             ' together.
-            temp = mydb.Find("", "Identifier='" & strMC.Replace("'", "''") & "'", "")
+            temp = mydb.Find("", "Identifier='" & identifier.Replace("'", "''") & "'", "")
             For j = 0 To temp.Rows.Count - 1
-                tempstr5 = temp.Rows(j).Item("ID").ToString
-                ' A row whose ID equals the previous row's ID is merged into nqwork instead of
+                categoryId = temp.Rows(j).Item("ID").ToString
+                ' A row whose ID equals the previous row's ID is merged into mergedContent instead of
                 ' starting a new numbered entry. Only adjacent rows are compared.
-                If tempstr5 <> ddd Then
+                If categoryId <> lastCategoryId Then
                     ' The last character of Skin_Content is dropped.
-                    naiqi = Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
-                    jiemo = temp.Rows(j).Item("Skin_Part").ToString
-                    tempstr6 = temp.Rows(j).Item("Summarize_the_contents").ToString
-                    If tempstr7 = "" Then
+                    content = Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
+                    part = temp.Rows(j).Item("Skin_Part").ToString
+                    summary = temp.Rows(j).Item("Summarize_the_contents").ToString
+                    If summaries = "" Then
                         ' For part A with summary S this gives "1、A[S]". Later entries are added
                         ' after a CRLF with the next number.
-                        tempstr7 &= tempre & "、" & jiemo & "[" & tempstr6 & "]"
+                        summaries &= number & "、" & part & "[" & summary & "]"
                     Else
-                        tempstr7 &= vbCrLf & tempre & "、" & jiemo & "[" & tempstr6 & "]"
+                        summaries &= vbCrLf & number & "、" & part & "[" & summary & "]"
                     End If
-                    If huanchen = "" Then
-                        huanchen &= tempre & "、" & jiemo & "[" & naiqi & "]"
+                    If contents = "" Then
+                        contents &= number & "、" & part & "[" & content & "]"
                     Else
-                        huanchen &= vbCrLf & tempre & "、" & jiemo & "[" & naiqi & "]"
+                        contents &= vbCrLf & number & "、" & part & "[" & content & "]"
                     End If
-                    ddd = tempstr5
+                    lastCategoryId = categoryId
                     rowNo = rowNo + 1
-                    tempre = tempre + 1
+                    number = number + 1
                 Else
-                    nqwork &= Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
-                    tiji = temp.Rows(j).Item("Skin_Part").ToString
-                    ddd = tempstr5
+                    mergedContent &= Mid(temp.Rows(j).Item("Skin_Content").ToString, 1, Math.Max(0, Len(temp.Rows(j).Item("Skin_Content").ToString) - 1))
+                    mergedPart = temp.Rows(j).Item("Skin_Part").ToString
+                    lastCategoryId = categoryId
                     rowNo = rowNo + 1
                 End If
             Next j
             ' The merged rows become one unnumbered "part[contents]" line under the last part
             ' read.
-            If nqwork <> "" Then
-                nqwork = tiji & "[" & nqwork & "]"
-                huanchen = huanchen & vbCrLf & nqwork
+            If mergedContent <> "" Then
+                mergedContent = mergedPart & "[" & mergedContent & "]"
+                contents = contents & vbCrLf & mergedContent
             Else
-                nqwork = tiji
-                huanchen &= nqwork
+                mergedContent = mergedPart
+                contents &= mergedContent
             End If
             thisitem = New ListViewItem
             ' The 1-pixel-wide image only sets the row height, which is rowNo*10 px for 1 to 5 and
@@ -128,18 +128,18 @@ Public Class Test_Details
             thisitem.SubItems.Add(temp1.Rows(i).Item("SEX").ToString)
             thisitem.SubItems.Add(temp1.Rows(i).Item("MOBILE_NO").ToString)
             thisitem.SubItems.Add(temp1.Rows(i).Item("TEL").ToString)
-            thisitem.SubItems.Add(huanchen)
-            thisitem.SubItems.Add(tempstr7)
+            thisitem.SubItems.Add(contents)
+            thisitem.SubItems.Add(summaries)
             thisitem.SubItems.Add(temp1.Rows(i).Item("Test_Date").ToString)
             thisitem.SubItems.Add(temp1.Rows(i).Item("Testers").ToString)
             thisitem.SubItems.Add(temp1.Rows(i).Item("OPERATOR_ID").ToString)
             ' The double-click handler reads the Identifier back from this DataRow.
             thisitem.Tag = temp1.Rows(i)
             ListViewEx1.Items.Add(thisitem)
-            tempstr5 = ""
+            categoryId = ""
             ' These are reset so the next test starts at entry 1.
-            ddd = ""
-            tempre = 1
+            lastCategoryId = ""
+            number = 1
         Next i
         temp1 = Nothing
         thisitem = Nothing
