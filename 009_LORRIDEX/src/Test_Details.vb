@@ -193,25 +193,25 @@ Public Class Test_Details
     End Sub
 
     Private Sub ListViewEx1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEx1.DoubleClick
-        Dim khxh As String
+        Dim identifier As String
         Dim neirong As String
-        Dim huifang As String
-        Dim huanchen As String
-        Dim jiemo As String
+        Dim memberId As String
+        Dim memberName As String
+        Dim summary As String
         Dim ceshiren As String
         Try
             If sender.SelectedItems.count > 0 Then
-                khxh = CType(sender.SelectedItems(0).tag, DataRow)("Identifier").ToString
+                identifier = CType(sender.SelectedItems(0).tag, DataRow)("Identifier").ToString
                 ' The indices match the columns: 3 name, 7 test content, 8 summary, 0 MEMBER_ID,
                 ' 10 Testers.
-                huanchen = ListViewEx1.SelectedItems(0).SubItems(3).Text
+                memberName = ListViewEx1.SelectedItems(0).SubItems(3).Text
                 neirong = ListViewEx1.SelectedItems(0).SubItems(7).Text
-                jiemo = ListViewEx1.SelectedItems(0).SubItems(8).Text
-                huifang = ListViewEx1.SelectedItems(0).SubItems(0).Text
+                summary = ListViewEx1.SelectedItems(0).SubItems(8).Text
+                memberId = ListViewEx1.SelectedItems(0).SubItems(0).Text
                 ceshiren = ListViewEx1.SelectedItems(0).SubItems(10).Text
                 Dim Form As New TestView
-                Form.ceshi(khxh)
-                Form.xianshi(huanchen, neirong, jiemo, huifang, ceshiren)
+                Form.ceshi(identifier)
+                Form.xianshi(memberName, neirong, summary, memberId, ceshiren)
                 Form.ShowDialog()
             End If
         Catch ex As Exception
