@@ -130,9 +130,9 @@ Public Class SkinTest
     '删除所选结果
     Private Sub shanchu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shanchu.Click
         If ListViewEx3.SelectedItems.Count > 0 Then
-            Dim fnmae As String = ListViewEx3.SelectedItems(0).SubItems(1).Text
+            Dim partName As String = ListViewEx3.SelectedItems(0).SubItems(1).Text
             ListViewEx3.SelectedItems(0).Remove()
-            MsgBox("   测试内容[" & fnmae & "],删除成功！  ", MsgBoxStyle.Information, "测试内容")
+            MsgBox("   测试内容[" & partName & "],删除成功！  ", MsgBoxStyle.Information, "测试内容")
         Else
             MsgBox("   请选中内容后，再移除！ ", MsgBoxStyle.Information, "测试内容")
         End If

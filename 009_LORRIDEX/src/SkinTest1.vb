@@ -95,8 +95,8 @@ Public Class SkinTest1
     Private Sub ListViewEx1_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ListViewEx1.ItemSelectionChanged
         If sender.SelectedItems.count > 0 Then     '//选中了分类
             ' The ID is read as text and converted to Integer for the filter.
-            Dim examine As Integer = CType(sender.SelectedItems(0).tag, DataRow)("ID").ToString
-            fenlei(examine)
+            Dim categoryId As Integer = CType(sender.SelectedItems(0).tag, DataRow)("ID").ToString
+            fenlei(categoryId)
             CurrProductClass = sender.SelectedItems(0).tag       '//设置当前分类
             ' Changing category empties the results, so a save never mixes items from two
             ' categories. Save uses the selected category's ID.
@@ -155,9 +155,9 @@ Public Class SkinTest1
         ' Only the first selected row is removed. The message shows its category column,
         ' SubItems(1).
         If ListViewEx3.SelectedItems.Count > 0 Then                '移除所选购的物品
-            Dim productname As String = ListViewEx3.SelectedItems(0).SubItems(1).Text     '//移除了什么物品
+            Dim partName As String = ListViewEx3.SelectedItems(0).SubItems(1).Text     '//移除了什么物品
             ListViewEx3.SelectedItems(0).Remove()                                    '//移除触发了该事件的当前项目
-            MsgBox("   测试内容[" & productname & "],删除成功！  ", MsgBoxStyle.Information, "测试内容")
+            MsgBox("   测试内容[" & partName & "],删除成功！  ", MsgBoxStyle.Information, "测试内容")
         Else
             MsgBox("   请选中内容后，再移除！ ", MsgBoxStyle.Information, "测试内容")
         End If
