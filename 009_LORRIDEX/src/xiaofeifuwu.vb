@@ -56,17 +56,17 @@ Public Class xiaofeifuwu
 			Label5.Visible = True
 		Else
 			Label5.Visible = False
-			Dim lSgcy As Integer
-			Dim lSgcyzhuangtai As Integer
+			Dim chargeRow As Integer
+			Dim lastChargeRow As Integer
 			' UBound without a dimension returns the last row index, which is the record count
 			' minus 1.
-			lSgcyzhuangtai = UBound(bccf)
-			For lSgcy = 0 To lSgcyzhuangtai
+			lastChargeRow = UBound(bccf)
+			For chargeRow = 0 To lastChargeRow
 				For i = 0 To dt.Rows.Count - 1
 					' The outer loop runs over prepaid records and the inner one over products, so
 					' rows appear in bccf order. A product held in several charge records is
 					' listed once per record.
-					If bccf(lSgcy, 2) = dt.Rows(i).Item("PRODUCT_INFO_ID").ToString Then
+					If bccf(chargeRow, 2) = dt.Rows(i).Item("PRODUCT_INFO_ID").ToString Then
 						li = New ListViewItem
 						li.Text = dt.Rows(i).Item("PRODUCT_GROUP_ID")
                         li.SubItems.Add(dt.Rows(i)("PRODUCT_NO"))
@@ -75,7 +75,7 @@ Public Class xiaofeifuwu
                         li.SubItems.Add(dt.Rows(i)("SALE_PRICE"))
                         li.SubItems.Add(dt.Rows(i)("STOCK_NUM"))
                         li.SubItems.Add(dt.Rows(i).Item("Purchase_PRICE").ToString)
-                        li.SubItems.Add(bccf(lSgcy, 4))
+                        li.SubItems.Add(bccf(chargeRow, 4))
 
                         li.Tag = dt.Rows(i)
                         ListViewEx1.Items.Add(li)
@@ -256,10 +256,10 @@ Public Class xiaofeifuwu
 
     ''' <summary>
     ''' Must be called before the form loads, because Load queries with huiyuanIDhao, which is 0
-    ''' until set. The parameter carries the member ID.
+    ''' until set.
     ''' </summary>
-    Public Sub huiyuanID(ByVal ProductID As Integer)
-        huiyuanIDhao = ProductID
+    Public Sub huiyuanID(ByVal memberId As Integer)
+        huiyuanIDhao = memberId
     End Sub
 
     Private Sub ButtonX5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
