@@ -152,8 +152,8 @@ Public Class TestView
         End If
     End Sub
     Private Sub shanchu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shanchu.Click
-        Dim zhiT, sms As String
-        Dim shanchu As String = ""
+        Dim zhiT, itemText As String
+        Dim contents As String = ""
         Dim TB1 As New DataTable
         Dim tj As New Hashtable
         If ListViewEx3.SelectedItems.Count > 0 Then
@@ -166,12 +166,12 @@ Public Class TestView
                 If TB1.Rows.Count > 0 Then
                     ListViewEx3.SelectedItems(0).Remove()
                     For Each LVI In ListViewEx3.Items
-                        sms = LVI.SubItems.Item(2).Text
-                        shanchu = shanchu + sms + ";"
+                        itemText = LVI.SubItems.Item(2).Text
+                        contents = contents + itemText + ";"
                     Next
                     tj.Add("ID", ListViewEx1.SelectedItems(0).Tag("ID").ToString)
                     tj.Add("Skin_Part", ListViewEx1.SelectedItems(0).Tag("Skin_Part").ToString)
-                    tj.Add("Skin_Content", shanchu)
+                    tj.Add("Skin_Content", contents)
                     ' A blank summary box leaves the stored summary unchanged instead of erasing
                     ' it.
                     If TextBox3.Text.Trim <> "" Then
@@ -232,20 +232,20 @@ Public Class TestView
         End If
     End Sub
     Private Sub ButtonX10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX10.Click
-        Dim sms As String
-        Dim shanchu As String = ""
+        Dim itemText As String
+        Dim contents As String = ""
         Dim TB1 As New DataTable
         Dim tj As New Hashtable
         Dim LVI As New ListViewItem
         If ListViewEx3.Items.Count > 0 Then
             TB1 = mybc.Find("", "Identifier='" & Replace(xuhao, "'", "''") & "' and ID='" & ListViewEx1.SelectedItems(0).Tag("ID").ToString & "'", "")
             For Each LVI In ListViewEx3.Items
-                sms = LVI.SubItems.Item(2).Text
-                shanchu = shanchu + sms + ";"
+                itemText = LVI.SubItems.Item(2).Text
+                contents = contents + itemText + ";"
             Next
             tj.Add("ID", ListViewEx1.SelectedItems(0).Tag("ID").ToString)
             tj.Add("Skin_Part", ListViewEx1.SelectedItems(0).Tag("Skin_Part").ToString)
-            tj.Add("Skin_Content", shanchu)
+            tj.Add("Skin_Content", contents)
             If TextBox3.Text.Trim <> "" Then
                 tj.Add("Summarize_the_contents", TextBox3.Text)
             End If
@@ -266,8 +266,8 @@ Public Class TestView
 
     End Sub
     Private Sub baocun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles baocun.Click
-        Dim sms As String
-        Dim shanchu As String = ""
+        Dim itemText As String
+        Dim contents As String = ""
         Dim TB1 As New DataTable
         Dim s1 As String = ""
         ' Val turns a blank or non-numeric member id into 0, which normally finds no member and
@@ -291,12 +291,12 @@ Public Class TestView
             tj.Add("TEL", TB1.Rows(0).Item("TEL").ToString)
             Dim LVI As New ListViewItem
             For Each LVI In ListViewEx3.Items
-                sms = LVI.SubItems.Item(2).Text
-                shanchu = shanchu + sms + ";"
+                itemText = LVI.SubItems.Item(2).Text
+                contents = contents + itemText + ";"
             Next
             tj.Add("ID", ListViewEx1.SelectedItems(0).Tag("ID").ToString)
             tj.Add("Skin_Part", ListViewEx1.SelectedItems(0).Tag("Skin_Part").ToString)
-            tj.Add("Skin_Content", shanchu)
+            tj.Add("Skin_Content", contents)
             tj.Add("Summarize_the_contents", TextBox3.Text)
             tj.Add("Test_Date", (Now.ToString))
             ' This needs a tester chosen in the combo box.
