@@ -51,12 +51,12 @@ Public Class telshow
     ''删除选定的来电记录
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         If ListViewEx1.SelectedItems.Count > 0 Then
-            Dim n1 As String = ListViewEx1.SelectedItems(0).SubItems(1).Text
+            Dim telNo As String = ListViewEx1.SelectedItems(0).SubItems(1).Text
             ' The filter matches by number and call time (TelShow has no key), so only the
             ' selected call is deleted and its row leaves the list.
-            AccessHandle.ExeTSql("Delete From TelShow where TelNo=? and TelDate=?", New Object() {n1, CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)})
+            AccessHandle.ExeTSql("Delete From TelShow where TelNo=? and TelDate=?", New Object() {telNo, CDate(ListViewEx1.SelectedItems(0).SubItems(2).Text)})
             ListViewEx1.Items.Remove(ListViewEx1.SelectedItems(0))
-            MsgBox("   来电记录[" & n1 & "],删除成功！  ", MsgBoxStyle.Information, Title:="来电提醒")
+            MsgBox("   来电记录[" & telNo & "],删除成功！  ", MsgBoxStyle.Information, Title:="来电提醒")
         Else
             MsgBox("   请选中来电记录后，再移除该记录！ ", MsgBoxStyle.Information, Title:="来电提醒")
         End If

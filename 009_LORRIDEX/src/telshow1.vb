@@ -81,15 +81,15 @@ Public Class telshow1
         ' Whole days from the start date to the end date, e.g. the 3rd to the 5th gives 2. Zero
         ' means the same day, and the dates are then ignored. Negative means the end is before the
         ' start, which falls through to the prompt.
-        Dim Count As Integer = CInt(DateDiff(DateInterval.Day, ALERT_DATE1.Value, DateTimeInput1.Value))
+        Dim dayDiff As Integer = CInt(DateDiff(DateInterval.Day, ALERT_DATE1.Value, DateTimeInput1.Value))
         Dim ts As String = " DateDiff('d',# ALERT_DATE1.Value #,# DateTimeInput1.Value #)"
-        If teltNameOrNo.Text <> "" And Count = 0 Then
+        If teltNameOrNo.Text <> "" And dayDiff = 0 Then
             dt = myts.Find("TelNo,TelDate,MEMBER_NAME", "TelNo like '%" & Replace(teltNameOrNo.Text, "'", "''") & "%'", "")
             ListViewEx1.Items.Clear()
-        ElseIf teltNameOrNo.Text <> "" And Count > 0 Then
+        ElseIf teltNameOrNo.Text <> "" And dayDiff > 0 Then
             dt = myts.Find("TelNo,TelDate,MEMBER_NAME", "TelNo like'%" & Replace(teltNameOrNo.Text, "'", "''") & "%' and TelDate>= #" & ALERT_DATE1.Value & "# and TelDate<= #" & DateTimeInput1.Value & "#", "")
             ListViewEx1.Items.Clear()
-        ElseIf teltNameOrNo.Text = "" And Count > 0 Then
+        ElseIf teltNameOrNo.Text = "" And dayDiff > 0 Then
             dt = myts.Find("TelNo,TelDate,MEMBER_NAME", "TelDate>=#" & ALERT_DATE1.Value & "# and TelDate<=#" & DateTimeInput1.Value & "#", "")
             ListViewEx1.Items.Clear()
         Else
