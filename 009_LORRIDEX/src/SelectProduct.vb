@@ -35,7 +35,7 @@ Public Class SelectProduct
         Dim l As Integer
 
 
-        Dim list As ListViewItem
+        Dim lvi As ListViewItem
 
         Dim sql_wx As New CallaFen.CallaFen(CALNELIA.OleConn, "View_PRODUCT_INFO")
 
@@ -46,22 +46,22 @@ Public Class SelectProduct
         ListViewEx1.Items.Clear()
         For l = 0 To dt.Rows.Count - 1
 
-            list = New ListViewItem
-            list.Text = dt.Rows(l).Item("PRODUCT_NO")
-            list.SubItems.Add(dt.Rows(l).Item("Bar_Code").ToString())
-            list.SubItems.Add(dt.Rows(l).Item("PRODUCT_NAME"))
+            lvi = New ListViewItem
+            lvi.Text = dt.Rows(l).Item("PRODUCT_NO")
+            lvi.SubItems.Add(dt.Rows(l).Item("Bar_Code").ToString())
+            lvi.SubItems.Add(dt.Rows(l).Item("PRODUCT_NAME"))
 
-            list.SubItems.Add(dt.Rows(l).Item("GROUP_NAME").ToString())
-            list.SubItems.Add(dt.Rows(l).Item("SALE_PRICE").ToString())
-            list.SubItems.Add(dt.Rows(l).Item("STOCK_NUM").ToString())
+            lvi.SubItems.Add(dt.Rows(l).Item("GROUP_NAME").ToString())
+            lvi.SubItems.Add(dt.Rows(l).Item("SALE_PRICE").ToString())
+            lvi.SubItems.Add(dt.Rows(l).Item("STOCK_NUM").ToString())
 
-            list.SubItems.Add(dt.Rows(l).Item("PRODUCT_INFO_ID"))
+            lvi.SubItems.Add(dt.Rows(l).Item("PRODUCT_INFO_ID"))
 
 
             ' The whole DataRow is kept in Tag so the SelectProduct event passes back every
             ' column, not just the displayed ones.
-            list.Tag = dt.Rows(l)
-            ListViewEx1.Items.Add(list)
+            lvi.Tag = dt.Rows(l)
+            ListViewEx1.Items.Add(lvi)
         Next l
         ' The first match is preselected so OK works at once. OK is hidden when nothing matches.
         If ListViewEx1.Items.Count > 0 Then
@@ -71,7 +71,7 @@ Public Class SelectProduct
             ButtonX1.Visible = False
         End If
         dt = Nothing
-        list = Nothing
+        lvi = Nothing
     End Sub
 
 
