@@ -75,7 +75,7 @@ Partial Public Class Consume
 
     'Event 员工选择时的确定按钮 ====按商品标准
 
-    Private Sub myyuangong_Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String) Handles myyuangong.Selectxiaofei
+    Private Sub myyuangong_Selectxiaofei(ByVal guideNames As String, ByVal guideIds As String) Handles myyuangong.Selectxiaofei
 
         If shopColumn = 8 And shopRow <> -1 Then  '此if语句增设的目的是为了禁止所有其他格式的双击
 
@@ -85,8 +85,8 @@ Partial Public Class Consume
             ' The chosen name goes to column 7 and the staff ID to column 12 of the row clicked
             ' last.
             Dim Iiz As Integer = Val(shopRow)
-            Me.DataGridViewX2.Item(7, Iiz).Value = huiyuanname1 '获取人员信息 
-            Me.DataGridViewX2.Item(12, Iiz).Value = huiyuanID1
+            Me.DataGridViewX2.Item(7, Iiz).Value = guideNames '获取人员信息 
+            Me.DataGridViewX2.Item(12, Iiz).Value = guideIds
 
         End If
     End Sub

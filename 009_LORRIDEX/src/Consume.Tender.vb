@@ -449,14 +449,14 @@ Partial Public Class Consume
         End If
 
     End Sub
-    Private Sub myyuangong_SelectServerduo(ByVal huiyuanname As String, ByVal huiyuanID As String) Handles myyuangong.SelectServerduo
+    Private Sub myyuangong_SelectServerduo(ByVal guideNames As String, ByVal guideIds As String) Handles myyuangong.SelectServerduo
         If anliu = 10 And anliubb <> -1 Then
             Dim myrowshu As Integer
             Dim myrowshuj As Integer = 0
             Dim myrowshut As Integer = Me.DataGridViewX1.Rows.Count
             myrowshu = Val(anliubb)
-            Me.DataGridViewX1.Item(9, myrowshu).Value = huiyuanname
-            Me.DataGridViewX1.Item(13, myrowshu).Value = huiyuanID
+            Me.DataGridViewX1.Item(9, myrowshu).Value = guideNames
+            Me.DataGridViewX1.Item(13, myrowshu).Value = guideIds
 
 
         End If

@@ -53,15 +53,15 @@ Partial Public Class Consume1
             myyuangong.ShowDialog()
         End If
     End Sub
-    Private Sub myyuangong_Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String) Handles myyuangong.Selectxiaofei
+    Private Sub myyuangong_Selectxiaofei(ByVal guideNames As String, ByVal guideIds As String) Handles myyuangong.Selectxiaofei
         ' The dialog's selection is applied only if the last click was on column 8 of a data row;
         ' the name goes to column 7 and the ID to column 12.
         If shopColumn = 8 And shopRow <> -1 Then
             Dim i As Integer
             Dim Items_Row As Integer = 0: Dim My_Max_Row As Integer = Me.DataGridViewX2.Rows.Count
             i = Val(shopRow)
-            DataGridViewX2.Item(7, i).Value = huiyuanname1
-            DataGridViewX2.Item(12, i).Value = huiyuanID1
+            DataGridViewX2.Item(7, i).Value = guideNames
+            DataGridViewX2.Item(12, i).Value = guideIds
         End If
     End Sub
     Private Sub myyuangong_Selectxiaofeidan(ByVal Product As System.Data.DataRow) Handles myyuangong.Selectxiaofeidan

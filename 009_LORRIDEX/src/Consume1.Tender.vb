@@ -296,13 +296,13 @@ Partial Public Class Consume1
     ''' <summary>
     ''' This fills the same cells as SelectServer, but from a name and ID string instead of a row.
     ''' </summary>
-    Private Sub myyuangong_SelectServerduo(ByVal huiyuanname As String, ByVal huiyuanID As String) Handles myyuangong.SelectServerduo
+    Private Sub myyuangong_SelectServerduo(ByVal guideNames As String, ByVal guideIds As String) Handles myyuangong.SelectServerduo
         If (anliu = 10 And anliubb <> -1) Then '选择理疗师
             Dim jjj As Integer = 0, ggg As Integer
             ggg = DataGridViewX1.Rows.Count
             Dim ABS As Integer = Val(anliubb)
-            DataGridViewX1.Item(9, ABS).Value = huiyuanname
-            DataGridViewX1.Item(13, ABS).Value = huiyuanID
+            DataGridViewX1.Item(9, ABS).Value = guideNames
+            DataGridViewX1.Item(13, ABS).Value = guideIds
 
         End If
     End Sub

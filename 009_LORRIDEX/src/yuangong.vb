@@ -5,8 +5,8 @@ Public Class yuangong
     '保存当前选中的服务类别结构
     Private CurrServericClass As DataRow
     Public Event SelectServer(ByVal Product As DataRow)
-    Public Event SelectServerduo(ByVal huiyuanname As String, ByVal huiyuanID As String)
-    Public Event Selectxiaofei(ByVal huiyuanname1 As String, ByVal huiyuanID1 As String)
+    Public Event SelectServerduo(ByVal guideNames As String, ByVal guideIds As String)
+    Public Event Selectxiaofei(ByVal guideNames As String, ByVal guideIds As String)
     Public Event Selectxiaofeidan(ByVal Product As DataRow)
     Dim guideNames As String = ""
     Dim guideIds As String = ""
