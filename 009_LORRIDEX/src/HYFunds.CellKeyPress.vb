@@ -17,7 +17,7 @@ Partial Public Class HYFunds
 
         ' Holds the text after the first point, used to cap the number of decimals.
         Dim glishuzu As String
-        Dim tehbyecolumnindex As Integer
+        Dim columnIndex As Integer
 
         If fuwuliebie = "DataGridViewX4" Then '对min和max只能输入正数和负数的控制
             ' Only Backspace, Enter (13), '.' (46), '-' (45) and the ASCII digits 48 to 57 pass
@@ -143,7 +143,7 @@ Partial Public Class HYFunds
             ' selected it stays 0, which matches no branch below, so the key goes through
             ' unchecked.
             For Each c As DataGridViewCell In Me.DataGridViewX2.SelectedCells()
-                tehbyecolumnindex = c.ColumnIndex
+                columnIndex = c.ColumnIndex
             Next
 
             ' Here the whole-value clear runs for every column and before the key is checked. A
@@ -155,7 +155,7 @@ Partial Public Class HYFunds
 
             ' Columns 2, 4 and 6 follow the same signed two-decimal rules as DataGridViewX4.
             ' Column 3 takes one point, column 5 digits only, and other columns get no check.
-            If tehbyecolumnindex = 2 Or tehbyecolumnindex = 4 Or tehbyecolumnindex = 6 Then
+            If columnIndex = 2 Or columnIndex = 4 Or columnIndex = 6 Then
                 If (e.KeyChar <> ControlChars.Back) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(13)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(46)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(45)) And (e.KeyChar < Microsoft.VisualBasic.ChrW(48) Or e.KeyChar > Microsoft.VisualBasic.ChrW(57)) Then
                     Microsoft.VisualBasic.Beep()
                     Microsoft.VisualBasic.Beep()
@@ -252,7 +252,7 @@ Partial Public Class HYFunds
                         e.Handled = False
                     End If
                 End If
-            ElseIf tehbyecolumnindex = 3 Then
+            ElseIf columnIndex = 3 Then
                 ' Column 3 of DataGridViewX2: this first filter still admits '-', but the rules
                 ' below refuse it while the text has no point.
                 If (e.KeyChar <> ControlChars.Back) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(13)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(46)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(45)) And (e.KeyChar < Microsoft.VisualBasic.ChrW(48) Or e.KeyChar > Microsoft.VisualBasic.ChrW(57)) Then
@@ -289,7 +289,7 @@ Partial Public Class HYFunds
                     End If
 
                 End If
-            ElseIf tehbyecolumnindex = 5 Then '赠送积分只能输入0-9的数字,并且还不能输入-号
+            ElseIf columnIndex = 5 Then '赠送积分只能输入0-9的数字,并且还不能输入-号
                 ' '.' is refused here as well, since only Backspace, Enter and '0' to '9' get
                 ' through.
                 If (e.KeyChar <> ControlChars.Back) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(13)) And (e.KeyChar < Microsoft.VisualBasic.ChrW(48) Or e.KeyChar > Microsoft.VisualBasic.ChrW(57)) Then
@@ -308,7 +308,7 @@ Partial Public Class HYFunds
 
         ElseIf fuwuliebie = "DataGridViewX3" Then
 
-            Dim tehbyecolumnindexDataGridViewX3 As Integer
+            Dim columnIndexDataGridViewX3 As Integer
             Dim glishuzuDataGridViewX3 As String
 
             ' In DataGridViewX3 this filter runs before the column is known. Keys other than
@@ -323,11 +323,11 @@ Partial Public Class HYFunds
                 ' The last cell enumerated in SelectedCells decides the column. With none selected
                 ' it stays 0, and only the grid-wide filter above applies.
                 For Each c As DataGridViewCell In Me.DataGridViewX3.SelectedCells()
-                    tehbyecolumnindexDataGridViewX3 = c.ColumnIndex
+                    columnIndexDataGridViewX3 = c.ColumnIndex
                 Next
 
                 ' Only column 3 empties a fully selected value before typing; column 4 does not.
-                If tehbyecolumnindexDataGridViewX3 = 3 Then
+                If columnIndexDataGridViewX3 = 3 Then
 
 
                     If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim() = CType(sender, DataGridViewTextBoxEditingControl).Text Then
@@ -412,7 +412,7 @@ Partial Public Class HYFunds
                     If e.KeyChar = ControlChars.Back Then
                         e.Handled = False
                     End If
-                ElseIf tehbyecolumnindexDataGridViewX3 = 4 Then
+                ElseIf columnIndexDataGridViewX3 = 4 Then
 
                     ' '.' and '-' passed the grid-wide filter above and are refused here with a
                     ' beep, leaving digits only.
@@ -426,13 +426,13 @@ Partial Public Class HYFunds
 
         ElseIf fuwuliebie = "DataGridViewX6" Then
 
-            Dim tehbyecolumnindexDataGridViewX6 As Integer
+            Dim columnIndexDataGridViewX6 As Integer
             Dim glishuzuDataGridViewX6 As String
 
             ' The column comes from the last cell enumerated in SelectedCells. With none selected
             ' it stays 0, and no rule below applies.
             For Each c As DataGridViewCell In Me.DataGridViewX6.SelectedCells()
-                tehbyecolumnindexDataGridViewX6 = c.ColumnIndex
+                columnIndexDataGridViewX6 = c.ColumnIndex
             Next
 
 
@@ -446,7 +446,7 @@ Partial Public Class HYFunds
 
             ' Column 2 takes the signed two-decimal rules and column 3 digits only. Other columns
             ' of DataGridViewX6 are not checked.
-            If tehbyecolumnindexDataGridViewX6 = 2 Then
+            If columnIndexDataGridViewX6 = 2 Then
 
                 If (e.KeyChar <> ControlChars.Back) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(13)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(46)) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(45)) And (e.KeyChar < Microsoft.VisualBasic.ChrW(48) Or e.KeyChar > Microsoft.VisualBasic.ChrW(57)) Then
                     Microsoft.VisualBasic.Beep()
@@ -543,7 +543,7 @@ Partial Public Class HYFunds
                     End If
                 End If
 
-            ElseIf tehbyecolumnindexDataGridViewX6 = 3 Then
+            ElseIf columnIndexDataGridViewX6 = 3 Then
                 If (e.KeyChar <> ControlChars.Back) And (e.KeyChar <> Microsoft.VisualBasic.ChrW(13)) And (e.KeyChar < Microsoft.VisualBasic.ChrW(48) Or e.KeyChar > Microsoft.VisualBasic.ChrW(57)) Then
                     Microsoft.VisualBasic.Beep()
                     Microsoft.VisualBasic.Beep()
@@ -558,7 +558,7 @@ Partial Public Class HYFunds
 
         ElseIf fuwuliebie = "DataGridViewX5" Then
 
-            Dim tehbyecolumnindexDataGridViewX5 As Integer
+            Dim columnIndexDataGridViewX5 As Integer
             Dim glishuzuDataGridViewX5 As String
 
             ' As in DataGridViewX3, this basic filter applies to every column of DataGridViewX5
@@ -572,13 +572,13 @@ Partial Public Class HYFunds
                 ' The last cell enumerated in SelectedCells decides the column. With none selected
                 ' it stays 0, and only the grid-wide filter above applies.
                 For Each c As DataGridViewCell In Me.DataGridViewX5.SelectedCells()
-                    tehbyecolumnindexDataGridViewX5 = c.ColumnIndex
+                    columnIndexDataGridViewX5 = c.ColumnIndex
                 Next
 
 
                 ' Only column 3 empties a fully selected value. This happens after the key has
                 ' passed the grid-wide filter, so a refused key leaves the value as it was.
-                If tehbyecolumnindexDataGridViewX5 = 3 Then
+                If columnIndexDataGridViewX5 = 3 Then
                     If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim() = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                         CType(sender, DataGridViewTextBoxEditingControl).Text = ""
                     End If
@@ -664,7 +664,7 @@ Partial Public Class HYFunds
                         e.Handled = False
                     End If
 
-                ElseIf tehbyecolumnindexDataGridViewX5 = 4 Then
+                ElseIf columnIndexDataGridViewX5 = 4 Then
 
                     ' '.' and '-' passed the grid-wide filter above and are refused here with a
                     ' beep, leaving digits only.

@@ -41,8 +41,8 @@ Partial Public Class HYFunds1
                             If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                                 ' Split(".")(1) is the text between the first and any second
                                 ' point, so only that part is counted as decimals.
-                                Dim aaa As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                If aaa.Length > 1 Then
+                                Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                If decimals.Length > 1 Then
                                     e.Handled = True
                                 End If
                             End If
@@ -58,23 +58,23 @@ Partial Public Class HYFunds1
                             End If
                             If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(0) = "-" Then
                                 If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                    Dim cccccc As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If cccccc.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 End If
                             Else
                                 If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") > 0 Then
-                                    Dim ddddd As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If ddddd.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 Else
                                     ' For example, "8.75" refuses "1" because the part after the
                                     ' point, "75", already has two characters.
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
-                                        Dim bbb As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If bbb.Length > 1 Or e.KeyChar = "." Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Or e.KeyChar = "." Then
                                             e.Handled = True
                                         End If
                                     End If
@@ -115,21 +115,21 @@ Partial Public Class HYFunds1
             End If
         ElseIf fuwuliebie = "DataGridViewX2" Then
             ' The column is taken from the last cell enumerated from SelectedCells, which is the
-            ' edited cell when only one cell is selected. With nothing selected ccc stays 0, no
+            ' edited cell when only one cell is selected. With nothing selected column stays 0, no
             ' branch below matches, and every key goes through.
-            Dim ccc As Integer
+            Dim column As Integer
             For Each Cell As DataGridViewCell In CType(DataGridViewX2, DataGridView).SelectedCells
-                ccc = Cell.ColumnIndex
+                column = Cell.ColumnIndex
             Next
 
             ' As in DataGridViewX4, the clear runs only for keys that the column would accept, so
             ' a refused key leaves a fully selected cell as it was.
-            If (ccc < 2 Or ccc > 6 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or (e.KeyChar = "." And ccc <> 5) Or (e.KeyChar = "-" And (ccc = 2 Or ccc = 4 Or ccc = 6))) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
+            If (column < 2 Or column > 6 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or (e.KeyChar = "." And column <> 5) Or (e.KeyChar = "-" And (column = 2 Or column = 4 Or column = 6))) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
             ' Columns 2, 4 and 6 take signed money values with up to two decimals, by the same
             ' rules as DataGridViewX4. Columns other than 2 to 6 accept any key.
-            If ccc = 2 Or ccc = 4 Or ccc = 6 Then
+            If column = 2 Or column = 4 Or column = 6 Then
                 If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr And e.KeyChar <> "." And e.KeyChar <> "-" And (e.KeyChar < "0" Or e.KeyChar > "9") Then
                     Beep()
                     Beep()
@@ -141,8 +141,8 @@ Partial Public Class HYFunds1
                                 e.Handled = True
                             Else
                                 If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                    Dim bbbb As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If bbbb.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 End If
@@ -156,16 +156,16 @@ Partial Public Class HYFunds1
                                 End If
                                 If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(0) = "-" Then
                                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                        Dim bbbbb As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If bbbbb.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     End If
                                 Else
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") > 0 Then
 
-                                        Dim cccccc As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If cccccc.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     Else
@@ -179,8 +179,8 @@ Partial Public Class HYFunds1
                                             End If
                                         Else
                                             If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
-                                                Dim bbb As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                                If bbb.Length > 1 Then
+                                                Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                                If decimals.Length > 1 Then
                                                     e.Handled = True
                                                 End If
                                             End If
@@ -215,7 +215,7 @@ Partial Public Class HYFunds1
                         e.Handled = False
                     End If
                 End If
-            ElseIf ccc = 3 Then
+            ElseIf column = 3 Then
                 ' Column 3 has no minus rule of its own. Without a point only digits and "." pass,
                 ' so a value cannot start with "-".
                 If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr And e.KeyChar <> "." And e.KeyChar <> "-" And (e.KeyChar < "0" Or e.KeyChar > "9") Then
@@ -249,7 +249,7 @@ Partial Public Class HYFunds1
                         e.Handled = False
                     End If
                 End If
-            ElseIf ccc = 5 Then
+            ElseIf column = 5 Then
                 ' Column 5 takes whole numbers. Only digits, Back and Cr pass, and "." and "-"
                 ' beep like any other key.
                 If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr Then
@@ -269,15 +269,15 @@ Partial Public Class HYFunds1
                 e.KeyChar = ""
             Else
                 ' This uses the same last-selected-cell lookup as DataGridViewX2. With no
-                ' selection ddd stays 0, which leaves only the filter above in force.
-                Dim ddd As Integer
+                ' selection column stays 0, which leaves only the filter above in force.
+                Dim column As Integer
                 For Each Cell As DataGridViewCell In CType(DataGridViewX3, DataGridView).SelectedCells
-                    ddd = Cell.ColumnIndex
+                    column = Cell.ColumnIndex
                 Next
 
                 ' Column 3 is a signed money column with the DataGridViewX4 rules, and column 4
                 ' takes whole numbers only.
-                If ddd = 3 Then
+                If column = 3 Then
                     ' In this grid, clearing a fully selected text happens only in column 3.
                     If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                         CType(sender, DataGridViewTextBoxEditingControl).Text = ""
@@ -288,8 +288,8 @@ Partial Public Class HYFunds1
                                 e.Handled = True
                             Else
                                 If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                    Dim eee As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If eee.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 End If
@@ -303,21 +303,21 @@ Partial Public Class HYFunds1
                                 End If
                                 If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(0) = "-" Then
                                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                        Dim fff As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If fff.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     End If
                                 Else
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") > 0 Then
-                                        Dim fffff As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If fffff.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     Else
                                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
-                                            Dim ffff As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                            If ffff.Length > 1 Or e.KeyChar = "." Then
+                                            Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                            If decimals.Length > 1 Or e.KeyChar = "." Then
                                                 e.Handled = True
                                             End If
                                         End If
@@ -349,7 +349,7 @@ Partial Public Class HYFunds1
                     If e.KeyChar = ControlChars.Back Then
                         e.Handled = False
                     End If
-                ElseIf ddd = 4 Then
+                ElseIf column = 4 Then
                     ' "." and "-" got past the filter above but are beeped away here, so this
                     ' column holds digits only.
                     If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr Then
@@ -364,16 +364,16 @@ Partial Public Class HYFunds1
         ElseIf fuwuliebie = "DataGridViewX6" Then
             ' As for DataGridViewX2, the column comes from the last selected cell, and the clear
             ' below runs only for keys that the column would accept.
-            Dim ggg As Integer
+            Dim column As Integer
             For Each Cell As DataGridViewCell In CType(DataGridViewX6, DataGridView).SelectedCells
-                ggg = Cell.ColumnIndex
+                column = Cell.ColumnIndex
             Next
-            If (ggg < 2 Or ggg > 3 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or ((e.KeyChar = "." Or e.KeyChar = "-") And ggg = 2)) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
+            If (column < 2 Or column > 3 Or (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ControlChars.Back Or e.KeyChar = ControlChars.Cr Or ((e.KeyChar = "." Or e.KeyChar = "-") And column = 2)) And CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                 CType(sender, DataGridViewTextBoxEditingControl).Text = ""
             End If
             ' Column 2 is signed money with up to two decimals, and column 3 takes whole numbers
             ' only. Other columns accept any key.
-            If ggg = 2 Then
+            If column = 2 Then
                 If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr And e.KeyChar <> "." And e.KeyChar <> "-" And (e.KeyChar < "0" Or e.KeyChar > "9") Then
                     Beep()
                     Beep()
@@ -387,8 +387,8 @@ Partial Public Class HYFunds1
                                 If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split("-").Length >= 2 Then
                                     ' The enclosing branch already guarantees a point in the text,
                                     ' so index 1 of the split exists.
-                                    Dim ddddd As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If ddddd.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 End If
@@ -402,15 +402,15 @@ Partial Public Class HYFunds1
                                 End If
                                 If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(0) = "-" Then
                                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                        Dim ttt As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If ttt.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     End If
                                 Else
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") > 0 Then
-                                        Dim gggg As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If gggg.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     Else
@@ -423,8 +423,8 @@ Partial Public Class HYFunds1
                                             End If
                                         Else
                                             If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
-                                                Dim ddd As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                                If ddd.Length > 1 Then
+                                                Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                                If decimals.Length > 1 Then
                                                     e.Handled = True
                                                 End If
                                             End If
@@ -459,7 +459,7 @@ Partial Public Class HYFunds1
                         e.Handled = False
                     End If
                 End If
-            ElseIf ggg = 3 Then
+            ElseIf column = 3 Then
                 ' Whole numbers only, though Back and Cr still pass.
                 If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr Then
                     If (e.KeyChar < "0" Or e.KeyChar > "9") Then
@@ -477,13 +477,13 @@ Partial Public Class HYFunds1
                 Beep()
                 e.KeyChar = ""
             Else
-                Dim hhhhhh As Integer
+                Dim column As Integer
                 For Each Cell As DataGridViewCell In CType(DataGridViewX5, DataGridView).SelectedCells
-                    hhhhhh = Cell.ColumnIndex
+                    column = Cell.ColumnIndex
                 Next
                 ' Column 3 is signed money with the DataGridViewX4 rules, and its clear-on-select
                 ' happens only here. Column 4 takes whole numbers only.
-                If hhhhhh = 3 Then
+                If column = 3 Then
                     If CType(sender, DataGridViewTextBoxEditingControl).SelectedText.Trim = CType(sender, DataGridViewTextBoxEditingControl).Text Then
                         CType(sender, DataGridViewTextBoxEditingControl).Text = ""
                     End If
@@ -493,8 +493,8 @@ Partial Public Class HYFunds1
                                 e.Handled = True
                             Else
                                 If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                    Dim iii As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                    If iii.Length > 1 Then
+                                    Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                    If decimals.Length > 1 Then
                                         e.Handled = True
                                     End If
                                 End If
@@ -508,21 +508,21 @@ Partial Public Class HYFunds1
                                 End If
                                 If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(0) = "-" Then
                                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                        Dim jjj As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If jjj.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     End If
                                 Else
                                     If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") > 0 Then
-                                        Dim kkk As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                        If kkk.Length > 1 Then
+                                        Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                        If decimals.Length > 1 Then
                                             e.Handled = True
                                         End If
                                     Else
                                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar <> "-" Then
-                                            Dim lll As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                            If lll.Length > 1 Or e.KeyChar = "." Then
+                                            Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                            If decimals.Length > 1 Or e.KeyChar = "." Then
                                                 e.Handled = True
                                             End If
                                         End If
@@ -554,7 +554,7 @@ Partial Public Class HYFunds1
                     If e.KeyChar = ControlChars.Back Then
                         e.Handled = False
                     End If
-                ElseIf hhhhhh = 4 Then
+                ElseIf column = 4 Then
                     ' "." and "-" pass the filter above but are beeped away here, so this column
                     ' holds digits only.
                     If e.KeyChar <> ControlChars.Back And e.KeyChar <> ControlChars.Cr Then
