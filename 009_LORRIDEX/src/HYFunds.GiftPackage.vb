@@ -10,16 +10,16 @@ Partial Public Class HYFunds
     Private Sub DataGridViewX6_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX6.CellValueChanged
         zsdanlie = e.ColumnIndex
         zshang = e.RowIndex
-        Dim sdf As String = 0
+        Dim giftAmount As String = 0
         If DataGridViewX6.Rows.Count > 0 Then
             If zsdanlie = 2 Then '赠送金额
                 qudiaobuguifanzzs2(2, zshang) '替换不规范字符'
                 zengsongjinge.Text = 0
                 For i = 0 To DataGridViewX6.Rows.Count - 1
-                    sdf = DataGridViewX6.Item(2, i).Value
+                    giftAmount = DataGridViewX6.Item(2, i).Value
                     ' The total is rebuilt from every row, rounding to two places at each
                     ' step, e.g. 10.5 and 2.25 give 12.75.
-                    zengsongjinge.Text = Math.Round(Val(zengsongjinge.Text) + CDbl(sdf), 2)
+                    zengsongjinge.Text = Math.Round(Val(zengsongjinge.Text) + CDbl(giftAmount), 2)
                 Next
             ElseIf zsdanlie = 3 Then '赠送次数
                 qudiaobuguifanzzs2(3, zshang) '替换不规范字符'
@@ -72,14 +72,14 @@ Partial Public Class HYFunds
             d = DataGridViewX6.Item(a, b).Value
             If InStr(DataGridViewX6.Item(a, b).Value, ".") > 0 Then '判断是否为小数点
 
-                Dim aaa() As String '用将字符串以.符号来分隔'
+                Dim parts() As String '用将字符串以.符号来分隔'
 
-                aaa = d.Split(".")
-                If aaa(0) = "-" And aaa(1).Length > 0 Then '处理，由于输入小数点后面带有负号' 
-                    DataGridViewX6.Item(a, b).Value = "-0." + aaa(1).ToString
-                ElseIf aaa(0) = "" And aaa(1).Length > 0 Then '处理当只有单一的小数点的情况', 
-                    DataGridViewX6.Item(a, b).Value = "0." + aaa(1).ToString
-                ElseIf aaa(1).Length <= 0 Then '如果输入后面带有小数点,帮助将小数点删除'
+                parts = d.Split(".")
+                If parts(0) = "-" And parts(1).Length > 0 Then '处理，由于输入小数点后面带有负号' 
+                    DataGridViewX6.Item(a, b).Value = "-0." + parts(1).ToString
+                ElseIf parts(0) = "" And parts(1).Length > 0 Then '处理当只有单一的小数点的情况', 
+                    DataGridViewX6.Item(a, b).Value = "0." + parts(1).ToString
+                ElseIf parts(1).Length <= 0 Then '如果输入后面带有小数点,帮助将小数点删除'
                     DataGridViewX6.Item(a, b).Value = Mid(DataGridViewX6.Item(a, b).Value, 1, Len(DataGridViewX6.Item(a, b).Value) - 1)
                 End If
             Else

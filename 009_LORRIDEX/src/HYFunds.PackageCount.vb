@@ -269,9 +269,9 @@ Partial Public Class HYFunds
         End If
     End Sub
     Private Sub Selectfuwu1_SelectServer1(ByVal Product1 As System.Data.DataRow) Handles Selectfuwu1.SelectServer1
-        Dim fffff As Integer
+        Dim newRowIndex As Integer
         ' The row count taken before Add is the index of the row being added.
-        fffff = DataGridViewX6.Rows.Count
+        newRowIndex = DataGridViewX6.Rows.Count
         Dim newDt As New DataTable
         ' A duplicate gift is judged by group name in column 1, not by service number.
         zengsongcongfu(Product1)
@@ -281,7 +281,7 @@ Partial Public Class HYFunds
             zengsongchaxun.Focus()
         Else
             DataGridViewX6.Rows.Add()
-            With DataGridViewX6.Rows(fffff)
+            With DataGridViewX6.Rows(newRowIndex)
                 .Cells(0).Value = Product1.Item("FW_Number")
                 .Cells(1).Value = Product1.Item("GROUP_NAME")
                 ' A new gift line starts with amount 0 and count 1.
@@ -378,10 +378,10 @@ Partial Public Class HYFunds
             zengsongchaxun.Focus()
         Else
             Dim newDt As New DataTable
-            Dim fffff As Integer
-            fffff = DataGridViewX6.Rows.Count
+            Dim newRowIndex As Integer
+            newRowIndex = DataGridViewX6.Rows.Count
             DataGridViewX6.Rows.Add()
-            With DataGridViewX6.Rows(fffff)
+            With DataGridViewX6.Rows(newRowIndex)
                 .Cells(0).Value = a.Item("FW_Number")
                 .Cells(1).Value = a.Item("GROUP_NAME")
                 .Cells(2).Value = 0

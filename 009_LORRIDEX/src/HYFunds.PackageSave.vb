@@ -362,7 +362,7 @@ Partial Public Class HYFunds
     End Sub
 
     Function chaxuncishu(ByVal hang As Integer) As Integer
-        Dim some As Integer = 0
+        Dim remaining As Integer = 0
         Dim ii As Integer
         Dim jj As Integer
         Dim taocancishu As Integer = 0
@@ -400,9 +400,9 @@ Partial Public Class HYFunds
             End If
             sum2 = huaxiangmuhe
             ' With either grid empty the result stays 0.
-            some = taocancishu - huaxiangmuhe
+            remaining = taocancishu - huaxiangmuhe
         End If
-        chaxuncishu = some
+        chaxuncishu = remaining
     End Function
     Private Sub DataGridViewX3_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridViewX3.EditingControlShowing
         Dim tb2 As TextBox
