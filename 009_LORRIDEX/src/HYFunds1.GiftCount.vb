@@ -285,17 +285,17 @@ Partial Public Class HYFunds1
     End Sub
     Public Sub zengsongcongfuMX(ByVal feileiNO As String, ByVal fuwufeilei As String, ByVal huiyuan As String)   '赠送查找明细
         '改动明细时使用
-        Dim uong As Integer
+        Dim i As Integer
         ' Stays False when bctcmx is Nothing, so SaveZENGSONG takes the insert path.
         ZENGSONGMX = 0 '明细是否存在
         If bctcmx Is Nothing Then
             ZENGSONGDANCI = 0
         Else
-            Dim qq As Integer = UBound(bctcmx, 1)
-            For uong = 0 To qq '判定表格是否相同
+            Dim lastRow As Integer = UBound(bctcmx, 1)
+            For i = 0 To lastRow '判定表格是否相同
                 ' No early exit: when several rows match, the last one sets ZENGSONGDANCI.
-                If bctcmx(uong, 3) = feileiNO And bctcmx(uong, 8) = fuwufeilei And bctcmx(uong, 6) = "赠送" And bctcmx(uong, 1) = huiyuan Then
-                    ZENGSONGDANCI = bctcmx(uong, 4)
+                If bctcmx(i, 3) = feileiNO And bctcmx(i, 8) = fuwufeilei And bctcmx(i, 6) = "赠送" And bctcmx(i, 1) = huiyuan Then
+                    ZENGSONGDANCI = bctcmx(i, 4)
                     ZENGSONGMX = 1 '明细存在
                 End If
             Next
@@ -332,30 +332,30 @@ Partial Public Class HYFunds1
         yuangongxuanze1.ShowDialog()
     End Sub
     Public Function yuangongticheng() As String
-        Dim uio As Integer
+        Dim i As Integer
         Dim ty As String
-        Dim myint As String = ""
+        Dim guideNos As String = ""
         If DataGridViewX1.Rows.Count > 0 Then
             '服务员人数
-            For uio = 0 To DataGridViewX1.Rows.Count - 1
-                myint = myint & "," & DataGridViewX1.Item(0, uio).Value.ToString
+            For i = 0 To DataGridViewX1.Rows.Count - 1
+                guideNos = guideNos & "," & DataGridViewX1.Item(0, i).Value.ToString
             Next
         End If
         ' Drops the leading comma. Example: rows 3 and 7 give ",3,7" then "3,7"; no rows give "".
-        ty = Mid(myint, 2, myint.Length)
+        ty = Mid(guideNos, 2, guideNos.Length)
         Return ty
     End Function
     Public Sub fenjieduan1(ByVal guding As Integer)   '分阶段提成
-        Dim dattty As New DataTable, uonh As Integer
+        Dim stages As New DataTable, i As Integer
 
-        dattty = mysc.Find("", "", "")
-        If dattty.Rows.Count > 0 Then
-            For uonh = 0 To dattty.Rows.Count - 1
+        stages = mysc.Find("", "", "")
+        If stages.Rows.Count > 0 Then
+            For i = 0 To stages.Rows.Count - 1
                 ' The lower bound is exclusive and the upper inclusive. Example: tiers 0–100 and
                 ' 100–200 put 100 in the first. If no tier matches, tichebili1 keeps its old
                 ' value.
-                If dattty.Rows(uonh)("Starting_Vlue") < guding And guding <= dattty.Rows(uonh)("Maximum") Then
-                    tichebili1 = dattty.Rows(uonh)("Commission_Percentage")
+                If stages.Rows(i)("Starting_Vlue") < guding And guding <= stages.Rows(i)("Maximum") Then
+                    tichebili1 = stages.Rows(i)("Commission_Percentage")
                 End If
             Next
         End If

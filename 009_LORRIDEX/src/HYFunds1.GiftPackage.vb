@@ -7,7 +7,7 @@ Partial Public Class HYFunds1
     Private Sub DataGridViewX6_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX6.CellValueChanged
         zsdanlie = e.ColumnIndex
         zshang = e.RowIndex
-        Dim zzhi0 As String = 0
+        Dim giftAmount As String = 0
         If DataGridViewX6.Rows.Count > 0 Then
             If zsdanlie = 2 Then
                 Call qudiaobuguifanzzs2(2, zshang)
@@ -16,8 +16,8 @@ Partial Public Class HYFunds1
                 Me.zengsongjinge.Text = 0
                 Dim i As Integer = 0                           '统计顾客充值
                 While i <= DataGridViewX6.Rows.Count - 1
-                    zzhi0 = DataGridViewX6(2, i).Value
-                    Me.zengsongjinge.Text = Math.Round(Val(Me.zengsongjinge.Text) + zzhi0, 2)
+                    giftAmount = DataGridViewX6(2, i).Value
+                    Me.zengsongjinge.Text = Math.Round(Val(Me.zengsongjinge.Text) + giftAmount, 2)
                     i = i + 1
                 End While
             ElseIf zsdanlie = 3 Then

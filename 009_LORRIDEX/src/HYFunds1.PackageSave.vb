@@ -146,31 +146,31 @@ Partial Public Class HYFunds1
     End Sub
     '==================================复制套餐信息=====================================
     Public Sub taocancongfubc()
-        Dim mydatatable45 As DataTable
+        Dim packages As DataTable
         Dim l As Integer
 
-        Dim mydb45 As New CallaFen.CallaFen(MK.OleConn, "Package_table")
-        mydatatable45 = mydb45.Find("", "", "")
+        Dim packageDb As New CallaFen.CallaFen(MK.OleConn, "Package_table")
+        packages = packageDb.Find("", "", "")
         ' Lookups run against this snapshot, not the live table. A package saved after the
         ' snapshot is not found until taocancongfubc runs again, and two grid rows of the same
         ' group in one save are both treated as new.
-        If mydatatable45.Rows.Count > 0 Then
+        If packages.Rows.Count > 0 Then
             ' Snapshot columns: 0 group ID, 1 member ID, 2 FW_Number, 3 group name, 4 paid, 5
             ' discount, 6 subscription money, 7 uses, 8 owed, 9 remarks, 10 classification.
-            ReDim bccf(mydatatable45.Rows.Count - 1, 10)
-            For l = 0 To mydatatable45.Rows.Count - 1
+            ReDim bccf(packages.Rows.Count - 1, 10)
+            For l = 0 To packages.Rows.Count - 1
                 m = l
-                bccf(m, 0) = mydatatable45.Rows(l)("PRODUCT_GROUP_ID").ToString
-                bccf(m, 1) = mydatatable45.Rows(l)("Member_ID").ToString
-                bccf(m, 2) = mydatatable45.Rows(l)("FW_Number").ToString
-                bccf(m, 3) = mydatatable45.Rows(l)("GROUP_NAME").ToString
-                bccf(m, 4) = mydatatable45.Rows(l)("Paid_in_money").ToString
-                bccf(m, 5) = mydatatable45.Rows(l)("Discount").ToString
-                bccf(m, 6) = mydatatable45.Rows(l)("Subscription_money").ToString
-                bccf(m, 7) = mydatatable45.Rows(l)("Package_number_of").ToString
-                bccf(m, 8) = mydatatable45.Rows(l)("Amount_owed").ToString()
-                bccf(m, 9) = mydatatable45.Rows(l)("Remarks").ToString
-                bccf(m, 10) = mydatatable45.Rows(l)("Recharge_classification").ToString
+                bccf(m, 0) = packages.Rows(l)("PRODUCT_GROUP_ID").ToString
+                bccf(m, 1) = packages.Rows(l)("Member_ID").ToString
+                bccf(m, 2) = packages.Rows(l)("FW_Number").ToString
+                bccf(m, 3) = packages.Rows(l)("GROUP_NAME").ToString
+                bccf(m, 4) = packages.Rows(l)("Paid_in_money").ToString
+                bccf(m, 5) = packages.Rows(l)("Discount").ToString
+                bccf(m, 6) = packages.Rows(l)("Subscription_money").ToString
+                bccf(m, 7) = packages.Rows(l)("Package_number_of").ToString
+                bccf(m, 8) = packages.Rows(l)("Amount_owed").ToString()
+                bccf(m, 9) = packages.Rows(l)("Remarks").ToString
+                bccf(m, 10) = packages.Rows(l)("Recharge_classification").ToString
             Next
         Else
             ' An empty table leaves bccf as Nothing, which taocancongfuxiang reads as no existing

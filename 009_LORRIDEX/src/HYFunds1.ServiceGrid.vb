@@ -191,11 +191,11 @@ Partial Public Class HYFunds1
         num = 0
         num1 = DataGridViewX4.Rows.Count
         Dim aa As New DataTable
-        Dim aaa As String = ""
-        aaa = DataGridViewX4.Item(a, b).Value
+        Dim enteredText As String = ""
+        enteredText = DataGridViewX4.Item(a, b).Value
         ' "-.5" becomes "-0.5", ".5" becomes "0.5", and "5." drops its trailing point to give "5".
         If InStr(DataGridViewX4.Item(a, b).Value, ".") > 0 Then
-            strarr = aaa.Split(".")
+            strarr = enteredText.Split(".")
             If strarr(0) = "-" And strarr(1).Length > 0 Then
                 DataGridViewX4.Item(a, b).Value = "-0." & strarr(1).ToString
             ElseIf strarr(0) = "" And strarr(1).Length > 0 Then
@@ -209,7 +209,7 @@ Partial Public Class HYFunds1
                 num11 = num11 + 1
                 ' Zeros are counted from the second character on. If any are found, Val rewrites
                 ' the entry, so "007" becomes 7.
-                num11 = InStr(num11, aaa, "0", CompareMethod.Text)
+                num11 = InStr(num11, enteredText, "0", CompareMethod.Text)
                 If num11 <> 0 Then
                     num = num + 1
                 End If
@@ -233,14 +233,14 @@ Partial Public Class HYFunds1
             DataGridViewX4.Item(a, b).Value = 0
         End If
 
-        ' Hyphens are counted in aaa, the text as entered, starting at the second character. "-5"
+        ' Hyphens are counted in enteredText, the text as entered, starting at the second character. "-5"
         ' passes, while "5-" or "--5" is reset to 0 with a message.
         If InStr(DataGridViewX4.Item(a, b).Value, "-") > 0 Then
             num = 0
             num11 = 1
             Do While num11 <> 0
                 num11 = num11 + 1
-                num11 = InStr(num11, aaa, "-", CompareMethod.Text)
+                num11 = InStr(num11, enteredText, "-", CompareMethod.Text)
 
                 If num11 <> 0 Then
                     num = num + 1
