@@ -10,8 +10,8 @@ Partial Public Class AddFondsStat
     Inherits System.Windows.Forms.UserControl
 
     Private Sub PruductSet_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        ' State 1 is Open. The connection opened in Load is closed when the control is disposed.
-        If CALNELIA.OleConn.State = 1 Then
+        ' The connection opened in Load is closed when the control is disposed.
+        If CALNELIA.OleConn.State = ConnectionState.Open Then
 
             CALNELIA.OleConn.Close()
         End If
@@ -19,8 +19,8 @@ Partial Public Class AddFondsStat
 
 
     Private Sub MemberTypeSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' State 0 is Closed. Open only then, because opening an already open connection throws.
-        If CALNELIA.OleConn.State = 0 Then
+        ' Open only when closed, because opening an already open connection throws.
+        If CALNELIA.OleConn.State = ConnectionState.Closed Then
             CALNELIA.OleConn.Open()
         End If
         StarData.Value = Now
