@@ -287,7 +287,7 @@ Partial Public Class HYFunds1
         '改动明细时使用
         Dim i As Integer
         ' Stays False when bctcmx is Nothing, so SaveZENGSONG takes the insert path.
-        ZENGSONGMX = 0 '明细是否存在
+        ZENGSONGMX = False '明细是否存在
         If bctcmx Is Nothing Then
             ZENGSONGDANCI = 0
         Else
@@ -296,7 +296,7 @@ Partial Public Class HYFunds1
                 ' No early exit: when several rows match, the last one sets ZENGSONGDANCI.
                 If bctcmx(i, 3) = feileiNO And bctcmx(i, 8) = fuwufeilei And bctcmx(i, 6) = "赠送" And bctcmx(i, 1) = huiyuan Then
                     ZENGSONGDANCI = bctcmx(i, 4)
-                    ZENGSONGMX = 1 '明细存在
+                    ZENGSONGMX = True '明细存在
                 End If
             Next
         End If
