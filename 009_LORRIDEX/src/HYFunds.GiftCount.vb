@@ -391,15 +391,13 @@ Partial Public Class HYFunds
     '********************------------获得员工提成数目
     Public Function yuangongticheng() As String
         Dim zssn As Integer, zsyg As String = ""
-        Dim zsyuangong As String
         If DataGridViewX1.Rows.Count > 0 Then
             For zssn = 0 To DataGridViewX1.Rows.Count - 1
                 zsyg = zsyg + "," + DataGridViewX1.Item(0, zssn).Value.ToString
             Next
         End If
         ' This drops the leading comma, so ",E1,E2" becomes "E1,E2". An empty grid gives "".
-        zsyuangong = Mid(zsyg, 2, zsyg.Length)
-        Return zsyuangong
+        Return Mid(zsyg, 2, zsyg.Length)
     End Function
     '*********************判断提成的查找
     Public Sub fenjieduan1(ByVal guding As Integer)

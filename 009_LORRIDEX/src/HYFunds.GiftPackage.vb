@@ -351,28 +351,24 @@ Partial Public Class HYFunds
     ''' </summary>
     Public Function zschongfuxuanze() As String
         Dim rs As String = ""
-        Dim rs2 As String
         If DataGridViewX5.Rows.Count > 0 Then
             For i = 0 To DataGridViewX5.Rows.Count - 1
                 rs = rs & "," & DataGridViewX5(0, i).Value.ToString
             Next
         End If
-        rs2 = Mid(rs, 2, rs.Length)
-        Return rs2
+        Return Mid(rs, 2, rs.Length)
     End Function
     ''' <summary>
     ''' Joins the group IDs in column 5 of the gift grid in the same way, e.g. "3,7".
     ''' </summary>
     Public Function zsLocaltaocan() As String
         Dim rs As String = ""
-        Dim rs2 As String
         If DataGridViewX6.Rows.Count > 0 Then
             For i = 0 To DataGridViewX6.Rows.Count - 1
                 rs = rs & "," & DataGridViewX6(5, i).Value.ToString
             Next
         End If
-        rs2 = Mid(rs, 2, rs.Length)
-        Return rs2
+        Return Mid(rs, 2, rs.Length)
     End Function
 
 

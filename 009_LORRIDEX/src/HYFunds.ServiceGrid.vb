@@ -75,8 +75,7 @@ Partial Public Class HYFunds
         ' first match is returned, or Nothing.
         Server = mydb.Find("", "PRODUCT_NO='" & Replace(ProudctNo, "'", "''") & "' and PRODUCT_Type='服务'", "")
         If Server.Rows.Count > 0 Then
-            Dim r As DataRow = Server.Rows(0)
-            Return r
+            Return Server.Rows(0)
         Else
             Return Nothing
         End If
