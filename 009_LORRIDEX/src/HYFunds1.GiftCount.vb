@@ -333,7 +333,6 @@ Partial Public Class HYFunds1
     End Sub
     Public Function yuangongticheng() As String
         Dim i As Integer
-        Dim ty As String
         Dim guideNos As String = ""
         If DataGridViewX1.Rows.Count > 0 Then
             '服务员人数
@@ -342,8 +341,7 @@ Partial Public Class HYFunds1
             Next
         End If
         ' Drops the leading comma. Example: rows 3 and 7 give ",3,7" then "3,7"; no rows give "".
-        ty = Mid(guideNos, 2, guideNos.Length)
-        Return ty
+        Return Mid(guideNos, 2, guideNos.Length)
     End Function
     Public Sub fenjieduan1(ByVal guding As Integer)   '分阶段提成
         Dim stages As New DataTable, i As Integer

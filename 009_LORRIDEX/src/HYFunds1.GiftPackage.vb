@@ -313,7 +313,6 @@ Partial Public Class HYFunds1
     Public Function zschongfuxuanze() As String
         Dim i As Integer
         Dim chongfu As String = ""
-        Dim chongfu1 As String
         If DataGridViewX5.Rows.Count > 0 Then
             For i = 0 To DataGridViewX5.Rows.Count - 1
                 chongfu = chongfu & "," & DataGridViewX5.Item(0, i).Value.ToString
@@ -321,8 +320,7 @@ Partial Public Class HYFunds1
         End If
         ' Mid from position 2 drops the leading comma, so ",A1,B2" becomes "A1,B2". An empty grid
         ' gives "".
-        chongfu1 = Mid(chongfu, 2, chongfu.Length)
-        Return chongfu1
+        Return Mid(chongfu, 2, chongfu.Length)
     End Function
     ''' <summary>
     ''' Returns the group IDs from column 5 of DataGridViewX6, comma-joined the same way.
@@ -330,14 +328,12 @@ Partial Public Class HYFunds1
     Public Function zsLocaltaocan() As String
         Dim i As Integer
         Dim chongfu As String = ""
-        Dim chongfu1 As String
         If DataGridViewX6.Rows.Count > 0 Then
             For i = 0 To DataGridViewX6.Rows.Count - 1
                 chongfu = chongfu & "," & DataGridViewX6.Item(5, i).Value.ToString
             Next
         End If
-        chongfu1 = Mid(chongfu, 2, chongfu.Length)
-        Return chongfu1
+        Return Mid(chongfu, 2, chongfu.Length)
     End Function
     ''' <summary>
     ''' Each comma-separated product number from the picker becomes one row in DataGridViewX5.

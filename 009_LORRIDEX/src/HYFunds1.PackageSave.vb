@@ -234,7 +234,7 @@ Partial Public Class HYFunds1
     ''' Comma-joined service numbers already picked in DataGridViewX3, passed to the chooser.
     ''' </summary>
     Public Function chongfuxuanze() As String
-        Dim result, hao As String
+        Dim hao As String
         hao = ""
         If DataGridViewX3.Rows.Count > 0 Then
             For i = 0 To DataGridViewX3.Rows.Count - 1 Step +1
@@ -243,11 +243,10 @@ Partial Public Class HYFunds1
         End If
         ' Drops the leading comma. Rows "A1" and "B2" give ",A1,B2", then "A1,B2". With no rows
         ' the result is "".
-        result = Mid(hao, 2, hao.Length)
-        Return result
+        Return Mid(hao, 2, hao.Length)
     End Function
     Public Function Localtaocan() As String
-        Dim result, hao As String
+        Dim hao As String
         hao = ""
         If DataGridViewX2.Rows.Count > 0 Then
             For i = 0 To DataGridViewX2.Rows.Count - 1 Step +1
@@ -255,8 +254,7 @@ Partial Public Class HYFunds1
                 hao = hao & "," & DataGridViewX2.Item(8, i).Value.ToString
             Next
         End If
-        result = Mid(hao, 2, hao.Length)
-        Return result
+        Return Mid(hao, 2, hao.Length)
     End Function
     Private Sub taocanxuanze1_taocanlei(ByVal Product1 As String) Handles taocanxuanze1.taocanlei
         taocanNO = Product1
