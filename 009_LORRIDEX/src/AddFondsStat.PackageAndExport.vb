@@ -118,8 +118,7 @@ Partial Public Class AddFondsStat
     End Sub
     Public Function GetServerClass1() As DataTable
         ' Only groups whose GROUP_Type is '服务' are offered as package categories.
-        Dim SvrClass As DataTable = mytb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-        Return SvrClass
+        Return mytb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
     Private Sub ButtonX14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX14.Click
         ' taocanmingxi adds onto whatever the total boxes hold. Without this reset, a second query

@@ -91,9 +91,7 @@ Partial Public Class AddFondsStat1
     End Sub
     Public Function GetServerClass1() As DataTable '获取商品类别
         ' Only groups whose type is 服务 are listed, as ID and name pairs.
-        Dim dtb As DataTable = mytb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
-
-        Return dtb
+        Return mytb.Find("PRODUCT_GROUP_ID,GROUP_NAME", "  GROUP_Type='服务'", "")
     End Function
     Private Sub ButtonX14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX14.Click
         ' taocanmingxi adds into these boxes instead of overwriting them. Resetting them to 0
