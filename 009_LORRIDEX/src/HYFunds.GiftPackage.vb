@@ -139,7 +139,7 @@ Partial Public Class HYFunds
     ''' </summary>
     Public Sub SaveZENGSONG() '保存赠送项目状态首先更新再增加
 
-        Dim Del As New CallaFen.CallaFen(MK.OleConn, "Package_table") '赠送记录方法。 
+        Dim packageTable As New CallaFen.CallaFen(MK.OleConn, "Package_table") '赠送记录方法。 
         Dim ht As Hashtable
         For Each dr As DataGridViewRow In DataGridViewX6.Rows
 
@@ -169,7 +169,7 @@ Partial Public Class HYFunds
                     ht.Add("Branch_Office1", CurrMember("Branch_Office").ToString)
                 End If
 
-                Del.Add(ht)
+                packageTable.Add(ht)
                 ' Package_ID is added only after the local insert, so only the row passed to
                 ' MK.AddSQL carries it.
                 ht.Add("Package_ID", MK.getLastId("Package_table", "Package_ID"))
@@ -191,13 +191,13 @@ Partial Public Class HYFunds
                 If myMemberType = "跨店会员" Then
 
                     ' Cross-branch members are updated only through MK.UpdateSQL with their
-                    ' branch; the local Del.Update runs only for members of this shop.
+                    ' branch; the local packageTable.Update runs only for members of this shop.
                     MK.UpdateSQL("Package_table", ht, "PRODUCT_GROUP_ID=" & dr.Cells(5).Value & "and Member_ID= '" & CurrMember("Member_ID") & "'and Recharge_classification='赠送'", CurrMember("Branch_Office"), True)
 
 
                 Else
 
-                    Del.Update(ht, "PRODUCT_GROUP_ID=" & dr.Cells(5).Value & "and Member_ID='" & CurrMember("Member_ID") & "'and Recharge_classification='赠送'")
+                    packageTable.Update(ht, "PRODUCT_GROUP_ID=" & dr.Cells(5).Value & "and Member_ID='" & CurrMember("Member_ID") & "'and Recharge_classification='赠送'")
 
                     MK.UpdateSQL("Package_table", ht, "PRODUCT_GROUP_ID=" & dr.Cells(5).Value & " and Member_ID= '" & CurrMember("Member_ID") & "'and Recharge_classification='赠送'", "", False)
 
@@ -206,7 +206,7 @@ Partial Public Class HYFunds
             End If
 
         Next
-        Del = Nothing
+        packageTable = Nothing
         ht = Nothing
     End Sub
     ''' <summary>
@@ -215,7 +215,7 @@ Partial Public Class HYFunds
     ''' </summary>
     Public Sub SaveZENGSONGcong() '保存赠送项目状态首先更新再增加
 
-        Dim Del As New CallaFen.CallaFen(MK.OleConn, "Package_Schedule") '历史赠送进度表。
+        Dim packageSchedule As New CallaFen.CallaFen(MK.OleConn, "Package_Schedule") '历史赠送进度表。
 
         Dim ht As Hashtable
         For Each dr As DataGridViewRow In DataGridViewX6.Rows
@@ -245,7 +245,7 @@ Partial Public Class HYFunds
             If myMemberType = "跨店会员" Then
                 ht.Add("Branch_Office1", CurrMember("Branch_Office").ToString)
             End If
-            Del.Add(ht)
+            packageSchedule.Add(ht)
             ' The id is read from Package_table even though the row goes to Package_Schedule.
             ht.Add("Package_ID", MK.getLastId("Package_table", "Package_ID"))
             If myMemberType = "跨店会员" Then
@@ -255,7 +255,7 @@ Partial Public Class HYFunds
             End If
 
         Next
-        Del = Nothing
+        packageSchedule = Nothing
         ht = Nothing
     End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class HYFunds
     End Sub
     Public Sub SaveZENGSONGmingxi() '保存赠送项目状态首先更新再增加
 
-        Dim Del As New CallaFen.CallaFen(MK.OleConn, "Package_HISTORY") '历史赠送表。
+        Dim packageHistory As New CallaFen.CallaFen(MK.OleConn, "Package_HISTORY") '历史赠送表。
         Dim ht As Hashtable
         If DataGridViewX6.Rows.Count > 0 Then
             For Each dr As DataGridViewRow In DataGridViewX6.Rows
@@ -321,7 +321,7 @@ Partial Public Class HYFunds
                 If myMemberType = "跨店会员" Then
                     ht.Add("Branch_Office1", CurrMember("Branch_Office").ToString)
                 End If
-                Del.Add(ht)
+                packageHistory.Add(ht)
                 ht.Add("Package_ID", MK.getLastId("Package_table", "Package_ID"))
                 If myMemberType = "跨店会员" Then
                     MK.AddSQL("Package_table", ht, CurrMember("Branch_Office"))
@@ -331,7 +331,7 @@ Partial Public Class HYFunds
 
             Next
         End If
-        Del = Nothing
+        packageHistory = Nothing
         ht = Nothing
     End Sub
 

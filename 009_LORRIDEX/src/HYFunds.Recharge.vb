@@ -120,7 +120,7 @@ Partial Public Class HYFunds
         ' Built before the prompt but added to the text message only afterwards, so the dialog
         ' never shows it. VB binds + tighter than &, so each stored figure is summed with its
         ' entry before joining; a stored BALANCE of 50 and an entry of 20 give "现金70".
-        Dim xint As String = vbCrLf & "卡内余额：" & "现金" & CurrMember("BALANCE") + CLng(Me.BALANCE.Text) & "次数：" & CurrMember("BONUS") + CLng(Me.BONUS.Text) & vbCrLf & "积分" & CurrMember("LEAVING_DEAL_TIMES") + CLng(Me.LEAVING_DEAL_TIMES.Text)
+        Dim balanceLine As String = vbCrLf & "卡内余额：" & "现金" & CurrMember("BALANCE") + CLng(Me.BALANCE.Text) & "次数：" & CurrMember("BONUS") + CLng(Me.BONUS.Text) & vbCrLf & "积分" & CurrMember("LEAVING_DEAL_TIMES") + CLng(Me.LEAVING_DEAL_TIMES.Text)
         ' Captured before the confirmation sentence is appended, so the text message carries the
         ' summary without the Yes/No prompt.
         msmmsg = meg
@@ -196,7 +196,7 @@ Partial Public Class HYFunds
                             Dim Mobile_No As String = CurrMember("MOBILE_NO").ToString
                             ' Only this platform gets the balance line. Platform 2 below sends the
                             ' summary without it.
-                            Dim Content As String = msmmsg & xint
+                            Dim Content As String = msmmsg & balanceLine
                             Dim KIND As String = "充值提示短信"
                             Dim m As New LORRIDEX.Cmsm(uid, pid, Mobile_No, Content, KIND, Me.Tag("ADMIN_ID"))
                             ' The send runs on its own thread, so the screen does not wait for the
@@ -212,47 +212,47 @@ Partial Public Class HYFunds
                     End If
                 End If
         End Select
-        msmmsg &= xint
+        msmmsg &= balanceLine
 
     End Sub
 
     Public Function DANXIANG_DEAL() As String
         Dim dv As DataGridViewRow
         Dim i As Integer = Me.DataGridViewX4.Rows.Count
-        Dim meg2 As String = ""
+        Dim lines As String = ""
 
         For Each dv In DataGridViewX4.Rows
             ' Receipt lines wrap at 15 characters, and a Chinese character counts as one. Short
             ' rows keep name and item on one line; otherwise the name gets its own line.
             If Len(dv.Cells(0).Value) + Len(dv.Cells(1).Value) + Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") <= 15 Then
                 ' Columns 4, 5 and 6 follow the header order of paid, owed and times.
-                meg2 &= dv.Cells(0).Value & "  " & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & "  " & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & "  " & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & "  " & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             ElseIf Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") <= 15 Then
-                meg2 &= dv.Cells(0).Value & vbCrLf & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & vbCrLf & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             Else
                 ' Item text longer than 15 characters is split with Mid: a 20-character text gives
                 ' characters 1–15, then 16–20 (Len − 15 = 5).
-                meg2 &= dv.Cells(0).Value & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 1, 15) & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 16, Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") - 15) & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 1, 15) & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 16, Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") - 15) & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             End If
         Next
-        DANXIANG_DEAL = meg2
+        DANXIANG_DEAL = lines
     End Function
     Public Function TAOCAN_DEAL() As String
         Dim di As DataGridViewRow
-        Dim megmeg As String = ""
+        Dim lines As String = ""
         Dim i As Integer = Me.DataGridViewX2.Rows.Count
         For Each di In Me.DataGridViewX2.Rows
             If Len(di.Cells(0).Value) + Len(di.Cells(1).Value) <= 15 Then
                 ' Columns 4, 2 and 5 follow the header order of paid, credited amount and times,
                 ' which differs from the column order.
-                megmeg &= di.Cells(0).Value & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             ElseIf Len(di.Cells(1).Value.ToString) <= 15 Then
-                megmeg &= di.Cells(0).Value & vbCrLf & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & vbCrLf & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             Else
-                megmeg &= di.Cells(0).Value & vbCrLf & Mid(di.Cells(1).Value, 1, 15) & vbCrLf & Mid(di.Cells(1).Value, 16, Len(di.Cells(1).Value) - 15) & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & vbCrLf & Mid(di.Cells(1).Value, 1, 15) & vbCrLf & Mid(di.Cells(1).Value, 16, Len(di.Cells(1).Value) - 15) & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             End If
         Next
-        TAOCAN_DEAL = megmeg
+        TAOCAN_DEAL = lines
     End Function
 
 End Class
