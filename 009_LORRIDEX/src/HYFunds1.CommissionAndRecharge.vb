@@ -340,7 +340,7 @@ Partial Public Class HYFunds1
         If CurrMember("Owe_Money").ToString <> "" Then
             meg &= "原欠款金额：" & CurrMember("Owe_Money") & "元 " & vbCrLf
         End If
-        Dim xint As String = vbCrLf & "卡内余额：" & "现金" & CurrMember("BALANCE") + CLng(Me.BALANCE.Text) & "次数：" & CurrMember("BONUS") + CLng(Me.BONUS.Text) & vbCrLf & "积分" & CurrMember("LEAVING_DEAL_TIMES") + CLng(Me.LEAVING_DEAL_TIMES.Text)
+        Dim balanceLine As String = vbCrLf & "卡内余额：" & "现金" & CurrMember("BALANCE") + CLng(Me.BALANCE.Text) & "次数：" & CurrMember("BONUS") + CLng(Me.BONUS.Text) & vbCrLf & "积分" & CurrMember("LEAVING_DEAL_TIMES") + CLng(Me.LEAVING_DEAL_TIMES.Text)
         msmmsg = meg
         meg &= "请确认以上充值信息，确定要充值请点[是]，放弃充值请点[否]" & vbCrLf
         Select Case MsgBox(meg, MsgBoxStyle.YesNo + MsgBoxStyle.Information, "会员充值")
@@ -403,7 +403,7 @@ Partial Public Class HYFunds1
                             Dim uid As String = MK.loadSysInfo()("SMS_ACCOUT").ToString
                             Dim pid As String = MK.loadSysInfo()("SMS_PASSWORD").ToString
                             Dim Mobile_No As String = CurrMember("MOBILE_NO").ToString
-                            Dim Content As String = msmmsg & xint
+                            Dim Content As String = msmmsg & balanceLine
                             Dim KIND As String = "充值提示短信"
                             Dim m As New LORRIDEX.Cmsm(uid, pid, Mobile_No, Content, KIND, caozuoyuan1)
                             Dim y As New System.Threading.Thread(AddressOf m.Send)
@@ -417,39 +417,39 @@ Partial Public Class HYFunds1
                     End If
                 End If
         End Select
-        msmmsg &= xint
+        msmmsg &= balanceLine
 
     End Sub
 
     Public Function DANXIANG_DEAL() As String
         Dim dv As DataGridViewRow
         Dim i As Integer = Me.DataGridViewX4.Rows.Count
-        Dim meg2 As String = ""
+        Dim lines As String = ""
 
         For Each dv In DataGridViewX4.Rows
             If Len(dv.Cells(0).Value) + Len(dv.Cells(1).Value) + Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") <= 15 Then
-                meg2 &= dv.Cells(0).Value & "  " & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & "  " & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & "  " & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & "  " & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             ElseIf Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") <= 15 Then
-                meg2 &= dv.Cells(0).Value & vbCrLf & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & vbCrLf & dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)" & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             Else
-                meg2 &= dv.Cells(0).Value & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 1, 15) & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 16, Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") - 15) & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
+                lines &= dv.Cells(0).Value & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 1, 15) & vbCrLf & Mid(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)", 16, Len(dv.Cells(1).Value & "(单价：" & dv.Cells(3).Value & "元)") - 15) & vbCrLf & dv.Cells(4).Value & "元  " & dv.Cells(5).Value & "元  " & dv.Cells(6).Value & "次" & vbCrLf
             End If
         Next
-        DANXIANG_DEAL = meg2
+        DANXIANG_DEAL = lines
     End Function
     Public Function TAOCAN_DEAL() As String
         Dim di As DataGridViewRow
-        Dim megmeg As String = ""
+        Dim lines As String = ""
         Dim i As Integer = Me.DataGridViewX2.Rows.Count
         For Each di In Me.DataGridViewX2.Rows
             If Len(di.Cells(0).Value) + Len(di.Cells(1).Value) <= 15 Then
-                megmeg &= di.Cells(0).Value & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             ElseIf Len(di.Cells(1).Value.ToString) <= 15 Then
-                megmeg &= di.Cells(0).Value & vbCrLf & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & vbCrLf & di.Cells(1).Value & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             Else
-                megmeg &= di.Cells(0).Value & vbCrLf & Mid(di.Cells(1).Value, 1, 15) & vbCrLf & Mid(di.Cells(1).Value, 16, Len(di.Cells(1).Value) - 15) & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
+                lines &= di.Cells(0).Value & vbCrLf & Mid(di.Cells(1).Value, 1, 15) & vbCrLf & Mid(di.Cells(1).Value, 16, Len(di.Cells(1).Value) - 15) & vbCrLf & "     " & di.Cells(4).Value & "元  " & di.Cells(2).Value & "元  " & di.Cells(5).Value & "次" & vbCrLf
             End If
         Next
-        TAOCAN_DEAL = megmeg
+        TAOCAN_DEAL = lines
     End Function
 End Class

@@ -304,19 +304,19 @@ Partial Public Class HYFunds1
             zengsongchaxun.Focus()
         Else
             DataGridViewX6.Rows.Add()
-            Dim xls As DataGridViewRow
+            Dim newRow As DataGridViewRow
             ' rows1 was read before Add, so it is the new row's index as long as the grid has no
             ' trailing new row.
-            xls = DataGridViewX6.Rows(rows1)
+            newRow = DataGridViewX6.Rows(rows1)
             '若有多品牌的时侯从Product1中找
-            xls.Cells(0).Value = Product1("FW_Number")
-            xls.Cells(1).Value = Product1("GROUP_NAME")
-            xls.Cells(2).Value = 0
-            xls.Cells(3).Value = 1
-            xls.Cells(5).Value = Product1("PRODUCT_GROUP_ID")
+            newRow.Cells(0).Value = Product1("FW_Number")
+            newRow.Cells(1).Value = Product1("GROUP_NAME")
+            newRow.Cells(2).Value = 0
+            newRow.Cells(3).Value = 1
+            newRow.Cells(5).Value = Product1("PRODUCT_GROUP_ID")
             ' Tag keeps the source DataRow with the grid row. The amount starts at 0 and the
             ' quantity at 1, and column 4 is left empty.
-            xls.Tag = Product1
+            newRow.Tag = Product1
             currServer2 = Product1
         End If
     End Sub
@@ -422,15 +422,15 @@ Partial Public Class HYFunds1
                 rows1 = DataGridViewX6.Rows.Count()
                 Dim Caiwu1 As New DataTable
                 DataGridViewX6.Rows.Add()
-                Dim xls As DataGridViewRow
-                xls = DataGridViewX6.Rows(rows1)
+                Dim newRow As DataGridViewRow
+                newRow = DataGridViewX6.Rows(rows1)
                 '若有多品牌的时侯从Product1中找
-                xls.Cells(0).Value = zengsongchaxun1("FW_Number")
-                xls.Cells(1).Value = zengsongchaxun1("GROUP_NAME")
-                xls.Cells(2).Value = 0
-                xls.Cells(3).Value = 1
-                xls.Cells(5).Value = zengsongchaxun1("PRODUCT_GROUP_ID")
-                xls.Tag = zengsongchaxun1
+                newRow.Cells(0).Value = zengsongchaxun1("FW_Number")
+                newRow.Cells(1).Value = zengsongchaxun1("GROUP_NAME")
+                newRow.Cells(2).Value = 0
+                newRow.Cells(3).Value = 1
+                newRow.Cells(5).Value = zengsongchaxun1("PRODUCT_GROUP_ID")
+                newRow.Tag = zengsongchaxun1
                 currServer2 = zengsongchaxun1
             End If
         End If
