@@ -229,12 +229,12 @@ Partial Public Class HYFunds1
                     If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 Then
                             If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
-                                Dim c As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                If c.ToString <> "" Then
-                                    If c.Length > 1 Or e.KeyChar = "." Then
+                                Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                If decimals.ToString <> "" Then
+                                    If decimals.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
-                                ElseIf c.ToString = "" And e.KeyChar = "." Then
+                                ElseIf decimals.ToString = "" And e.KeyChar = "." Then
                                     e.Handled = True
                                 End If
                             End If
@@ -417,8 +417,8 @@ Partial Public Class HYFunds1
                                         ' As in DataGridViewX2, a second "." is always refused
                                         ' when the text has a point and no minus.
                                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 And InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, "-") <= 0 And e.KeyChar = "." Then
-                                            Dim ff As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                            If ff.Length >= 0 Then
+                                            Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
+                                            If decimals.Length >= 0 Then
                                                 e.Handled = True
                                             End If
                                         Else
