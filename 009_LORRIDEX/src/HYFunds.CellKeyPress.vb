@@ -267,13 +267,13 @@ Partial Public Class HYFunds
                                 ' After the point, "7.25" gives "25"; two characters refuse every
                                 ' key but Backspace. Right after the point ("7."), only a second
                                 ' '.' is refused.
-                                If glishuzuDataGridViewX2.ToString <> "" Then
+                                If glishuzuDataGridViewX2 <> "" Then
 
                                     If glishuzuDataGridViewX2.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
 
-                                ElseIf glishuzuDataGridViewX2.ToString = "" And e.KeyChar = "." Then
+                                ElseIf glishuzuDataGridViewX2 = "" And e.KeyChar = "." Then
                                     e.Handled = True
                                 End If
                             End If

@@ -69,9 +69,9 @@ Partial Public Class HYFunds
                 str1 = s
                 daxin = str1.Split(".") '分解小数点
                 If daxin(0) = "-" And daxin(1).Length > 0 Then '第一为-号的时候
-                    DataGridViewX5.Item(a, b).Value = "-0." & daxin(1).ToString
+                    DataGridViewX5.Item(a, b).Value = "-0." & daxin(1)
                 ElseIf daxin(0) = "" And daxin(1).Length > 0 Then '第一为空的时候
-                    DataGridViewX5.Item(a, b).Value = "0." & daxin(1).ToString
+                    DataGridViewX5.Item(a, b).Value = "0." & daxin(1)
                 ElseIf daxin(1).Length <= 0 Then '有多个小数点
                     DataGridViewX5.Item(a, b).Value = Mid(DataGridViewX5.Item(a, b).Value, 1, Len(DataGridViewX5.Item(a, b).Value) - 1)
                 End If

@@ -76,9 +76,9 @@ Partial Public Class HYFunds
 
                 parts = d.Split(".")
                 If parts(0) = "-" And parts(1).Length > 0 Then '处理，由于输入小数点后面带有负号' 
-                    DataGridViewX6.Item(a, b).Value = "-0." + parts(1).ToString
+                    DataGridViewX6.Item(a, b).Value = "-0." + parts(1)
                 ElseIf parts(0) = "" And parts(1).Length > 0 Then '处理当只有单一的小数点的情况', 
-                    DataGridViewX6.Item(a, b).Value = "0." + parts(1).ToString
+                    DataGridViewX6.Item(a, b).Value = "0." + parts(1)
                 ElseIf parts(1).Length <= 0 Then '如果输入后面带有小数点,帮助将小数点删除'
                     DataGridViewX6.Item(a, b).Value = Mid(DataGridViewX6.Item(a, b).Value, 1, Len(DataGridViewX6.Item(a, b).Value) - 1)
                 End If

@@ -20,9 +20,9 @@ Partial Public Class HYFunds
                 ' "-.5" becomes "-0.5", ".5" becomes "0.5", and a trailing dot as in "5." is
                 ' dropped.
                 If (m1(0) = "-" And m1(1).Length > 0) Then
-                    DataGridViewX3.Item(a, b).Value = "-0." + m1(1).ToString
+                    DataGridViewX3.Item(a, b).Value = "-0." + m1(1)
                 ElseIf m1(0) = "" And (m1(1).Length > 0) Then
-                    DataGridViewX3.Item(a, b).Value = "0." + m1(1).ToString
+                    DataGridViewX3.Item(a, b).Value = "0." + m1(1)
                 ElseIf m1(1).Length <= 0 Then
                     DataGridViewX3.Item(a, b).Value = Mid(DataGridViewX3.Item(a, b).Value, 1, Len(DataGridViewX3.Item(a, b).Value) - 1)
                 End If

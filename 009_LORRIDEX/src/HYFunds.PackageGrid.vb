@@ -275,9 +275,9 @@ Partial Public Class HYFunds
             If InStr(Me.DataGridViewX2(a, b).Value, ".") > 0 Then  '若是输入了小数点
                 zu = shuculiu.Split(".")
                 If zu(0) = "-" And zu(1).Length > 0 Then
-                    Me.DataGridViewX2(a, b).Value = "-0." & zu(1).ToString
+                    Me.DataGridViewX2(a, b).Value = "-0." & zu(1)
                 ElseIf zu(0) = "" And zu(1).Length > 0 Then
-                    Me.DataGridViewX2(a, b).Value = "0." & zu(1).ToString
+                    Me.DataGridViewX2(a, b).Value = "0." & zu(1)
                 ElseIf zu(1).Length <= 0 Then
                     Me.DataGridViewX2(a, b).Value = Mid(Me.DataGridViewX2(a, b).Value, 1, Len(Me.DataGridViewX2(a, b).Value) - 1)
                 End If

@@ -165,9 +165,9 @@ Partial Public Class HYFunds
             ' Only the text before and after the first dot is examined: "-.5" becomes "-0.5", ".5"
             ' becomes "0.5", and "5." loses its last character.
             If ba(0) = "-" And ba(1).Length > 0 Then
-                Me.DataGridViewX4.Item(a, b).Value = "-0." & ba(1).ToString
+                Me.DataGridViewX4.Item(a, b).Value = "-0." & ba(1)
             ElseIf ba(0) = "" And ba(1).Length > 0 Then
-                Me.DataGridViewX4.Item(a, b).Value = "0." & ba(1).ToString
+                Me.DataGridViewX4.Item(a, b).Value = "0." & ba(1)
             ElseIf ba(1).Length <= 0 Then
                 Me.DataGridViewX4.Item(a, b).Value = Mid(Me.DataGridViewX4.Item(a, b).Value, 1, Len(Me.DataGridViewX4.Item(a, b).Value) - 1)
             End If
