@@ -230,11 +230,11 @@ Partial Public Class HYFunds1
                         If InStr(CType(sender, DataGridViewTextBoxEditingControl).Text, ".") > 0 Then
                             If CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".").Length >= 2 Then
                                 Dim decimals As String = CType(sender, DataGridViewTextBoxEditingControl).Text.Trim.Split(".")(1)
-                                If decimals.ToString <> "" Then
+                                If decimals <> "" Then
                                     If decimals.Length > 1 Or e.KeyChar = "." Then
                                         e.Handled = True
                                     End If
-                                ElseIf decimals.ToString = "" And e.KeyChar = "." Then
+                                ElseIf decimals = "" And e.KeyChar = "." Then
                                     e.Handled = True
                                 End If
                             End If

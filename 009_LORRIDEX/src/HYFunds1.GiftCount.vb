@@ -58,9 +58,9 @@ Partial Public Class HYFunds1
             If InStr(DataGridViewX5.Item(a, b).Value, ".") > 0 Then
                 s = myzifu.Split(".")
                 If s(0) = "-" And s(1).Length > 0 Then
-                    DataGridViewX5.Item(a, b).Value = "-0." & s(1).ToString
+                    DataGridViewX5.Item(a, b).Value = "-0." & s(1)
                 ElseIf s(0) = "" And s(1).Length > 0 Then
-                    DataGridViewX5.Item(a, b).Value = "0." & s(1).ToString
+                    DataGridViewX5.Item(a, b).Value = "0." & s(1)
                 ElseIf s(1).Length <= 0 Then
                     DataGridViewX5.Item(a, b).Value = Mid(DataGridViewX5.Item(a, b).Value, 1, Len(DataGridViewX5.Item(a, b).Value) - 1)
                 End If

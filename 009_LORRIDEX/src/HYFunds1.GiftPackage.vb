@@ -64,9 +64,9 @@ Partial Public Class HYFunds1
             If InStr(DataGridViewX6(a, b).Value, ".", CompareMethod.Binary) > 0 Then
                 sarray = chaxunstr.Split(".")
                 If sarray(0) = "-" And sarray(1).Length > 0 Then
-                    DataGridViewX6(a, b).Value = "-0." & sarray(1).ToString
+                    DataGridViewX6(a, b).Value = "-0." & sarray(1)
                 ElseIf sarray(0) = "" And sarray(1).Length > 0 Then
-                    DataGridViewX6(a, b).Value = "0." & sarray(1).ToString
+                    DataGridViewX6(a, b).Value = "0." & sarray(1)
                 ElseIf sarray(1).Length <= 0 Then
                     DataGridViewX6(a, b).Value = Mid(DataGridViewX6(a, b).Value, 1, Len(DataGridViewX6(a, b).Value) - 1)
                 End If

@@ -19,9 +19,9 @@ Partial Public Class HYFunds1
                 ' "-0.5", ".5" becomes "0.5", and "5." loses its trailing dot.
                 str = str0.Split(".")
                 If str(0) = "-" And (str(1).Length > 0) Then
-                    DataGridViewX3.Item(a, b).Value = "-0." + str(1).ToString
+                    DataGridViewX3.Item(a, b).Value = "-0." + str(1)
                 ElseIf str(0) = "" And (str(1).Length > 0) Then
-                    DataGridViewX3.Item(a, b).Value = "0." + str(1).ToString
+                    DataGridViewX3.Item(a, b).Value = "0." + str(1)
                 ElseIf str(1).Length <= 0 Then
                     DataGridViewX3.Item(a, b).Value = Mid(DataGridViewX3.Item(a, b).Value, 1, Len(DataGridViewX3.Item(a, b).Value) - 1)
                 End If

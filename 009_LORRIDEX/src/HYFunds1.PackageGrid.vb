@@ -257,9 +257,9 @@ Partial Public Class HYFunds1
             If InStr(DataGridViewX2(a, b).Value, ".") > 0 Then
                 pp = shuliang.Split(".")
                 If pp(0) = "-" And pp(1).Length > 0 Then
-                    DataGridViewX2(a, b).Value = "-0." & pp(1).ToString
+                    DataGridViewX2(a, b).Value = "-0." & pp(1)
                 ElseIf pp(0) = "" And pp(1).Length > 0 Then
-                    DataGridViewX2(a, b).Value = "0." & pp(1).ToString
+                    DataGridViewX2(a, b).Value = "0." & pp(1)
                 ElseIf pp(1).Length <= 0 Then
                     DataGridViewX2(a, b).Value = Mid(DataGridViewX2(a, b).Value, 1, Len(DataGridViewX2(a, b).Value) - 1)
                 End If

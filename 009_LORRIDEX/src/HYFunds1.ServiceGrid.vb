@@ -197,9 +197,9 @@ Partial Public Class HYFunds1
         If InStr(DataGridViewX4.Item(a, b).Value, ".") > 0 Then
             strarr = enteredText.Split(".")
             If strarr(0) = "-" And strarr(1).Length > 0 Then
-                DataGridViewX4.Item(a, b).Value = "-0." & strarr(1).ToString
+                DataGridViewX4.Item(a, b).Value = "-0." & strarr(1)
             ElseIf strarr(0) = "" And strarr(1).Length > 0 Then
-                DataGridViewX4.Item(a, b).Value = "0." & strarr(1).ToString
+                DataGridViewX4.Item(a, b).Value = "0." & strarr(1)
             ElseIf strarr(1).Length <= 0 Then
                 DataGridViewX4.Item(a, b).Value = Mid(DataGridViewX4.Item(a, b).Value, 1, Len(DataGridViewX4.Item(a, b).Value) - 1)
             End If
