@@ -10,27 +10,27 @@ Partial Public Class HYFunds
         Dim RowCount As Integer
         ' Taken before Rows.Add, so it is the index of the row about to be added.
         RowCount = DataGridViewX1.Rows.Count
-        Dim BindRoom As DataTable = New DataTable
-        BindRoom = mytg.Find("", "GUIDE_ID=" & ygID & "", "")
+        Dim guides As DataTable = New DataTable
+        guides = mytg.Find("", "GUIDE_ID=" & ygID & "", "")
         DataGridViewX1.Rows.Add()
         Dim DGVr As DataGridViewRow
         DGVr = DataGridViewX1.Rows(RowCount)
-        If BindRoom.Rows.Count > 0 Then
-            DGVr.Cells(0).Value = BindRoom.Rows(0)("GUIDE_NO").ToString()
-            DGVr.Cells(1).Value = BindRoom.Rows(0)("GUIDE_NAME").ToString
-            DGVr.Cells(2).Value = BindRoom.Rows(0)("DUTIES_FIELD").ToString
-            If BindRoom.Rows(0)("Commission_type").ToString = "0" Then
+        If guides.Rows.Count > 0 Then
+            DGVr.Cells(0).Value = guides.Rows(0)("GUIDE_NO").ToString()
+            DGVr.Cells(1).Value = guides.Rows(0)("GUIDE_NAME").ToString
+            DGVr.Cells(2).Value = guides.Rows(0)("DUTIES_FIELD").ToString
+            If guides.Rows(0)("Commission_type").ToString = "0" Then
                 DGVr.Cells(3).Value = "按比例"
-                DGVr.Cells(4).Value = BindRoom.Rows(0)("Amount").ToString
-            ElseIf BindRoom.Rows(0)("Commission_type").ToString = "1" Then
+                DGVr.Cells(4).Value = guides.Rows(0)("Amount").ToString
+            ElseIf guides.Rows(0)("Commission_type").ToString = "1" Then
                 DGVr.Cells(3).Value = "按金额"
-                DGVr.Cells(4).Value = BindRoom.Rows(0)("Amount").ToString
-            ElseIf BindRoom.Rows(0)("Commission_type").ToString = "2" Then
+                DGVr.Cells(4).Value = guides.Rows(0)("Amount").ToString
+            ElseIf guides.Rows(0)("Commission_type").ToString = "2" Then
                 DGVr.Cells(3).Value = "分阶段提成"
                 DGVr.Cells(4).Value = "以收款金额为标准"
-            ElseIf BindRoom.Rows(0)("Commission_type").ToString = "3" Then
+            ElseIf guides.Rows(0)("Commission_type").ToString = "3" Then
                 DGVr.Cells(3).Value = "固定提成+超出部分按阶段提成"
-                If BindRoom.Rows(0)("Amount").ToString <> "" Then
+                If guides.Rows(0)("Amount").ToString <> "" Then
                     DGVr.Cells(4).Value = "以收款金额为标准"
                 Else
                     DGVr.Cells(4).Value = "未设置提成标准"
@@ -41,7 +41,7 @@ Partial Public Class HYFunds
             End If
 
             DGVr.Cells(5).Value = ""
-            DGVr.Cells(6).Value = BindRoom.Rows(0)("GUIDE_ID").ToString
+            DGVr.Cells(6).Value = guides.Rows(0)("GUIDE_ID").ToString
         End If
     End Sub
 
@@ -58,31 +58,31 @@ Partial Public Class HYFunds
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
         Dim RowCount As Integer
         RowCount = DataGridViewX1.Rows.Count
-        Dim BindRoom As DataTable = New DataTable
+        Dim guides As DataTable = New DataTable
         ' Single quotes are doubled because the number is placed inside a quoted filter literal.
-        BindRoom = mytg.Find("", "GUIDE_NO='" & yuangong.Text.Trim.Replace("'", "''") & "'", "")
-        If BindRoom.Rows.Count > 0 Then
+        guides = mytg.Find("", "GUIDE_NO='" & yuangong.Text.Trim.Replace("'", "''") & "'", "")
+        If guides.Rows.Count > 0 Then
             ' Sets yungongCF, which the next line reads. It must be called before every check.
             chongfu(yuangong.Text.Trim)
             If yungongCF = False Then
                 DataGridViewX1.Rows.Add()
                 Dim DGVr As DataGridViewRow
                 DGVr = DataGridViewX1.Rows(RowCount)
-                DGVr.Cells(0).Value = BindRoom.Rows(0)("GUIDE_NO").ToString
-                DGVr.Cells(1).Value = BindRoom.Rows(0)("GUIDE_NAME").ToString
-                DGVr.Cells(2).Value = BindRoom.Rows(0)("DUTIES_FIELD").ToString
-                If BindRoom.Rows(0)("Commission_type").ToString = "0" Then
+                DGVr.Cells(0).Value = guides.Rows(0)("GUIDE_NO").ToString
+                DGVr.Cells(1).Value = guides.Rows(0)("GUIDE_NAME").ToString
+                DGVr.Cells(2).Value = guides.Rows(0)("DUTIES_FIELD").ToString
+                If guides.Rows(0)("Commission_type").ToString = "0" Then
                     DGVr.Cells(3).Value = "按比例"
-                    DGVr.Cells(4).Value = BindRoom.Rows(0)("Amount").ToString
-                ElseIf BindRoom.Rows(0)("Commission_type").ToString = "1" Then
+                    DGVr.Cells(4).Value = guides.Rows(0)("Amount").ToString
+                ElseIf guides.Rows(0)("Commission_type").ToString = "1" Then
                     DGVr.Cells(3).Value = "按金额"
-                    DGVr.Cells(4).Value = BindRoom.Rows(0)("Amount").ToString
-                ElseIf BindRoom.Rows(0)("Commission_type").ToString = "2" Then
+                    DGVr.Cells(4).Value = guides.Rows(0)("Amount").ToString
+                ElseIf guides.Rows(0)("Commission_type").ToString = "2" Then
                     DGVr.Cells(3).Value = "分阶段提成"
                     DGVr.Cells(4).Value = "以收款金额为标准"
-                ElseIf BindRoom.Rows(0)("Commission_type").ToString = "3" Then
+                ElseIf guides.Rows(0)("Commission_type").ToString = "3" Then
                     DGVr.Cells(3).Value = "固定提成+超出部分按阶段提成"
-                    If BindRoom.Rows(0)("Amount").ToString <> "" Then
+                    If guides.Rows(0)("Amount").ToString <> "" Then
                         DGVr.Cells(4).Value = "以收款金额为标准"
                     Else
                         DGVr.Cells(4).Value = "未设置提成标准"
@@ -93,7 +93,7 @@ Partial Public Class HYFunds
                 End If
 
                 DGVr.Cells(5).Value = ""
-                DGVr.Cells(6).Value = BindRoom.Rows(0)("GUIDE_ID").ToString
+                DGVr.Cells(6).Value = guides.Rows(0)("GUIDE_ID").ToString
             Else
                 zhuangtailan.Text = "员工已经存在，请重新选择！"
                 zhuangtailan.ForeColor = Color.Red
@@ -104,13 +104,13 @@ Partial Public Class HYFunds
             yuangong.Focus()
         End If
     End Sub
-    Sub chongfu(ByVal huiyan As String)
+    Sub chongfu(ByVal guideNo As String)
         yungongCF = False
         If DataGridViewX1.Rows.Count > 0 Then
             For i As Integer = 0 To DataGridViewX1.Rows.Count - 1
                 ' Matches the number as typed and its full-width form, so the same staff number
                 ' entered either way counts as a duplicate.
-                If huiyan = DataGridViewX1.Item(0, i).Value Or StrConv(huiyan, vbWide) = DataGridViewX1.Item(0, i).Value Then
+                If guideNo = DataGridViewX1.Item(0, i).Value Or StrConv(guideNo, vbWide) = DataGridViewX1.Item(0, i).Value Then
                     yungongCF = True
                 End If
             Next
