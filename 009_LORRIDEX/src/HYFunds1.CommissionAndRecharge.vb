@@ -99,14 +99,14 @@ Partial Public Class HYFunds1
         End If
     End Sub
 
-    Public Sub chongfu(ByVal huiyan As String)
+    Public Sub chongfu(ByVal guideNo As String)
         ' This is cleared first so an earlier match does not carry over.
         yungongCF = False
         If DataGridViewX1.Rows.Count > 0 Then
             For i As Integer = 0 To DataGridViewX1.Rows.Count - 1
                 ' The typed number and its full-width form are both checked, so a full-width
                 ' stored number is found from half-width input.
-                If huiyan = DataGridViewX1.Item(0, i).Value Or StrConv(huiyan, VbStrConv.Wide) = DataGridViewX1.Item(0, i).Value Then
+                If guideNo = DataGridViewX1.Item(0, i).Value Or StrConv(guideNo, VbStrConv.Wide) = DataGridViewX1.Item(0, i).Value Then
                     yungongCF = True
                 End If
             Next
