@@ -65,9 +65,7 @@ Partial Public Class HYFunds
             ' Only the text before and after the first dot is looked at: ".5" becomes "0.5", "-.5"
             ' becomes "-0.5", and a trailing dot is dropped, so "5." becomes "5".
             If InStr(DataGridViewX5.Item(a, b).Value, ".", CompareMethod.Binary) > 0 Then '是否含有小数点
-                Dim str1 As String
-                str1 = s
-                daxin = str1.Split(".") '分解小数点
+                daxin = s.Split(".") '分解小数点
                 If daxin(0) = "-" And daxin(1).Length > 0 Then '第一为-号的时候
                     DataGridViewX5.Item(a, b).Value = "-0." & daxin(1)
                 ElseIf daxin(0) = "" And daxin(1).Length > 0 Then '第一为空的时候
