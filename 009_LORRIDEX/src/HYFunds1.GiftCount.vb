@@ -111,20 +111,20 @@ Partial Public Class HYFunds1
 
     '赠送查询次数
     Public Function zschaxuncishu(ByVal hang As Integer) As Integer
-        Dim i11, k6, k1, i1, k As Integer
+        Dim giftRow, serviceRow, used, given, k As Integer
         Dim yaochaxun As String
-        k1 = 0
-        i1 = 0
+        used = 0
+        given = 0
         k = 0
         yaochaxun = ""
         If DataGridViewX6.Rows.Count > 0 And DataGridViewX5.Rows.Count > 0 Then
             ' For a row index only that row is matched. Otherwise, when several grid rows match
             ' a package, the last match sets the total and the package name counted below.
-            For k6 = 0 To DataGridViewX5.Rows.Count - 1
-                For i11 = 0 To DataGridViewX6.Rows.Count - 1
-                    If DataGridViewX6.Item(1, i11).Value.ToString = DataGridViewX5.Item(2, k6).Value.ToString And (hang < 0 Or k6 = hang) Then
-                        i1 = Val(DataGridViewX6.Item(3, i11).Value)
-                        yaochaxun = DataGridViewX6.Item(1, i11).Value.ToString
+            For serviceRow = 0 To DataGridViewX5.Rows.Count - 1
+                For giftRow = 0 To DataGridViewX6.Rows.Count - 1
+                    If DataGridViewX6.Item(1, giftRow).Value.ToString = DataGridViewX5.Item(2, serviceRow).Value.ToString And (hang < 0 Or serviceRow = hang) Then
+                        given = Val(DataGridViewX6.Item(3, giftRow).Value)
+                        yaochaxun = DataGridViewX6.Item(1, giftRow).Value.ToString
                     End If
                 Next
             Next
@@ -134,17 +134,17 @@ Partial Public Class HYFunds1
                     ' row is removed.
                     If hang >= 0 Then
                         If yaochaxun = DataGridViewX5.Item(2, k).Value.ToString And k <> hang Then
-                            k1 = k1 + Val(DataGridViewX5.Item(4, k).Value)
+                            used = used + Val(DataGridViewX5.Item(4, k).Value)
                         End If
                     Else
                         If yaochaxun = DataGridViewX5.Item(2, k).Value.ToString Then
-                            k1 = k1 + Val(DataGridViewX5.Item(4, k).Value)
+                            used = used + Val(DataGridViewX5.Item(4, k).Value)
                         End If
                     End If
                 Next
             End If
-            zssum2 = k1
-            k = i1 - k1
+            zssum2 = used
+            k = given - used
         End If
         ' Returns 0 when either grid is empty.
         Return k
