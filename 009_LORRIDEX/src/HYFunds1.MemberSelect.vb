@@ -58,7 +58,7 @@ Partial Public Class HYFunds1
     '加载
     Private Sub HYFunds_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Animates the window open over 200 ms before Show makes it visible.
-        AnimateWindow(Me.Handle, 200, &HA0000)
+        AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)
         Me.UpdateStyles()
         Me.Show()
 

@@ -102,7 +102,7 @@ Partial Public Class HYFunds1
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click, PictureBox5.Click
         ' The flags combine the Win32 AW_HIDE and AW_BLEND values, so the window fades out over
         ' 100 ms before Close runs.
-        AnimateWindow(Me.Handle, 100, &H90000)
+        AnimateWindow(Me.Handle, 100, AW_BLEND Or AW_HIDE)
         Me.Close()
     End Sub
 
