@@ -11,7 +11,7 @@ Partial Public Class AddFondsStat1
 
     Private Sub MemberTypeSet_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The second argument is the animation duration in milliseconds.
-        AnimateWindow(Me.Handle, 200, &HA0000)
+        AnimateWindow(Me.Handle, 200, AW_ACTIVATE Or AW_BLEND)
         Me.UpdateStyles()
         If OleConn.State = ConnectionState.Closed Then
             OleConn.Open()

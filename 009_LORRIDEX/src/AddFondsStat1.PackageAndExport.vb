@@ -204,7 +204,7 @@ Partial Public Class AddFondsStat1
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click, PictureBox4.Click
 
         ' Win32 AW_BLEND with AW_HIDE: the window fades out over 100 ms before it is closed.
-        AnimateWindow(Me.Handle, 100, &H80000 Or &H10000)
+        AnimateWindow(Me.Handle, 100, AW_BLEND Or AW_HIDE)
 
         Me.Close()
     End Sub
