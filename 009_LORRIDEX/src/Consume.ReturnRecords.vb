@@ -182,8 +182,7 @@ Partial Public Class Consume
         CmdPara.Add("TOTAL_COMMISSION", Replacementshop.yingcang_total.Text) '提成总计
         CmdPara.Add("Service_No", TextBoxX9.Text) '服务单号
 
-        ' myee is not created in this class, so it must already point at the history table before
-        ' this call.
+        ' myee is the class's DEAL_HISTORY table (declared in Consume.Fields.vb).
         myee.Add(CmdPara)
         If myMemberType = "跨店会员" Then
             ' Added after the local insert, so only the AddSQL call receives the branch.
