@@ -197,6 +197,20 @@ Public Class MemberTests
         Assert.Equal(100.0, CDbl(Value("select MONEY_NUM from BONUS_EXCHANGE_HISTORY where MEMBER_NO='1' and BONUS_NUM=100")))
     End Sub
     <Fact>
+    Public Sub RedeemingPointsFromTheHomeScreenRecordsTheOperator() ' SystemHome's 积分兑换 opens Integral1
+        Dim home As Object = Open(Of LORRIDEX.SystemHome)()
+        Db("sys_admin").Update(New Hashtable From {{"ADMIN_RIGHT", ";Integral;"}}, "ADMIN_ID='admin'")
+        Dim i As Form = F(home, "Integral1"), msgs As String = ""
+        OnShow(i, Sub()
+                      PickMember(i, "Consume_Search1", "M001")
+                      msgs = Click(i, "ButtonX1", DialogResult.Yes)
+                      i.Close()
+                  End Sub)
+        Press(F(home, "JiFenDuiHuan_1"))
+        Assert.Contains("积分兑换成功", msgs)
+        Assert.Equal("admin", Value("select OPERATOR_ID from BONUS_EXCHANGE_HISTORY where MEMBER_NO='1'"))
+    End Sub
+    <Fact>
     Public Sub GiftCatalogueAddsGiftsRefusesADuplicateAndEditsOne()
         Dim g As Object = Open(Of LORRIDEX.IntegralGifts)()
         Assert.Contains("请输入礼品编号", Click(g, "ButtonX1"))

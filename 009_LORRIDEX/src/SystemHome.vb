@@ -100,6 +100,7 @@ Public Class SystemHome
     Private Sub JiFenDuiHuan_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JiFenDuiHuan_1.Click, JiFenDuiHuan_2.Click
         If quanxian(";Integral;") = True Then
             Integral1.PictureBox5.Visible = False
+            Integral1.caozuoyuan(Me.Tag("ADMIN_ID"))
             Integral1.ShowDialog()
         Else
             tishikuang1.ShowDialog()
