@@ -229,6 +229,16 @@ Public Class ProductTests
     End Sub
 
     <Fact>
+    Public Sub StockInOnTheFormTwinQueuesTheStockUpdateForItsProduct()
+        Db("SYS_INFO").Update(New Hashtable From {{"Reg_No", New String("1"c, 54)}}, "") ' a shop number: AddSQL and UpdateSQL queue for the shop server
+        Dim s As New LORRIDEX.ProductStorage1
+        s.Show()
+        StockIn(s, "P02", 6, 150.0)
+        Dim sent As String = String.Join(vbLf, Db("Sys_SendData").Find("", "", "").Rows.Cast(Of DataRow).Select(Function(r) r("SendData")))
+        Assert.Matches("Update PRODUCT_INFO  set [^\n]*STOCK_NUM= 6[^\n]* where PRODUCT_NO ='P02' and ", sent)
+    End Sub
+
+    <Fact>
     Public Sub StockStatisticsShowStockAndItsValue() ' after stock in and a sale
         StockIn(Dock(New LORRIDEX.ProductStorage), "P01", 10, 60.0, "P02", 4, 150.0)
         SellAtCheckout(2)

@@ -75,8 +75,8 @@ Public Class ProductStorage1
 
     ''' <summary>
     ''' Saves in three passes: lines to StorageList, stock and price to PRODUCT_INFO, then the
-    ''' header to RecordStorage. Each local insert or update is also queued for upload through
-    ''' AddSQL.
+    ''' header to RecordStorage. Each local insert is also queued for upload through AddSQL, and
+    ''' each stock update, for its product, through MkUtilities.UpdateSQL.
     ''' </summary>
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Dim ffhs As Hashtable
@@ -117,7 +117,7 @@ Public Class ProductStorage1
                 pis.Add("STOCK_NUM", stockn)
                 pis.Add("Purchase_PRICE", dj)
                 mypi.Update(pis, "PRODUCT_NO ='" & Replace(CStr(row.Cells(1).Value), "'", "''") & "'")
-                Me.AddSQL("PRODUCT_INFO", pis, "")
+                MkUtilities.UpdateSQL("PRODUCT_INFO", pis, "PRODUCT_NO ='" & Replace(CStr(row.Cells(1).Value), "'", "''") & "'", "", True)
             Next
             pis = Nothing
         End If
