@@ -335,6 +335,26 @@ Public Class ToolsTests
         Assert.Equal(2L, Count("Stage_Classification", "Commission_Percentage=5"))
     End Sub
 
+    ' Maximums 1000.4 (whole part another row's maximum) and 5000.5 (whole part no row's): each
+    ' statement queued for the server (a shop with its number) carries its own row's Stage_ID.
+    <Fact>
+    Public Sub StageCommissionQueuesEachNewRangeWithItsOwnStageId()
+        For Each make As Func(Of Object) In {Function() Open(Of LORRIDEX.Stage_Commission1)(), Function() Open(Of LORRIDEX.Stage_Commission)()}
+            Dim s As Object = make()
+            Db("SYS_INFO").Update(New Hashtable From {{"Reg_No", New String("1"c, 54)}}, "")
+            For Each r In {New With {.Low = 0.0, .High = 1000.0}, New With {.Low = 1000.0, .High = 1000.4}, New With {.Low = 1000.4, .High = 5000.5}}
+                F(s, "cushizhi").Value = r.Low
+                F(s, "zuizhongzhi").Value = r.High
+                Assert.Contains("分阶段提成添加成功", Click(s, "ButtonX1"))
+            Next
+            Dim sent = Db("Sys_SendData").Find("", "", "Sys_SendData_ID asc").Rows.Cast(Of DataRow).Select(
+                Function(d) CStr(d("SendData")).Split({"(", ")"}, StringSplitOptions.None)).Select(
+                Function(p) p(3).Split(","c)(Array.IndexOf(p(1).Split(","c), "Stage_ID")))
+            Assert.Equal("'1','2','3'", String.Join(",", sent))
+            CType(If(TypeOf s Is Form, s, s.Parent), Form).Close()
+        Next
+    End Sub
+
     <Fact>
     Public Sub TestSetupAddsCategoriesAndContents()
         Dim t As Object = Open(Of LORRIDEX.TestSetup1)()

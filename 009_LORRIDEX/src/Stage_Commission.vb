@@ -81,10 +81,10 @@ Public Class Stage_Commission
         Fields.Add("Maximum", zuizhongzhi.Value)
         Fields.Add("Commission_Percentage", DISCOUNT_PERCENT.Value)
         mydb.Add(Fields)
-        ' Stage_ID is read back by Maximum only after mydb.Add has written the row, so these two
-        ' steps must stay in this order. The lookup uses CInt of the maximum, and the ID found is
-        ' copied into the CALNELIA.AddSQL record.
-        Fields.Add("Stage_ID", GetFeileValue1("Stage_Classification", "Stage_ID", CInt(zuizhongzhi.Value)))
+        ' Stage_ID is read back as the highest Stage_ID only after mydb.Add has written the row, so
+        ' these two steps must stay in this order. The ID found is copied into the CALNELIA.AddSQL
+        ' record.
+        Fields.Add("Stage_ID", CALNELIA.GetFeileValue("Stage_Classification", "Stage_ID", "Stage_ID=(SELECT MAX(Stage_ID) FROM Stage_Classification)"))
         CALNELIA.AddSQL("Stage_Classification", Fields, "")
         LoadVwList()
         MsgBox("    分阶段提成添加成功！   ", MsgBoxStyle.Information, "分阶段提成设置")

@@ -106,10 +106,8 @@ Partial Public Class Stage_Commission1
         fields.Add("Maximum", zuizhongzhi.Value)
         fields.Add("Commission_Percentage", DISCOUNT_PERCENT.Value)
         mydb.Add(fields)
-        ' The Stage_ID lookup runs after mydb.Add, so the new row can be found by its Maximum. The
-        ' maximum is rounded by CInt first (5000.6 becomes 5001). The first matching row wins, and
-        ' "0" comes back when none matches.
-        fields.Add("Stage_ID", GetFeileValue1("Stage_Classification", "Stage_ID", CInt(zuizhongzhi.Value)))
+        ' The Stage_ID lookup runs after mydb.Add, so the highest Stage_ID is the row just written.
+        fields.Add("Stage_ID", GetFeileValue("Stage_Classification", "Stage_ID", "Stage_ID=(SELECT MAX(Stage_ID) FROM Stage_Classification)"))
         AddSQL("Stage_Classification", fields, "")
         LoadVwList()
         MsgBox("    分阶段提成添加成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
