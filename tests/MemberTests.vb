@@ -94,6 +94,27 @@ Public Class MemberTests
         Assert.Equal(700.0, CDbl(Value("select BALANCE from MEMBER where MEMBER_NO='M001'")))
         Assert.Equal(200.0, CDbl(Value("select CHARGE_NUM from CHARGE_HISTORY where MEMBER_NO='1' and OPERATOR_ID='admin'")))
     End Sub
+    ' A member of another branch (found on the shop server, 跨店会员) owing 100 pays 50 of it here:
+    ' the refusal comes before anything is saved or queued for the server.
+    <Fact>
+    Public Sub ACrossBranchMemberCannotPayADebtHere()
+        Dim row As DataRow = Admin()
+        Dim head As String = Guid.NewGuid.ToString("N").Substring(0, 18)
+        Db("SYS_INFO").Update(New Hashtable From {{"Reg_No", head & New String("1"c, 18) & New String("2"c, 18)}, {"Cross_Shop", "Y"}}, "")
+        Dim remote As New CallaFen.LanlaLinMySQlDb(New MySql.Data.MySqlClient.MySqlConnection(LORRIDEX.MK.mysqlconnStr), "member")
+        remote.Add(New Hashtable From {{"Head_Office", head}, {"Branch_Office", "otherbranch"}, {"MEMBER_ID", 9001}, {"MEMBER_NO", "K001"}, {"MEMBER_NAME", "赵敏"}, {"BALANCE", 0}, {"BONUS", 0},
+                                       {"LEAVING_DEAL_TIMES", 0}, {"Owe_Money", 100}, {"MEMBER_GRADE_ID", 1}, {"VALIDITY_DATE", Now.AddYears(1).ToString("yyyy-MM-dd HH:mm:ss")}, {"MEMBER_STATE", "Y"}})
+        Try
+            Dim h As Object = ShowScreen(New LORRIDEX.HYFunds, row)
+            PickMember(h, "Consume_Search1", "K001")
+            F(h, "qiankuan_1").Value = 50
+            Assert.Contains("不能跨店支付欠款", Click(h, "ButtonX4", DialogResult.Yes))
+            Assert.Equal(0L, CLng(Value("select count(*) from Payment_Money")))
+            Assert.Equal(0L, CLng(Value("select count(*) from Sys_SendData")))
+        Finally
+            remote.Delete("Head_Office='" & head & "'")
+        End Try
+    End Sub
     ' When a picker dialog opens, selects its first list row and presses its confirm button.
     Private Shared Sub ConfirmOnShow(ByVal dialog As Form, ByVal list As String, ByVal confirm As String)
         OnShow(dialog, Sub()

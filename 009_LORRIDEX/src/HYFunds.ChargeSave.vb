@@ -359,11 +359,8 @@ Partial Public Class HYFunds
         DataTool.Add(DataRow)
         DataRow.Add("Payment_ID", getLastId("Payment_Money", "Payment_ID"))
 
-        If myMemberType = "跨店会员" Then
-            ' The message does not stop the save, and the record is always sent with an empty
-            ' branch.
-            MsgBox("对不起，跨店会员不能跨店支付欠款！", MsgBoxStyle.Information, "会员充值")
-        End If
+        ' Only this shop's members get here (ButtonX4_Click refuses a cross-branch member's debt
+        ' payment), so the record is sent with an empty branch.
         AddSQL("Payment_Money", DataRow, "")
 
         DataTool = Nothing

@@ -16,6 +16,10 @@ Partial Public Class HYFunds
             MsgBox("没有填写任何充值信息，请输入充值信息后，再点击[充值]按钮！", MsgBoxStyle.Information, "会员充值")
             Exit Sub
         End If
+        If myMemberType = "跨店会员" And qiankuan_1.Value <> 0 Then
+            MsgBox("对不起，跨店会员不能跨店支付欠款！", MsgBoxStyle.Information, "会员充值")
+            Exit Sub
+        End If
         Dim meg As String = ""
 
         meg &= "您的卡号:" & Me.CurrMember("MEMBER_NO") & "" & vbCrLf

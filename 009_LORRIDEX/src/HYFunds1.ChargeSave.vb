@@ -320,9 +320,6 @@ Partial Public Class HYFunds1
         ht.Add("COMMENT", COMMENT.Text)
         db.Add(ht)
         ht.Add("Payment_ID", getLastId("Payment_Money", "Payment_ID"))
-        If myMemberType = "跨店会员" Then
-            MsgBox("对不起，跨店会员不能跨店支付欠款！", MsgBoxStyle.Information, "会员充值")
-        End If
         AddSQL("Payment_Money", ht, "")
         db = Nothing
         ht = Nothing
