@@ -307,9 +307,10 @@ Partial Public Class HYFunds
             ElseIf Me.DataGridViewX2(a, b).Value.ToString = "-0" Then
                 Me.DataGridViewX2(a, b).Value = 0
             End If
-            ' Any minus sign in the typed text ends in a message and 0, so negative values never
-            ' stay in the grid. For example, "-.5" is first rewritten to "-0.5" in the step above,
-            ' then rejected here.
+            ' The scan reads the typed text from its second character, so only a minus sign past
+            ' the first character (e.g. a pasted "5-3") ends in a message and 0. A leading minus
+            ' is a negative value, which Cells_KeyPress lets columns 2, 4 and 6 take, and it
+            ' stays; "-.5" is kept as "-0.5".
             If InStr(Me.DataGridViewX2(a, b).Value, "-") > 0 Then
                 deng = 1
                 pp = 0
