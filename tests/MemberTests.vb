@@ -77,6 +77,19 @@ Public Class MemberTests
         Assert.Equal("钱多", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M011' and SEX='0' and IDENTITY_TYPE='5' and MEMBER_GRADE_ID=2"))
         Assert.Equal("金卡", Value("select GRADE_NAME from MEMBER_GRADE where MEMBER_GRADE_ID=2"))
     End Sub
+    <Fact>
+    Public Sub ImportMembersFailsARowWithoutBirthdayOrValidityDateAndGoesOn()
+        Dim i As Object = Open(Of LORRIDEX.ImportsMember)()
+        Dim file As String = Path.Combine(Path.GetTempPath, "members-nodates.xls")
+        IO.File.WriteAllLines(file, {"卡号,等级,姓名,性别,电话,手机,邮箱,证件,证件号,QQ,生日,地址,单位,有效期,备注,".Replace(",", vbTab),
+            "M010,普通会员,赵敏,女,-,-,-,身份证,-,-,,-,-,2030/1/1,-,".Replace(",", vbTab),
+            "M011,普通会员,钱多,男,-,-,-,身份证,-,-,1991/3/4,-,-,,-,".Replace(",", vbTab),
+            "M012,普通会员,孙丽,女,-,-,-,身份证,-,-,1992/5/6,-,-,2030/1/1,-,x".Replace(",", vbTab)})
+        i.FileName = file
+        Assert.Contains("导入成功：1条  导入失败：2 条", Click(i, "Button1"))
+        Assert.Equal("孙丽", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M012'"))
+        Assert.Equal(3L, CLng(Value("select count(*) from MEMBER")))
+    End Sub
     ' Picks a member in a screen's embedded member search (Consume_Search).
     Private Shared Sub PickMember(ByVal screen As Object, ByVal search As String, ByVal no As String)
         F(F(screen, search), "MemberNoOrName").Text = no

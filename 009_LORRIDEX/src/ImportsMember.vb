@@ -135,7 +135,13 @@ Public Class ImportsMember
                     ElseIf j = 8 Then
                         a.Add(OutValues(j - 1), getIdentityTypeIndex(cellValue))
                     ElseIf j = 11 Or j = 14 Then
-                        ' Birth year and validity date are kept as text.
+                        ' Birth year and validity date are kept as text. An empty one (Nothing)
+                        ' fails the row as a member number already there does, and the next row
+                        ' is read: the member screens read both as dates.
+                        If cellValue Is Nothing Then
+                            isok = False
+                            Exit For
+                        End If
                         a.Add(OutValues(j - 1), cellValue.ToString)
                     Else
                         If j = 1 Then
