@@ -269,6 +269,19 @@ Public Class StatisticsTests
     End Sub
 
     <Fact>
+    Public Sub ReturnsRecordsFormCountsNoRowsWhenTheNextSearchFindsNone()
+        Dim c As LORRIDEX.Returns_Records1 = Screen(Of LORRIDEX.Returns_Records1)()
+        AddDated("Return_Summary", "Returns_time", "Returns_Order_ID", "R", "Be_returned_MONEY", 50.0, "Solid_Back_MONEY", 50.0)
+        LastWeek(c, "DateTime_track", "DateTime_track1")
+        F(c, "huiyuan_text1").Text = "王丽"
+        Click(c, "ButtonX1")
+        Assert.Equal("2", F(c, "tiaosu").Text)
+        F(c, "huiyuan_text1").Text = "无此人"
+        Click(c, "ButtonX1")
+        Assert.Equal("0", F(c, "tiaosu").Text)
+    End Sub
+
+    <Fact>
     Public Sub ReferralMemberListsReferralsOfTheChosenDaysAndTheirPoints()
         Dim c As LORRIDEX.Referral_Member = Screen(Of LORRIDEX.Referral_Member)()
         AddDated("Points_Referral_Summary", "Summary_time", "Order_No", "P", "Product_Accounts", 100.0, "The_amount_paid", 100.0, "Total_score_obtained", 10.0, "Referral_Points", 5.0)

@@ -217,9 +217,9 @@ Public Class Returns_Records1
     
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
 
-        ' These boxes hold running totals that LoadVwList adds onto, so they must be reset to 0
-        ' first or the old figures would carry over.
-        yingtui.Text = 0
+        ' These boxes hold the row count and running totals that LoadVwList adds onto, so they
+        ' must be reset to 0 first or the old figures would carry over.
+        tiaosu.Text = 0
         yingtui.Text = 0
         shitui.Text = 0
         huanhuoying.Text = 0
