@@ -68,6 +68,16 @@ Public Class MainWindowTests
         Assert.Contains(";MemberReservation;", row("ADMIN_RIGHT").ToString)
     End Sub
 
+    ' An operator whose password holds an apostrophe (as 操作员管理 stores it) logs in with it.
+    <Fact>
+    Public Sub AnOperatorLogsInWithAnApostropheInThePassword()
+        Dim admins As New CallaFen.CallaFen(Db, "sys_admin")
+        admins.Add(New Hashtable From {{"ADMIN_ID", "xiaoli"}, {"ADMIN_PASSWORD", "li'na"}, {"ADMIN_RIGHT", ";Member;"}})
+        Dim row As DataRow = Nothing
+        AnswerDialogs(Sub() row = Form("LoginForm").login("xiaoli", "li'na"))
+        Assert.Equal("xiaoli", row("ADMIN_ID"))
+    End Sub
+
     <Fact>
     Public Sub RibbonButtonsOpenTheirScreensThroughMenuClick()
         Dim mf As Form = MainWindow(Admin(Form("LoginForm")))

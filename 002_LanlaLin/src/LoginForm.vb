@@ -1,3 +1,4 @@
+Imports System.Data.OleDb
 Imports LORRIDEX
 
 Partial Public Class LoginForm
@@ -56,11 +57,6 @@ Partial Public Class LoginForm
     End Sub
 
     Function login(ByVal username As String, ByVal password As String) As DataRow
-        username = Replace(username, "'", "")
-        username = Replace(username, Chr(34), "")
-        password = Replace(password, "'", "")
-        password = Replace(password, Chr(34), "")
-
         Dim dt As DataTable
 
         If username = "" Then
@@ -73,7 +69,13 @@ Partial Public Class LoginForm
             TxtPassWord.Focus()
         Else
             Dim myif As New CallaFen.CallaFen(OleConn, "SYS_admin")
-            dt = myif.Find("", "ADMIN_ID='" & username & "' and ADMIN_PASSWORD='" & password & "'", "")
+            Dim cmd As New OleDbCommand("select * from SYS_admin where ADMIN_ID=? and ADMIN_PASSWORD=?", OleConn)
+            cmd.Parameters.Add(New OleDbParameter).Value = username
+            cmd.Parameters.Add(New OleDbParameter).Value = password
+            dt = New DataTable
+            Dim da As New OleDbDataAdapter()
+            da.SelectCommand = cmd
+            da.Fill(dt)
             If dt.Rows.Count > 0 Then
                 login = dt.Rows(0)
             Else
