@@ -41,6 +41,24 @@ Public Class MySqlTests
         End Try
     End Sub
 
+    ' A comment ending in a backslash (a folder) is added and updated as it was given.
+    <Fact>
+    Public Sub ValueEndingInABackslashIsKept()
+        Dim conn As New MySqlConnection(ProgramConnStr())
+        Dim db As New CallaFen.LanlaLinMySQlDb(conn, "MEMBER")
+        Dim shop As String = Guid.NewGuid.ToString("N").Substring(0, 18)
+        Dim where As String = "Head_Office='" & shop & "'"
+        Try
+            Assert.Equal(1, db.Add(New Hashtable From {{"Head_Office", shop}, {"COMMENT", "照片在 D:\会员\"}}))
+            Assert.Equal("照片在 D:\会员\", db.Find("COMMENT", where, "").Rows(0)(0))
+            Assert.Equal(1, db.Update(New Hashtable From {{"COMMENT", "照片在 E:\"}}, where))
+            Assert.Equal("照片在 E:\", db.Find("COMMENT", where, "").Rows(0)(0))
+        Finally
+            db.Delete(where)
+            conn.Close()
+        End Try
+    End Sub
+
     ' MK keeps SYS_INFO's row from its first use (other tests load it first): isRegUser runs in a
     ' fresh AppDomain, where MK reads the Reg_No this test writes.
     Public Class LoginCheck

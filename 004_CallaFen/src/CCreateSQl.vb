@@ -1,7 +1,10 @@
 Public Class CCreateSQl
     Private _DbName As String = ""
-    Public Sub New(ByVal DbName As String)
+    Private _MySql As Boolean = False
+    'MySql: the SQL goes to MySQL, which reads a backslash in a quoted value as an escape
+    Public Sub New(ByVal DbName As String, Optional ByVal MySql As Boolean = False)
         _DbName = DbName
+        _MySql = MySql
     End Sub
     Public Function Add(ByVal Fields As Hashtable) As String
         Dim _Sql As String = ""
@@ -19,6 +22,7 @@ Public Class CCreateSQl
             If _Value Is Nothing Then
                 _ValuesStr = _ValuesStr & "NULL,"
             ElseIf _Value.GetType.Name = "String" Then
+                If _MySql Then _Value = CStr(_Value).Replace("\", "\\")
                 _Value = CStr(_Value).Replace("'", "''")
                 _ValuesStr = _ValuesStr & "'" & _Value & "',"
             ElseIf TypeOf _Value Is Date Then
@@ -45,6 +49,7 @@ Public Class CCreateSQl
             If _Value Is Nothing Then
                 _Str = _Str & _Key & "= NULL,"
             ElseIf _Value.GetType.Name = "String" Then
+                If _MySql Then _Value = CStr(_Value).Replace("\", "\\")
                 _Value = CStr(_Value).Replace("'", "''")
                 _Str = _Str & _Key & "= '" & _Value & "',"
             ElseIf TypeOf _Value Is Date Then

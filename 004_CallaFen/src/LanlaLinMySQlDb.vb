@@ -6,7 +6,7 @@ Public Class LanlaLinMySQlDb
     '更新数据库对象
     Public Sub New(ByVal conn As MySqlConnection, ByVal DbName As String)
         _CMySQL = New CMySQL(conn)
-        _CCreateSQl = New CCreateSQl(DbName)
+        _CCreateSQl = New CCreateSQl(DbName, True)
     End Sub
     '添加
     Public Function Add(ByVal Fields As Hashtable) As Integer
