@@ -85,6 +85,21 @@ Public Class CompanionTests
         End Try
     End Sub
 
+    ' A member's comment ending in a backslash (a folder), added and then changed, reaches the server as typed.
+    <Fact>
+    Public Sub SendKeepsABackslashAtTheEndOfAValue()
+        Fresh("Is_updata")
+        LORRIDEX.MK.AddSQL("MEMBER", New Hashtable From {{"MEMBER_NO", "C003"}, {"COMMENT", "照片在 D:\会员\"}}, "")
+        LORRIDEX.MK.UpdateSQL("MEMBER", New Hashtable From {{"COMMENT", "照片在 E:\"}}, "MEMBER_NO='C003'", "", False)
+        Dim f As Object = Companion()
+        Try
+            Assert.True(WaitFor(Function() Db("Sys_SendData").Find("", "", "").Rows.Count = 0))
+            Assert.Equal("照片在 E:\", Remote("member").Find("COMMENT", "Head_Office='" & Head & "'", "").Rows(0)(0))
+        Finally
+            StopSync(f)
+        End Try
+    End Sub
+
     ' A follow-up deleted in CRMDetails (as CRM's 所有回访记录 opens it) is queued for the server, where it goes too.
     <Fact>
     Public Sub FollowUpDeletedInItsHistoryGoesOnTheServer()

@@ -265,7 +265,7 @@ Public Class ProductStorage1
             If Branch_Office1 <> "" And Not SysData.ContainsKey("Branch_Office1") Then
                 SysData.Add("Branch_Office1", Branch_Office1)
             End If
-            Dim hbsql As New CallaFen.CCreateSQl(SysName)
+            Dim hbsql As New CallaFen.CCreateSQl(SysName, True)
             Dim sql As String = hbsql.Add(SysData)
             ' A non-empty Branch_Office1 marks the row as 跨店会员; otherwise it is 本店会员.
             If Branch_Office1 <> "" Then

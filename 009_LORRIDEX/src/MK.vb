@@ -1117,7 +1117,7 @@ Public Module MK
                 SysData.Add("Branch_Office1", Branch_Office1)
 
             End If
-            Dim sqlBuilder As New CallaFen.CCreateSQl(SysName)
+            Dim sqlBuilder As New CallaFen.CCreateSQl(SysName, True)
             Dim SendData As String = sqlBuilder.Add(SysData)
             If Branch_Office1 <> "" Then
                 AddSQL(SendData, "跨店会员")
@@ -1132,7 +1132,7 @@ Public Module MK
         isHastab = Sn(loadSysInfo()("Reg_No").ToString)
         Dim isWhere As String = strWher
         If Not isHastab Is Nothing Then
-            Dim sqlBuilder As New CallaFen.CCreateSQl(SysName)
+            Dim sqlBuilder As New CallaFen.CCreateSQl(SysName, True)
             Dim SendData As String
             If Branch_Office1 <> "" Then
                 If strWher <> "" Then
@@ -1143,7 +1143,7 @@ Public Module MK
                 SendData = sqlBuilder.Update(SysData, strWher)
                 AddSQL(SendData, "跨店会员")
                 If isClient = True Then
-                    SendData = sqlBuilder.Update(SysData, isWhere)
+                    SendData = New CallaFen.CCreateSQl(SysName).Update(SysData, isWhere)
                     AddSQL(SendData, "跨店会员", isHastab("Head_Office").ToString, Branch_Office1)
                 End If
             Else
