@@ -384,6 +384,27 @@ Public Class CheckoutTests
         Assert.Equal(60L, CLng(Value("select BONUS from MEMBER"))) ' 150 out less 90 back, at ratio 1
     End Sub
 
+    ' Consume1's 手工结算, 100 due: with 订金 30 and 免单 70, unticking either one keeps the other
+    ' in the change.
+    <Fact>
+    Public Sub Consume1UntickingDepositOrFreeBillKeepsTheOtherInTheChange()
+        Screen().FindForm.Close()
+        Dim c As Object = ShowScreen(New LORRIDEX.Consume1, Db("sys_admin").Find("", "", "").Rows(0))
+        PickMember(c, "TabItem1", "Consume_Search1")
+        F(c, "huiyuanka").Checked = False
+        F(c, "YINGSHOU_MONEY").Value = 100
+        F(c, "SHISHOU_CASH").Value = 0
+        F(c, "dingjing").Checked = True
+        F(c, "DoubleInput1").Value = 30
+        F(c, "miandan").Checked = True
+        F(c, "dingjing").Checked = False
+        Assert.Equal("-30", F(c, "ZhaoLing").Text) ' 免单 70 still counts
+        F(c, "dingjing").Checked = True
+        F(c, "miandan").Checked = False
+        Assert.Equal("-70", F(c, "ZhaoLing").Text) ' 订金 30 still counts
+        c.Close()
+    End Sub
+
     ' 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
     <Fact>
     Public Sub PointsTickedOnAPaidBillRedeemNothing()

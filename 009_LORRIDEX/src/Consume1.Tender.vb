@@ -63,7 +63,7 @@ Partial Public Class Consume1
         If dingjing.Checked Then
             ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput11.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
         Else
-            ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
+            ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput11.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
         End If
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class Consume1
         If miandan.Checked Then
             ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput11.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
         Else
-            ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput11.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
+            ZhaoLing.Text = Math.Round(CDbl(KOUCHU_CARD_BALANCE.Text) + SHISHOU_CASH.Value + DoubleInput2.Value + DoubleInput3.Value + Val(zhifu_jine.Text.Trim) + DoubleInput4.Value + DoubleInput1.Value + DoubleInput12.Value - CDbl(SHISHOU_MONEY.Text), 2)
         End If
     End Sub
 
