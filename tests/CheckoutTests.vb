@@ -405,6 +405,32 @@ Public Class CheckoutTests
         c.Close()
     End Sub
 
+    ' With 积分比例 (BONUS_RATIO) left blank, a return adds, removes and pays its products with no
+    ' points, on Consume and on its Form twin Consume1.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ReturnWithBlankPointsRatioTakesNoPoints(ByVal formTwin As Boolean)
+        Dim c As Object = Screen(New Hashtable From {{"BONUS_RATIO", Nothing}})
+        If formTwin Then
+            c.FindForm.Close()
+            c = ShowScreen(New LORRIDEX.Consume1, Db("sys_admin").Find("", "", "").Rows(0))
+        End If
+        ReturnList(c, 1)
+        Assert.Equal("0", F(c, "TextBoxX3").Text)
+        F(c, "ButtonX22").PerformClick()
+        F(c, "ButtonX21").PerformClick() ' 面霜 once more
+        F(c, "ListViewEx3").Items(1).Selected = True
+        Assert.Contains("删除成功", String.Join("", AnswerDialogs(Sub() F(c, "Delete_Enter").PerformClick())))
+        OnShow(F(c, "tuihuozhifu"), Sub(d)
+                                        F(d, "CheckBoxX1").Checked = True
+                                        F(d, "XIAOFEIConsumePWD").Text = "123"
+                                        F(d, "CheckPrint1").Checked = False
+                                        F(d, "ButtonX1").PerformClick()
+                                    End Sub)
+        Assert.Contains("退货成功", String.Join("", AnswerDialogs(Sub() F(c, "Returned_Enter").PerformClick(), DialogResult.Yes)))
+        Assert.Equal("11 0", String.Join(" ", CDbl(Value("select STOCK_NUM from PRODUCT_INFO where PRODUCT_NO='P01'")), CDbl(Value("select Returns_Integral from Return_Of_Goods"))))
+        c.FindForm.Close()
+    End Sub
+
     ' 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
     <Fact>
     Public Sub PointsTickedOnAPaidBillRedeemNothing()

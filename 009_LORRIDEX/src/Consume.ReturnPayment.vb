@@ -194,7 +194,7 @@ Partial Public Class Consume
         ' Points come from column 4 times column 5 divided by BONUS_RATIO, rounded by CInt to the
         ' nearest even number. For example, 25 / 10 = 2.5 gives 2. A ratio of zero records 0
         ' instead of dividing.
-        If SysInfo("BONUS_RATIO") <> 0 Then h.Add("Returns_Integral", CInt(lv.SubItems(4).Text * lv.SubItems(5).Text / SysInfo("BONUS_RATIO"))) Else h.Add("Returns_Integral", 0)
+        If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then h.Add("Returns_Integral", CInt(lv.SubItems(4).Text * lv.SubItems(5).Text / SysInfo("BONUS_RATIO"))) Else h.Add("Returns_Integral", 0)
         h.Add("Returns_classification", "退货")
         ' YES marks the return as part of an exchange, meaning the replacement list holds items.
         If Replacementshop.ListViewEx1.Items.Count > 0 Then

@@ -100,7 +100,7 @@ Partial Public Class Consume
 
         ' Points are the paid total divided by BONUS_RATIO and rounded by CInt, e.g. 160 / 10 =
         ' 16. A zero ratio gives 0 points.
-        If (SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "") Then
+        If (SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0) Then
             TextBoxX3.Text = CInt(shifu1.Text / SysInfo("BONUS_RATIO"))
         Else
             TextBoxX3.Text = 0
@@ -154,7 +154,7 @@ Partial Public Class Consume
         yingfu1.Text = yingfu1.Text - CDbl(itmProduct1.SubItems(5).Text) * CDbl(itmProduct1.SubItems(3).Text)
         shifu1.Text = shifu1.Text - CDbl(itmProduct1.SubItems(6).Text)
         youhui1.Text = yingfu1.Text - shifu1.Text
-        If (SysInfo("BONUS_RATIO") = 0) Then
+        If (SysInfo("BONUS_RATIO").ToString = "" OrElse SysInfo("BONUS_RATIO") = 0) Then
             TextBoxX3.Text = 0
         Else
             TextBoxX3.Text = CInt(shifu1.Text / SysInfo("BONUS_RATIO"))

@@ -205,7 +205,7 @@ Partial Public Class Consume1
         h.Add("MEMBER_NAME", CurrMember("MEMBER_NAME"))
         h.Add("PRODUCT_Type", "商品")
         h.Add("Ticket_No", TextBoxX9.Text)
-        If SysInfo("BONUS_RATIO") <> 0 Then
+        If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then
             ' Column 4 times column 5 over the ratio. CInt rounds half to even, so 25 / 10 = 2.5
             ' gives 2 points. A zero ratio is skipped to avoid dividing by zero.
             h.Add("Returns_Integral", CInt(lv.SubItems(4).Text * lv.SubItems(5).Text / SysInfo("BONUS_RATIO")))

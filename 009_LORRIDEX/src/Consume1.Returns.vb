@@ -93,7 +93,7 @@ Partial Public Class Consume1
         ' and quantity 2: 200 - 180 = 20.
         youhui1.Text = yingfu1.Text - shifu1.Text '优惠总金额
 
-        If SysInfo("BONUS_RATIO") <> 0 And SysInfo("BONUS_RATIO").ToString <> "" Then  '积分
+        If SysInfo("BONUS_RATIO").ToString <> "" AndAlso SysInfo("BONUS_RATIO") <> 0 Then  '积分
             ' CInt rounds to the nearest even number on a tie. 250 / 100 = 2.5 gives 2 points.
             TextBoxX3.Text = CInt(shifu1.Text / SysInfo("BONUS_RATIO"))
 
@@ -147,7 +147,7 @@ Partial Public Class Consume1
         youhui1.Text = yingfu1.Text - shifu1.Text '优惠总金额
 
 
-        If SysInfo("BONUS_RATIO") = 0 Then
+        If SysInfo("BONUS_RATIO").ToString = "" OrElse SysInfo("BONUS_RATIO") = 0 Then
 
             TextBoxX3.Text = 0
         Else
