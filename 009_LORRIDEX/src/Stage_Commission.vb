@@ -84,7 +84,7 @@ Public Class Stage_Commission
         ' Stage_ID is read back as the highest Stage_ID only after mydb.Add has written the row, so
         ' these two steps must stay in this order. The ID found is copied into the CALNELIA.AddSQL
         ' record.
-        Fields.Add("Stage_ID", CALNELIA.GetFeileValue("Stage_Classification", "Stage_ID", "Stage_ID=(SELECT MAX(Stage_ID) FROM Stage_Classification)"))
+        Fields.Add("Stage_ID", CStr(CALNELIA.getLastId("Stage_Classification", "Stage_ID")))
         CALNELIA.AddSQL("Stage_Classification", Fields, "")
         LoadVwList()
         MsgBox("    分阶段提成添加成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
@@ -110,19 +110,6 @@ Public Class Stage_Commission
             Next
         Next
         Find1 = b
-    End Function
-
-    Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Integer) As String
-        Dim LID As New CallaFen.CallaFen(CALNELIA.OleConn, TableName)
-        ' The string is "0" when no row matches.
-        Dim v As String = 0
-        Dim vw As DataTable = LID.Find(FieldName, "Maximum=" & where, "")
-        If vw.Rows.Count > 0 Then
-            v = vw.Rows(0).Item(0).ToString
-        End If
-        vw = Nothing
-        LID = Nothing
-        GetFeileValue1 = v
     End Function
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click

@@ -107,7 +107,7 @@ Partial Public Class Stage_Commission1
         fields.Add("Commission_Percentage", DISCOUNT_PERCENT.Value)
         mydb.Add(fields)
         ' The Stage_ID lookup runs after mydb.Add, so the highest Stage_ID is the row just written.
-        fields.Add("Stage_ID", GetFeileValue("Stage_Classification", "Stage_ID", "Stage_ID=(SELECT MAX(Stage_ID) FROM Stage_Classification)"))
+        fields.Add("Stage_ID", CStr(getLastId("Stage_Classification", "Stage_ID")))
         AddSQL("Stage_Classification", fields, "")
         LoadVwList()
         MsgBox("    分阶段提成添加成功！   ", MsgBoxStyle.Information, "分阶段提成设置")
@@ -131,23 +131,6 @@ Partial Public Class Stage_Commission1
                 End If
             Next
         Next
-    End Function
-    ''' <summary>
-    ''' Returns the first column of the first row whose Maximum equals where, or "0" when there is
-    ''' none.
-    ''' </summary>
-    Function GetFeileValue1(ByVal TableName As String, ByVal FieldName As String, ByVal where As Integer) As String
-        Dim tableDb As New CallaFen.CallaFen(OleConn, TableName)
-        GetFeileValue1 = 0
-
-        Dim dta As DataTable
-        dta = tableDb.Find(FieldName, "Maximum=" & where, "")
-        If dta.Rows.Count > 0 Then
-            GetFeileValue1 = dta.Rows(0)(0).ToString
-        End If
-        dta = Nothing
-        tableDb = Nothing
-
     End Function
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ' As when adding, an edited range must end above 0; a start of 0 is accepted.
