@@ -68,7 +68,6 @@ Partial Public Class LoginForm
             login = Nothing
             TxtPassWord.Focus()
         Else
-            Dim myif As New CallaFen.CallaFen(OleConn, "SYS_admin")
             Dim cmd As New OleDbCommand("select * from SYS_admin where ADMIN_ID=? and ADMIN_PASSWORD=?", OleConn)
             cmd.Parameters.Add(New OleDbParameter).Value = username
             cmd.Parameters.Add(New OleDbParameter).Value = password
@@ -84,7 +83,6 @@ Partial Public Class LoginForm
                 TxtUserName.Focus()
             End If
             dt = Nothing
-            myif = Nothing
         End If
     End Function
 
