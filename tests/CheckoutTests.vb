@@ -431,6 +431,35 @@ Public Class CheckoutTests
         c.FindForm.Close()
     End Sub
 
+    ' The return's commission total is the sum of its list's commissions (10% of 90 each): 1 and 2
+    ' 面霜 give 27, removing the 2 leaves 9, saved as -9; the next member starts at 0. On Consume and
+    ' on its Form twin Consume1.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub ReturnCommissionTotalSumsTheReturnList(ByVal formTwin As Boolean)
+        Dim c As Object = Screen()
+        If formTwin Then
+            c.FindForm.Close()
+            c = ShowScreen(New LORRIDEX.Consume1, Db("sys_admin").Find("", "", "").Rows(0))
+        End If
+        ReturnList(c, 1)
+        F(c, "ButtonX22").PerformClick()
+        F(c, "IntegerInput1").Value = 2
+        F(c, "ButtonX21").PerformClick()
+        Assert.Equal("27", F(c, "tichen_total").Text)
+        F(c, "ListViewEx3").Items(1).Selected = True
+        Assert.Contains("删除成功", String.Join("", AnswerDialogs(Sub() F(c, "Delete_Enter").PerformClick())))
+        OnShow(F(c, "tuihuozhifu"), Sub(d)
+                                        F(d, "XIAOFEIConsumePWD").Text = "123"
+                                        F(d, "CheckPrint1").Checked = False
+                                        F(d, "ButtonX1").PerformClick()
+                                    End Sub)
+        Assert.Contains("退货成功", String.Join("", AnswerDialogs(Sub() F(c, "Returned_Enter").PerformClick(), DialogResult.Yes)))
+        Assert.Equal(-9.0, CDbl(Value("select TOTAL_COMMISSION from DEAL_HISTORY where DEAL_HISTORY_ID<>'D1'")))
+        PickMember(c, "TabItem4", "Consume_Search5")
+        Assert.Equal("0", F(c, "tichen_total").Text)
+        c.FindForm.Close()
+    End Sub
+
     ' 积分 ticked once the bill is paid (card 100, cash 50 more) uses no points, so it redeems no money.
     <Fact>
     Public Sub PointsTickedOnAPaidBillRedeemNothing()

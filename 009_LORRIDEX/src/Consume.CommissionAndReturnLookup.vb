@@ -362,6 +362,7 @@ Partial Public Class Consume
         shifu1.Text = 0
         youhui1.Text = 0
         TextBoxX3.Text = 0
+        tichen_total.Text = 0
         TextBoxX14.Text = ""
         Me.ListViewEx3.Items.Clear()
 

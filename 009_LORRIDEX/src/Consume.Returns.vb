@@ -41,7 +41,7 @@ Partial Public Class Consume
     ''' <summary>
     ''' Each row's columns are, in order: product no, name, group, sale price, final price,
     ''' quantity, line total, commission, purchase price, product info id. Deletetuihuan reads
-    ''' columns 3, 5 and 6 by index, so the order must not change.
+    ''' columns 3, 5, 6 and 7 by index, so the order must not change.
     ''' </summary>
     Sub AddProduct1(ByVal Product1 As DataRow)
         Dim itmProduct1 As ListViewItem
@@ -58,25 +58,25 @@ Partial Public Class Consume
         ' listed combinations add "0" so the column still exists.
         If Product1("Way_ID").ToString = "1" And (Product1("Deduct_a_percentage").ToString <> "0") Then
             itmProduct1.SubItems.Add(IntegerInput1.Value * Product1("Deduct_a_percentage"))
-            tichen_total.Text = yingcang_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
+            tichen_total.Text = tichen_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
         ElseIf (Product1("Way_ID").ToString = "0" And (Product1("Deduct_a_percentage").ToString <> "0")) Then
             itmProduct1.SubItems.Add((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
-            tichen_total.Text = yingcang_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
+            tichen_total.Text = tichen_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
         ElseIf (Product1("Way_ID").ToString = "" And (Product1("Deduct_a_percentage").ToString = "")) Then
             itmProduct1.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf (Product1("Way_ID").ToString = "" And (Product1("Deduct_a_percentage").ToString = "0")) Then
             itmProduct1.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf (Product1("Way_ID").ToString = "1" And (Product1("Deduct_a_percentage").ToString = "0")) Then
             itmProduct1.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf (Product1("Way_ID").ToString = "" And (Product1("Deduct_a_percentage").ToString <> "")) Then
             itmProduct1.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf (Product1("Way_ID").ToString = "0" And (Product1("Deduct_a_percentage").ToString = "0")) Then
             itmProduct1.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         End If
 
 
@@ -153,6 +153,7 @@ Partial Public Class Consume
         itmProduct1 = Me.ListViewEx3.SelectedItems(0)
         yingfu1.Text = yingfu1.Text - CDbl(itmProduct1.SubItems(5).Text) * CDbl(itmProduct1.SubItems(3).Text)
         shifu1.Text = shifu1.Text - CDbl(itmProduct1.SubItems(6).Text)
+        tichen_total.Text = Val(tichen_total.Text) - Val(itmProduct1.SubItems(7).Text)
         youhui1.Text = yingfu1.Text - shifu1.Text
         If (SysInfo("BONUS_RATIO").ToString = "" OrElse SysInfo("BONUS_RATIO") = 0) Then
             TextBoxX3.Text = 0

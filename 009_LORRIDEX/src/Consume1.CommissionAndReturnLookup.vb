@@ -373,6 +373,7 @@ Partial Public Class Consume1
         shifu1.Text = 0
         youhui1.Text = 0
         TextBoxX3.Text = 0
+        tichen_total.Text = 0
         TextBoxX14.Text = ""
         ListViewEx3.Items.Clear()
     End Sub

@@ -54,25 +54,25 @@ Partial Public Class Consume1
         '提成
         If Product1("Way_ID").ToString = "1" And Product1("Deduct_a_percentage").ToString <> "0" Then '1为金额
             item.SubItems.Add(IntegerInput1.Value * Product1("Deduct_a_percentage"))
-            tichen_total.Text = yingcang_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
+            tichen_total.Text = tichen_total.Text + (IntegerInput1.Value * Product1("Deduct_a_percentage"))
         ElseIf Product1("Way_ID").ToString = "0" And Product1("Deduct_a_percentage").ToString <> "0" Then
             item.SubItems.Add(((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100)))
-            tichen_total.Text = yingcang_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
+            tichen_total.Text = tichen_total.Text + ((TextBoxX16.Text * IntegerInput1.Value) * (Product1("Deduct_a_percentage") / 100))
         ElseIf Product1("Way_ID").ToString = "" And Product1("Deduct_a_percentage").ToString = "" Then
             item.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf Product1("Way_ID").ToString = "" And Product1("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf Product1("Way_ID").ToString = "1" And Product1("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf Product1("Way_ID").ToString = "" And Product1("Deduct_a_percentage").ToString <> "" Then
             item.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         ElseIf Product1("Way_ID").ToString = "0" And Product1("Deduct_a_percentage").ToString = "0" Then
             item.SubItems.Add("0")
-            tichen_total.Text = "0"
+            tichen_total.Text = Val(tichen_total.Text)
         End If
         If Product1("Purchase_PRICE").ToString <> "" Then
             item.SubItems.Add(Product1("Purchase_PRICE"))
@@ -141,9 +141,10 @@ Partial Public Class Consume1
         item = ListViewEx3.SelectedItems(0)
 
         ' Columns must stay in the order AddProduct1 adds them: 3 sale price, 5 quantity, 6 line
-        ' total. This reverses the additions made there.
+        ' total, 7 commission. This reverses the additions made there.
         yingfu1.Text = yingfu1.Text - item.SubItems(5).Text * item.SubItems(3).Text '应退总金额
         shifu1.Text = shifu1.Text - item.SubItems(6).Text '实退总金额
+        tichen_total.Text = Val(tichen_total.Text) - Val(item.SubItems(7).Text)
         youhui1.Text = yingfu1.Text - shifu1.Text '优惠总金额
 
 
