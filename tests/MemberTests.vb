@@ -491,6 +491,26 @@ Public Class MemberTests
         Assert.Equal(5L, CLng(Value("select LEAVING_DEAL_TIMES from CHARGE_COUNT where MEMBER_ID=1 and PRODUCT_NO='S01' and Recharge_classification='按套餐'")))
     End Sub
 
+    ' In both twins, a package added and removed again leaves the paid money (实收) at the stored-value and bonus amounts entered before.
+    <Fact>
+    Public Sub RemovingAPackageKeepsTheBalanceAndBonusInThePaidMoney()
+        For Each t As Type In {GetType(LORRIDEX.HYFunds), GetType(LORRIDEX.HYFunds1)}
+            Dim h As Object = ShowScreen(Activator.CreateInstance(t), Admin())
+            PickMember(h, "Consume_Search1", "M001")
+            F(h, "BALANCE1").Value = 200
+            F(h, "BONUS_Money1").Value = 50
+            ConfirmOnShow(F(h, "myselectserver"), "ListViewEx2", "ButtonX6")
+            Handler(h, "ButtonX12_Click", DialogResult.OK)
+            F(h, "DataGridViewX2").Rows(0).Cells(2).Value = "300"
+            F(h, "DataGridViewX2").Rows(0).Selected = True
+            Handler(h, "ButtonX11_Click", DialogResult.OK)
+            Assert.Equal(t.Name & " 250", t.Name & " " & F(h, "SHISHOU_MONEY").Text)
+            Assert.Contains("充值成功", Click(h, "ButtonX4", DialogResult.Yes))
+            Assert.Equal(250.0, CDbl(Value("select SHISHOU_MONEY from CHARGE_HISTORY where MEMBER_NO='1'")))
+            CType(If(TypeOf h Is Form, h, h.Parent), Form).Close()
+        Next
+    End Sub
+
     <Fact>
     Public Sub GivingAPackageAddsItsServicesAsGifts()
         Dim h As Object = Open(Of LORRIDEX.HYFunds)()

@@ -99,7 +99,7 @@ Partial Public Class HYFunds
                 taocaancishu.Text = Val(taocaancishu.Text) + Me.DataGridViewX2(5, i).Value
                 taocanqiaokuan.Text = Val(taocanqiaokuan.Text) + Me.DataGridViewX2(6, i).Value
             Next
-            SHISHOU_MONEY.Text = Val(DEAL_TIMES_Money.Text) + Val(shishoutaocan.Text)
+            SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             Owe_Money.Text = Val(danqiankuan.Text) + Val(taocanqiaokuan.Text)
         Else
             shishoutaocan.Text = 0
@@ -108,9 +108,10 @@ Partial Public Class HYFunds
             Owe_Money.Text = 0
             taocanqiaokuan.Text = 0
             SHISHOU_MONEY.Text = 0
-            ' With no rows left, the totals still include DEAL_TIMES_Money and danqiankuan. For
-            ' example, a DEAL_TIMES_Money of 100 gives a SHISHOU_MONEY of 100.
-            SHISHOU_MONEY.Text = Val(DEAL_TIMES_Money.Text) + Val(shishoutaocan.Text)
+            ' With no rows left, the totals still include BALANCE, DEAL_TIMES_Money, BONUS_Money
+            ' and danqiankuan. For example, a BALANCE of 200, a DEAL_TIMES_Money of 100 and a
+            ' BONUS_Money of 50 give a SHISHOU_MONEY of 350.
+            SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             Owe_Money.Text = Val(danqiankuan.Text) + Val(taocanqiaokuan.Text)
         End If
 

@@ -82,9 +82,8 @@ Partial Public Class HYFunds1
                 taocaancishu.Text = Val(taocaancishu.Text) + DataGridViewX2(5, i).Value
                 taocanqiaokuan.Text = Val(taocanqiaokuan.Text) + DataGridViewX2(6, i).Value
             Next
-            ' Only times money and the package sum are added here, unlike the four-part total in
-            ' the column 4 branch. Val treats an empty box as 0.
-            SHISHOU_MONEY.Text = Val(DEAL_TIMES_Money.Text) + Val(shishoutaocan.Text)
+            ' The same four-part total as the column 4 branch. Val treats an empty box as 0.
+            SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             ' Arrears are the single-item arrears plus the package arrears, so 30 and 20 give 50.
             Owe_Money.Text = Val(danqiankuan.Text) + Val(taocanqiaokuan.Text)
         Else
@@ -94,9 +93,9 @@ Partial Public Class HYFunds1
             Owe_Money.Text = 0
             taocanqiaokuan.Text = 0
             SHISHOU_MONEY.Text = 0
-            ' With no packages, paid money falls back to times money alone and arrears to
-            ' danqiankuan alone.
-            SHISHOU_MONEY.Text = Val(DEAL_TIMES_Money.Text) + Val(shishoutaocan.Text)
+            ' With no packages, paid money falls back to balance, times money and bonus, and
+            ' arrears to danqiankuan alone.
+            SHISHOU_MONEY.Text = Math.Round(Val(BALANCE.Text), 2) + Math.Round(Val(DEAL_TIMES_Money.Text), 2) + Math.Round(Val(shishoutaocan.Text), 2) + Math.Round(Val(BONUS_Money.Text), 2)
             Owe_Money.Text = Val(danqiankuan.Text) + Val(taocanqiaokuan.Text)
         End If
     End Sub
