@@ -182,6 +182,27 @@ Public Class StaffTests
         Assert.Equal({"+迟到+早退", "+正常+正常"}, list.Items.Cast(Of ListViewItem).Select(Function(it) it.SubItems(9).Text))
     End Sub
 
+    ' Four punches a day, and 张敏's one punch at 12:00 is 180 minutes late (over the 120 that makes
+    ' it 旷工): the day stays 旷工, not 早退. The program reads the rules once
+    ' (HelperClass.H_IsInit): they are read again here, and after, for the other tests.
+    <Fact>
+    Public Sub CheckStatisticsOfflineKeepsAnAbsenceOnAFourPunchDay()
+        Dim c As LORRIDEX.frmCheckStatistics = Screen(Of LORRIDEX.frmCheckStatistics)()
+        AddAttendanceRules()
+        Db("check_classManger").Update(New Hashtable From {{"checkCount", 4}}, "1=1")
+        Add("check_templog", "userID", 1, "userName", "张敏", "machineNumber", 1, "verifyMode", "指纹验证", "time", Today.AddHours(12).ToString, "date", Today.ToString)
+        Dim isInit As FieldInfo = GetType(LORRIDEX.MK).Assembly.GetType("LORRIDEX.HelperClass").GetField("H_IsInit", BindingFlags.Static Or BindingFlags.NonPublic)
+        isInit.SetValue(Nothing, False)
+        Try
+            F(c, "rdo_SEndDate").Checked = True
+            F(c, "dtp_StartDate").Value = Today
+            Click(c, "btn_TJTJ_Click")
+            Assert.Equal("+旷工", Rows("select state from check_log").Rows(0)(0))
+        Finally
+            isInit.SetValue(Nothing, False)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CheckStatisticsMonthRunsToItsLastDayAndUpdatesAsTheQueryCharges()
         Dim c As LORRIDEX.frmCheckStatistics1 = Screen(Of LORRIDEX.frmCheckStatistics1)()

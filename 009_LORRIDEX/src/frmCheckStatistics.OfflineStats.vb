@@ -177,21 +177,21 @@ Partial Public Class frmCheckStatistics
                                             state_str = HelperClass.BZ_noWorkLog
                                         End If
                                     End If
-                                ElseIf HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6 And bj_count = 0 Then
+                                ElseIf (HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6) And bj_count = 0 Then
                                     state_str = "早退"
                                 End If
 
                                 str_sql = "update check_log set oneTime=#" & checkTime(0) & "#,state='" & state_str & "' where userId=" & checkUserID & " and checkTime=#" & check_date.Date & "#"
                             Case 2  '二次
                                 ' Keeping fewer punches than BZ_count replaces the whole state
-                                ' with 早退. This drops the scope names gathered above, subject to
-                                ' the same And/Or precedence as the single-punch case.
-                                If HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6 And bj_count = 0 Then
+                                ' with 早退 when it has no 旷工 marker. This drops the scope names
+                                ' gathered above.
+                                If (HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6) And bj_count = 0 Then
                                     state_str = "早退"
                                 End If
                                 str_sql = "update check_log set oneTime=#" & checkTime(0) & "#,twoTime=#" & checkTime(1) & "#,state='" & state_str & "' where userId=" & checkUserID & " and checkTime=#" & check_date.Date & "#"
                             Case 3  '三次
-                                If HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6 And bj_count = 0 Then
+                                If (HelperClass.BZ_count = 4 Or HelperClass.BZ_count = 6) And bj_count = 0 Then
                                     state_str = "早退"
                                 End If
                                 str_sql = "update check_log set oneTime=#" & checkTime(0) & "#,twoTime=#" & checkTime(1) & "#,threeTime=#" & checkTime(2) & "#,state='" & state_str & "' where userId=" & checkUserID & " and checkTime=#" & check_date.Date & "#"
