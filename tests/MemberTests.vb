@@ -90,6 +90,19 @@ Public Class MemberTests
         Assert.Equal("孙丽", Value("select MEMBER_NAME from MEMBER where MEMBER_NO='M012'"))
         Assert.Equal(3L, CLng(Value("select count(*) from MEMBER")))
     End Sub
+    <Fact>
+    Public Sub ImportMembersShowsTheErrorThatStopsTheImportBeforeTheCounts()
+        Dim i As Object = Open(Of LORRIDEX.ImportsMember)()
+        Dim file As String = Path.Combine(Path.GetTempPath, "members-noname.xls")
+        ' An empty name (Nothing) cannot be added to MEMBER: the import stops at that row.
+        IO.File.WriteAllLines(file, {"卡号,等级,姓名,性别,电话,手机,邮箱,证件,证件号,QQ,生日,地址,单位,有效期,备注,".Replace(",", vbTab),
+            "M010,普通会员,赵敏,女,-,-,-,身份证,-,-,1990/1/2,-,-,2030/1/1,-,".Replace(",", vbTab),
+            "M011,普通会员,,男,-,-,-,身份证,-,-,1991/3/4,-,-,2030/1/1,-,x".Replace(",", vbTab)})
+        i.FileName = file
+        Dim shown As String() = AnswerDialogs(Sub() F(i, "Button1").PerformClick()).ToArray
+        Assert.Equal(2, shown.Length)
+        Assert.Contains("导入成功：", shown(1))
+    End Sub
     ' Picks a member in a screen's embedded member search (Consume_Search).
     Private Shared Sub PickMember(ByVal screen As Object, ByVal search As String, ByVal no As String)
         F(F(screen, search), "MemberNoOrName").Text = no

@@ -187,9 +187,9 @@ Public Class ImportsMember
                 ProgressBar1.Value = ProgressBar1.Value + 1
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "错误")
         End Try
-        ' Loop errors are caught above, so the workbook is still closed and the counts are still
+        ' Loop errors are shown above, then the workbook is still closed and the counts are still
         ' returned.
         excelBook.Close()   '关闭工作簿
         excelApp.Quit()
