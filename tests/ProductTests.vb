@@ -180,6 +180,10 @@ Public Class ProductTests
             F(s, "SALE_PRICE2").Value = v.Price
             Assert.Contains("添加成功", Click(s, "ButtonX12"))
         Next
+        ' 修改 with a number and name typed but no service picked from the list.
+        F(s, "PRODUCT_NO2").Text = "S03"
+        F(s, "PRODUCT_NAME2").Text = "刮痧"
+        Assert.Contains("请选择要修改的服务", Click(s, "ButtonX11"))
         Assert.Equal(2, F(s, "ListViewEx4").Items.Count)
         Assert.Equal(200.0, CDbl(Value("select sum(SALE_PRICE) from View_PRODUCT_INFO where PRODUCT_Type='服务' and GROUP_NAME='面部护理'")))
     End Sub
