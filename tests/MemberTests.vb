@@ -94,7 +94,8 @@ Public Class MemberTests
     Public Sub ImportMembersShowsTheErrorThatStopsTheImportBeforeTheCounts()
         Dim i As Object = Open(Of LORRIDEX.ImportsMember)()
         Dim file As String = Path.Combine(Path.GetTempPath, "members-noname.xls")
-        ' An empty name (Nothing) cannot be added to MEMBER: the import stops at that row.
+        ' An empty name (Nothing) is stored, but the MEMBER_ID lookup by name then finds nothing and
+        ' throws: the import stops at that row.
         IO.File.WriteAllLines(file, {"卡号,等级,姓名,性别,电话,手机,邮箱,证件,证件号,QQ,生日,地址,单位,有效期,备注,".Replace(",", vbTab),
             "M010,普通会员,赵敏,女,-,-,-,身份证,-,-,1990/1/2,-,-,2030/1/1,-,".Replace(",", vbTab),
             "M011,普通会员,,男,-,-,-,身份证,-,-,1991/3/4,-,-,2030/1/1,-,x".Replace(",", vbTab)})
